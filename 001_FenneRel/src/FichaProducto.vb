@@ -1,0 +1,223 @@
+Imports FenneRel.apartados
+
+Public Class FichaProducto
+    Public dr As DataRowView = Nothing
+    Public lreg As New List(Of String)
+    Private idgroup As Integer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub Muestra()
+        ' Any exception, such as a null column that cannot become text, stops filling at that
+        ' field and is ignored. Later fields keep their previous text, and idgroup stays unchanged
+        ' if the failure comes before it.
+        Try
+            If IsNothing(dr) Then Exit Sub
+
+            etcode2.Text = dr("codein")
+            etname.Text = dr("name")
+            etfam.Text = dr("et15")
+            et0.Text = dr("bpairplanetid")
+            et1.Text = dr("code2")
+            et2.Text = dr("et2")
+            et3.Text = dr("et3")
+            et4.Text = dr("et4")
+            et5.Text = dr("et5")
+            et6.Text = dr("et6")
+            et7.Text = dr("et7")
+            et8.Text = dr("et8")
+            et9.Text = dr("sizedesc")
+            etcodeext.Text = dr("codeext")
+            etcodein.Text = dr("codeint")
+            etean.Text = dr("code")
+
+            idgroup = CInt(dr("groupid"))
+            etprice.Text = dr("price")
+            ettax.Text = dr("tax")
+
+            Try
+                ' idgroup holds the group's codein, not its groupid. If the lookup throws, the
+                ' first group is shown instead.
+                bases.tablas(13).BindingSourceMy.Position = bases.tablas(13).BindingSourceMy.Find("codein", idgroup)
+            Catch ex As Exception
+                bases.tablas(13).BindingSourceMy.MoveFirst()
+            End Try
+
+            bases.relationSetRelations(bases.tablas(13).BindingSourceMy.Current("groupid"), False)
+            lrelations.Text = String.Empty
+            lrelations.Text = bases.relationGetAllHumanRelationOnlyOneString()
+
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' The caller reads lreg by position, so adding, removing or reordering an entry shifts every
+    ''' later value.
+    ''' </summary>
+    Private Sub PasaValores()
+        lreg.Clear()
+        lreg.Add(etcode2.Text)
+        lreg.Add(etname.Text)
+        lreg.Add(etfam.Text)
+        lreg.Add(et0.Text)
+        lreg.Add(et1.Text)
+        lreg.Add(et2.Text)
+        lreg.Add(et3.Text)
+
+        lreg.Add(et4.Text)
+        lreg.Add(et5.Text)
+        lreg.Add(et6.Text)
+        lreg.Add(et7.Text)
+        lreg.Add(et8.Text)
+        lreg.Add(et9.Text)
+        lreg.Add(etcodeext.Text)
+        lreg.Add(etcodein.Text)
+        lreg.Add(etean.Text)
+        ' idgroup is an Integer added to a list of strings, so it is stored as its text form, at
+        ' index 16 of the 19 entries.
+        lreg.Add(idgroup)
+        lreg.Add(etprice.Text)
+        lreg.Add(ettax.Text)
+
+    End Sub
+
+    ''' <summary>
+    ''' Translations are loaded before they are applied. traduce and cargarficha run afterwards, so
+    ''' their texts and button colours override the general ones.
+    ''' </summary>
+    Private Sub FichaDeudas_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ApplyLanguage.CargarTraducciones(es.Detalle)
+        ApplyLanguage.AplicarTraducciones(Me)
+        traduce()
+        ApplyLanguage.pintaYColorea(Me)
+        cargarficha()
+
+        If Not IsNothing(dr) Then
+            Muestra()
+        End If
+
+
+    End Sub
+
+    Private Sub bguardar_Click(sender As Object, e As EventArgs) Handles bguardar.Click
+        PasaValores()
+        ' Setting DialogResult closes the modal window, so lreg is filled first for the caller to
+        ' read.
+        Me.DialogResult = DialogResult.OK
+    End Sub
+
+
+    Private Sub bfiltro_Click(sender As Object, e As EventArgs) Handles bfiltro.Click
+        Try
+
+            ' This is the form's default instance. Clearing the local reference below does not
+            ' dispose it.
+            Dim pick As frmPicker = frmPicker
+
+
+            pick.base = bases
+            pick.bguardar.Text = ApplyLanguage.ObtenerTraduccion("Select")
+            pick.indexf = 13
+
+
+            ' The chosen group is read from the current row of table 13, where the picker leaves
+            ' it.
+            If pick.ShowDialog() = DialogResult.OK Then
+                lrelations.Text = "]"
+                idgroup = CInt(bases.tablas(13).BindingSourceMy.Current("codein"))
+                bases.relationSetRelations(bases.tablas(13).BindingSourceMy.Current("groupid"), False)
+                lrelations.Text = bases.relationGetAllHumanRelationOnlyOneString()
+
+            End If
+            pick = Nothing
+
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub Bsalir_click(sender As Object, e As EventArgs) Handles bsalir.Click
+        Me.DialogResult = DialogResult.Cancel
+    End Sub
+
+#Region "Traducciones"
+    Private Sub traduce()
+        Me.Text = ApplyLanguage.ObtenerTraduccion("Informacion Adicional")
+        ltitulo.Text = ApplyLanguage.ObtenerTraduccion("Cliente Ficha")
+        etcode2.Description = ApplyLanguage.ObtenerTraduccion("etcode2")
+        etname.Description = ApplyLanguage.ObtenerTraduccion("etname")
+        et0.Description = ApplyLanguage.ObtenerTraduccion("et0")
+        et1.Description = ApplyLanguage.ObtenerTraduccion("et1")
+        et2.Description = ApplyLanguage.ObtenerTraduccion("et2")
+        et3.Description = ApplyLanguage.ObtenerTraduccion("et3")
+        et4.Description = ApplyLanguage.ObtenerTraduccion("et4")
+        et5.Description = ApplyLanguage.ObtenerTraduccion("et5")
+        et6.Description = ApplyLanguage.ObtenerTraduccion("et6")
+        et7.Description = ApplyLanguage.ObtenerTraduccion("et7")
+        et8.Description = ApplyLanguage.ObtenerTraduccion("et8")
+        et9.Description = ApplyLanguage.ObtenerTraduccion("et9")
+        etcodeext.Description = ApplyLanguage.ObtenerTraduccion("etcodeext")
+        etcodein.Description = ApplyLanguage.ObtenerTraduccion("etcodein")
+        etfam.Description = ApplyLanguage.ObtenerTraduccion("etfam")
+
+        etean.Description = ApplyLanguage.ObtenerTraduccion("etean")
+
+    End Sub
+
+    Private Sub cargarficha()
+        Try
+            With licon
+                .Font = ApplyLanguage.getFontIcon(Configuracion.fontName)
+                .Text = "C"
+            End With
+
+            With ltitulo
+                .Font = ApplyLanguage.getFontNormal(Configuracion.fontName)
+
+            End With
+
+            With etcode2
+                .Icono = "I "
+                .Refresh()
+            End With
+
+
+            With bsalir
+
+                .IconText = "B " ' Establecer el icono a mostrar en el botón
+                .ColorGeneral = ApplyLanguage.ColorRojo ' Establecer el color general
+                .Text = ApplyLanguage.ObtenerTraduccion("bsalir") ' Establecer el texto del botón
+
+            End With
+
+
+            With bguardar
+                .IconText = "A "
+                .ColorGeneral = ApplyLanguage.ColorVerde
+                .Text = ApplyLanguage.ObtenerTraduccion("bguardar")
+
+            End With
+
+            With bfiltro
+                .IconText = "F " ' Establecer el icono a mostrar en el botón
+                .Text = ApplyLanguage.ObtenerTraduccion("bfiltro")
+
+            End With
+
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+
+        End Try
+    End Sub
+
+
+#End Region
+
+End Class

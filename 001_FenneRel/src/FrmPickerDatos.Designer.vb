@@ -1,0 +1,49 @@
+Partial Class frmPickerDatos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TblAperturaFicha As TableLayoutPanel
+    Friend WithEvents Label58 As Label
+    Friend WithEvents P2MARCO As TableLayoutPanel
+    Friend WithEvents SoporteIcon As PictureBox
+    Friend WithEvents Label366 As Label
+    Friend WithEvents cmbTipoCliente As ComboBox
+    Friend WithEvents txtalcancia As TextBox
+    Friend WithEvents fctLista As DataGridView
+    Friend WithEvents P5MARCO As TableLayoutPanel
+    Friend WithEvents Label53 As Label
+    Friend WithEvents Label57 As Label
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Label72 As Label
+    Friend WithEvents Label80 As Label
+    Friend WithEvents Label75 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label76 As Label
+    Friend WithEvents Label73 As Label
+    Friend WithEvents Label70 As Label
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents txtNumSerie As TextBox
+    Friend WithEvents txtEmail As TextBox
+    Friend WithEvents Label68 As Label
+    Friend WithEvents Panel27 As Panel
+    Friend WithEvents cmbTipoMantenimiento As ComboBox
+    Friend WithEvents chkTiePcss As CheckBox
+    Friend WithEvents txtPcss As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents txtTensionDiast As TextBox
+    Friend WithEvents dateRecepcion As Label
+    Friend WithEvents txtTensionSist As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents txtSatelital As TextBox
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents picCedula As PictureBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents lblDateAtencion As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label3 As Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
+    Friend WithEvents Label1 As Label
+    Friend WithEvents FlowLayoutPanel2 As FlowLayoutPanel
+    Friend WithEvents RichTextBox1 As RichTextBox
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Timer2 As Timer
+    Friend WithEvents Label2 As Label
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents FlowLayoutPanel3 As FlowLayoutPanel
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents GarreniaPanel1 As garreniaPanel
+    Friend WithEvents GarreniaBoton1 As garreniaBoton
+    Friend WithEvents GarreniaTextBox1 As garreniaTextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents GarreniaBoton2 As garreniaBoton
+    Friend WithEvents GarreniaBoton3 As garreniaBoton
+    Friend WithEvents GarreniaPanel2 As garreniaPanel
+    Friend WithEvents GarreniaPanel3 As garreniaPanel
+    Friend WithEvents GarreniaBoton4 As garreniaBoton
+    Friend WithEvents GarreniaBoton5 As garreniaBoton
+    Friend WithEvents GarreniaBoton6 As garreniaBoton
+    Friend WithEvents GarreniaBoton7 As garreniaBoton
+    Friend WithEvents GarreniaBoton8 As garreniaBoton
+    Friend WithEvents GarreniaBoton9 As garreniaBoton
+    Friend WithEvents GarreniaBoton10 As garreniaBoton
+    Friend WithEvents GarreniaBoton11 As garreniaBoton
+    Friend WithEvents GarreniaBoton12 As garreniaBoton
+    Friend WithEvents GarreniaBoton13 As garreniaBoton
+    Friend WithEvents GarreniaBoton14 As garreniaBoton
+    Friend WithEvents GarreniaBoton15 As garreniaBoton
+    Friend WithEvents GarreniaBoton16 As garreniaBoton
+    Friend WithEvents GarreniaBoton17 As garreniaBoton
+    Friend WithEvents GarreniaBoton18 As garreniaBoton
+    Friend WithEvents GarreniaBoton19 As garreniaBoton
+    Friend WithEvents GarreniaBoton20 As garreniaBoton
+    Friend WithEvents GarreniaBoton21 As garreniaBoton
+    Friend WithEvents GarreniaBoton22 As garreniaBoton
+    Friend WithEvents GarreniaBoton23 As garreniaBoton
+    Friend WithEvents GarreniaBoton24 As garreniaBoton
+    Friend WithEvents GarreniaBoton25 As garreniaBoton
+    Friend WithEvents GarreniaBoton26 As garreniaBoton
+    Friend WithEvents GarreniaBoton27 As garreniaBoton
+    Friend WithEvents GarreniaBoton28 As garreniaBoton
+End Class

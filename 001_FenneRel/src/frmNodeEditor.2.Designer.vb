@@ -1,0 +1,57 @@
+Partial Class frmNodeEditor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lstAttributes As ListBox
+    Friend WithEvents txtAttributeName As TextBox
+    Friend WithEvents lblAttributeName As Label
+    Friend WithEvents txtAttributeValue As TextBox
+    Friend WithEvents lblAttributeValue As Label
+    Friend WithEvents txtAttributeMin As TextBox
+    Friend WithEvents lblAttributeMin As Label
+    Friend WithEvents txtAttributeMax As TextBox
+    Friend WithEvents lblAttributeMax As Label
+    Friend WithEvents txtAttributeLength As TextBox
+    Friend WithEvents lblAttributeLength As Label
+    Friend WithEvents txtAttributeFormat As TextBox
+    Friend WithEvents lblAttributeFormat As Label
+    Friend WithEvents lblAttributeEnc As Label
+    Friend WithEvents lblAttributeReq As Label
+    Friend WithEvents lblAttributeDef As Label
+    Friend WithEvents cmbValueType As ComboBox
+    Friend WithEvents cmbAttributeType As ComboBox
+    Friend WithEvents cmbEnc As ComboBox
+    Friend WithEvents cmbReq As ComboBox
+    Friend WithEvents cmbFuncGen As ComboBox
+    Friend WithEvents cmbAttributeOption As ComboBox
+    Friend WithEvents lblAttributeFuncGen As Label
+    Friend WithEvents lblAttributeType As Label
+    Friend WithEvents lblAttributeValueType As Label
+    Friend WithEvents txtDef As TextBox
+    Friend WithEvents lblDesc As Label
+    Friend WithEvents txtAttributeMask As TextBox
+    Friend WithEvents lblAttributeMask As Label
+    Friend WithEvents cmbKey As ComboBox
+    Friend WithEvents txtKeyValue As TextBox
+    Friend WithEvents lblKey As Label
+    Friend WithEvents txtLbl As TextBox
+    Friend WithEvents lblLbl As Label
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents TabPage4 As TabPage
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents txtDesc As TextBox
+    Friend WithEvents lblComment As Label
+    Friend WithEvents txtComment As TextBox
+    Friend WithEvents lblHelpTextAttr As Label
+    Friend WithEvents TabPage5 As TabPage
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents txtNodeName As TextBox
+    Friend WithEvents lblNodeName As Label
+    Friend WithEvents txtNodeValue As TextBox
+    Friend WithEvents lblNodeValue As Label
+    Friend WithEvents txtNodePath As TextBox
+    Friend WithEvents lblNodePath As Label
+    Friend WithEvents cmbNodeType As ComboBox
+    Friend WithEvents cmbParent As ComboBox
+    Friend WithEvents txtNodeId As TextBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmSettings
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ckr As Label
+    Friend WithEvents cks As Label
+    Friend WithEvents ckt As Label
+    Friend WithEvents cku As Label
+    Friend WithEvents ckv As CheckBox
+    Friend WithEvents ckw As TextBox
+    Friend WithEvents ckx As Label
+    Friend WithEvents cky As CheckBox
+    Friend WithEvents ckz As TextBox
+    Friend WithEvents cla As Label
+    Friend WithEvents clb As TextBox
+    Friend WithEvents clc As Label
+    Friend WithEvents cld As Label
+    Friend WithEvents cle As Label
+    Friend WithEvents clf As Label
+    Friend WithEvents clg As Label
+    Friend WithEvents clh As TextBox
+    Friend WithEvents cli As Label
+    Friend WithEvents clj As CheckBox
+    Friend WithEvents clk As TextBox
+    Friend WithEvents cll As Label
+    Friend WithEvents clm As TextBox
+    Friend WithEvents cln As Label
+    Friend WithEvents clo As Label
+    Friend WithEvents clp As Label
+    Friend WithEvents clq As CheckBox
+    Friend WithEvents clr As TabPage
+    Friend WithEvents cls As Label
+    Friend WithEvents clt As CheckBox
+    Friend WithEvents clu As RadioButton
+    Friend WithEvents clv As RadioButton
+    Friend WithEvents clw As RadioButton
+    Friend WithEvents clx As RadioButton
+    Friend WithEvents cly As RadioButton
+    Friend WithEvents clz As RadioButton
+    Friend WithEvents cma As RadioButton
+    Friend WithEvents cmb As RadioButton
+    Friend WithEvents cmc As RadioButton
+    Friend WithEvents cmd As RadioButton
+    Friend WithEvents cme As RadioButton
+    Friend WithEvents cmf As Label
+    Friend WithEvents cmg As TabPage
+    Friend WithEvents cmh As Label
+    Friend WithEvents cmi As ComboBox
+    Friend WithEvents cmj As CheckBox
+    Friend WithEvents cmk As ComboBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmSettings
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cml As CheckBox
+    Friend WithEvents cmm As CheckBox
+    Friend WithEvents cmn As TabPage
+    Friend WithEvents cmo As TextBox
+    Friend WithEvents cmp As Label
+    Friend WithEvents cmq As TextBox
+    Friend WithEvents cmr As Label
+    Friend WithEvents cms As Label
+    Friend WithEvents cmt As ComboBox
+    Friend WithEvents cmu As Label
+    Friend WithEvents cmv As Label
+    Friend WithEvents cmw As TextBox
+    Friend WithEvents cmx As Label
+    Friend WithEvents cmy As Label
+    Friend WithEvents cmz As CheckBox
+    Friend WithEvents cna As ComboBox
+    Friend WithEvents cnb As Label
+    Friend WithEvents cnc As ComboBox
+    Friend WithEvents cnd As ComboBox
+    Friend WithEvents cne As Label
+    Friend WithEvents cnf As Label
+    Friend WithEvents cng As TextBox
+    Friend WithEvents cnh As Label
+    Friend WithEvents cni As TextBox
+    Friend WithEvents cnj As Label
+    Friend WithEvents cnk As TabPage
+    Friend WithEvents cnl As Label
+    Friend WithEvents cnm As Label
+    Friend WithEvents cnn As CheckBox
+    Friend WithEvents cno As CheckBox
+    Friend WithEvents cnp As CheckBox
+    Friend WithEvents cnq As Label
+    Friend WithEvents cnr As CheckBox
+    Friend WithEvents cns As TextBox
+    Friend WithEvents cnt As Label
+    Friend WithEvents cnu As TextBox
+    Friend WithEvents cnv As Label
+    Friend WithEvents cnw As TextBox
+    Friend WithEvents cnx As Label
+    Friend WithEvents cny As TextBox
+    Friend WithEvents cnz As Label
+    Friend WithEvents coa As Label
+    Friend WithEvents cob As Label
+    Friend WithEvents coc As CheckBox
+    Friend WithEvents cod As TabPage
+    Friend WithEvents coe As TextBox
+    Friend WithEvents cof As Label
+    Friend WithEvents cog As TextBox
+    Friend WithEvents coh As Label
+    Friend WithEvents coi As ComboBox
+End Class

@@ -1,0 +1,63 @@
+Partial Class frmSettings
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents cry As Label
+    Friend WithEvents crz As ComboBox
+    Friend WithEvents csa As garreniaSwitch
+    Friend WithEvents csb As garreniaSwitch
+    Friend WithEvents csc As TabPage
+    Friend WithEvents csd As Label
+    Friend WithEvents cse As Label
+    Friend WithEvents csf As Label
+    Friend WithEvents csg As garreniaSwitch
+    Friend WithEvents csh As garreniaTextBox
+    Friend WithEvents csi As garreniaTextBox
+    Friend WithEvents csj As garreniaTextBox
+    Friend WithEvents csk As garreniaTextBox
+    Friend WithEvents csl As garreniaTextBox
+    Friend WithEvents csm As garreniaTextBox
+    Friend WithEvents csn As garreniaTextBox
+    Friend WithEvents cso As garreniaTextBox
+    Friend WithEvents csp As garreniaTextBox
+    Friend WithEvents csq As garreniaTextBox
+    Friend WithEvents csr As garreniaSwitch
+    Friend WithEvents css As garreniaSwitch
+    Friend WithEvents cst As garreniaSwitch
+    Friend WithEvents csu As garreniaSwitch
+    Friend WithEvents csv As garreniaSwitch
+    Friend WithEvents csw As garreniaSwitch
+    Friend WithEvents csx As garreniaSwitch
+    Friend WithEvents csy As garreniaSwitch
+    Friend WithEvents csz As garreniaSwitch
+    Friend WithEvents cta As garreniaSwitch
+    Friend WithEvents ctb As garreniaSwitch
+    Friend WithEvents ctc As garreniaSwitch
+    Friend WithEvents ctd As garreniaSwitch
+    Friend WithEvents cte As garreniaSwitch
+    Friend WithEvents ctf As garreniaSwitch
+    Friend WithEvents ctg As garreniaSwitch
+    Friend WithEvents cth As garreniaSwitch
+    Friend WithEvents cti As garreniaSwitch
+    Friend WithEvents ctj As garreniaSwitch
+    Friend WithEvents ctk As garreniaTextBox
+    Friend WithEvents ctl As garreniaTextBox
+    Friend WithEvents ctm As garreniaTextBox
+    Friend WithEvents ctn As garreniaTextBox
+    Friend WithEvents cto As garreniaTextBox
+    Friend WithEvents ctp As garreniaTextBox
+    Friend WithEvents ctq As garreniaTextBox
+    Friend WithEvents ctr As garreniaTextBox
+    Friend WithEvents cts As garreniaTextBox
+    Friend WithEvents ctt As garreniaTextBox
+    Friend WithEvents ctu As garreniaTextBox
+    Friend WithEvents ctv As garreniaTextBox
+    Friend WithEvents ctw As garreniaTextBox
+    Friend WithEvents ctx As garreniaTextBox
+    Friend WithEvents cty As garreniaTextBox
+    Friend WithEvents ctz As garreniaTextBox
+    Friend WithEvents cua As garreniaTextBox
+    Friend WithEvents cub As garreniaTextBox
+    Friend WithEvents cuc As garreniaTextBox
+    Friend WithEvents cud As garreniaTextBox
+End Class

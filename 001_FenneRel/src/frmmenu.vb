@@ -1,0 +1,6 @@
+''' <summary>
+''' Menu form; all controls and layout are built in InitializeComponent.
+''' </summary>
+Public Class frmmenu
+
+End Class
