@@ -68,7 +68,7 @@ Public Class FichaLugar
 
     Private Sub bfiltro_Click(sender As Object, e As EventArgs) Handles bfiltro.Click
         Try
-            Dim f As frmPicker = hif.el
+            Dim f As frmPicker = frmMain.el
 
             f.ltitulo.Text = apm.ObtenerTraduccion(ID_SELECT_PLACE)
             f.base = afk

@@ -28,7 +28,7 @@ Partial Class FichaTest
         Me.ComboBox2 = New System.Windows.Forms.ComboBox()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.b1 = New FenneRel.ilerBoton()
+        Me.b1 = New FenneRel.garreniaBoton()
         Me.SuspendLayout()
         '
         'Timer1
@@ -102,7 +102,7 @@ Partial Class FichaTest
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents b1 As ilerBoton
+    Friend WithEvents b1 As garreniaBoton
     Friend WithEvents Timer1 As Timer
     Friend WithEvents ComboBox1 As ComboBox
     Friend WithEvents ComboBox2 As ComboBox

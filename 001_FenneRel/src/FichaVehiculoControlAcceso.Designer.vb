@@ -19,13 +19,13 @@ Partial Class FichaVehiculoControlAcceso
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
-        Me.itmatricula = New mellazaText()
-        Me.itdescripcion = New mellazaText()
-        Me.itempresa = New mellazaText()
-        Me.itgrupo = New mellazaText()
-        Me.iswpermiso = New mellazaSwitch()
-        Me.MellazaBoton1 = New mellazaBoton()
-        Me.bCancel = New mellazaBoton()
+        Me.itmatricula = New garreniaTextBox()
+        Me.itdescripcion = New garreniaTextBox()
+        Me.itempresa = New garreniaTextBox()
+        Me.itgrupo = New garreniaTextBox()
+        Me.iswpermiso = New garreniaSwitch()
+        Me.MellazaBoton1 = New garreniaBoton()
+        Me.bCancel = New garreniaBoton()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ltitulo = New System.Windows.Forms.Label()
         Me.SuspendLayout()
@@ -199,13 +199,13 @@ Partial Class FichaVehiculoControlAcceso
 
     End Sub
 
-    Friend WithEvents itmatricula As mellazaText
-    Friend WithEvents itdescripcion As mellazaText
-    Friend WithEvents itempresa As mellazaText
-    Friend WithEvents itgrupo As mellazaText
-    Friend WithEvents iswpermiso As mellazaSwitch
-    Friend WithEvents MellazaBoton1 As mellazaBoton
-    Friend WithEvents bCancel As mellazaBoton
+    Friend WithEvents itmatricula As garreniaTextBox
+    Friend WithEvents itdescripcion As garreniaTextBox
+    Friend WithEvents itempresa As garreniaTextBox
+    Friend WithEvents itgrupo As garreniaTextBox
+    Friend WithEvents iswpermiso As garreniaSwitch
+    Friend WithEvents MellazaBoton1 As garreniaBoton
+    Friend WithEvents bCancel As garreniaBoton
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ltitulo As System.Windows.Forms.Label
 End Class

@@ -131,14 +131,14 @@ Partial Public Class PickerDatos2
                     lpeso(2) = Double.Parse(lger_txtPeso3.Text)
                     Dim newFra As Integer = 0
                     If esSegunda Then
-                        newFra = frmPrincipal.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, Double.Parse(txtTara.Text), cbMotBasc.SelectedIndex)
+                        newFra = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, Double.Parse(txtTara.Text), cbMotBasc.SelectedIndex)
                     Else
                         ' A SelectedIndex of -1 (no reason chosen) is sent as 0, the same as the
                         ' first entry.
                         If cbMotBasc.SelectedIndex > 0 Then
-                            newFra = frmPrincipal.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, 0, cbMotBasc.SelectedIndex)
+                            newFra = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, 0, cbMotBasc.SelectedIndex)
                         Else
-                            newFra = frmPrincipal.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, 0, 0)
+                            newFra = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, 0, 0)
                         End If
 
                     End If
@@ -177,14 +177,14 @@ Partial Public Class PickerDatos2
                         ' parameter columns, for example parameter 9 when numParams8Table is 8.
                         ' First-weighing tickets read column numParams8Table of the 1p set.
                         Dim sHouse As String = rowView.Item(My.Resources.prt_camposqlparams & (modPrincipal.bpData.numParams8Table + 1).ToString())
-                        frmPrincipal.Basculas.CreateOutFile(2, _Matricula, sHouse, My.Resources.prt_rotNameImpresora, db)
+                        frmMain.Basculas.CreateOutFile(2, _Matricula, sHouse, My.Resources.prt_rotNameImpresora, db)
 
 
                     Catch ex As Exception
                     End Try
 
 
-                    frmPrincipal.Basculas.docManualPrint(db)
+                    frmMain.Basculas.docManualPrint(db)
 
                 Case 1
                     Dim lcamposLibresTara As String() = {txtCamLibre1.Text, txtCamLibre2.Text, txtCamLibre3.Text, txtCamLibre4.Text, txtCamLibre5.Text}
@@ -192,7 +192,7 @@ Partial Public Class PickerDatos2
                     ' Forces a reason index, so -1 is never passed on.
                     If cbMotBasc.SelectedIndex < 0 Then cbMotBasc.SelectedIndex = 0
 
-                    Dim newFra As Integer = frmPrincipal.Basculas.crearRegistroTaraPreprogramada(_Matricula, db, My.Resources.rpt_txtCheckZero, lcamposLibresTara, lPeso, txtTar.Text, txtEntPla.Text, Double.Parse(txtTara.Text), cbMotBasc.SelectedIndex)
+                    Dim newFra As Integer = frmMain.Basculas.crearRegistroTaraPreprogramada(_Matricula, db, My.Resources.rpt_txtCheckZero, lcamposLibresTara, lPeso, txtTar.Text, txtEntPla.Text, Double.Parse(txtTara.Text), cbMotBasc.SelectedIndex)
 
                     Try
                         Dim nOut As Integer = 0
@@ -220,11 +220,11 @@ Partial Public Class PickerDatos2
                         db.tablas(8).BindingSourceMy.Position = db.tablas(8).BindingSourceMy.Find(My.Resources.param1_tablaRec, _Matricula)
                         Dim rowView As DataRowView = CType(db.tablas(8).BindingSourceMy.Current, DataRowView)
                         Dim sHouse As String = rowView.Item(My.Resources.prt_camposqlparams & (modPrincipal.bpData.numParams8Table + 1).ToString())
-                        frmPrincipal.Basculas.CreateOutFile(2, _Matricula, sHouse, My.Resources.prt_rotNameImpresora, db)
+                        frmMain.Basculas.CreateOutFile(2, _Matricula, sHouse, My.Resources.prt_rotNameImpresora, db)
                     Catch ex As Exception
                     End Try
 
-                    frmPrincipal.Basculas.docManualPrint(db)
+                    frmMain.Basculas.docManualPrint(db)
 
 
                 Case 2
@@ -234,17 +234,17 @@ Partial Public Class PickerDatos2
                     lpeso(0) = Double.Parse(lger_txtPeso1.Text)
                     lpeso(1) = Double.Parse(lger_txtPeso2.Text)
                     lpeso(2) = Double.Parse(lger_txtPeso3.Text)
-                    frmPrincipal.Basculas.crearRegistroPrimeraPesada(_Matricula, db, txtTar.Text, txtEntPla.Text, My.Resources.rpt_txtCheckZero, lcamposLibresPrim, lpeso, False)
+                    frmMain.Basculas.crearRegistroPrimeraPesada(_Matricula, db, txtTar.Text, txtEntPla.Text, My.Resources.rpt_txtCheckZero, lcamposLibresPrim, lpeso, False)
                     Try
                         db.tablas(8).FillBindingSource()
                         db.tablas(8).BindingSourceMy.Position = db.tablas(8).BindingSourceMy.Find(My.Resources.param1_tablaRec, _Matricula)
                         Dim rowView As DataRowView = CType(db.tablas(8).BindingSourceMy.Current, DataRowView)
                         Dim sHouse As String = rowView.Item(My.Resources.prt_camposqlparams1p & (modPrincipal.bpData.numParams8Table).ToString())
-                        frmPrincipal.Basculas.CreateOutFile(1, _Matricula, sHouse, My.Resources.pck_1pesada, db)
+                        frmMain.Basculas.CreateOutFile(1, _Matricula, sHouse, My.Resources.pck_1pesada, db)
                     Catch ex As Exception
                     End Try
 
-                    frmPrincipal.Basculas.docManualPrint1p(db, _Matricula)
+                    frmMain.Basculas.docManualPrint1p(db, _Matricula)
 
 
                 Case 3
@@ -256,7 +256,7 @@ Partial Public Class PickerDatos2
                         ' A zero tare is never passed on here; it is replaced by 88888.
                         If numManu = 0 Then numManu = 88888
 
-                        Dim newFra As Integer = frmPrincipal.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposLibresSeg, lPeso, False, txtTar.Text, txtEntPla.Text, numManu, cbMotBasc.SelectedIndex)
+                        Dim newFra As Integer = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposLibresSeg, lPeso, False, txtTar.Text, txtEntPla.Text, numManu, cbMotBasc.SelectedIndex)
 
                         Try
                             Dim nOut As Integer = 0
@@ -279,28 +279,28 @@ Partial Public Class PickerDatos2
                             db.tablas(8).BindingSourceMy.Position = db.tablas(8).BindingSourceMy.Find(My.Resources.param1_tablaRec, _Matricula)
                             Dim rowView As DataRowView = CType(db.tablas(8).BindingSourceMy.Current, DataRowView)
                             Dim sHouse As String = rowView.Item(My.Resources.prt_camposqlparams1p & (modPrincipal.bpData.numParams8Table).ToString())
-                            frmPrincipal.Basculas.CreateOutFile(1, _Matricula, sHouse, My.Resources.pck_1pesada, db)
+                            frmMain.Basculas.CreateOutFile(1, _Matricula, sHouse, My.Resources.pck_1pesada, db)
                         Catch ex As Exception
                         End Try
 
-                        frmPrincipal.Basculas.docManualPrint(db)
+                        frmMain.Basculas.docManualPrint(db)
                     Else
                         Dim lcamposLibresPrim As String() = {txtCamLibre1.Text, txtCamLibre2.Text, txtCamLibre3.Text, txtCamLibre4.Text, txtCamLibre5.Text}
 
                         ' Peso2 comes first here, while case 2 puts Peso1 first.
                         Dim lPeso As Double() = {Double.Parse(lger_txtPeso2.Text), Double.Parse(lger_txtPeso1.Text), Double.Parse(lger_txtPeso3.Text)}
 
-                        frmPrincipal.Basculas.crearRegistroPrimeraPesada(_Matricula, db, txtTar.Text, txtEntPla.Text, My.Resources.rpt_txtCheckZero, lcamposLibresPrim, lPeso, False)
+                        frmMain.Basculas.crearRegistroPrimeraPesada(_Matricula, db, txtTar.Text, txtEntPla.Text, My.Resources.rpt_txtCheckZero, lcamposLibresPrim, lPeso, False)
                         Try
                             db.tablas(8).FillBindingSource()
                             db.tablas(8).BindingSourceMy.Position = db.tablas(8).BindingSourceMy.Find(My.Resources.param1_tablaRec, _Matricula)
                             Dim rowView As DataRowView = CType(db.tablas(8).BindingSourceMy.Current, DataRowView)
                             Dim sHouse As String = rowView.Item(My.Resources.prt_camposqlparams1p & (modPrincipal.bpData.numParams8Table).ToString())
-                            frmPrincipal.Basculas.CreateOutFile(1, _Matricula, sHouse, My.Resources.pck_1pesada, db)
+                            frmMain.Basculas.CreateOutFile(1, _Matricula, sHouse, My.Resources.pck_1pesada, db)
                         Catch ex As Exception
                         End Try
 
-                        frmPrincipal.Basculas.docManualPrint1p(db, _Matricula)
+                        frmMain.Basculas.docManualPrint1p(db, _Matricula)
                     End If
             End Select
 

@@ -8,7 +8,7 @@ Public Class frmAcercaDe
     End Sub
 
     Private Sub frmAcercaDe_Load(sender As Object, e As EventArgs) Handles Me.Load
-        etiVersion.Text = String.Format(My.Resources.msg_version, Hid.Info.Version.ToString)
+        etiVersion.Text = String.Format(My.Resources.msg_version, My.Application.Info.Version.ToString)
         pintaYColorea(Me)
         With ebSalir
             ebSalir.Text = My.Resources.btn_CerrarFrm

@@ -41,10 +41,10 @@ Partial Class frmActivacionApp
         Me.etiDataExpired = New System.Windows.Forms.Label()
         Me.cbxRef = New System.Windows.Forms.ComboBox()
         Me.btnDevolucion = New System.Windows.Forms.Button()
-        Me.IlerPanel1 = New FenneRel.ilerPanel()
-        Me.btnRefresExpiredDate = New FenneRel.ilerBoton()
-        Me.btnCancel = New FenneRel.ilerBoton()
-        Me.btnTfn = New FenneRel.ilerBoton()
+        Me.IlerPanel1 = New FenneRel.garreniaPanel()
+        Me.btnRefresExpiredDate = New FenneRel.garreniaBoton()
+        Me.btnCancel = New FenneRel.garreniaBoton()
+        Me.btnTfn = New FenneRel.garreniaBoton()
         Me.IlerPanel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -380,8 +380,8 @@ Partial Class frmActivacionApp
     Friend WithEvents etiDataExpired As Label
     Friend WithEvents cbxRef As ComboBox
     Friend WithEvents btnDevolucion As Button
-    Friend WithEvents IlerPanel1 As ilerPanel
-    Friend WithEvents btnRefresExpiredDate As ilerBoton
-    Friend WithEvents btnCancel As ilerBoton
-    Friend WithEvents btnTfn As ilerBoton
+    Friend WithEvents IlerPanel1 As garreniaPanel
+    Friend WithEvents btnRefresExpiredDate As garreniaBoton
+    Friend WithEvents btnCancel As garreniaBoton
+    Friend WithEvents btnTfn As garreniaBoton
 End Class

@@ -22,21 +22,21 @@ Partial Class frmEdicionReportes
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.IlerPanel1 = New ilerPanel()
-        Me.ibEditar = New ilerBoton()
-        Me.IlerBoton4 = New ilerBoton()
-        Me.IlerBoton3 = New ilerBoton()
+        Me.IlerPanel1 = New garreniaPanel()
+        Me.ibEditar = New garreniaBoton()
+        Me.IlerBoton4 = New garreniaBoton()
+        Me.IlerBoton3 = New garreniaBoton()
         Me.ttitulo = New System.Windows.Forms.TextBox()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.IlerBoton1 = New ilerBoton()
+        Me.IlerBoton1 = New garreniaBoton()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.ipTabla = New ilerPanel()
+        Me.ipTabla = New garreniaPanel()
         Me.PropertyGrid1 = New System.Windows.Forms.PropertyGrid()
         Me.cbCol = New System.Windows.Forms.ComboBox()
-        Me.ibcelldel = New ilerBoton()
-        Me.ibcelladd = New ilerBoton()
+        Me.ibcelldel = New garreniaBoton()
+        Me.ibcelladd = New garreniaBoton()
         Me.lbcelda = New System.Windows.Forms.ListBox()
-        Me.ibsave = New ilerBoton()
+        Me.ibsave = New garreniaBoton()
         Me.cbtablas = New System.Windows.Forms.ComboBox()
         Me.IlerPanel1.SuspendLayout()
         Me.ipTabla.SuspendLayout()
@@ -312,20 +312,20 @@ Partial Class frmEdicionReportes
 
     End Sub
 
-    Friend WithEvents IlerPanel1 As ilerPanel
-    Friend WithEvents ipTabla As ilerPanel
+    Friend WithEvents IlerPanel1 As garreniaPanel
+    Friend WithEvents ipTabla As garreniaPanel
     Friend WithEvents lbcelda As ListBox
-    Friend WithEvents ibEditar As ilerBoton
-    Friend WithEvents IlerBoton3 As ilerBoton
-    Friend WithEvents IlerBoton1 As ilerBoton
-    Friend WithEvents ibsave As ilerBoton
-    Friend WithEvents ibcelldel As ilerBoton
-    Friend WithEvents ibcelladd As ilerBoton
+    Friend WithEvents ibEditar As garreniaBoton
+    Friend WithEvents IlerBoton3 As garreniaBoton
+    Friend WithEvents IlerBoton1 As garreniaBoton
+    Friend WithEvents ibsave As garreniaBoton
+    Friend WithEvents ibcelldel As garreniaBoton
+    Friend WithEvents ibcelladd As garreniaBoton
     Friend WithEvents Label2 As Label
     Friend WithEvents Label1 As Label
     Friend WithEvents cbtablas As ComboBox
     Friend WithEvents ttitulo As TextBox
     Friend WithEvents cbCol As ComboBox
-    Friend WithEvents IlerBoton4 As ilerBoton
+    Friend WithEvents IlerBoton4 As garreniaBoton
     Friend WithEvents PropertyGrid1 As PropertyGrid
 End Class

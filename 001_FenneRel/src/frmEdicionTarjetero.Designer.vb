@@ -22,12 +22,12 @@ Partial Class frmEdicionTarjetero
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.CybeRix1 = New cybeRix()
+        Me.CybeRix1 = New garreniaPanel()
         Me.pgplaca = New System.Windows.Forms.PropertyGrid()
-        Me.bdel = New lorleZo()
-        Me.bsave = New lorleZo()
-        Me.bnew = New lorleZo()
-        Me.bCancel = New lorleZo()
+        Me.bdel = New garreniaBoton()
+        Me.bsave = New garreniaBoton()
+        Me.bnew = New garreniaBoton()
+        Me.bCancel = New garreniaBoton()
         Me.cbplacas = New System.Windows.Forms.ComboBox()
         Me.CybeRix1.SuspendLayout()
         Me.SuspendLayout()
@@ -169,11 +169,11 @@ Partial Class frmEdicionTarjetero
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents CybeRix1 As cybeRix
+    Friend WithEvents CybeRix1 As garreniaPanel
     Friend WithEvents pgplaca As PropertyGrid
-    Friend WithEvents bdel As lorleZo
-    Friend WithEvents bsave As lorleZo
-    Friend WithEvents bnew As lorleZo
-    Friend WithEvents bCancel As lorleZo
+    Friend WithEvents bdel As garreniaBoton
+    Friend WithEvents bsave As garreniaBoton
+    Friend WithEvents bnew As garreniaBoton
+    Friend WithEvents bCancel As garreniaBoton
     Friend WithEvents cbplacas As ComboBox
 End Class

@@ -415,17 +415,17 @@ Partial Class frmHistorico
         Me.tbtseek.Dock = System.Windows.Forms.DockStyle.Top
         Me.tbtseek.IconAction = ""
         Me.tbtseek.IconFont = New System.Drawing.Font("Montserrat Medium", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbtseek.IconkeyBoard = Traductor.eap
-        Me.tbtseek.IconKeyClose = Traductor.eao
+        Me.tbtseek.IconkeyBoard = a.ay.eap
+        Me.tbtseek.IconKeyClose = a.ay.eao
         Me.tbtseek.IconKeyDelete = ""
         Me.tbtseek.IconKeyDeleteAll = ""
-        Me.tbtseek.IconKeyMayus = Traductor.ean
+        Me.tbtseek.IconKeyMayus = a.ay.ean
         Me.tbtseek.Icono = ""
         Me.tbtseek.KeyBoardShowOnClick = False
         Me.tbtseek.KeyBoardSize = 50
         Me.tbtseek.Location = New System.Drawing.Point(73, 38)
         Me.tbtseek.MaxLength = 0
-        Me.tbtseek.Name = Traductor.fan
+        Me.tbtseek.Name = a.ay.fan
         Me.tbtseek.SecretText = False
         Me.tbtseek.Size = New System.Drawing.Size(194, 25)
         Me.tbtseek.Sololectura = False
@@ -449,13 +449,13 @@ Partial Class frmHistorico
         Me.bprintalter.IconForeText = ""
         Me.bprintalter.IconText = ""
         Me.bprintalter.Location = New System.Drawing.Point(638, 3)
-        Me.bprintalter.Name = Traductor.fgj
+        Me.bprintalter.Name = a.ay.fgj
         Me.bprintalter.PositionOfShadowX = 2
         Me.bprintalter.PositionOfShadowY = 2
         Me.TableLayoutPanel1.SetRowSpan(Me.bprintalter, 2)
         Me.bprintalter.Size = New System.Drawing.Size(64, 64)
         Me.bprintalter.TabIndex = 40
-        Me.bprintalter.Text = Traductor.fgj
+        Me.bprintalter.Text = a.ay.fgj
         Me.bprintalter.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.bprintalter.UseVisualStyleBackColor = False
         '
@@ -467,10 +467,10 @@ Partial Class frmHistorico
         Me.cbtoseek.IconChar = ""
         Me.cbtoseek.IconExpant = ""
         Me.cbtoseek.IconFont = New System.Drawing.Font("Montserrat Medium", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cbtoseek.Item = CType(resources.GetObject(Traductor.fal), System.Collections.Generic.List(Of String))
+        Me.cbtoseek.Item = CType(resources.GetObject(a.ay.fal), System.Collections.Generic.List(Of String))
         Me.cbtoseek.ItemHeigth = 30
         Me.cbtoseek.Location = New System.Drawing.Point(73, 3)
-        Me.cbtoseek.Name = Traductor.fam
+        Me.cbtoseek.Name = a.ay.fam
         Me.cbtoseek.SelectedIndex = -1
         Me.cbtoseek.SelectedName = Nothing
         Me.cbtoseek.Size = New System.Drawing.Size(194, 27)
@@ -520,13 +520,13 @@ Partial Class frmHistorico
         Me.bexit.IconForeText = ""
         Me.bexit.IconText = ""
         Me.bexit.Location = New System.Drawing.Point(768, 3)
-        Me.bexit.Name = Traductor.egp
+        Me.bexit.Name = a.ay.egp
         Me.bexit.PositionOfShadowX = 2
         Me.bexit.PositionOfShadowY = 2
         Me.TableLayoutPanel1.SetRowSpan(Me.bexit, 2)
         Me.bexit.Size = New System.Drawing.Size(74, 64)
         Me.bexit.TabIndex = 28
-        Me.bexit.Text = Traductor.fgl
+        Me.bexit.Text = a.ay.fgl
         Me.bexit.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.bexit.UseVisualStyleBackColor = False
         '
@@ -547,13 +547,13 @@ Partial Class frmHistorico
         Me.ebdelete.IconForeText = ""
         Me.ebdelete.IconText = ""
         Me.ebdelete.Location = New System.Drawing.Point(428, 3)
-        Me.ebdelete.Name = Traductor.fgm
+        Me.ebdelete.Name = a.ay.fgm
         Me.ebdelete.PositionOfShadowX = 2
         Me.ebdelete.PositionOfShadowY = 2
         Me.TableLayoutPanel1.SetRowSpan(Me.ebdelete, 2)
         Me.ebdelete.Size = New System.Drawing.Size(64, 64)
         Me.ebdelete.TabIndex = 33
-        Me.ebdelete.Text = Traductor.fgn
+        Me.ebdelete.Text = a.ay.fgn
         Me.ebdelete.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.ebdelete.UseVisualStyleBackColor = False
         '
@@ -574,13 +574,13 @@ Partial Class frmHistorico
         Me.bprint.IconForeText = ""
         Me.bprint.IconText = ""
         Me.bprint.Location = New System.Drawing.Point(568, 3)
-        Me.bprint.Name = Traductor.fgo
+        Me.bprint.Name = a.ay.fgo
         Me.bprint.PositionOfShadowX = 2
         Me.bprint.PositionOfShadowY = 2
         Me.TableLayoutPanel1.SetRowSpan(Me.bprint, 2)
         Me.bprint.Size = New System.Drawing.Size(64, 64)
         Me.bprint.TabIndex = 39
-        Me.bprint.Text = Traductor.fgp
+        Me.bprint.Text = a.ay.fgp
         Me.bprint.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.bprint.UseVisualStyleBackColor = False
         '
@@ -590,15 +590,15 @@ Partial Class frmHistorico
         Me.checkcomparatlibre.ColorNegative = System.Drawing.Color.Red
         Me.checkcomparatlibre.ColorPositive = System.Drawing.Color.GreenYellow
         Me.checkcomparatlibre.FontIcon = New System.Drawing.Font("Montserrat Medium", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.checkcomparatlibre.IconNegative = Traductor.dds
-        Me.checkcomparatlibre.IconPositive = Traductor.ddt
+        Me.checkcomparatlibre.IconNegative = a.ay.dds
+        Me.checkcomparatlibre.IconPositive = a.ay.ddt
         Me.checkcomparatlibre.Location = New System.Drawing.Point(30, 127)
-        Me.checkcomparatlibre.Name = Traductor.fgq
+        Me.checkcomparatlibre.Name = a.ay.fgq
         Me.checkcomparatlibre.Size = New System.Drawing.Size(97, 20)
         Me.checkcomparatlibre.TabIndex = 41
-        Me.checkcomparatlibre.Text = Traductor.fgr
-        Me.checkcomparatlibre.TextNegative = Traductor.ddu
-        Me.checkcomparatlibre.TextPositive = Traductor.ddv
+        Me.checkcomparatlibre.Text = a.ay.fgr
+        Me.checkcomparatlibre.TextNegative = a.ay.ddu
+        Me.checkcomparatlibre.TextPositive = a.ay.ddv
         Me.checkcomparatlibre.ValueBoolean = False
         Me.checkcomparatlibre.ValueInteger = 0
         '

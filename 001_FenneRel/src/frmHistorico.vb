@@ -103,9 +103,9 @@ Public Class frmHistorico
         If indexf <> 16 Then Exit Sub
         Dim pi As frmInputBox = mdforms.inputbox()
         pi.ltitulo.Visible = False
-        pi.ltitulo.Text = Traductor.dce
-        pi.bsalir.Text = Traductor.ObtenerTraduccion(Traductor.eem)
-        pi.bentrar.Text = Traductor.ObtenerTraduccion(Traductor.een)
+        pi.ltitulo.Text = a.ay.dce
+        pi.bsalir.Text = Traductor.ObtenerTraduccion(a.ay.eem)
+        pi.bentrar.Text = Traductor.ObtenerTraduccion(a.ay.een)
         ' ReprintOldTKT always runs; the dialog answer only decides the flag passed to it.
         mdforms.PrintTiket.ReprintOldTKT(base.tablas(indexf).BindingSourceMy.Current, pi.ShowDialog() <> DialogResult.OK)
 
@@ -118,7 +118,7 @@ Public Class frmHistorico
 
             Dim Alter As PickerDatos2 = mdforms.PickerDatos
             Alter.setBase(base)
-            Alter.bsave.Description = Traductor.ObtenerTraduccion(Traductor.eeo)
+            Alter.bsave.Description = Traductor.ObtenerTraduccion(a.ay.eeo)
             Alter._funcionalidad = 1
             Alter._esEdicion = True
             If Alter.ShowDialog() = DialogResult.OK Then
@@ -137,9 +137,9 @@ Public Class frmHistorico
     Private Sub BtnFormAlter_Click(sender As Object, e As EventArgs) Handles ebdelete.Click
         Try
             Dim inputRef As frmInputBox = mdforms.inputbox()
-            inputRef.bsalir.Text = Traductor.ObtenerTraduccion(Traductor.edu)
-            inputRef.bentrar.Text = Traductor.ObtenerTraduccion(Traductor.eib)
-            inputRef.ltitulo.Text = Traductor.dce
+            inputRef.bsalir.Text = Traductor.ObtenerTraduccion(a.ay.edu)
+            inputRef.bentrar.Text = Traductor.ObtenerTraduccion(a.ay.eib)
+            inputRef.ltitulo.Text = a.ay.dce
             inputRef.ltitulo.Visible = False
             ' Any answer other than OK aborts the delete before anything is changed.
             Dim k As Boolean = inputRef.ShowDialog() <> DialogResult.OK
@@ -161,9 +161,9 @@ Public Class frmHistorico
                     _deleteTiket()
                 Case (2)
                     Dim inputRe As frmInputBox = mdforms.inputbox()
-                    inputRe.bsalir.Text = Traductor.ObtenerTraduccion(Traductor.edu)
-                    inputRe.bentrar.Text = Traductor.ObtenerTraduccion(Traductor.fbe)
-                    inputRe.ltitulo.Text = Traductor.dce
+                    inputRe.bsalir.Text = Traductor.ObtenerTraduccion(a.ay.edu)
+                    inputRe.bentrar.Text = Traductor.ObtenerTraduccion(a.ay.fbe)
+                    inputRe.ltitulo.Text = a.ay.dce
                     inputRe.ltitulo.Visible = False
                     inputRe.ShowDialog()
                     inputRe.Close()
@@ -188,22 +188,22 @@ Public Class frmHistorico
             ' Copies every column of the current ticket as text. A row with fewer than 48 columns
             ' makes the indexing below throw, and the catch swallows it, so nothing is saved.
             For i As Integer = 0 To k.Row.ItemArray.Count - 1
-                RowV.Add(Traductor.das & k(i))
+                RowV.Add(a.ay.das & k(i))
             Next
             RowV(2) = myDB.utilDateToStr(RowV(2))
             RowV(3) = myDB.utilDateToStr(RowV(3))
-            RowV(15) = Traductor.fhp
+            RowV(15) = a.ay.fhp
             ' Must come before 881-883, because it reads the old values of columns 24, 25 and 26
             ' that those lines overwrite.
-            RowV(16) = Traductor.fhq & RowV(24) & Traductor.fhr & RowV(25) & Traductor.fhs & RowV(26)
+            RowV(16) = a.ay.fhq & RowV(24) & a.ay.fhr & RowV(25) & a.ay.fhs & RowV(26)
 
-            RowV(24) = Traductor.dbb
-            RowV(25) = Traductor.dbb
-            RowV(26) = Traductor.dbb
-            RowV(44) = Traductor.dbb
-            RowV(45) = Traductor.dbb
-            RowV(46) = Traductor.dbb
-            RowV(47) = Traductor.dbb
+            RowV(24) = a.ay.dbb
+            RowV(25) = a.ay.dbb
+            RowV(26) = a.ay.dbb
+            RowV(44) = a.ay.dbb
+            RowV(45) = a.ay.dbb
+            RowV(46) = a.ay.dbb
+            RowV(47) = a.ay.dbb
             base.tablas(16).buttonSave(RowV, 0, False)
             Registro.addLogMessage(NameOf(frmHistorico), "AlterTKT DELETED TIKET " & base.tablas(16).BindingSourceMy.Current("teN") & " N ticket: , IDTiket : " & base.tablas(16).BindingSourceMy.Current("IDTiket"))
         Catch
@@ -225,30 +225,30 @@ Public Class frmHistorico
     ''' </summary>
     Public Function ToolTipToShowTextInfo() As String
         Try
-            Dim str As String = Traductor.das
+            Dim str As String = a.ay.das
             For i As Integer = 0 To dg.Columns.Count - 1
-                str &= dg.Columns(i).HeaderText & ": " & dg.SelectedRows(0).Cells(i).Value.ToString & Traductor.dan
+                str &= dg.Columns(i).HeaderText & ": " & dg.SelectedRows(0).Cells(i).Value.ToString & a.ay.dan
             Next
             Return str
         Catch ex As Exception
-            Return Traductor.dce
+            Return a.ay.dce
         End Try
     End Function
     Private Sub dg_historico_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dg.CellClick
         Try
             If indexf = 16 Then
-                ipnTiquet.Titulo = Traductor.fhv & base.tablas(indexf).BindingSourceMy.Current("teN")
+                ipnTiquet.Titulo = a.ay.fhv & base.tablas(indexf).BindingSourceMy.Current("teN")
 
                 ltooltip.Text = ToolTipToShowTextInfo()
 
                 ' The path joins RutaExportacion, ven_idticket and teN. The button shows only if
                 ' the file exists, and Tag carries the path to the click handler.
-                Dim ficha As String = Ajustes.RutaExportacion & Traductor.dal & base.tablas(indexf).BindingSourceMy.Current("ven_idticket") & Traductor.dgf & base.tablas(indexf).BindingSourceMy.Current("teN") & Traductor.dgg
+                Dim ficha As String = Ajustes.RutaExportacion & a.ay.dal & base.tablas(indexf).BindingSourceMy.Current("ven_idticket") & a.ay.dgf & base.tablas(indexf).BindingSourceMy.Current("teN") & a.ay.dgg
                 ebphoto2.Visible = (System.IO.File.Exists(ficha))
                 ebphoto2.Tag = ficha
 
                 ' Same path as above but with the dge prefix instead of dal.
-                ficha = Ajustes.RutaExportacion & Traductor.dge & base.tablas(indexf).BindingSourceMy.Current("ven_idticket") & Traductor.dgf & base.tablas(indexf).BindingSourceMy.Current("teN") & Traductor.dgg
+                ficha = Ajustes.RutaExportacion & a.ay.dge & base.tablas(indexf).BindingSourceMy.Current("ven_idticket") & a.ay.dgf & base.tablas(indexf).BindingSourceMy.Current("teN") & a.ay.dgg
                 ebphoto1.Visible = (System.IO.File.Exists(ficha))
                 ebphoto1.Tag = ficha
 
@@ -303,7 +303,7 @@ Public Class frmHistorico
 
             myRep.Bs = base.tablas(16).BindingSourceMy
 
-            myRep.generate(True, DateTimePicker1.Value, Traductor.das)
+            myRep.generate(True, DateTimePicker1.Value, a.ay.das)
         Catch
         End Try
 
@@ -320,7 +320,7 @@ Public Class frmHistorico
         dg.DataSource = base.tablas(indexf).BindingSourceMy
         cbtoseek.Item.Clear()
         cbtoseek.Item.AddRange(base.tablas(indexf).getColNames.ToArray)
-        ltitulo.Text = Traductor.ObtenerTraduccion(Traductor.ecn)
+        ltitulo.Text = Traductor.ObtenerTraduccion(a.ay.ecn)
         cbtoseek.SelectedIndex = base.tablas(indexf).indiceDefecto
 
         ebedit.Visible = (indexf = 16)
@@ -342,8 +342,8 @@ Public Class frmHistorico
             Dim Cancelar As Boolean = False
             Dim Printer As frmInputBox = mdforms.inputbox()
             Printer.ltitulo.Visible = False
-            Printer.bsalir.Text = Traductor.ObtenerTraduccion(Traductor.ekr)
-            Printer.bentrar.Text = Traductor.ObtenerTraduccion(Traductor.eks)
+            Printer.bsalir.Text = Traductor.ObtenerTraduccion(a.ay.ekr)
+            Printer.bentrar.Text = Traductor.ObtenerTraduccion(a.ay.eks)
             ' OK sets Cancelar to True, and the send continues only then.
             If Printer.ShowDialog() = DialogResult.OK Then
                 Cancelar = True
@@ -367,17 +367,17 @@ Public Class frmHistorico
 
             Dim ListadoUsu As BindingSource = base.tablas(16).BindingSourceMy
             If ListadoUsu.Count = 0 Then
-                lregs.Text = Traductor.ObtenerTraduccion(Traductor.ekj)
+                lregs.Text = Traductor.ObtenerTraduccion(a.ay.ekj)
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
-            Dim respuesta As String = Traductor.das
+            Dim respuesta As String = a.ay.das
 
             For Each revisor As DataRowView In ListadoUsu 'numero de tickets
 
                 Try
-                    lregs.Text = Traductor.ObtenerTraduccion(Traductor.fbh) & Traductor.fhx & revisor(0) & Traductor.fhy & revisor(1)
-                    cmdoseek = Traductor.fhz & inicio & Traductor.fhc & final & Traductor.fib & revisor(0) & Traductor.dlf
+                    lregs.Text = Traductor.ObtenerTraduccion(a.ay.fbh) & a.ay.fhx & revisor(0) & a.ay.fhy & revisor(1)
+                    cmdoseek = a.ay.fhz & inicio & a.ay.fhc & final & a.ay.fib & revisor(0) & a.ay.dlf
                     base.tablas(indexf).FillbyOrden(cmdoseek)
 
                     myReport.TableIndex = 16
@@ -387,9 +387,9 @@ Public Class frmHistorico
 
                     myReport.Bs = base.tablas(16).BindingSourceMy
 
-                    respuesta = myReport.generate(False, DateTimePicker1.Value, revisor(0) & Traductor.dgf & revisor(1))
+                    respuesta = myReport.generate(False, DateTimePicker1.Value, revisor(0) & a.ay.dgf & revisor(1))
 
-                    lregs.Text = Traductor.ObtenerTraduccion(Traductor.ekq) & respuesta
+                    lregs.Text = Traductor.ObtenerTraduccion(a.ay.ekq) & respuesta
                 Catch ex As Exception
 
                 End Try
@@ -399,12 +399,12 @@ Public Class frmHistorico
                 Try
                     ' Find returns -1 when no row in table 3 matches revisor(0). That case only
                     ' reports it and sends nothing.
-                    Dim currentUser As Integer = base.tablas(3).BindingSourceMy.Find(Traductor.dki, revisor(0))
+                    Dim currentUser As Integer = base.tablas(3).BindingSourceMy.Find(a.ay.dki, revisor(0))
                     If currentUser >= 0 Then
                         base.tablas(3).BindingSourceMy.Position = currentUser
                         Dim fila As DataRowView = base.tablas(3).BindingSourceMy.Current
 
-                        Dim exportName As String = Traductor.fic
+                        Dim exportName As String = a.ay.fic
 
                         ' With no Formato the name stays fic. Otherwise it is Prefijo, the end
                         ' date in Formato, Sufijo, then dgf and revisor(1). For example, Formato
@@ -412,21 +412,21 @@ Public Class frmHistorico
                         If Not String.IsNullOrEmpty(myReport.Formato) Then
 
                             exportName = myReport.Prefijo & Format(DateTimePicker2.Value, myReport.Formato) & myReport.Sufijo
-                            exportName &= Traductor.dgf & revisor(1)
+                            exportName &= a.ay.dgf & revisor(1)
                         End If
-                        If EnviarCorreo(CStr(fila.Item(Traductor.dll)), exportName, Traductor.ObtenerTraduccion(Traductor.fbi), respuesta) Then
-                            lregs.Text = Traductor.ObtenerTraduccion(Traductor.fbj) & fila.Item(Traductor.dll)
+                        If EnviarCorreo(CStr(fila.Item(a.ay.dll)), exportName, Traductor.ObtenerTraduccion(a.ay.fbi), respuesta) Then
+                            lregs.Text = Traductor.ObtenerTraduccion(a.ay.fbj) & fila.Item(a.ay.dll)
                         Else
-                            lregs.Text = Traductor.ObtenerTraduccion(Traductor.fbk) & fila.Item(Traductor.dll)
+                            lregs.Text = Traductor.ObtenerTraduccion(a.ay.fbk) & fila.Item(a.ay.dll)
                         End If
                     Else
-                        lregs.Text = Traductor.ObtenerTraduccion(Traductor.fbl)
+                        lregs.Text = Traductor.ObtenerTraduccion(a.ay.fbl)
                     End If
                 Catch
                 End Try
 
             Next
-            lregs.Text = Traductor.ObtenerTraduccion(Traductor.fbm)
+            lregs.Text = Traductor.ObtenerTraduccion(a.ay.fbm)
             ' Restores the plain date-range view after the per-user refills.
             FilterElements()
         Catch
@@ -440,36 +440,36 @@ Public Class frmHistorico
         Try
 
             With ebfechas
-                .IconText = Traductor.ebr
-                .Text = Traductor.ObtenerTraduccion(Traductor.fgg)
+                .IconText = a.ay.ebr
+                .Text = Traductor.ObtenerTraduccion(a.ay.fgg)
             End With
             With ipbSeek
-                .IconText = Traductor.eia
-                .Text = Traductor.ObtenerTraduccion(Traductor.fgh)
+                .IconText = a.ay.eia
+                .Text = Traductor.ObtenerTraduccion(a.ay.fgh)
             End With
             With ebedit
-                .IconText = Traductor.erw
-                .Text = Traductor.ObtenerTraduccion(Traductor.fgk)
+                .IconText = a.ay.erw
+                .Text = Traductor.ObtenerTraduccion(a.ay.fgk)
             End With
             With ebdelete
-                .IconText = Traductor.dzx
-                .Text = Traductor.fid
+                .IconText = a.ay.dzx
+                .Text = a.ay.fid
             End With
 
             With bprint
-                .IconText = Traductor.fie
-                .Text = Traductor.fif
+                .IconText = a.ay.fie
+                .Text = a.ay.fif
             End With
 
             With bprintalter
-                .IconText = Traductor.fig
-                .Text = Traductor.fif
+                .IconText = a.ay.fig
+                .Text = a.ay.fif
             End With
 
             With bexit
                 .ColorGeneral = Traductor.ColorRojo
-                .IconText = Traductor.eeq
-                .Text = Traductor.ObtenerTraduccion(Traductor.egp)
+                .IconText = a.ay.eeq
+                .Text = Traductor.ObtenerTraduccion(a.ay.egp)
             End With
         Catch
         End Try
@@ -477,31 +477,31 @@ Public Class frmHistorico
         ' loading.
         Try
             With ebphoto1
-                .IconText = Traductor.esn
-                .Text = Traductor.ObtenerTraduccion(Traductor.fgd)
+                .IconText = a.ay.esn
+                .Text = Traductor.ObtenerTraduccion(a.ay.fgd)
             End With
             With ebphoto2
-                .IconText = Traductor.esn
-                .Text = Traductor.ObtenerTraduccion(Traductor.ffz)
+                .IconText = a.ay.esn
+                .Text = Traductor.ObtenerTraduccion(a.ay.ffz)
             End With
             With ebsend
-                .IconText = Traductor.fih
-                .Text = Traductor.ObtenerTraduccion(Traductor.fgb)
+                .IconText = a.ay.fih
+                .Text = Traductor.ObtenerTraduccion(a.ay.fgb)
             End With
 
             With ebexport
-                .IconText = Traductor.fbx
-                .Text = Traductor.ObtenerTraduccion(Traductor.ffv)
+                .IconText = a.ay.fbx
+                .Text = Traductor.ObtenerTraduccion(a.ay.ffv)
             End With
             With ebexport2
-                .IconText = Traductor.eru
-                .Text = Traductor.ObtenerTraduccion(Traductor.ffx)
+                .IconText = a.ay.eru
+                .Text = Traductor.ObtenerTraduccion(a.ay.ffx)
             End With
 
             With cblistados
-                .IconChar = Traductor.eru
+                .IconChar = a.ay.eru
                 .DescSpace = 30
-                .Description = Traductor.das
+                .Description = a.ay.das
                 ' myRep keeps this TableIndex, which ebexport2_Click relies on.
                 myRep.TableIndex = 16
                 .Item.Clear()

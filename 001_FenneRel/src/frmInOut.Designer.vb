@@ -22,25 +22,25 @@ Partial Class frmInOut
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.IlerPanel1 = New FenneRel.ilerPanel()
+        Me.IlerPanel1 = New FenneRel.garreniaPanel()
         Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
-        Me.ibruta = New FenneRel.ilerBoton()
+        Me.ibruta = New FenneRel.garreniaBoton()
         Me.TableLayoutPanel3 = New System.Windows.Forms.TableLayoutPanel()
         Me.cbtable = New System.Windows.Forms.ComboBox()
-        Me.ibcelladd = New FenneRel.ilerBoton()
+        Me.ibcelladd = New FenneRel.garreniaBoton()
         Me.PropertyGrid1 = New System.Windows.Forms.PropertyGrid()
         Me.lbcelda = New System.Windows.Forms.ListBox()
-        Me.ibcelldel = New FenneRel.ilerBoton()
+        Me.ibcelldel = New FenneRel.garreniaBoton()
         Me.cbCol = New System.Windows.Forms.ComboBox()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.ibidadd = New FenneRel.ilerBoton()
+        Me.ibidadd = New FenneRel.garreniaBoton()
         Me.cblibre = New System.Windows.Forms.ComboBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.licon = New System.Windows.Forms.Label()
         Me.ltitulo = New System.Windows.Forms.Label()
-        Me.ibexit = New FenneRel.ilerBoton()
+        Me.ibexit = New FenneRel.garreniaBoton()
         Me.cbtipo = New System.Windows.Forms.ComboBox()
-        Me.ibsave = New FenneRel.ilerBoton()
+        Me.ibsave = New FenneRel.garreniaBoton()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.lruta = New System.Windows.Forms.Label()
         Me.pscale = New System.Windows.Forms.Panel()
@@ -432,27 +432,27 @@ Partial Class frmInOut
 
     End Sub
 
-    Friend WithEvents IlerPanel1 As FenneRel.ilerPanel
+    Friend WithEvents IlerPanel1 As FenneRel.garreniaPanel
     Friend WithEvents pscale As Panel
     Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
     Friend WithEvents licon As Label
     Friend WithEvents ltitulo As Label
-    Friend WithEvents ibexit As ilerBoton
+    Friend WithEvents ibexit As garreniaBoton
     Friend WithEvents PropertyGrid1 As PropertyGrid
     Friend WithEvents cbCol As ComboBox
-    Friend WithEvents ibcelldel As ilerBoton
-    Friend WithEvents ibcelladd As ilerBoton
+    Friend WithEvents ibcelldel As garreniaBoton
+    Friend WithEvents ibcelladd As garreniaBoton
     Friend WithEvents lbcelda As ListBox
-    Friend WithEvents ibsave As ilerBoton
+    Friend WithEvents ibsave As garreniaBoton
     Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
     Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
     Friend WithEvents cbtable As ComboBox
     Friend WithEvents Label1 As Label
     Friend WithEvents cbtipo As ComboBox
-    Friend WithEvents ibruta As ilerBoton
+    Friend WithEvents ibruta As garreniaBoton
     Friend WithEvents Label2 As Label
     Friend WithEvents lruta As Label
-    Friend WithEvents ibidadd As ilerBoton
+    Friend WithEvents ibidadd As garreniaBoton
     Friend WithEvents Panel1 As Panel
     Friend WithEvents cblibre As ComboBox
 End Class

@@ -1,7 +1,7 @@
 Public Class frmInOut
     Private Sub frmInOut_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Keeps the top strip level with the panel header.
-        pscale.Height = ilerPanel.HeaderHeight
+        pscale.Height = garreniaPanel.HeaderHeight
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         Me.WindowState = Windows.Forms.FormWindowState.Maximized
         Temas.pintaYColorea(Me)

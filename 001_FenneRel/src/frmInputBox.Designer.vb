@@ -22,10 +22,10 @@ Partial Class frmInputBox
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.GarreniaPanel1 = New garreniaControles.garreniaPanel()
-        Me.GarreniaBotonCancel = New garreniaControles.garreniaBoton()
-        Me.GarreniaBotonOk = New garreniaControles.garreniaBoton()
-        Me.tinput = New garreniaControles.garreniaTextBox()
+        Me.GarreniaPanel1 = New garreniaPanel()
+        Me.GarreniaBotonCancel = New garreniaBoton()
+        Me.GarreniaBotonOk = New garreniaBoton()
+        Me.tinput = New garreniaTextBox()
         Me.lIcono = New System.Windows.Forms.Label()
         Me.lTitulo = New System.Windows.Forms.Label()
         Me.lmessage = New System.Windows.Forms.Label()
@@ -169,10 +169,10 @@ Partial Class frmInputBox
     End Sub
 
     Friend WithEvents lmessage As Label
-    Friend WithEvents GarreniaPanel1 As garreniaControles.garreniaPanel
-    Friend WithEvents tinput As garreniaControles.garreniaTextBox
+    Friend WithEvents GarreniaPanel1 As garreniaPanel
+    Friend WithEvents tinput As garreniaTextBox
     Friend WithEvents lIcono As Label
     Friend WithEvents lTitulo As Label
-    Friend WithEvents GarreniaBotonCancel As garreniaControles.garreniaBoton
-    Friend WithEvents GarreniaBotonOk As garreniaControles.garreniaBoton
+    Friend WithEvents GarreniaBotonCancel As garreniaBoton
+    Friend WithEvents GarreniaBotonOk As garreniaBoton
 End Class

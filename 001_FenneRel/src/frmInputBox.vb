@@ -9,9 +9,9 @@ Public Class frmInputBox
         InitializeComponent()
     End Sub
     Private Sub Initial(sender As Object, e As EventArgs) Handles Me.Load
-        AO.perFenneRel.CargarTraducciones(a.ay.fim)
-        AO.perFenneRel.AplicarTraducciones(Me)
-        AO.perFenneRel.pintaYColorea(Me)
+        modToast.estilo.CargarTraducciones(a.ay.fim)
+        modToast.estilo.AplicarTraducciones(Me)
+        modToast.estilo.pintaYColorea(Me)
         ' Runs after theming, so its fonts and button colours are the ones kept.
         CaragDiccionario()
     End Sub
@@ -38,34 +38,34 @@ Public Class frmInputBox
                 End If
             End If
         Catch ex As Exception
-            Avisos.perMensaje.mostrar(a.ay.fin, GarreniaBotonOk.IconText)
+            modToast.toast.mostrar(a.ay.fin, GarreniaBotonOk.IconText)
         End Try
     End Sub
     Private Sub CaragDiccionario()
         Try
             With lIcono
-                .Font = AO.perFenneRel.getFontIcon(a.ay.dxt)
+                .Font = modToast.estilo.getFontIcon(a.ay.dxt)
             End With
             With lTitulo
-                .Font = AO.perFenneRel.getFontNormal(a.ay.dxt)
+                .Font = modToast.estilo.getFontNormal(a.ay.dxt)
             End With
             With tinput
                 .Icono = lIcono.Text
                 .Description = String.Empty
-                .DescSpace = AO.perFenneRel.getWihgt(a.ay.dxt)
+                .DescSpace = modToast.estilo.getWihgt(a.ay.dxt)
                 .KeyBoardSize = .DescSpace
-                .Font = AO.perFenneRel.getFontNormal(a.ay.dxt)
-                .IconFont = AO.perFenneRel.getFontIcon(a.ay.dxt)
+                .Font = modToast.estilo.getFontNormal(a.ay.dxt)
+                .IconFont = modToast.estilo.getFontIcon(a.ay.dxt)
             End With
             With GarreniaBotonCancel
                 .IconText = a.ay.eeq
                 .Text = a.ay.ent
-                .ColorGeneral = AO.perFenneRel.ColorRojo
+                .ColorGeneral = modToast.estilo.ColorRojo
             End With
             With GarreniaBotonOk
                 .IconText = a.ay.eer
                 .Text = a.ay.epv
-                .ColorGeneral = AO.perFenneRel.ColorVerde
+                .ColorGeneral = modToast.estilo.ColorVerde
             End With
         Catch ex As Exception
 

@@ -22,21 +22,21 @@ Partial Class frmKeyExit
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.LorleZo1 = New FenneRel.lorleZo()
-        Me.bCancel = New FenneRel.lorleZo()
-        Me.bnum7 = New FenneRel.lorleZo()
-        Me.bnum8 = New FenneRel.lorleZo()
-        Me.bnum9 = New FenneRel.lorleZo()
-        Me.bnum4 = New FenneRel.lorleZo()
-        Me.bnum5 = New FenneRel.lorleZo()
-        Me.bnum6 = New FenneRel.lorleZo()
-        Me.bnum1 = New FenneRel.lorleZo()
-        Me.bnum2 = New FenneRel.lorleZo()
-        Me.bnum3 = New FenneRel.lorleZo()
-        Me.bnum0 = New FenneRel.lorleZo()
+        Me.LorleZo1 = New FenneRel.garreniaBoton()
+        Me.bCancel = New FenneRel.garreniaBoton()
+        Me.bnum7 = New FenneRel.garreniaBoton()
+        Me.bnum8 = New FenneRel.garreniaBoton()
+        Me.bnum9 = New FenneRel.garreniaBoton()
+        Me.bnum4 = New FenneRel.garreniaBoton()
+        Me.bnum5 = New FenneRel.garreniaBoton()
+        Me.bnum6 = New FenneRel.garreniaBoton()
+        Me.bnum1 = New FenneRel.garreniaBoton()
+        Me.bnum2 = New FenneRel.garreniaBoton()
+        Me.bnum3 = New FenneRel.garreniaBoton()
+        Me.bnum0 = New FenneRel.garreniaBoton()
         Me.lkey = New System.Windows.Forms.Label()
-        Me.LorleZo12 = New FenneRel.lorleZo()
-        Me.CybeRix1 = New FenneRel.cybeRix()
+        Me.LorleZo12 = New FenneRel.garreniaBoton()
+        Me.CybeRix1 = New FenneRel.garreniaPanel()
         Me.CybeRix1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -366,19 +366,19 @@ Partial Class frmKeyExit
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents LorleZo1 As lorleZo
-    Friend WithEvents bCancel As lorleZo
-    Friend WithEvents bnum7 As lorleZo
-    Friend WithEvents bnum8 As lorleZo
-    Friend WithEvents bnum9 As lorleZo
-    Friend WithEvents bnum4 As lorleZo
-    Friend WithEvents bnum5 As lorleZo
-    Friend WithEvents bnum6 As lorleZo
-    Friend WithEvents bnum1 As lorleZo
-    Friend WithEvents bnum2 As lorleZo
-    Friend WithEvents bnum3 As lorleZo
-    Friend WithEvents bnum0 As lorleZo
+    Friend WithEvents LorleZo1 As garreniaBoton
+    Friend WithEvents bCancel As garreniaBoton
+    Friend WithEvents bnum7 As garreniaBoton
+    Friend WithEvents bnum8 As garreniaBoton
+    Friend WithEvents bnum9 As garreniaBoton
+    Friend WithEvents bnum4 As garreniaBoton
+    Friend WithEvents bnum5 As garreniaBoton
+    Friend WithEvents bnum6 As garreniaBoton
+    Friend WithEvents bnum1 As garreniaBoton
+    Friend WithEvents bnum2 As garreniaBoton
+    Friend WithEvents bnum3 As garreniaBoton
+    Friend WithEvents bnum0 As garreniaBoton
     Friend WithEvents lkey As Label
-    Friend WithEvents LorleZo12 As lorleZo
-    Friend WithEvents CybeRix1 As cybeRix
+    Friend WithEvents LorleZo12 As garreniaBoton
+    Friend WithEvents CybeRix1 As garreniaPanel
 End Class

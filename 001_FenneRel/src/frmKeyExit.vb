@@ -15,7 +15,7 @@ Public Class frmKeyExit
 
     Private Sub bnum0_Click(sender As Object, e As EventArgs) Handles bnum9.Click, bnum8.Click, bnum7.Click, bnum6.Click,
         bnum5.Click, bnum4.Click, bnum3.Click, bnum2.Click, bnum1.Click, bnum0.Click
-        Dim x As lorleZo = CType(sender, lorleZo)
+        Dim x As garreniaBoton = CType(sender, garreniaBoton)
         lkey.Text += x.IconText
 
         ' The digit is appended before the length check, so a fourth press wipes the whole entry:

@@ -42,25 +42,25 @@ Partial Public Class frmNodeEditor
     ''' Because these fields are Friend, any code in the same assembly can reassign them, which
     ''' rewires their handlers as well.
     ''' </summary>
-    Friend WithEvents cfm As ilerPanel
-    Friend WithEvents cfn As ilerBoton
-    Friend WithEvents cfo As ilerBoton
-    Friend WithEvents cfp As ilerBoton
-    Friend WithEvents cfq As ilerPanel
-    Friend WithEvents cfr As ilerPanel
-    Friend WithEvents cfs As ilerPanel
-    Friend WithEvents cft As ilerBoton
-    Friend WithEvents cfu As ilerBoton
-    Friend WithEvents cfv As ilerBoton
-    Friend WithEvents cfw As ilerBoton
-    Friend WithEvents cfx As ilerBoton
-    Friend WithEvents cfy As ilerBoton
-    Friend WithEvents cfz As ilerBoton
-    Friend WithEvents cga As ilerBoton
-    Friend WithEvents cgb As ilerBoton
-    Friend WithEvents cgc As ilerBoton
+    Friend WithEvents cfm As garreniaPanel
+    Friend WithEvents cfn As garreniaBoton
+    Friend WithEvents cfo As garreniaBoton
+    Friend WithEvents cfp As garreniaBoton
+    Friend WithEvents cfq As garreniaPanel
+    Friend WithEvents cfr As garreniaPanel
+    Friend WithEvents cfs As garreniaPanel
+    Friend WithEvents cft As garreniaBoton
+    Friend WithEvents cfu As garreniaBoton
+    Friend WithEvents cfv As garreniaBoton
+    Friend WithEvents cfw As garreniaBoton
+    Friend WithEvents cfx As garreniaBoton
+    Friend WithEvents cfy As garreniaBoton
+    Friend WithEvents cfz As garreniaBoton
+    Friend WithEvents cga As garreniaBoton
+    Friend WithEvents cgb As garreniaBoton
+    Friend WithEvents cgc As garreniaBoton
     Friend WithEvents cgd As Label
     Friend WithEvents cge As ComboBox
     Friend WithEvents cgf As ComboBox
-    Friend WithEvents cgg As ilerBoton
+    Friend WithEvents cgg As garreniaBoton
 End Class

@@ -8,20 +8,20 @@ Partial Public Class frmNodeEditor
 
     Friend WithEvents Label41 As Label
     Friend WithEvents cbxSearchBoard As ComboBox
-    Friend WithEvents IlerPanel5 As ilerPanel
+    Friend WithEvents IlerPanel5 As garreniaPanel
     Friend WithEvents Label42 As Label
     Friend WithEvents ComboBox3 As ComboBox
     Friend WithEvents cbxTranslationFile As ComboBox
-    Friend WithEvents btnCreateTranslationFile As ilerBoton
+    Friend WithEvents btnCreateTranslationFile As garreniaBoton
     Friend WithEvents Label43 As Label
     Friend WithEvents Label44 As Label
-    Friend WithEvents IlerSwitch1 As ilerSwitch
-    Friend WithEvents IlerSwitch3 As ilerSwitch
-    Friend WithEvents IlerSwitch4 As ilerSwitch
+    Friend WithEvents IlerSwitch1 As garreniaSwitch
+    Friend WithEvents IlerSwitch3 As garreniaSwitch
+    Friend WithEvents IlerSwitch4 As garreniaSwitch
     Friend WithEvents Label45 As Label
-    Friend WithEvents IlerSwitch5 As ilerSwitch
-    Friend WithEvents IlerSwitch6 As ilerSwitch
-    Friend WithEvents IlerSwitch7 As ilerSwitch
+    Friend WithEvents IlerSwitch5 As garreniaSwitch
+    Friend WithEvents IlerSwitch6 As garreniaSwitch
+    Friend WithEvents IlerSwitch7 As garreniaSwitch
     Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
     Friend WithEvents tabEditor As TabPage
     Friend WithEvents TextBox10 As TextBox
@@ -42,11 +42,11 @@ Partial Public Class frmNodeEditor
     Friend WithEvents Label53 As Label
     Friend WithEvents TextBox18 As TextBox
     Friend WithEvents Label54 As Label
-    Friend WithEvents IlerSwitch8 As ilerSwitch
-    Friend WithEvents btnAdd As ilerBoton
+    Friend WithEvents IlerSwitch8 As garreniaSwitch
+    Friend WithEvents btnAdd As garreniaBoton
     Friend WithEvents TextBox19 As TextBox
     Friend WithEvents TextBox20 As TextBox
-    Friend WithEvents btnAddLanguage As ilerBoton
+    Friend WithEvents btnAddLanguage As garreniaBoton
     Friend WithEvents txtBoxAddLanguage As TextBox
     Friend WithEvents Label55 As Label
     Friend WithEvents Label56 As Label

@@ -15,91 +15,91 @@ Partial Public Class frmNodeEditor
     Private Function cim() As Boolean
 
         Try
-            Dim rutaArchivo As String = My.Application.Info.DirectoryPath & clsT.gce & cmbNodos.Items(cmbNodos.SelectedIndex) & clsT.dic
+            Dim rutaArchivo As String = My.Application.Info.DirectoryPath & a.ay.gce & cmbNodos.Items(cmbNodos.SelectedIndex) & a.ay.dic
             ' This StreamWriter constructor overwrites an existing file rather than appending, so
             ' each save replaces the whole node file.
             Dim fw As New IO.StreamWriter(rutaArchivo)
             ' The type index is the first line, and the set and order of the lines after it depend
             ' on that type.
-            fw.WriteLine(clsT.gch & cmbTipo.SelectedIndex)
+            fw.WriteLine(a.ay.gch & cmbTipo.SelectedIndex)
             Select Case cmbTipo.SelectedIndex
                 Case 0
-                    fw.WriteLine(clsT.gci & txtMdle_Nombre_B.Text)
-                    fw.WriteLine(clsT.gcj & txtMdle_Ip_B.Text)
-                    fw.WriteLine(clsT.gck & txtMdle_Macc_B.Text)
-                    fw.WriteLine(clsT.gcl & txtMdle_Numero_B.Text)
-                    fw.WriteLine(clsT.gcm & txtMdle_Longitud_B.Text)
-                    fw.WriteLine(clsT.gcn & txtMdle_LongitudNumeros.Text)
-                    fw.WriteLine(clsT.gco & txtCodigoCliente.Text)
-                    fw.WriteLine(clsT.gcp & txtCajaLarga.Text)
-                    fw.WriteLine(clsT.gcq & txtCajaCorta.Text)
-                    fw.WriteLine(clsT.gcr & txtCampoTotales.Text)
-                    fw.WriteLine(clsT.gcs & txtCampoIVA.Text)
-                    fw.WriteLine(clsT.gct & txtTablaProductos.Text)
-                    fw.WriteLine(clsT.gcu & txtUnidades.Text)
-                    fw.WriteLine(clsT.gcv & txtProducto.Text)
-                    fw.WriteLine(clsT.gcw & txtIVA.Text)
-                    fw.WriteLine(clsT.gcx & txtPrecio.Text)
-                    fw.WriteLine(clsT.gcy & udsDecimales.ValueInteger)
+                    fw.WriteLine(a.ay.gci & txtMdle_Nombre_B.Text)
+                    fw.WriteLine(a.ay.gcj & txtMdle_Ip_B.Text)
+                    fw.WriteLine(a.ay.gck & txtMdle_Macc_B.Text)
+                    fw.WriteLine(a.ay.gcl & txtMdle_Numero_B.Text)
+                    fw.WriteLine(a.ay.gcm & txtMdle_Longitud_B.Text)
+                    fw.WriteLine(a.ay.gcn & txtMdle_LongitudNumeros.Text)
+                    fw.WriteLine(a.ay.gco & txtCodigoCliente.Text)
+                    fw.WriteLine(a.ay.gcp & txtCajaLarga.Text)
+                    fw.WriteLine(a.ay.gcq & txtCajaCorta.Text)
+                    fw.WriteLine(a.ay.gcr & txtCampoTotales.Text)
+                    fw.WriteLine(a.ay.gcs & txtCampoIVA.Text)
+                    fw.WriteLine(a.ay.gct & txtTablaProductos.Text)
+                    fw.WriteLine(a.ay.gcu & txtUnidades.Text)
+                    fw.WriteLine(a.ay.gcv & txtProducto.Text)
+                    fw.WriteLine(a.ay.gcw & txtIVA.Text)
+                    fw.WriteLine(a.ay.gcx & txtPrecio.Text)
+                    fw.WriteLine(a.ay.gcy & udsDecimales.ValueInteger)
                 Case 1
-                    fw.WriteLine(clsT.gcz & txtMdr_Nombre.Text)
-                    fw.WriteLine(clsT.gda & cmbMdr_Ip.Text)
+                    fw.WriteLine(a.ay.gcz & txtMdr_Nombre.Text)
+                    fw.WriteLine(a.ay.gda & cmbMdr_Ip.Text)
                     ' Combo boxes are saved as SelectedIndex, so an empty selection is written as
                     ' -1 rather than as text.
-                    fw.WriteLine(clsT.gdb & cmbMdr_Marca.SelectedIndex)
-                    fw.WriteLine(clsT.gdc & cmbMdr_Numero.Text)
-                    fw.WriteLine(clsT.gdd & cmbMdr_Longitud.SelectedIndex)
-                    fw.WriteLine(clsT.gde & cmbMdr_Precio.SelectedIndex)
-                    fw.WriteLine(clsT.gdf & txtMdle_Macc_B.Text)
-                    fw.WriteLine(clsT.gdg & txtMdle_Numero_B.Text)
-                    fw.WriteLine(clsT.gcm & txtMdle_Longitud_B.Text)
-                    fw.WriteLine(clsT.gcn & txtMdle_LongitudNumeros.Text)
-                    fw.WriteLine(clsT.gdh & txtCodigoCliente.Text)
-                    fw.WriteLine(clsT.gcp & txtCajaLarga.Text)
-                    fw.WriteLine(clsT.gcq & txtCajaCorta.Text)
-                    fw.WriteLine(clsT.gcr & txtCampoTotales.Text)
-                    fw.WriteLine(clsT.gcs & txtCampoIVA.Text)
-                    fw.WriteLine(clsT.gct & txtTablaProductos.Text)
-                    fw.WriteLine(clsT.gcu & txtUnidades.Text)
-                    fw.WriteLine(clsT.gdi & txtProducto.Text)
-                    fw.WriteLine(clsT.gcw & txtIVA.Text)
-                    fw.WriteLine(clsT.gcx & txtPrecio.Text)
-                    fw.WriteLine(clsT.gdj & udsDecimales.ValueInteger)
+                    fw.WriteLine(a.ay.gdb & cmbMdr_Marca.SelectedIndex)
+                    fw.WriteLine(a.ay.gdc & cmbMdr_Numero.Text)
+                    fw.WriteLine(a.ay.gdd & cmbMdr_Longitud.SelectedIndex)
+                    fw.WriteLine(a.ay.gde & cmbMdr_Precio.SelectedIndex)
+                    fw.WriteLine(a.ay.gdf & txtMdle_Macc_B.Text)
+                    fw.WriteLine(a.ay.gdg & txtMdle_Numero_B.Text)
+                    fw.WriteLine(a.ay.gcm & txtMdle_Longitud_B.Text)
+                    fw.WriteLine(a.ay.gcn & txtMdle_LongitudNumeros.Text)
+                    fw.WriteLine(a.ay.gdh & txtCodigoCliente.Text)
+                    fw.WriteLine(a.ay.gcp & txtCajaLarga.Text)
+                    fw.WriteLine(a.ay.gcq & txtCajaCorta.Text)
+                    fw.WriteLine(a.ay.gcr & txtCampoTotales.Text)
+                    fw.WriteLine(a.ay.gcs & txtCampoIVA.Text)
+                    fw.WriteLine(a.ay.gct & txtTablaProductos.Text)
+                    fw.WriteLine(a.ay.gcu & txtUnidades.Text)
+                    fw.WriteLine(a.ay.gdi & txtProducto.Text)
+                    fw.WriteLine(a.ay.gcw & txtIVA.Text)
+                    fw.WriteLine(a.ay.gcx & txtPrecio.Text)
+                    fw.WriteLine(a.ay.gdj & udsDecimales.ValueInteger)
                 Case 2
-                    fw.WriteLine(clsT.gdk & txtMdle_Nombre_B.Text)
-                    fw.WriteLine(clsT.gdl & txtMdle_Ip_B.Text)
-                    fw.WriteLine(clsT.gck & txtMdle_Macc_B.Text)
-                    fw.WriteLine(clsT.gdm & udsDecimales.ValueInteger)
-                    fw.WriteLine(clsT.gdg & txtMdle_Numero_B.Text)
-                    fw.WriteLine(clsT.gdi & txtProducto.Text)
-                    fw.WriteLine(clsT.gcw & txtIVA.Text)
-                    fw.WriteLine(clsT.gcx & txtPrecio.Text)
-                    fw.WriteLine(clsT.gdn & udsTimer_Single.ValueInteger)
+                    fw.WriteLine(a.ay.gdk & txtMdle_Nombre_B.Text)
+                    fw.WriteLine(a.ay.gdl & txtMdle_Ip_B.Text)
+                    fw.WriteLine(a.ay.gck & txtMdle_Macc_B.Text)
+                    fw.WriteLine(a.ay.gdm & udsDecimales.ValueInteger)
+                    fw.WriteLine(a.ay.gdg & txtMdle_Numero_B.Text)
+                    fw.WriteLine(a.ay.gdi & txtProducto.Text)
+                    fw.WriteLine(a.ay.gcw & txtIVA.Text)
+                    fw.WriteLine(a.ay.gcx & txtPrecio.Text)
+                    fw.WriteLine(a.ay.gdn & udsTimer_Single.ValueInteger)
                 Case 3
-                    fw.WriteLine(clsT.gdo & txtMdr_Nombre.Text)
-                    fw.WriteLine(clsT.gck & txtMdle_Macc_B.Text)
-                    fw.WriteLine(clsT.gdm & udsDecimales.ValueInteger)
-                    fw.WriteLine(clsT.gdg & txtMdle_Numero_B.Text)
-                    fw.WriteLine(clsT.gdi & txtProducto.Text)
-                    fw.WriteLine(clsT.gcw & txtIVA.Text)
-                    fw.WriteLine(clsT.gcx & txtPrecio.Text)
-                    fw.WriteLine(clsT.gdn & udsTimer_Single.ValueInteger)
+                    fw.WriteLine(a.ay.gdo & txtMdr_Nombre.Text)
+                    fw.WriteLine(a.ay.gck & txtMdle_Macc_B.Text)
+                    fw.WriteLine(a.ay.gdm & udsDecimales.ValueInteger)
+                    fw.WriteLine(a.ay.gdg & txtMdle_Numero_B.Text)
+                    fw.WriteLine(a.ay.gdi & txtProducto.Text)
+                    fw.WriteLine(a.ay.gcw & txtIVA.Text)
+                    fw.WriteLine(a.ay.gcx & txtPrecio.Text)
+                    fw.WriteLine(a.ay.gdn & udsTimer_Single.ValueInteger)
                 Case 4
                     Try
-                        fw.WriteLine(clsT.gdp & txtMdle_Numero_B.Text)
-                        fw.WriteLine(clsT.gdi & txtProducto.Text)
-                        fw.WriteLine(clsT.gcw & txtIVA.Text)
+                        fw.WriteLine(a.ay.gdp & txtMdle_Numero_B.Text)
+                        fw.WriteLine(a.ay.gdi & txtProducto.Text)
+                        fw.WriteLine(a.ay.gcw & txtIVA.Text)
                         ' Type 4 also writes a second file with the same base name but a different
                         ' suffix. All its lines share the gdq key, so the values are told apart
                         ' only by their order: nombre, IP, Macc, precio.
-                        Dim rutaArchivo2 As String = My.Application.Info.DirectoryPath & clsT.gce & cmbNodos.Items(cmbNodos.SelectedIndex) & clsT.gcf
+                        Dim rutaArchivo2 As String = My.Application.Info.DirectoryPath & a.ay.gce & cmbNodos.Items(cmbNodos.SelectedIndex) & a.ay.gcf
                         Dim fw2 As New IO.StreamWriter(rutaArchivo2)
 
                         MostrarControlesMdr()
-                        fw2.WriteLine(clsT.gdq & txtMdle_Nombre_B.Text)
-                        fw2.WriteLine(clsT.gdq & txtMdle_Ip_B.Text)
-                        fw2.WriteLine(clsT.gdq & txtMdle_Macc_B.Text)
-                        fw2.WriteLine(clsT.gdq & txtPrecio.Text)
+                        fw2.WriteLine(a.ay.gdq & txtMdle_Nombre_B.Text)
+                        fw2.WriteLine(a.ay.gdq & txtMdle_Ip_B.Text)
+                        fw2.WriteLine(a.ay.gdq & txtMdle_Macc_B.Text)
+                        fw2.WriteLine(a.ay.gdq & txtPrecio.Text)
                         udsTimer_Single.ValueBoolean = True
                         fw2.Close()
 
@@ -107,44 +107,44 @@ Partial Public Class frmNodeEditor
                     End Try
 
                 Case 5
-                    fw.WriteLine(clsT.gcz & txtMdr_Nombre.Text)
-                    fw.WriteLine(clsT.gda & cmbMdr_Ip.Text)
-                    fw.WriteLine(clsT.gdb & cmbMdr_Marca.SelectedIndex)
-                    fw.WriteLine(clsT.gdc & cmbMdr_Numero.Text)
-                    fw.WriteLine(clsT.gdd & cmbMdr_Longitud.SelectedIndex)
-                    fw.WriteLine(clsT.gde & cmbMdr_Precio.SelectedIndex)
-                    fw.WriteLine(clsT.gdf & txtMdle_Macc_B.Text)
-                    fw.WriteLine(clsT.gcx & txtPrecio.Text)
+                    fw.WriteLine(a.ay.gcz & txtMdr_Nombre.Text)
+                    fw.WriteLine(a.ay.gda & cmbMdr_Ip.Text)
+                    fw.WriteLine(a.ay.gdb & cmbMdr_Marca.SelectedIndex)
+                    fw.WriteLine(a.ay.gdc & cmbMdr_Numero.Text)
+                    fw.WriteLine(a.ay.gdd & cmbMdr_Longitud.SelectedIndex)
+                    fw.WriteLine(a.ay.gde & cmbMdr_Precio.SelectedIndex)
+                    fw.WriteLine(a.ay.gdf & txtMdle_Macc_B.Text)
+                    fw.WriteLine(a.ay.gcx & txtPrecio.Text)
 
             End Select
 
             ' These lines are written for every type, after the type-specific block.
-            fw.WriteLine(clsT.gdr & txtImpresora_Nombre.Text)
-            fw.WriteLine(clsT.gds & txtFileName.Text)
-            fw.WriteLine(clsT.gdt & txtFile_Print.Text)
-            fw.WriteLine(clsT.gdu & txtPrinterName.Text)
-            fw.WriteLine(clsT.gdv & txtFile_ImpresionConfiguration.Text)
-            fw.WriteLine(clsT.gdw & cmbWay.SelectedIndex)
-            fw.WriteLine(clsT.gdx & cmbImpresora_FileTipo.SelectedIndex)
-            fw.WriteLine(clsT.gdy & txtImpresora_DLL.Text)
-            fw.WriteLine(clsT.gdz & udsImpresora_Timer.ValueInteger)
-            fw.WriteLine(clsT.gea & txtScripts_Path.Text)
-            fw.WriteLine(clsT.geb & txtImpresora_File.Text)
-            fw.WriteLine(clsT.gec & cmbImpresora_Funcion.SelectedIndex)
-            fw.WriteLine(clsT.ged & cmbImpresora_FuncionResponse.SelectedIndex)
-            fw.WriteLine(clsT.gee & cmbImpresora_ResponseType.SelectedIndex)
-            fw.WriteLine(clsT.gef & cmbImpresora_PayLoad.SelectedIndex)
-            fw.WriteLine(clsT.geg & cmbImpresora_Modo.SelectedIndex)
-            fw.WriteLine(clsT.geh & udsImpresora_WaitResponses.ValueInteger)
+            fw.WriteLine(a.ay.gdr & txtImpresora_Nombre.Text)
+            fw.WriteLine(a.ay.gds & txtFileName.Text)
+            fw.WriteLine(a.ay.gdt & txtFile_Print.Text)
+            fw.WriteLine(a.ay.gdu & txtPrinterName.Text)
+            fw.WriteLine(a.ay.gdv & txtFile_ImpresionConfiguration.Text)
+            fw.WriteLine(a.ay.gdw & cmbWay.SelectedIndex)
+            fw.WriteLine(a.ay.gdx & cmbImpresora_FileTipo.SelectedIndex)
+            fw.WriteLine(a.ay.gdy & txtImpresora_DLL.Text)
+            fw.WriteLine(a.ay.gdz & udsImpresora_Timer.ValueInteger)
+            fw.WriteLine(a.ay.gea & txtScripts_Path.Text)
+            fw.WriteLine(a.ay.geb & txtImpresora_File.Text)
+            fw.WriteLine(a.ay.gec & cmbImpresora_Funcion.SelectedIndex)
+            fw.WriteLine(a.ay.ged & cmbImpresora_FuncionResponse.SelectedIndex)
+            fw.WriteLine(a.ay.gee & cmbImpresora_ResponseType.SelectedIndex)
+            fw.WriteLine(a.ay.gef & cmbImpresora_PayLoad.SelectedIndex)
+            fw.WriteLine(a.ay.geg & cmbImpresora_Modo.SelectedIndex)
+            fw.WriteLine(a.ay.geh & udsImpresora_WaitResponses.ValueInteger)
 
             ' Only types 2 and 3 write this line, matching the only types where cmbTipo_Seleccion
             ' makes udsPrinter_TimerNext visible. Their files are therefore one line longer in
             ' this section.
-            If cmbTipo.SelectedIndex = 2 Or cmbTipo.SelectedIndex = 3 Then fw.WriteLine(clsT.gei & udsPrinter_TimerNext.ValueInteger)
+            If cmbTipo.SelectedIndex = 2 Or cmbTipo.SelectedIndex = 3 Then fw.WriteLine(a.ay.gei & udsPrinter_TimerNext.ValueInteger)
 
-            fw.WriteLine(clsT.gej & txtWay_Gestor.Text)
-            fw.WriteLine(clsT.gek & txtWay_Datafono.Text)
-            fw.WriteLine(clsT.gel & txtWay_Impresora.Text)
+            fw.WriteLine(a.ay.gej & txtWay_Gestor.Text)
+            fw.WriteLine(a.ay.gek & txtWay_Datafono.Text)
+            fw.WriteLine(a.ay.gel & txtWay_Impresora.Text)
 
 
             ' The file is closed before the modal message so its contents are flushed and the file
@@ -153,15 +153,15 @@ Partial Public Class frmNodeEditor
             ' My.Forms returns the shared default instance. Setting frm to Nothing clears only
             ' this local reference.
             Dim frm As frmToast = My.Forms.frmToast
-            frm.Titulo = clsPrincipal.Idioma.ObtenerTraduccion(clsT.fbl)
-            frm.Mensaje = clsPrincipal.Idioma.ObtenerTraduccion(clsT.fbl)
+            frm.Titulo = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.fbl)
+            frm.Mensaje = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.fbl)
             frm.ShowDialog()
             frm = Nothing
 
             Return True
         Catch ex As Exception
             Dim frm As frmToast = My.Forms.frmToast
-            frm.Titulo = clsPrincipal.Idioma.ObtenerTraduccion(clsT.fbe)
+            frm.Titulo = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.fbe)
             frm.Mensaje = ex.Message
             frm.ShowDialog()
             frm = Nothing
@@ -325,14 +325,14 @@ Partial Public Class frmNodeEditor
         Try
             If cim() Then
                 Dim frm As frmToast = My.Forms.frmToast
-                frm.Titulo = clsPrincipal.Idioma.ObtenerTraduccion(clsT.fbe)
-                frm.Mensaje = clsPrincipal.Idioma.ObtenerTraduccion(clsT.ffe)
+                frm.Titulo = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.fbe)
+                frm.Mensaje = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.ffe)
                 frm.Show()
                 frm = Nothing
             Else
                 Dim frm As frmToast = My.Forms.frmToast
-                frm.Titulo = clsPrincipal.Idioma.ObtenerTraduccion(clsT.eks)
-                frm.Mensaje = clsPrincipal.Idioma.ObtenerTraduccion(clsT.ekr)
+                frm.Titulo = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.eks)
+                frm.Mensaje = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.ekr)
                 frm.Show()
                 frm = Nothing
             End If
@@ -350,12 +350,12 @@ Partial Public Class frmNodeEditor
             Dim lista = cic
             ' The list is cleared first so repeated type changes do not add the rows again.
             lista.Clear()
-            lista.Add(New String() {clsT.dbb, clsT.gem, clsT.gen, clsT.geo, clsT.gep, clsT.ddh, clsT.dbb, clsT.dbc, clsT.dbc, clsT.dbb, clsT.geq, clsT.ddh, clsT.ger, clsT.ddh, clsT.dbc, clsT.ddj, clsT.ddo, clsT.ges, clsT.geu, clsT.gev, clsT.gew, clsT.dbb, clsT.gex, clsT.gey, clsT.dbb, clsT.das, clsT.das})
-            lista.Add(New String() {clsT.dbc, clsT.gez, clsT.das, clsT.das, clsT.gep, clsT.ddh, clsT.dbb, clsT.dbc, clsT.dbc, clsT.dbb, clsT.geq, clsT.ddh, clsT.ger, clsT.ddh, clsT.dbc, clsT.ddj, clsT.ddo, clsT.ges, clsT.geu, clsT.gev, clsT.gew, clsT.dbb, clsT.gex, clsT.gey, clsT.dbb, clsT.das, clsT.das})
-            lista.Add(New String() {clsT.ddh, clsT.gfa, clsT.gen, clsT.geo, clsT.gep, clsT.ddh, clsT.dbb, clsT.dbc, clsT.dbc, clsT.dbb, clsT.geq, clsT.ddh, clsT.ger, clsT.ddh, clsT.dbc, clsT.ddj, clsT.ddo, clsT.ges, clsT.geu, clsT.gev, clsT.gew, clsT.dbb, clsT.gex, clsT.gey, clsT.dbb, clsT.dgp, clsT.dgp})
-            lista.Add(New String() {clsT.ddj, clsT.gfb, clsT.das, clsT.das, clsT.gep, clsT.ddh, clsT.dbb, clsT.dbc, clsT.dbc, clsT.dbb, clsT.geq, clsT.ddh, clsT.ger, clsT.ddh, clsT.dbc, clsT.ddj, clsT.ddo, clsT.ges, clsT.geu, clsT.gev, clsT.gew, clsT.dbb, clsT.gex, clsT.gey, clsT.dbb, clsT.dgp, clsT.dgp})
+            lista.Add(New String() {a.ay.dbb, a.ay.gem, a.ay.gen, a.ay.geo, a.ay.gep, a.ay.ddh, a.ay.dbb, a.ay.dbc, a.ay.dbc, a.ay.dbb, a.ay.geq, a.ay.ddh, a.ay.ger, a.ay.ddh, a.ay.dbc, a.ay.ddj, a.ay.ddo, a.ay.ges, a.ay.geu, a.ay.gev, a.ay.gew, a.ay.dbb, a.ay.gex, a.ay.gey, a.ay.dbb, a.ay.das, a.ay.das})
+            lista.Add(New String() {a.ay.dbc, a.ay.gez, a.ay.das, a.ay.das, a.ay.gep, a.ay.ddh, a.ay.dbb, a.ay.dbc, a.ay.dbc, a.ay.dbb, a.ay.geq, a.ay.ddh, a.ay.ger, a.ay.ddh, a.ay.dbc, a.ay.ddj, a.ay.ddo, a.ay.ges, a.ay.geu, a.ay.gev, a.ay.gew, a.ay.dbb, a.ay.gex, a.ay.gey, a.ay.dbb, a.ay.das, a.ay.das})
+            lista.Add(New String() {a.ay.ddh, a.ay.gfa, a.ay.gen, a.ay.geo, a.ay.gep, a.ay.ddh, a.ay.dbb, a.ay.dbc, a.ay.dbc, a.ay.dbb, a.ay.geq, a.ay.ddh, a.ay.ger, a.ay.ddh, a.ay.dbc, a.ay.ddj, a.ay.ddo, a.ay.ges, a.ay.geu, a.ay.gev, a.ay.gew, a.ay.dbb, a.ay.gex, a.ay.gey, a.ay.dbb, a.ay.dgp, a.ay.dgp})
+            lista.Add(New String() {a.ay.ddj, a.ay.gfb, a.ay.das, a.ay.das, a.ay.gep, a.ay.ddh, a.ay.dbb, a.ay.dbc, a.ay.dbc, a.ay.dbb, a.ay.geq, a.ay.ddh, a.ay.ger, a.ay.ddh, a.ay.dbc, a.ay.ddj, a.ay.ddo, a.ay.ges, a.ay.geu, a.ay.gev, a.ay.gew, a.ay.dbb, a.ay.gex, a.ay.gey, a.ay.dbb, a.ay.dgp, a.ay.dgp})
 
-            lista.Add(New String() {clsT.ddk, clsT.gfc, clsT.gfd, clsT.geo, clsT.gep, clsT.ddh, clsT.dbb, clsT.dbc, clsT.dbc, clsT.dbb, clsT.geq, clsT.ddh, clsT.ger, clsT.ddh, clsT.dbc, clsT.ddj, clsT.ddo, clsT.ges, clsT.geu, clsT.gev, clsT.gew, clsT.dbb, clsT.gex, clsT.gey, clsT.dbb, clsT.das, clsT.das})
+            lista.Add(New String() {a.ay.ddk, a.ay.gfc, a.ay.gfd, a.ay.geo, a.ay.gep, a.ay.ddh, a.ay.dbb, a.ay.dbc, a.ay.dbc, a.ay.dbb, a.ay.geq, a.ay.ddh, a.ay.ger, a.ay.ddh, a.ay.dbc, a.ay.ddj, a.ay.ddo, a.ay.ges, a.ay.geu, a.ay.gev, a.ay.gew, a.ay.dbb, a.ay.gex, a.ay.gey, a.ay.dbb, a.ay.das, a.ay.das})
 
             Dim combo = cmbList_Maquinaria.Items
             combo.Clear()
@@ -376,9 +376,9 @@ Partial Public Class frmNodeEditor
     Private Sub btnFiltrar_Click(sender As Object, e As EventArgs)
         With My.Forms.frmInputBox
             .txtMensaje.Visible = False
-            .txtMensaje.Text = clsT.gfe
-            .Label1.Text = clsPrincipal.Idioma.ObtenerTraduccion(clsT.ekj)
-            .Label2.Text = clsPrincipal.Idioma.ObtenerTraduccion(clsT.fbh)
+            .txtMensaje.Text = a.ay.gfe
+            .Label1.Text = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.ekj)
+            .Label2.Text = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.fbh)
             If .ShowDialog <> DialogResult.OK Then Exit Sub
 
         End With

@@ -112,44 +112,44 @@ Partial Public Class frmNodeEditor
     Friend WithEvents Label4 As Label
     Friend WithEvents tautoformat1p As TextBox
     Friend WithEvents Label5 As Label
-    Friend WithEvents pNodos As ilerPanel
-    Friend WithEvents pbNadd As ilerBoton
-    Friend WithEvents pbNdel As ilerBoton
-    Friend WithEvents bexit As ilerBoton
-    Friend WithEvents pBasculasImpTitulo As ilerPanel
-    Friend WithEvents pCamLectorMatriTitulo As ilerPanel
-    Friend WithEvents pCamaraVisiocamTitulo As ilerPanel
-    Friend WithEvents IlerBoton1 As ilerBoton
-    Friend WithEvents IlerBoton2 As ilerBoton
-    Friend WithEvents IlerBoton3 As ilerBoton
-    Friend WithEvents IlerBoton5 As ilerBoton
-    Friend WithEvents IlerBoton4 As ilerBoton
-    Friend WithEvents IlerBoton6 As ilerBoton
-    Friend WithEvents IlerBoton9 As ilerBoton
-    Friend WithEvents IlerBoton7 As ilerBoton
-    Friend WithEvents IlerBoton8 As ilerBoton
-    Friend WithEvents btCargar As ilerBoton
+    Friend WithEvents pNodos As garreniaPanel
+    Friend WithEvents pbNadd As garreniaBoton
+    Friend WithEvents pbNdel As garreniaBoton
+    Friend WithEvents bexit As garreniaBoton
+    Friend WithEvents pBasculasImpTitulo As garreniaPanel
+    Friend WithEvents pCamLectorMatriTitulo As garreniaPanel
+    Friend WithEvents pCamaraVisiocamTitulo As garreniaPanel
+    Friend WithEvents IlerBoton1 As garreniaBoton
+    Friend WithEvents IlerBoton2 As garreniaBoton
+    Friend WithEvents IlerBoton3 As garreniaBoton
+    Friend WithEvents IlerBoton5 As garreniaBoton
+    Friend WithEvents IlerBoton4 As garreniaBoton
+    Friend WithEvents IlerBoton6 As garreniaBoton
+    Friend WithEvents IlerBoton9 As garreniaBoton
+    Friend WithEvents IlerBoton7 As garreniaBoton
+    Friend WithEvents IlerBoton8 As garreniaBoton
+    Friend WithEvents btCargar As garreniaBoton
     Friend WithEvents Label7 As Label
     Friend WithEvents cbRelayMode As ComboBox
     Friend WithEvents cbRelay As ComboBox
-    Friend WithEvents IlerBoton10 As ilerBoton
+    Friend WithEvents IlerBoton10 As garreniaBoton
     Friend WithEvents Label6 As Label
     Friend WithEvents cbBoard As ComboBox
-    Friend WithEvents IlerPanel1 As ilerPanel
+    Friend WithEvents IlerPanel1 As garreniaPanel
     Friend WithEvents Label9 As Label
     Friend WithEvents cbblockmode As ComboBox
     Friend WithEvents cbunblock As ComboBox
-    Friend WithEvents bdelblocks As ilerBoton
+    Friend WithEvents bdelblocks As garreniaBoton
     Friend WithEvents Label13 As Label
     Friend WithEvents Label8 As Label
-    Friend WithEvents cbwaitproducto As ilerSwitch
-    Friend WithEvents cbmenhomo As ilerSwitch
-    Friend WithEvents cbwaitselection As ilerSwitch
-    Friend WithEvents chprint1p As ilerSwitch
+    Friend WithEvents cbwaitproducto As garreniaSwitch
+    Friend WithEvents cbmenhomo As garreniaSwitch
+    Friend WithEvents cbwaitselection As garreniaSwitch
+    Friend WithEvents chprint1p As garreniaSwitch
     Friend WithEvents Label14 As Label
-    Friend WithEvents isenablesource2 As ilerSwitch
-    Friend WithEvents isenablesource1 As ilerSwitch
-    Friend WithEvents IlerSwitch2 As ilerSwitch
+    Friend WithEvents isenablesource2 As garreniaSwitch
+    Friend WithEvents isenablesource1 As garreniaSwitch
+    Friend WithEvents IlerSwitch2 As garreniaSwitch
     Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
     Friend WithEvents t2 As TabPage
     Friend WithEvents task As TextBox
@@ -170,17 +170,17 @@ Partial Public Class frmNodeEditor
     Friend WithEvents Label26 As Label
     Friend WithEvents tposstar As TextBox
     Friend WithEvents Label25 As Label
-    Friend WithEvents cbmodbusplat As ilerSwitch
+    Friend WithEvents cbmodbusplat As garreniaSwitch
     ''' <summary>
     ''' The _2 buttons sit with taprintername2, tautoformat2 and tautoformat1p2, a second set beside
     ''' taprintername, tautoformat and tautoformat1p. When a field is added to one set, keep the
     ''' other in step.
     ''' </summary>
-    Friend WithEvents IlerBoton9_2 As ilerBoton
-    Friend WithEvents IlerBoton8_2 As ilerBoton
+    Friend WithEvents IlerBoton9_2 As garreniaBoton
+    Friend WithEvents IlerBoton8_2 As garreniaBoton
     Friend WithEvents tautoformat1p2 As TextBox
     Friend WithEvents tautoformat2 As TextBox
-    Friend WithEvents IlerBoton7_2 As ilerBoton
+    Friend WithEvents IlerBoton7_2 As garreniaBoton
     Friend WithEvents taprintername2 As TextBox
     Friend WithEvents Label17 As Label
     Friend WithEvents Label15 As Label

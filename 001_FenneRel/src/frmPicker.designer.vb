@@ -26,11 +26,11 @@ Partial Class frmPicker
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmPicker))
         Me.ltitulo = New System.Windows.Forms.Label()
         Me.dg = New System.Windows.Forms.DataGridView()
-        Me.GarreniaPanel1 = New Bp.MyCustom.Control.garreniaPanel()
-        Me.ebcancel = New Bp.MyCustom.Control.garreniaBoton()
-        Me.ebok = New Bp.MyCustom.Control.garreniaBoton()
-        Me.etseek = New Bp.MyCustom.Control.garreniaTextBox()
-        Me.ecbtoseek = New Bp.MyCustom.Control.garreniaCombo()
+        Me.GarreniaPanel1 = New garreniaPanel()
+        Me.ebcancel = New garreniaBoton()
+        Me.ebok = New garreniaBoton()
+        Me.etseek = New garreniaTextBox()
+        Me.ecbtoseek = New garreniaCombo()
         CType(Me.dg, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GarreniaPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -192,9 +192,9 @@ Partial Class frmPicker
 
     Friend WithEvents ltitulo As Label
     Friend WithEvents dg As DataGridView
-    Friend WithEvents GarreniaPanel1 As Bp.MyCustom.Control.garreniaPanel
-    Friend WithEvents etseek As Bp.MyCustom.Control.garreniaTextBox
-    Friend WithEvents ecbtoseek As Bp.MyCustom.Control.garreniaCombo
-    Friend WithEvents ebcancel As Bp.MyCustom.Control.garreniaBoton
-    Friend WithEvents ebok As Bp.MyCustom.Control.garreniaBoton
+    Friend WithEvents GarreniaPanel1 As garreniaPanel
+    Friend WithEvents etseek As garreniaTextBox
+    Friend WithEvents ecbtoseek As garreniaCombo
+    Friend WithEvents ebcancel As garreniaBoton
+    Friend WithEvents ebok As garreniaBoton
 End Class

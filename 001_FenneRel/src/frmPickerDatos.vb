@@ -97,7 +97,7 @@ Partial Public Class frmPickerDatos
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
     Friend WithEvents pdensidad As System.Windows.Forms.Panel
-    Friend WithEvents bdensidadchange As ilerBoton
+    Friend WithEvents bdensidadchange As garreniaBoton
     Friend WithEvents cbdensidad As System.Windows.Forms.ComboBox
     Friend WithEvents lresultado As System.Windows.Forms.Label
     Friend WithEvents lcubicaje As System.Windows.Forms.Label
@@ -112,10 +112,10 @@ Partial Public Class frmPickerDatos
     Private DestinationScreenHeight As Integer = 0
     ''' <summary>
     ''' Field initializers run before the constructor body, so this reads the main form's edit
-    ''' database when the form is built. Reading My.Forms.frmPrincipal creates that default instance
+    ''' database when the form is built. Reading My.Forms.frmMain creates that default instance
     ''' if none exists yet. A later change to dbEdicion is not picked up here.
     ''' </summary>
-    Private ndb As myDB = My.Forms.frmPrincipal.dbEdicion
+    Private ndb As myDB = My.Forms.frmMain.dbEdicion
     Public EsHomologada As Boolean = False
     Public esReescritura As Boolean = False
     Dim peso1 As Double = 0

@@ -27,27 +27,27 @@ Partial Class frmSettings
     Friend WithEvents cqy As Label
     Friend WithEvents cqz As NumericUpDown
     Friend WithEvents cra As Label
-    Friend WithEvents crb As ilerSwitch
+    Friend WithEvents crb As garreniaSwitch
     Friend WithEvents crc As ComboBox
     Friend WithEvents crd As Label
-    Friend WithEvents cre As ilerBoton
+    Friend WithEvents cre As garreniaBoton
     Friend WithEvents crf As ListBox
     Friend WithEvents crg As ComboBox
-    Friend WithEvents crh As ilerBoton
+    Friend WithEvents crh As garreniaBoton
     Friend WithEvents cri As Label
     Friend WithEvents crj As Label
     Friend WithEvents crk As TextBox
     Friend WithEvents crl As TextBox
-    Friend WithEvents crm As ilerSwitch
-    Friend WithEvents crn As ilerSwitch
+    Friend WithEvents crm As garreniaSwitch
+    Friend WithEvents crn As garreniaSwitch
     Friend WithEvents cro As TextBox
     Friend WithEvents crp As Label
     Friend WithEvents crq As TextBox
     Friend WithEvents crr As Label
     Friend WithEvents crs As TextBox
     Friend WithEvents crt As Label
-    Friend WithEvents cru As ilerSwitch
-    Friend WithEvents crv As ilerSwitch
-    Friend WithEvents crw As ilerSwitch
-    Friend WithEvents crx As ilerSwitch
+    Friend WithEvents cru As garreniaSwitch
+    Friend WithEvents crv As garreniaSwitch
+    Friend WithEvents crw As garreniaSwitch
+    Friend WithEvents crx As garreniaSwitch
 End Class

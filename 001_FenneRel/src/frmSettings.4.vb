@@ -243,25 +243,25 @@ Partial Public Class frmSettings
     Private Sub cargarOpcionGeneral()
 
 
-        rbDrv.Text = b.ao.apm.ObtenerTraduccion(a.ay.eem())
-        rbTab.Text = b.ao.apm.ObtenerTraduccion(a.ay.een())
-        rbErr.Text = b.ao.apm.ObtenerTraduccion(a.ay.eeo())
+        rbDrv.Text = b.modToast.estilo.ObtenerTraduccion(a.ay.eem())
+        rbTab.Text = b.modToast.estilo.ObtenerTraduccion(a.ay.een())
+        rbErr.Text = b.modToast.estilo.ObtenerTraduccion(a.ay.eeo())
 
-        Label50.Text = b.ao.apm.ObtenerTraduccion(a.ay.edu())
+        Label50.Text = b.modToast.estilo.ObtenerTraduccion(a.ay.edu())
 
-        Label42.Text = b.ao.apm.ObtenerTraduccion(a.ay.fbi())
-        Label56.Text = b.ao.apm.ObtenerTraduccion(a.ay.gzk())
-        Me.rbConnectAuto.Text = b.ao.apm.ObtenerTraduccion(a.ay.fbe())
-        GroupBox29.Text = b.ao.apm.ObtenerTraduccion(a.ay.eib())
-        Label53.Text = b.ao.apm.ObtenerTraduccion(a.ay.fbf())
-        Label83.Text = b.ao.apm.ObtenerTraduccion(a.ay.ekj())
+        Label42.Text = b.modToast.estilo.ObtenerTraduccion(a.ay.fbi())
+        Label56.Text = b.modToast.estilo.ObtenerTraduccion(a.ay.gzk())
+        Me.rbConnectAuto.Text = b.modToast.estilo.ObtenerTraduccion(a.ay.fbe())
+        GroupBox29.Text = b.modToast.estilo.ObtenerTraduccion(a.ay.eib())
+        Label53.Text = b.modToast.estilo.ObtenerTraduccion(a.ay.fbf())
+        Label83.Text = b.modToast.estilo.ObtenerTraduccion(a.ay.ekj())
 
         ' Cleared first so reloading does not duplicate entries. The add order fixes the index
         ' that cbMode_SelectedIndexChanged stores, so keep it in step with the stored values.
         Me.cbMode.Items.Clear()
-        Me.cbMode.Items.Add(b.ao.apm.ObtenerTraduccion(a.ay.fbj()))
-        Me.cbMode.Items.Add(b.ao.apm.ObtenerTraduccion(a.ay.fbk()))
-        Me.cbMode.Items.Add(b.ao.apm.ObtenerTraduccion(a.ay.fbl()))
+        Me.cbMode.Items.Add(b.modToast.estilo.ObtenerTraduccion(a.ay.fbj()))
+        Me.cbMode.Items.Add(b.modToast.estilo.ObtenerTraduccion(a.ay.fbk()))
+        Me.cbMode.Items.Add(b.modToast.estilo.ObtenerTraduccion(a.ay.fbl()))
 
     End Sub
     Private Sub cbMode_SelectedIndexChanged(sender As Object, e As EventArgs)

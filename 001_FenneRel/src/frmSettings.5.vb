@@ -209,7 +209,7 @@ Partial Public Class frmSettings
     ''' report combo set up.
     ''' </summary>
     Private Sub cuw()
-        b.ao.apm.pintaYColorea(Me)
+        b.modToast.estilo.pintaYColorea(Me)
 
         Try
             With _swPDF
@@ -255,7 +255,7 @@ Partial Public Class frmSettings
     ''' cuy.
     ''' </summary>
     Private Sub GuardarCamposLibres_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        b.ao.apn.saveToXML()
+        b.modToast.campoLibre.saveToXML()
     End Sub
 
     ''' <summary>
@@ -317,16 +317,16 @@ Partial Public Class frmSettings
 
             ' There are ten controls per list. More than ten fields throws at index 10 and the
             ' rest are skipped. With fewer fields, the spare controls keep their designer values.
-            For i As Integer = 0 To b.ao.apn.Camposlibres.Count - 1
-                cuo(i).ValueBoolean = b.ao.apn.Camposlibres.ElementAt(i).Required
-                cun(i).ValueBoolean = b.ao.apn.Camposlibres.Item(i).Visible
+            For i As Integer = 0 To b.modToast.campoLibre.Camposlibres.Count - 1
+                cuo(i).ValueBoolean = b.modToast.campoLibre.Camposlibres.ElementAt(i).Required
+                cun(i).ValueBoolean = b.modToast.campoLibre.Camposlibres.Item(i).Visible
 
-                cup(i).Text = b.ao.apn.Camposlibres.Item(i).Name
+                cup(i).Text = b.modToast.campoLibre.Camposlibres.Item(i).Name
                 ' The index is appended, so field 3 gets a.ay.epn followed by "3".
                 cup(i).Description = a.ay.epn & CStr(i)
 
-                cuq(i).Text = b.ao.apn.Camposlibres.Item(i).LinkTable
-                cur(i).Text = b.ao.apn.Camposlibres.Item(i).LinkCol
+                cuq(i).Text = b.modToast.campoLibre.Camposlibres.Item(i).LinkTable
+                cur(i).Text = b.modToast.campoLibre.Camposlibres.Item(i).LinkCol
             Next
         Catch ex As Exception
 
@@ -341,11 +341,11 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub cuy()
         Try
-            For i As Integer = 0 To b.ao.apn.Camposlibres.Count - 1
-                b.ao.apn.Camposlibres.Item(i).Required = cuo(i).ValueBoolean
-                b.ao.apn.Camposlibres.Item(i).Visible = cun(i).ValueBoolean
+            For i As Integer = 0 To b.modToast.campoLibre.Camposlibres.Count - 1
+                b.modToast.campoLibre.Camposlibres.Item(i).Required = cuo(i).ValueBoolean
+                b.modToast.campoLibre.Camposlibres.Item(i).Visible = cun(i).ValueBoolean
 
-                b.ao.apn.Camposlibres.Item(i).Name = cup(i).Text
+                b.modToast.campoLibre.Camposlibres.Item(i).Name = cup(i).Text
                 cup(i).Description = a.ay.epn & CStr(i)
 
                 ' An empty box is filled with a.ay.gzq before parsing, so it is not parsed as an
@@ -353,14 +353,14 @@ Partial Public Class frmSettings
                 If String.IsNullOrEmpty(cuq(i).Text) Then
                     cuq(i).Text = a.ay.gzq
                 End If
-                b.ao.apn.Camposlibres.Item(i).LinkTable = Integer.Parse(cuq(i).Text)
+                b.modToast.campoLibre.Camposlibres.Item(i).LinkTable = Integer.Parse(cuq(i).Text)
 
                 If String.IsNullOrEmpty(cur(i).Text) Then
                     cur(i).Text = a.ay.gzq
                 End If
-                b.ao.apn.Camposlibres.Item(i).LinkCol = Integer.Parse(cur(i).Text)
+                b.modToast.campoLibre.Camposlibres.Item(i).LinkCol = Integer.Parse(cur(i).Text)
             Next
-            b.ao.apn.saveToXML()
+            b.modToast.campoLibre.saveToXML()
         Catch ex As Exception
 
         End Try

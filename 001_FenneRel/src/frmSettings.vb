@@ -164,15 +164,15 @@ Partial Public Class frmSettings
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents licon As System.Windows.Forms.Label
     Friend WithEvents ltitulo As System.Windows.Forms.Label
-    Friend WithEvents IlerBoton1 As ilerBoton
-    Friend WithEvents bCancel As ilerBoton
-    Friend WithEvents IlerPanel1 As ilerPanel
-    Friend WithEvents IlerBoton2 As ilerBoton
-    Friend WithEvents btmanual As ilerBoton
-    Friend WithEvents IlerBoton6 As ilerBoton
-    Friend WithEvents IlerBoton5 As ilerBoton
-    Friend WithEvents IlerBoton4 As ilerBoton
-    Friend WithEvents IlerBoton3 As ilerBoton
+    Friend WithEvents IlerBoton1 As garreniaBoton
+    Friend WithEvents bCancel As garreniaBoton
+    Friend WithEvents IlerPanel1 As garreniaPanel
+    Friend WithEvents IlerBoton2 As garreniaBoton
+    Friend WithEvents btmanual As garreniaBoton
+    Friend WithEvents IlerBoton6 As garreniaBoton
+    Friend WithEvents IlerBoton5 As garreniaBoton
+    Friend WithEvents IlerBoton4 As garreniaBoton
+    Friend WithEvents IlerBoton3 As garreniaBoton
     ''' <summary>
     ''' There are twelve per-field check boxes here, against eleven ch1 to ch11 above and fourteen
     ''' cbme combos, so these sets cannot be paired one-to-one by index.
@@ -191,18 +191,18 @@ Partial Public Class frmSettings
     Friend WithEvents chv1pUsuario As System.Windows.Forms.CheckBox
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents Label39 As System.Windows.Forms.Label
-    Friend WithEvents icColorTresalte As ilerBoton
-    Friend WithEvents icColorTnormal As ilerBoton
-    Friend WithEvents icColorResalte As ilerBoton
-    Friend WithEvents icColorSuperficie As ilerBoton
-    Friend WithEvents icColorProfundo As ilerBoton
-    Friend WithEvents IlerBoton8 As ilerBoton
+    Friend WithEvents icColorTresalte As garreniaBoton
+    Friend WithEvents icColorTnormal As garreniaBoton
+    Friend WithEvents icColorResalte As garreniaBoton
+    Friend WithEvents icColorSuperficie As garreniaBoton
+    Friend WithEvents icColorProfundo As garreniaBoton
+    Friend WithEvents IlerBoton8 As garreniaBoton
     Friend WithEvents chgen23 As System.Windows.Forms.CheckBox
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents Label42 As System.Windows.Forms.Label
     Friend WithEvents cbgeneral24 As System.Windows.Forms.CheckBox
     Friend WithEvents tbbyemsg As System.Windows.Forms.TextBox
-    Friend WithEvents deltbyemessage As ilerBoton
+    Friend WithEvents deltbyemessage As garreniaBoton
     Friend WithEvents Label45 As System.Windows.Forms.Label
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents Label44 As System.Windows.Forms.Label
@@ -244,29 +244,29 @@ Partial Public Class frmSettings
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents tExportHour As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label60 As System.Windows.Forms.Label
-    Friend WithEvents ibelection1p As ilerSwitch
+    Friend WithEvents ibelection1p As garreniaSwitch
     Friend WithEvents guidemodecbScaleIndex As System.Windows.Forms.ComboBox
     Friend WithEvents Label64 As System.Windows.Forms.Label
-    Friend WithEvents guidemodedeltable As ilerBoton
+    Friend WithEvents guidemodedeltable As garreniaBoton
     Friend WithEvents guidemodelist As System.Windows.Forms.ListBox
     Friend WithEvents guidemodecbTablas As System.Windows.Forms.ComboBox
-    Friend WithEvents guidemodeaddtabla As ilerBoton
+    Friend WithEvents guidemodeaddtabla As garreniaBoton
     Friend WithEvents Label63 As System.Windows.Forms.Label
     Friend WithEvents Label62 As System.Windows.Forms.Label
     Friend WithEvents GuideModeBotW As System.Windows.Forms.TextBox
     Friend WithEvents guidemodeBotH As System.Windows.Forms.TextBox
-    Friend WithEvents guidemodeisSino As ilerSwitch
-    Friend WithEvents ibelection1pconfim As ilerSwitch
+    Friend WithEvents guidemodeisSino As garreniaSwitch
+    Friend WithEvents ibelection1pconfim As garreniaSwitch
     Friend WithEvents tgen36 As System.Windows.Forms.TextBox
     Friend WithEvents Label65 As System.Windows.Forms.Label
     Friend WithEvents tgen8 As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents tgen7 As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents ibelectionAutoPrint As ilerSwitch
-    Friend WithEvents ibpriorizecards As ilerSwitch
-    Friend WithEvents ibtareis1p As ilerSwitch
-    Friend WithEvents ibcbpesadavisible As ilerSwitch
+    Friend WithEvents ibelectionAutoPrint As garreniaSwitch
+    Friend WithEvents ibpriorizecards As garreniaSwitch
+    Friend WithEvents ibtareis1p As garreniaSwitch
+    Friend WithEvents ibcbpesadavisible As garreniaSwitch
     Friend WithEvents Label66 As System.Windows.Forms.Label
     Friend WithEvents cbcompany As System.Windows.Forms.ComboBox
     Friend WithEvents switchTactil As garreniaSwitch

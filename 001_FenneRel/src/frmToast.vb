@@ -49,11 +49,11 @@ Public Class frmToast
     ' Starting at full opacity makes each fade begin visible.
     Me.Opacity = 1
 
-    Me.BackColor = b.ao.apm.ColorSelecionado
-    licon.ForeColor = b.ao.apm.ColorTextoResaltado
-    ltitulo.ForeColor = b.ao.apm.ColorTextoResaltado
-    lmensaje.ForeColor = b.ao.apm.ColorTextoResaltado
-    licon.Font = b.ao.apm.getFontIcon(a.ay.dxt)
+    Me.BackColor = b.modToast.estilo.ColorSelecionado
+    licon.ForeColor = b.modToast.estilo.ColorTextoResaltado
+    ltitulo.ForeColor = b.modToast.estilo.ColorTextoResaltado
+    lmensaje.ForeColor = b.modToast.estilo.ColorTextoResaltado
+    licon.Font = b.modToast.estilo.getFontIcon(a.ay.dxt)
 
     licon.Text = _IconText
     ltitulo.Text = _Titulo

@@ -22,17 +22,17 @@ Partial Class frmmenu
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.IlerPanel4 = New FenneRel.ilerPanel()
-        Me.IlerBoton4 = New FenneRel.ilerBoton()
-        Me.IlerPanel3 = New FenneRel.ilerPanel()
-        Me.IlerBoton3 = New FenneRel.ilerBoton()
-        Me.IlerPanel2 = New FenneRel.ilerPanel()
-        Me.IlerBoton2 = New FenneRel.ilerBoton()
-        Me.IlerPanel1 = New FenneRel.ilerPanel()
-        Me.IlerBoton1 = New FenneRel.ilerBoton()
-        Me.IlerPanel5 = New FenneRel.ilerPanel()
-        Me.IlerBoton5 = New FenneRel.ilerBoton()
-        Me.IlerBoton6 = New FenneRel.ilerBoton()
+        Me.IlerPanel4 = New FenneRel.garreniaPanel()
+        Me.IlerBoton4 = New FenneRel.garreniaBoton()
+        Me.IlerPanel3 = New FenneRel.garreniaPanel()
+        Me.IlerBoton3 = New FenneRel.garreniaBoton()
+        Me.IlerPanel2 = New FenneRel.garreniaPanel()
+        Me.IlerBoton2 = New FenneRel.garreniaBoton()
+        Me.IlerPanel1 = New FenneRel.garreniaPanel()
+        Me.IlerBoton1 = New FenneRel.garreniaBoton()
+        Me.IlerPanel5 = New FenneRel.garreniaPanel()
+        Me.IlerBoton5 = New FenneRel.garreniaBoton()
+        Me.IlerBoton6 = New FenneRel.garreniaBoton()
         Me.IlerPanel4.SuspendLayout()
         Me.IlerPanel3.SuspendLayout()
         Me.IlerPanel2.SuspendLayout()
@@ -249,15 +249,15 @@ Partial Class frmmenu
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents IlerBoton1 As ilerBoton
-    Friend WithEvents IlerPanel1 As ilerPanel
-    Friend WithEvents IlerPanel2 As ilerPanel
-    Friend WithEvents IlerBoton2 As ilerBoton
-    Friend WithEvents IlerPanel3 As ilerPanel
-    Friend WithEvents IlerBoton3 As ilerBoton
-    Friend WithEvents IlerPanel4 As ilerPanel
-    Friend WithEvents IlerBoton4 As ilerBoton
-    Friend WithEvents IlerPanel5 As ilerPanel
-    Friend WithEvents IlerBoton5 As ilerBoton
-    Friend WithEvents IlerBoton6 As ilerBoton
+    Friend WithEvents IlerBoton1 As garreniaBoton
+    Friend WithEvents IlerPanel1 As garreniaPanel
+    Friend WithEvents IlerPanel2 As garreniaPanel
+    Friend WithEvents IlerBoton2 As garreniaBoton
+    Friend WithEvents IlerPanel3 As garreniaPanel
+    Friend WithEvents IlerBoton3 As garreniaBoton
+    Friend WithEvents IlerPanel4 As garreniaPanel
+    Friend WithEvents IlerBoton4 As garreniaBoton
+    Friend WithEvents IlerPanel5 As garreniaPanel
+    Friend WithEvents IlerBoton5 As garreniaBoton
+    Friend WithEvents IlerBoton6 As garreniaBoton
 End Class

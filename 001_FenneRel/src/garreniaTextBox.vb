@@ -157,6 +157,9 @@ Public Class garreniaTextBox
     ''' value and that exception is swallowed, so the inner box then keeps its previous limit while
     ''' this property returns the new value.
     ''' </summary>
+    Public Property ColorDescription As Color
+    Public Property ColorFocus As Color
+
     Public Property MaxLength As Integer
         Get
             Return _maxlen

@@ -4,6 +4,17 @@ Imports System.IO
 ''' Clase para importar los archivos de importacion fija
 ''' </summary>
 Public Class ioFileExport
+    ' Folder and names of the four files, and the separators of a file line and of the relation
+    ' command that myDB.relationSetRelations reads.
+    Private Const gn_IoPath As String = "\"
+    Private Const gn_IoExportFields As String = "ioExportFields.txt"
+    Private Const gn_IoExportConds As String = "ioExportConds.txt"
+    Private Const gn_IoExportStrings As String = "ioExportStrings.txt"
+    Private Const gn_IoImportData As String = "ioImportData.txt"
+    Private Const gn_IoSplistCVS As String = ";"
+    Private Const gn_IoSplistCVSOrigen As String = "{filter}"
+    Private Const gn_IoSplistCVSfield As String = "}"
+    Private Const gn_IoSplistCVEnd As String = ""
     ''' <summary>
     ''' Solo se guardan la ruta y las columnas; el tipo de archivo se pasa en cada llamada.
     ''' </summary>
@@ -53,7 +64,7 @@ Public Class ioFileExport
         Try
             ' The stipe-to-file mapping here must match loadFromFile so that a saved file reloads
             ' under the same type.
-            Dim path As String = mdVars.userAct.Info.DirectoryPath & gn_IoPath
+            Dim path As String = My.Application.Info.DirectoryPath & gn_IoPath
 
             Select Case stipe
                 Case 0
@@ -85,7 +96,7 @@ Public Class ioFileExport
     ''' <returns></returns>
     Public Function loadFromFile(ByVal stipe As Integer)
         Try
-            Dim path As String = mdVars.userAct.Info.DirectoryPath & gn_IoPath
+            Dim path As String = My.Application.Info.DirectoryPath & gn_IoPath
 
             Select Case stipe
                 Case 0

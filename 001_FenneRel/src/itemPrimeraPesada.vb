@@ -11,7 +11,7 @@ Public Class itemPrimeraPesada
     ''' lmatri.
     ''' </summary>
     Private Sub lmatri_Click(sender As Object, e As EventArgs) Handles lmatri.Click, pgeneral.Click, lfecha.Click, lpeso.Click, licon.Click, linfo.Click, MyBase.Click
-        hif.flp1p_onClickListener(lmatri.Text)
+        frmMain.flp1p_onClickListener(lmatri.Text)
     End Sub
 
     ''' <summary>

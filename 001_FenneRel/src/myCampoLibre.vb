@@ -23,7 +23,7 @@ Public Class myCampoLibre
 
     Public Function saveToXML() As Boolean
         Try
-            Dim filePath As String = Hid.Info.DirectoryPath & My_Settings.CamposLibresFileName()
+            Dim filePath As String = My.Application.Info.DirectoryPath & My_Settings.CamposLibresFileName()
             Dim serializer As New XmlSerializer(GetType(ccampoLibre()))
             ' StreamWriter replaces any existing file at this path.
             Using writer As New StreamWriter(filePath)
@@ -39,7 +39,7 @@ Public Class myCampoLibre
     ''' </summary>
     Public Function loadFromXML() As Boolean
         Try
-            Dim filePath As String = Hid.Info.DirectoryPath & My_Settings.CamposLibresFileName()
+            Dim filePath As String = My.Application.Info.DirectoryPath & My_Settings.CamposLibresFileName()
             Dim serializer As New XmlSerializer(GetType(ccampoLibre()))
             Using reader As New StreamReader(filePath)
                 ' Replaces the whole array, so its length follows the file rather than staying at

@@ -4,8 +4,8 @@ Imports iTextSharp.text
 Imports iTextSharp.text.pdf
 
 Public Class myCustomReports
-    Private dirbase As String = hid.Info.DirectoryPath & Lit.dot_xml
-    Private dirapp As String = hid.Info.DirectoryPath
+    Private dirbase As String = My.Application.Info.DirectoryPath & Lit.dot_xml
+    Private dirapp As String = My.Application.Info.DirectoryPath
     Private m_prefijo As String = Lit.ss
     Private m_formato As String = Lit.ddmmyyyy
     Private m_sufijo As String = Lit.ss
@@ -459,8 +459,8 @@ Public Class myCustomReports
             Dim fuente_negrita_s16 As New iTextSharp.text.Font(FontFactory.GetFont(Lit.FontTimesRoman, 16, iTextSharp.text.Font.NORMAL))
             Dim fuente_normal_s24 As New iTextSharp.text.Font(FontFactory.GetFont(Lit.FontTimesRoman, 24, iTextSharp.text.Font.NORMAL))
             Dim midoc As New Document(PageSize.A4, 0, 0, 20, 20)
-            midoc.AddAuthor(hid.Info.CompanyName)
-            midoc.AddCreator(hid.Info.AssemblyName)
+            midoc.AddAuthor(My.Application.Info.CompanyName)
+            midoc.AddCreator(My.Application.Info.AssemblyName)
             midoc.AddCreationDate()
             midoc.AddTitle(tilte)
             ' FileMode.Create replaces an existing file, so two runs whose names format to the

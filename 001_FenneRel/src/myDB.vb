@@ -25,7 +25,7 @@ Public Class myDB
         Dim linea As String = String.Empty
         Try
             Dim encoding As System.Text.Encoding = System.Text.Encoding.GetEncoding(1252)
-            Dim sr As New StreamReader(hid.Info.DirectoryPath & "\" & sfileconfig, encoding)
+            Dim sr As New StreamReader(My.Application.Info.DirectoryPath & "\" & sfileconfig, encoding)
             Dim index As Integer = -1
             While Not sr.EndOfStream
                 linea = sr.ReadLine
@@ -59,7 +59,7 @@ Public Class myDB
             End While
             sr.Close()
 
-            Dim fichero = hid.Info.DirectoryPath & "\" & myLogic.prefijoConfig & "basedInfo.xml"
+            Dim fichero = My.Application.Info.DirectoryPath & "\" & myLogic.prefijoConfig & "basedInfo.xml"
             loadBdfromXML(fichero)
 
         Catch ex As Exception
@@ -1121,7 +1121,7 @@ seguimos:
                 End If
 
             Catch ex As Exception
-                myLogic.myAppLogic.addLogError("ObriVik", "Orden:" & orden & " falla con mensaje:" & ex.Message)
+                Globales.log.addLogError("ObriVik", "Orden:" & orden & " falla con mensaje:" & ex.Message)
                 MsgBox(ex.Message)
             End Try
             Return False

@@ -34,9 +34,9 @@ Public Class myEstilo
     ''' Every slot starts as the main form's font, so each one holds a font even if the
     ''' constructor fails.
     ''' </summary>
-    Private fontsNormal As Font() = {My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font}
-    Private fontsDigital As Font() = {My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font}
-    Private fontsIcon As Font() = {My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font, My.Forms.frmPrincipal.Font}
+    Private fontsNormal As Font() = {My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font}
+    Private fontsDigital As Font() = {My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font}
+    Private fontsIcon As Font() = {My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font, My.Forms.frmMain.Font}
     Public traducciones As New Dictionary(Of String, String) 'Texto-Traducion
     ''' <summary>
     ''' Filled only by CargarTraducciones and read by every translate method.
@@ -53,9 +53,9 @@ Public Class myEstilo
             pfcl_FontCollection.AddFontFile(p_con._fcl_resource_EndoMicondriaDemo_Font_)
             ' Heights are measured on the main form's display, so they follow that form's
             ' resolution.
-            Dim gr_Hand As Graphics = My.Forms.frmPrincipal.CreateGraphics
+            Dim gr_Hand As Graphics = My.Forms.frmMain.CreateGraphics
             For i = 0 To grid_List.Count - 1
-                fontsNormal(i) = New Font(My.Forms.frmPrincipal.Font.FontFamily, grid_List(i))
+                fontsNormal(i) = New Font(My.Forms.frmMain.Font.FontFamily, grid_List(i))
                 ' Families(0) backs the digital fonts and Families(1) the icon fonts. Both
                 ' font files must be added above, or indexing Families(1) throws and the loop
                 ' stops at index 0.
@@ -325,6 +325,22 @@ Public Class myEstilo
     End Function
 
     ''' <summary>
+    ''' The PropertyGrid colours that Mono's PropertyGrid lacks: a method that sets one fails as a
+    ''' whole when it is compiled there, so they stand apart and the rest of the form is painted.
+    ''' </summary>
+    Private Sub pintaBordesPropertyGrid(pg As PropertyGrid)
+        With pg
+                    .ViewBorderColor = Color_Superior
+                    .HelpBorderColor = Color_Superior
+                    .CategorySplitterColor = Color_Superior
+                    .SelectedItemWithFocusBackColor = Color_Selecion
+                    .SelectedItemWithFocusForeColor = fcl_Texto_Objetos
+                    .CommandsBorderColor = Color.Purple
+                    .CommandsBorderColor = Color.Aquamarine
+        End With
+    End Sub
+
+    ''' <summary>
     ''' Recursive painter. A branch ending in Exit Sub stops all later checks, so a custom
     ''' control must be tested before any standard type it may also match. Branches without Exit
     ''' Sub fall through to the checks after them.
@@ -364,7 +380,7 @@ Public Class myEstilo
                     .IconKeyDelete = p_con._fcl_Propertie_ImageKeyDelete_
                     .IconKeyDeleteAll = p_con._fcl_Propertie_ImageKeyDeleteAll_
                     .IconKeyMayus = p_con._fcl_Propertie_ImageKeyMayus_
-                    .KeyBoardShowOnClick = modGlobales.Configuracion.Propertie_KeyPadShowOnEnter_
+                    .KeyBoardShowOnClick = Globales.Configuracion.Propertie_KeyPadShowOnEnter_
                 End With
                 Exit Sub
             End If
@@ -429,8 +445,8 @@ Public Class myEstilo
                 End With
                 Exit Sub
             End If
-            If TypeOf c Is GarreniaText Then
-                With CType(c, GarreniaText)
+            If TypeOf c Is garreniaTextBox Then
+                With CType(c, garreniaTextBox)
                     .ForeColor = Color_Texto
                     .ColorDescription = Color_inactivo
                     .ColorFocus = Color_Selecion
@@ -479,22 +495,19 @@ Public Class myEstilo
                     .PropertySort = PropertySort.CategorizedAlphabetical
                     .BackColor = Color_Superior
                     .ViewBackColor = Color_Superior
-                    .ViewBorderColor = Color_Superior
                     .ViewForeColor = Color_Texto
                     .HelpBackColor = Color_Superior
-                    .HelpBorderColor = Color_Superior
                     .HelpForeColor = Color_Texto
                     .CategoryForeColor = Color_Superior
-                    .CategorySplitterColor = Color_Superior
                     .LineColor = Color_Intermedio
-                    .SelectedItemWithFocusBackColor = Color_Selecion
-                    .SelectedItemWithFocusForeColor = fcl_Texto_Objetos
                     .CommandsActiveLinkColor = Color.Green
                     .CommandsBackColor = Color.Blue
-                    .CommandsBorderColor = Color.Purple
                     .CommandsForeColor = Color.Yellow
-                    .CommandsBorderColor = Color.Aquamarine
                 End With
+                Try
+                    pintaBordesPropertyGrid(CType(c, PropertyGrid))
+                Catch ex As MissingMethodException
+                End Try
             End If
             If TypeOf c Is System.Windows.Forms.ListBox Then
                 With CType(c, System.Windows.Forms.ListBox)
@@ -546,8 +559,8 @@ Public Class myEstilo
                 If stext.Length > 1 Then .Text = stext
             End With
         Else
-            If TypeOf c Is GarreniaText Then
-                With CType(c, GarreniaText)
+            If TypeOf c Is garreniaTextBox Then
+                With CType(c, garreniaTextBox)
                     .Font = fontsNormal(idx)
                     .Height = gridHeights(idx)
                     If stext.Length > 1 Then .Description = stext
@@ -621,8 +634,8 @@ Public Class myEstilo
                 If sicon.Length > 0 Then .Text = sicon
             End With
         Else
-            If TypeOf c Is ilerBoton Then
-                With CType(c, ilerBoton)
+            If TypeOf c Is garreniaBoton Then
+                With CType(c, garreniaBoton)
                     .IconFont = fontsIcon(idx)
                     .Font = fontsNormal(0)
                     .Height = gridHeights(idx)
@@ -673,7 +686,7 @@ Public Class myEstilo
         ' The path is built from the application folder, the translation folder, the culture,
         ' a separator and the file name. generoXMLTextos saves elsewhere, so its output has to
         ' be placed here before it can be loaded.
-        Dim rutaXml As String = rutaBase & modGlobales.Propertie_ChildNodeCulture_ & p_con._fcl_Path_Separator & sfile
+        Dim rutaXml As String = rutaBase & Globales.Propertie_ChildNodeCulture_ & p_con._fcl_Path_Separator & sfile
         ' Clearing first means a missing file leaves an empty dictionary, and every later
         ' ObtenerTraduccion then returns Nothing.
         dic_tradOriginal.Clear()
@@ -736,21 +749,21 @@ Public Class myEstilo
             Dim ctrl As GarreniaCombo = CType(c, GarreniaCombo)
             ctrl.Description = ObtenerTraduccion(ctrl.Name)
 
-        ElseIf TypeOf c Is ilerSwitch Then
-            Dim ctrl As ilerSwitch = CType(c, ilerSwitch)
+        ElseIf TypeOf c Is garreniaSwitch Then
+            Dim ctrl As garreniaSwitch = CType(c, garreniaSwitch)
             ctrl.TextPositive = ObtenerTraduccion(ctrl.Name & p_con._fcl_Const_Namer_Positive_)
             ctrl.TextNegative = ObtenerTraduccion(ctrl.Name & p_con._fcl_Const_Namer_Negative_)
 
-        ElseIf TypeOf c Is ilerText Then
-            Dim ctrl As ilerText = CType(c, ilerText)
+        ElseIf TypeOf c Is garreniaTextBox Then
+            Dim ctrl As garreniaTextBox = CType(c, garreniaTextBox)
             ctrl.Description = ObtenerTraduccion(ctrl.Name)
 
-        ElseIf TypeOf c Is ilerBoton Then
-            Dim ctrl As ilerBoton = CType(c, ilerBoton)
+        ElseIf TypeOf c Is garreniaBoton Then
+            Dim ctrl As garreniaBoton = CType(c, garreniaBoton)
             ctrl.Text = ObtenerTraduccion(ctrl.Name)
 
-        ElseIf TypeOf c Is ilerPanel Then
-            Dim ctrl As ilerPanel = CType(c, ilerPanel)
+        ElseIf TypeOf c Is garreniaPanel Then
+            Dim ctrl As garreniaPanel = CType(c, garreniaPanel)
             ctrl.Titulo = ObtenerTraduccion(ctrl.Name)
 
         ElseIf TypeOf c Is CheckBox Then
@@ -822,23 +835,23 @@ Public Class myEstilo
         ElseIf TypeOf c Is GarreniaCombo Then
             Dim lst_LText As GarreniaCombo = CType(c, GarreniaCombo)
             texto = lst_LText.Description
-        ElseIf TypeOf c Is ilerBoton Then
-            Dim llt_Lbl As ilerBoton = CType(c, ilerBoton)
+        ElseIf TypeOf c Is garreniaBoton Then
+            Dim llt_Lbl As garreniaBoton = CType(c, garreniaBoton)
             texto = llt_Lbl.Text
 
-        ElseIf TypeOf c Is ilerSwitch Then
-            Dim llt_Lbl As ilerSwitch = CType(c, ilerSwitch)
+        ElseIf TypeOf c Is garreniaSwitch Then
+            Dim llt_Lbl As garreniaSwitch = CType(c, garreniaSwitch)
             nodo.Add(New XElement(p_con._fcl_Const_Node_Text_Only_, New XAttribute(p_con._fcl_Const_Propertie_Name_Only_, c.Name & p_con._fcl_Const_Namer_Positive_), llt_Lbl.TextPositive))
             nodo.Add(New XElement(p_con._fcl_Const_Node_Text_Only_, New XAttribute(p_con._fcl_Const_Propertie_Name_Only_, c.Name & p_con._fcl_Const_Namer_Negative_), llt_Lbl.TextNegative))
             texto = llt_Lbl.Text
 
 
-        ElseIf TypeOf c Is ilerText Then
-            Dim lst_LText As ilerText = CType(c, ilerText)
+        ElseIf TypeOf c Is garreniaTextBox Then
+            Dim lst_LText As garreniaTextBox = CType(c, garreniaTextBox)
             texto = lst_LText.Description
 
-        ElseIf TypeOf c Is ilerPanel Then
-            Dim llt_Pan As ilerPanel = CType(c, ilerPanel)
+        ElseIf TypeOf c Is garreniaPanel Then
+            Dim llt_Pan As garreniaPanel = CType(c, garreniaPanel)
             texto = llt_Pan.Titulo
         ElseIf TypeOf c Is System.Windows.Forms.CheckBox Then
             Dim lcb_Chc As System.Windows.Forms.CheckBox = CType(c, CheckBox)

@@ -695,7 +695,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
 
                     Dim liacceso As itemControlAcceso
                     Dim objaCambiar As MyAccesCam = CType(e.UserState, MyAccesCam)
-                    liacceso = CType(My.Forms.ej.cat.Controls.Item(objaCambiar.grupo), itemControlAcceso)
+                    liacceso = CType(My.Forms.frmMain.cat.Controls.Item(objaCambiar.grupo), itemControlAcceso)
                     liacceso.cjl.Text = objaCambiar.nombre & dan & Me.ultimoMensajeCam
                     liacceso.accessFoto.BackgroundImage = objaCambiar.foto
                 Catch ex As Exception
@@ -839,7 +839,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                 sstext = splate & dqg & lastConfidence & dqh
 
                 'aixo posa text a la foto
-                graf.DrawString(sstext, My.Forms.ej.Font, Brushes.LimeGreen, New Point(10, 10))
+                graf.DrawString(sstext, My.Forms.frmMain.Font, Brushes.LimeGreen, New Point(10, 10))
                 'cerramos 
                 graf.Flush()
                 If afx.aiz = 1 Then sbmp.Save(spathtosave) ' guarda imagenes
@@ -957,7 +957,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                 End If
             Loop
             objetoLectura.Close()
-            My.Forms.ej.cat.Controls.Clear() 'vaciamos el control
+            My.Forms.frmMain.cat.Controls.Clear() 'vaciamos el control
             For i As Integer = 0 To camarasAcceso.Count - 1 'añadimos las nuevas 
                 Dim nuevoItemControl As New itemControlAcceso
                 Dim childForm As itemControlAcceso = nuevoItemControl
@@ -967,7 +967,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                     .Visible = True
                     .Tag = i
                 End With
-                My.Forms.ej.cat.Controls.Add(nuevoItemControl)
+                My.Forms.frmMain.cat.Controls.Add(nuevoItemControl)
             Next
         Catch ex As Exception
         End Try

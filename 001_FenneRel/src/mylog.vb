@@ -1,11 +1,11 @@
 Public Class mylog   ' Clase
 
     Private slogPath As String   ' Ruta de los mensajes
-    Private stextOld As String = a.am.ctk()
+    Private stextOld As String = a.ay.ctk()
 
     Sub New(ByVal sfilePath As String, ByVal fileName As String)
-        If Not IO.Directory.Exists(sfilePath + a.am.ctl()) Then IO.Directory.CreateDirectory(sfilePath + a.am.ctl())
-        slogPath = sfilePath + a.am.ctm() + Format(Now, a.am.ctn()) + a.am.csu() + fileName + a.am.cto()
+        If Not IO.Directory.Exists(sfilePath + a.ay.ctl()) Then IO.Directory.CreateDirectory(sfilePath + a.ay.ctl())
+        slogPath = sfilePath + a.ay.ctm() + Format(Now, a.ay.ctn()) + a.ay.csu() + fileName + a.ay.cto()
     End Sub
 
     Public Overloads Sub appenText(ByVal stext As String)
@@ -16,7 +16,7 @@ Public Class mylog   ' Clase
                 stextOld = stext
                 Try ' Si hay un error de permiso, etc ..
                     Dim ofileN As New IO.StreamWriter(slogPath, True)
-                    stext = Format(Now, a.am.ctp()) + a.am.cqv() + stext ' Formateamos la línea
+                    stext = Format(Now, a.ay.ctp()) + a.ay.cqv() + stext ' Formateamos la línea
                     ofileN.WriteLine(stext)
                     ofileN.Close()
                 Catch ex As Exception
@@ -39,7 +39,7 @@ Public Class mylog   ' Clase
                 stextOld = stext
                 Try ' Si hay un error de permiso, etc ..
                     Dim ofileN As New IO.StreamWriter(slogPath, True)
-                    stext = Format(Now, a.am.ctp()) + a.am.cqv() + stext ' Formateamos la línea
+                    stext = Format(Now, a.ay.ctp()) + a.ay.cqv() + stext ' Formateamos la línea
                     ofileN.WriteLine(stext)
                     ofileN.Close()
                 Catch ex As Exception

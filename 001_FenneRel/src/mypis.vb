@@ -633,10 +633,10 @@ Public Class mypis
                                 ' A card reading also passes this board's post, while a terminal
                                 ' reading does not. Both stop the waiting for a reply, and any
                                 ' other frame leaves it on.
-                                b.h.hif.ej.basculas.setCard(myId, paries(1), posteSelected)
+                                My.Forms.frmMain.basculas.setCard(myId, paries(1), posteSelected)
                                 esperandomatricula = False
                             Case a.ay.hhh
-                                b.h.hif.ej.basculas.setTerminal(myId, paries(1))
+                                My.Forms.frmMain.basculas.setTerminal(myId, paries(1))
                                 esperandomatricula = False
                         End Select
                     Case 3

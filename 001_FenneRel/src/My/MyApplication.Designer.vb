@@ -17,7 +17,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = My.Forms.FormMain
+            Me.MainForm = My.Forms.frmMain
         End Sub
     End Class
 End Namespace

@@ -18,7 +18,7 @@ Partial Friend Class ay
     ''' three numbers must stay equal: the number in the method name, the cyr index and the first
     ''' argument to cys. A mismatch returns or fills another entry's slot.
     ''' </summary>
-    Public Shared Function GetText863() As String
+    Public Shared Function egd() As String
         ' The two-operand If evaluates cys only when cyr(863) is Nothing. An empty string is not
         ' Nothing, so a slot holding "" is returned without calling cys. This method never writes
         ' the slot itself, so later calls skip cys only once a string has been stored there.
@@ -26,1298 +26,2533 @@ Partial Friend Class ay
         ' call cys.
         Return If(cyr(863), cys(863, 72966, 4))
     End Function
-    Public Shared Function GetText864() As String
+    Public Shared Function ege() As String
         ' Start values are chained: each one equals the previous call's start plus its length,
         ' here 72966 + 4 = 72970. The ranges are therefore adjacent and never overlap. Changing
         ' one length means shifting the start of every later entry by the same amount.
         Return If(cyr(864), cys(864, 72970, 9))
     End Function
-    Public Shared Function GetText865() As String
+    Public Shared Function egf() As String
         Return If(cyr(865), cys(865, 72979, 7))
     End Function
-    Public Shared Function GetText866() As String
+    Public Shared Function egg() As String
         Return If(cyr(866), cys(866, 72986, 8))
     End Function
-    Public Shared Function GetText867() As String
+    Public Shared Function egh() As String
         Return If(cyr(867), cys(867, 72994, 10))
     End Function
-    Public Shared Function GetText868() As String
+    Public Shared Function egi() As String
         Return If(cyr(868), cys(868, 73004, 8))
     End Function
-    Public Shared Function GetText869() As String
+    Public Shared Function egj() As String
         Return If(cyr(869), cys(869, 73012, 4))
     End Function
-    Public Shared Function GetText870() As String
+    Public Shared Function egk() As String
         Return If(cyr(870), cys(870, 73016, 6))
     End Function
-    Public Shared Function GetText871() As String
+    Public Shared Function egl() As String
         Return If(cyr(871), cys(871, 73022, 6))
     End Function
-    Public Shared Function GetText872() As String
+    Public Shared Function egm() As String
         Return If(cyr(872), cys(872, 73028, 4))
     End Function
-    Public Shared Function GetText873() As String
+    Public Shared Function egn() As String
         Return If(cyr(873), cys(873, 73032, 6))
     End Function
-    Public Shared Function GetText874() As String
+    Public Shared Function ego() As String
         Return If(cyr(874), cys(874, 73038, 15))
     End Function
-    Public Shared Function GetText875() As String
+    Public Shared Function egp() As String
         ' Length 2 is among the shortest here. The start is 73053 = 73038 + 15, carried over from
         ' entry 874.
         Return If(cyr(875), cys(875, 73053, 2))
     End Function
-    Public Shared Function GetText876() As String
+    Public Shared Function egq() As String
         ' 73055 = 73053 + 2, and the next entry begins at 73055 + 19 = 73074.
         Return If(cyr(876), cys(876, 73055, 19))
     End Function
-    Public Shared Function GetText877() As String
+    Public Shared Function egr() As String
         Return If(cyr(877), cys(877, 73074, 7))
     End Function
-    Public Shared Function GetText878() As String
+    Public Shared Function egs() As String
         Return If(cyr(878), cys(878, 73081, 9))
     End Function
-    Public Shared Function GetText879() As String
+    Public Shared Function egt() As String
         Return If(cyr(879), cys(879, 73090, 5))
     End Function
-    Public Shared Function GetText880() As String
+    Public Shared Function egu() As String
         Return If(cyr(880), cys(880, 73095, 6))
     End Function
-    Public Shared Function GetText881() As String
+    Public Shared Function egv() As String
         Return If(cyr(881), cys(881, 73101, 5))
     End Function
-    Public Shared Function GetText882() As String
+    Public Shared Function egw() As String
         Return If(cyr(882), cys(882, 73106, 7))
     End Function
-    Public Shared Function GetText883() As String
+    Public Shared Function egx() As String
         Return If(cyr(883), cys(883, 73113, 7))
     End Function
-    Public Shared Function GetText884() As String
+    Public Shared Function egy() As String
         Return If(cyr(884), cys(884, 73120, 5))
     End Function
-    Public Shared Function GetText885() As String
+    Public Shared Function egz() As String
         Return If(cyr(885), cys(885, 73125, 6))
     End Function
-    Public Shared Function GetText886() As String
+    Public Shared Function eha() As String
         Return If(cyr(886), cys(886, 73131, 3))
     End Function
-    Public Shared Function GetText887() As String
+    Public Shared Function ehb() As String
         Return If(cyr(887), cys(887, 73134, 12))
     End Function
-    Public Shared Function GetText888() As String
+    Public Shared Function ehc() As String
         Return If(cyr(888), cys(888, 73146, 17))
     End Function
-    Public Shared Function GetText889() As String
+    Public Shared Function ehd() As String
         Return If(cyr(889), cys(889, 73163, 3))
     End Function
-    Public Shared Function GetText890() As String
+    Public Shared Function ehe() As String
         Return If(cyr(890), cys(890, 73166, 3))
     End Function
-    Public Shared Function GetText891() As String
+    Public Shared Function ehf() As String
         Return If(cyr(891), cys(891, 73169, 6))
     End Function
-    Public Shared Function GetText892() As String
+    Public Shared Function ehg() As String
         Return If(cyr(892), cys(892, 73175, 3))
     End Function
-    Public Shared Function GetText893() As String
+    Public Shared Function ehh() As String
         ' Entries 893 to 898 all have length 3, so their starts step by 3: 73178, 73181 and so on
         ' up to 73193.
         Return If(cyr(893), cys(893, 73178, 3))
     End Function
-    Public Shared Function GetText894() As String
+    Public Shared Function ehi() As String
         Return If(cyr(894), cys(894, 73181, 3))
     End Function
-    Public Shared Function GetText895() As String
+    Public Shared Function ehj() As String
         Return If(cyr(895), cys(895, 73184, 3))
     End Function
-    Public Shared Function GetText896() As String
+    Public Shared Function ehk() As String
         Return If(cyr(896), cys(896, 73187, 3))
     End Function
-    Public Shared Function GetText897() As String
+    Public Shared Function ehl() As String
         Return If(cyr(897), cys(897, 73190, 3))
     End Function
-    Public Shared Function GetText898() As String
+    Public Shared Function ehm() As String
         Return If(cyr(898), cys(898, 73193, 3))
     End Function
-    Public Shared Function GetText899() As String
+    Public Shared Function ehn() As String
         Return If(cyr(899), cys(899, 73196, 7))
     End Function
-    Public Shared Function GetText900() As String
+    Public Shared Function eho() As String
         Return If(cyr(900), cys(900, 73203, 12))
     End Function
-    Public Shared Function GetText901() As String
+    Public Shared Function ehp() As String
         ' Entries 901 to 910 all have length 7, so their starts run from 73215 to 73215 + 9 × 7 =
         ' 73278.
         Return If(cyr(901), cys(901, 73215, 7))
     End Function
-    Public Shared Function GetText902() As String
+    Public Shared Function ehq() As String
         Return If(cyr(902), cys(902, 73222, 7))
     End Function
-    Public Shared Function GetText903() As String
+    Public Shared Function ehr() As String
         Return If(cyr(903), cys(903, 73229, 7))
     End Function
-    Public Shared Function GetText904() As String
+    Public Shared Function ehs() As String
         Return If(cyr(904), cys(904, 73236, 7))
     End Function
-    Public Shared Function GetText905() As String
+    Public Shared Function eht() As String
         Return If(cyr(905), cys(905, 73243, 7))
     End Function
-    Public Shared Function GetText906() As String
+    Public Shared Function ehu() As String
         Return If(cyr(906), cys(906, 73250, 7))
     End Function
-    Public Shared Function GetText907() As String
+    Public Shared Function ehv() As String
         Return If(cyr(907), cys(907, 73257, 7))
     End Function
-    Public Shared Function GetText908() As String
+    Public Shared Function ehw() As String
         Return If(cyr(908), cys(908, 73264, 7))
     End Function
-    Public Shared Function GetText909() As String
+    Public Shared Function ehx() As String
         Return If(cyr(909), cys(909, 73271, 7))
     End Function
-    Public Shared Function GetText910() As String
+    Public Shared Function ehy() As String
         Return If(cyr(910), cys(910, 73278, 7))
     End Function
-    Public Shared Function GetText911() As String
+    Public Shared Function ehz() As String
         Return If(cyr(911), cys(911, 73285, 11))
     End Function
-    Public Shared Function GetText912() As String
+    Public Shared Function eia() As String
         Return If(cyr(912), cys(912, 73296, 8))
     End Function
-    Public Shared Function GetText913() As String
+    Public Shared Function eib() As String
         Return If(cyr(913), cys(913, 73304, 6))
     End Function
-    Public Shared Function GetText914() As String
+    Public Shared Function eic() As String
         Return If(cyr(914), cys(914, 73310, 16))
     End Function
-    Public Shared Function GetText915() As String
+    Public Shared Function eid() As String
         Return If(cyr(915), cys(915, 73326, 3))
     End Function
-    Public Shared Function GetText916() As String
+    Public Shared Function eie() As String
         Return If(cyr(916), cys(916, 73329, 3))
     End Function
-    Public Shared Function GetText917() As String
+    Public Shared Function eif() As String
         Return If(cyr(917), cys(917, 73332, 9))
     End Function
-    Public Shared Function GetText918() As String
+    Public Shared Function eig() As String
         Return If(cyr(918), cys(918, 73341, 13))
     End Function
-    Public Shared Function GetText919() As String
+    Public Shared Function eih() As String
         Return If(cyr(919), cys(919, 73354, 13))
     End Function
-    Public Shared Function GetText920() As String
+    Public Shared Function eii() As String
         Return If(cyr(920), cys(920, 73367, 4))
     End Function
-    Public Shared Function GetText921() As String
+    Public Shared Function eij() As String
         Return If(cyr(921), cys(921, 73371, 6))
     End Function
-    Public Shared Function GetText922() As String
+    Public Shared Function eik() As String
         Return If(cyr(922), cys(922, 73377, 7))
     End Function
-    Public Shared Function GetText923() As String
+    Public Shared Function eil() As String
         Return If(cyr(923), cys(923, 73384, 6))
     End Function
-    Public Shared Function GetText924() As String
+    Public Shared Function eim() As String
         Return If(cyr(924), cys(924, 73390, 7))
     End Function
-    Public Shared Function GetText925() As String
+    Public Shared Function ein() As String
         Return If(cyr(925), cys(925, 73397, 10))
     End Function
-    Public Shared Function GetText926() As String
+    Public Shared Function eio() As String
         Return If(cyr(926), cys(926, 73407, 14))
     End Function
-    Public Shared Function GetText927() As String
+    Public Shared Function eip() As String
         Return If(cyr(927), cys(927, 73421, 18))
     End Function
-    Public Shared Function GetText928() As String
+    Public Shared Function eiq() As String
         Return If(cyr(928), cys(928, 73439, 9))
     End Function
-    Public Shared Function GetText929() As String
+    Public Shared Function eir() As String
         Return If(cyr(929), cys(929, 73448, 10))
     End Function
-    Public Shared Function GetText930() As String
+    Public Shared Function eis() As String
         Return If(cyr(930), cys(930, 73458, 3))
     End Function
-    Public Shared Function GetText931() As String
+    Public Shared Function eit() As String
         Return If(cyr(931), cys(931, 73461, 6))
     End Function
-    Public Shared Function GetText932() As String
+    Public Shared Function eiu() As String
         Return If(cyr(932), cys(932, 73467, 3))
     End Function
-    Public Shared Function GetText933() As String
+    Public Shared Function eiv() As String
         Return If(cyr(933), cys(933, 73470, 9))
     End Function
-    Public Shared Function GetText934() As String
+    Public Shared Function eiw() As String
         Return If(cyr(934), cys(934, 73479, 3))
     End Function
-    Public Shared Function GetText935() As String
+    Public Shared Function eix() As String
         Return If(cyr(935), cys(935, 73482, 20))
     End Function
-    Public Shared Function GetText936() As String
+    Public Shared Function eiy() As String
         Return If(cyr(936), cys(936, 73502, 13))
     End Function
-    Public Shared Function GetText937() As String
+    Public Shared Function eiz() As String
         Return If(cyr(937), cys(937, 73515, 8))
     End Function
-    Public Shared Function GetText938() As String
+    Public Shared Function eja() As String
         Return If(cyr(938), cys(938, 73523, 10))
     End Function
-    Public Shared Function GetText939() As String
+    Public Shared Function ejb() As String
         Return If(cyr(939), cys(939, 73533, 6))
     End Function
-    Public Shared Function GetText940() As String
+    Public Shared Function ejc() As String
         Return If(cyr(940), cys(940, 73539, 6))
     End Function
-    Public Shared Function GetText941() As String
+    Public Shared Function ejd() As String
         Return If(cyr(941), cys(941, 73545, 4))
     End Function
-    Public Shared Function GetText942() As String
+    Public Shared Function eje() As String
         Return If(cyr(942), cys(942, 73549, 12))
     End Function
-    Public Shared Function GetText943() As String
+    Public Shared Function ejf() As String
         Return If(cyr(943), cys(943, 73561, 11))
     End Function
-    Public Shared Function GetText944() As String
+    Public Shared Function ejg() As String
         Return If(cyr(944), cys(944, 73572, 12))
     End Function
-    Public Shared Function GetText945() As String
+    Public Shared Function ejh() As String
         Return If(cyr(945), cys(945, 73584, 8))
     End Function
-    Public Shared Function GetText946() As String
+    Public Shared Function eji() As String
         Return If(cyr(946), cys(946, 73592, 6))
     End Function
-    Public Shared Function GetText947() As String
+    Public Shared Function ejj() As String
         Return If(cyr(947), cys(947, 73598, 8))
     End Function
-    Public Shared Function GetText948() As String
+    Public Shared Function ejk() As String
         Return If(cyr(948), cys(948, 73606, 13))
     End Function
-    Public Shared Function GetText949() As String
+    Public Shared Function ejl() As String
         Return If(cyr(949), cys(949, 73619, 12))
     End Function
-    Public Shared Function GetText950() As String
+    Public Shared Function ejm() As String
         Return If(cyr(950), cys(950, 73631, 10))
     End Function
-    Public Shared Function GetText951() As String
+    Public Shared Function ejn() As String
         Return If(cyr(951), cys(951, 73641, 7))
     End Function
-    Public Shared Function GetText952() As String
+    Public Shared Function ejo() As String
         Return If(cyr(952), cys(952, 73648, 11))
     End Function
-    Public Shared Function GetText953() As String
+    Public Shared Function ejp() As String
         Return If(cyr(953), cys(953, 73659, 21))
     End Function
-    Public Shared Function GetText954() As String
+    Public Shared Function ejq() As String
         Return If(cyr(954), cys(954, 73680, 14))
     End Function
-    Public Shared Function GetText955() As String
+    Public Shared Function ejr() As String
         Return If(cyr(955), cys(955, 73694, 7))
     End Function
-    Public Shared Function GetText956() As String
+    Public Shared Function ejs() As String
         Return If(cyr(956), cys(956, 73701, 4))
     End Function
-    Public Shared Function GetText957() As String
+    Public Shared Function ejt() As String
         Return If(cyr(957), cys(957, 73705, 7))
     End Function
-    Public Shared Function GetText958() As String
+    Public Shared Function eju() As String
         Return If(cyr(958), cys(958, 73712, 8))
     End Function
-    Public Shared Function GetText959() As String
+    Public Shared Function ejv() As String
         Return If(cyr(959), cys(959, 73720, 14))
     End Function
-    Public Shared Function GetText960() As String
+    Public Shared Function ejw() As String
         Return If(cyr(960), cys(960, 73734, 13))
     End Function
-    Public Shared Function GetText961() As String
+    Public Shared Function ejx() As String
         Return If(cyr(961), cys(961, 73747, 10))
     End Function
-    Public Shared Function GetText962() As String
+    Public Shared Function ejy() As String
         Return If(cyr(962), cys(962, 73757, 6))
     End Function
-    Public Shared Function GetText963() As String
+    Public Shared Function ejz() As String
         Return If(cyr(963), cys(963, 73763, 16))
     End Function
-    Public Shared Function GetText964() As String
+    Public Shared Function eka() As String
         Return If(cyr(964), cys(964, 73779, 22))
     End Function
-    Public Shared Function GetText965() As String
+    Public Shared Function ekb() As String
         Return If(cyr(965), cys(965, 73801, 20))
     End Function
-    Public Shared Function GetText966() As String
+    Public Shared Function ekc() As String
         Return If(cyr(966), cys(966, 73821, 16))
     End Function
-    Public Shared Function GetText967() As String
+    Public Shared Function ekd() As String
         Return If(cyr(967), cys(967, 73837, 21))
     End Function
-    Public Shared Function GetText968() As String
+    Public Shared Function eke() As String
         Return If(cyr(968), cys(968, 73858, 19))
     End Function
-    Public Shared Function GetText969() As String
+    Public Shared Function ekf() As String
         Return If(cyr(969), cys(969, 73877, 18))
     End Function
-    Public Shared Function GetText970() As String
+    Public Shared Function ekg() As String
         ' Length 29 is the longest in this stretch. The start is 73895 = 73877 + 18, and entry 971
         ' begins at 73895 + 29 = 73924.
         Return If(cyr(970), cys(970, 73895, 29))
     End Function
-    Public Shared Function GetText971() As String
+    Public Shared Function ekh() As String
         ' Entries 971 to 975 all have length 10, so their starts are 73924, 73934, 73944, 73954
         ' and 73964.
         Return If(cyr(971), cys(971, 73924, 10))
     End Function
-    Public Shared Function GetText972() As String
+    Public Shared Function eki() As String
         Return If(cyr(972), cys(972, 73934, 10))
     End Function
-    Public Shared Function GetText973() As String
+    Public Shared Function ekj() As String
         Return If(cyr(973), cys(973, 73944, 10))
     End Function
-    Public Shared Function GetText974() As String
+    Public Shared Function ekk() As String
         Return If(cyr(974), cys(974, 73954, 10))
     End Function
-    Public Shared Function GetText975() As String
+    Public Shared Function ekl() As String
         Return If(cyr(975), cys(975, 73964, 10))
     End Function
-    Public Shared Function GetText976() As String
+    Public Shared Function ekm() As String
         Return If(cyr(976), cys(976, 73974, 5))
     End Function
-    Public Shared Function GetText977() As String
+    Public Shared Function ekn() As String
         Return If(cyr(977), cys(977, 73979, 10))
     End Function
-    Public Shared Function GetText978() As String
+    Public Shared Function eko() As String
         Return If(cyr(978), cys(978, 73989, 5))
     End Function
-    Public Shared Function GetText979() As String
+    Public Shared Function ekp() As String
         Return If(cyr(979), cys(979, 73994, 5))
     End Function
-    Public Shared Function GetText980() As String
+    Public Shared Function ekq() As String
         Return If(cyr(980), cys(980, 73999, 4))
     End Function
-    Public Shared Function GetText981() As String
+    Public Shared Function ekr() As String
         Return If(cyr(981), cys(981, 74003, 6))
     End Function
-    Public Shared Function GetText982() As String
+    Public Shared Function eks() As String
         Return If(cyr(982), cys(982, 74009, 6))
     End Function
-    Public Shared Function GetText983() As String
+    Public Shared Function ekt() As String
         Return If(cyr(983), cys(983, 74015, 3))
     End Function
-    Public Shared Function GetText984() As String
+    Public Shared Function eku() As String
         Return If(cyr(984), cys(984, 74018, 10))
     End Function
-    Public Shared Function GetText985() As String
+    Public Shared Function ekv() As String
         Return If(cyr(985), cys(985, 74028, 9))
     End Function
-    Public Shared Function GetText986() As String
+    Public Shared Function ekw() As String
         Return If(cyr(986), cys(986, 74037, 10))
     End Function
-    Public Shared Function GetText987() As String
+    Public Shared Function ekx() As String
         Return If(cyr(987), cys(987, 74047, 9))
     End Function
-    Public Shared Function GetText988() As String
+    Public Shared Function eky() As String
         Return If(cyr(988), cys(988, 74056, 3))
     End Function
-    Public Shared Function GetText989() As String
+    Public Shared Function ekz() As String
         Return If(cyr(989), cys(989, 74059, 7))
     End Function
-    Public Shared Function GetText990() As String
+    Public Shared Function ela() As String
         Return If(cyr(990), cys(990, 74066, 5))
     End Function
-    Public Shared Function GetText991() As String
+    Public Shared Function elb() As String
         Return If(cyr(991), cys(991, 74071, 10))
     End Function
-    Public Shared Function GetText992() As String
+    Public Shared Function elc() As String
         Return If(cyr(992), cys(992, 74081, 15))
     End Function
-    Public Shared Function GetText993() As String
+    Public Shared Function eld() As String
         Return If(cyr(993), cys(993, 74096, 7))
     End Function
-    Public Shared Function GetText994() As String
+    Public Shared Function ele() As String
         Return If(cyr(994), cys(994, 74103, 10))
     End Function
-    Public Shared Function GetText995() As String
+    Public Shared Function elf() As String
         Return If(cyr(995), cys(995, 74113, 14))
     End Function
-    Public Shared Function GetText996() As String
+    Public Shared Function elg() As String
         Return If(cyr(996), cys(996, 74127, 10))
     End Function
-    Public Shared Function GetText997() As String
+    Public Shared Function elh() As String
         Return If(cyr(997), cys(997, 74137, 9))
     End Function
-    Public Shared Function GetText998() As String
+    Public Shared Function eli() As String
         Return If(cyr(998), cys(998, 74146, 11))
     End Function
-    Public Shared Function GetText999() As String
+    Public Shared Function elj() As String
         Return If(cyr(999), cys(999, 74157, 11))
     End Function
-    Public Shared Function GetText1000() As String
+    Public Shared Function elk() As String
         ' The chaining continues across the change to four-digit names: 74168 = 74157 + 11 from
         ' entry 999.
         Return If(cyr(1000), cys(1000, 74168, 11))
     End Function
-    Public Shared Function GetText1001() As String
+    Public Shared Function ell() As String
         Return If(cyr(1001), cys(1001, 74179, 13))
     End Function
-    Public Shared Function GetText1002() As String
+    Public Shared Function elm() As String
         Return If(cyr(1002), cys(1002, 74192, 13))
     End Function
-    Public Shared Function GetText1003() As String
+    Public Shared Function eln() As String
         Return If(cyr(1003), cys(1003, 74205, 10))
     End Function
-    Public Shared Function GetText1004() As String
+    Public Shared Function elo() As String
         Return If(cyr(1004), cys(1004, 74215, 13))
     End Function
-    Public Shared Function GetText1005() As String
+    Public Shared Function elp() As String
         Return If(cyr(1005), cys(1005, 74228, 13))
     End Function
-    Public Shared Function GetText1006() As String
+    Public Shared Function elq() As String
         Return If(cyr(1006), cys(1006, 74241, 7))
     End Function
-    Public Shared Function GetText1007() As String
+    Public Shared Function elr() As String
         Return If(cyr(1007), cys(1007, 74248, 6))
     End Function
-    Public Shared Function GetText1008() As String
+    Public Shared Function els() As String
         Return If(cyr(1008), cys(1008, 74254, 8))
     End Function
-    Public Shared Function GetText1009() As String
+    Public Shared Function elt() As String
         Return If(cyr(1009), cys(1009, 74262, 5))
     End Function
-    Public Shared Function GetText1010() As String
+    Public Shared Function elu() As String
         Return If(cyr(1010), cys(1010, 74267, 7))
     End Function
-    Public Shared Function GetText1011() As String
+    Public Shared Function elv() As String
         Return If(cyr(1011), cys(1011, 74274, 8))
     End Function
-    Public Shared Function GetText1012() As String
+    Public Shared Function elw() As String
         Return If(cyr(1012), cys(1012, 74282, 6))
     End Function
-    Public Shared Function GetText1013() As String
+    Public Shared Function elx() As String
         Return If(cyr(1013), cys(1013, 74288, 7))
     End Function
-    Public Shared Function GetText1014() As String
+    Public Shared Function ely() As String
         Return If(cyr(1014), cys(1014, 74295, 2))
     End Function
-    Public Shared Function GetText1015() As String
+    Public Shared Function elz() As String
         Return If(cyr(1015), cys(1015, 74297, 3))
     End Function
-    Public Shared Function GetText1016() As String
+    Public Shared Function ema() As String
         Return If(cyr(1016), cys(1016, 74300, 3))
     End Function
-    Public Shared Function GetText1017() As String
+    Public Shared Function emb() As String
         Return If(cyr(1017), cys(1017, 74303, 9))
     End Function
-    Public Shared Function GetText1018() As String
+    Public Shared Function emc() As String
         Return If(cyr(1018), cys(1018, 74312, 5))
     End Function
-    Public Shared Function GetText1019() As String
+    Public Shared Function emd() As String
         Return If(cyr(1019), cys(1019, 74317, 3))
     End Function
-    Public Shared Function GetText1020() As String
+    Public Shared Function eme() As String
         Return If(cyr(1020), cys(1020, 74320, 9))
     End Function
-    Public Shared Function GetText1021() As String
+    Public Shared Function emf() As String
         Return If(cyr(1021), cys(1021, 74329, 13))
     End Function
-    Public Shared Function GetText1022() As String
+    Public Shared Function emg() As String
         Return If(cyr(1022), cys(1022, 74342, 17))
     End Function
-    Public Shared Function GetText1023() As String
+    Public Shared Function emh() As String
         Return If(cyr(1023), cys(1023, 74359, 18))
     End Function
-    Public Shared Function GetText1024() As String
+    Public Shared Function emi() As String
         Return If(cyr(1024), cys(1024, 74377, 7))
     End Function
-    Public Shared Function GetText1025() As String
+    Public Shared Function emj() As String
         Return If(cyr(1025), cys(1025, 74384, 10))
     End Function
-    Public Shared Function GetText1026() As String
+    Public Shared Function emk() As String
         Return If(cyr(1026), cys(1026, 74394, 7))
     End Function
-    Public Shared Function GetText1027() As String
+    Public Shared Function eml() As String
         Return If(cyr(1027), cys(1027, 74401, 8))
     End Function
-    Public Shared Function GetText1028() As String
+    Public Shared Function emm() As String
         Return If(cyr(1028), cys(1028, 74409, 15))
     End Function
-    Public Shared Function GetText1029() As String
+    Public Shared Function emn() As String
         Return If(cyr(1029), cys(1029, 74424, 14))
     End Function
-    Public Shared Function GetText1030() As String
+    Public Shared Function emo() As String
         Return If(cyr(1030), cys(1030, 74438, 18))
     End Function
-    Public Shared Function GetText1031() As String
+    Public Shared Function emp() As String
         Return If(cyr(1031), cys(1031, 74456, 18))
     End Function
-    Public Shared Function GetText1032() As String
+    Public Shared Function emq() As String
         Return If(cyr(1032), cys(1032, 74474, 3))
     End Function
-    Public Shared Function GetText1033() As String
+    Public Shared Function emr() As String
         Return If(cyr(1033), cys(1033, 74477, 8))
     End Function
-    Public Shared Function GetText1034() As String
+    Public Shared Function ems() As String
         Return If(cyr(1034), cys(1034, 74485, 11))
     End Function
-    Public Shared Function GetText1035() As String
+    Public Shared Function emt() As String
         Return If(cyr(1035), cys(1035, 74496, 10))
     End Function
-    Public Shared Function GetText1036() As String
+    Public Shared Function emu() As String
         Return If(cyr(1036), cys(1036, 74506, 4))
     End Function
-    Public Shared Function GetText1037() As String
+    Public Shared Function emv() As String
         Return If(cyr(1037), cys(1037, 74510, 3))
     End Function
-    Public Shared Function GetText1038() As String
+    Public Shared Function emw() As String
         Return If(cyr(1038), cys(1038, 74513, 6))
     End Function
-    Public Shared Function GetText1039() As String
+    Public Shared Function emx() As String
         Return If(cyr(1039), cys(1039, 74519, 7))
     End Function
-    Public Shared Function GetText1040() As String
+    Public Shared Function emy() As String
         Return If(cyr(1040), cys(1040, 74526, 6))
     End Function
-    Public Shared Function GetText1041() As String
+    Public Shared Function emz() As String
         Return If(cyr(1041), cys(1041, 74532, 6))
     End Function
-    Public Shared Function GetText1042() As String
+    Public Shared Function ena() As String
         Return If(cyr(1042), cys(1042, 74538, 10))
     End Function
-    Public Shared Function GetText1043() As String
+    Public Shared Function enb() As String
         Return If(cyr(1043), cys(1043, 74548, 5))
     End Function
-    Public Shared Function GetText1044() As String
+    Public Shared Function enc() As String
         Return If(cyr(1044), cys(1044, 74553, 7))
     End Function
-    Public Shared Function GetText1045() As String
+    Public Shared Function [end]() As String
         Return If(cyr(1045), cys(1045, 74560, 13))
     End Function
-    Public Shared Function GetText1046() As String
+    Public Shared Function ene() As String
         Return If(cyr(1046), cys(1046, 74573, 5))
     End Function
-    Public Shared Function GetText1047() As String
+    Public Shared Function enf() As String
         Return If(cyr(1047), cys(1047, 74578, 7))
     End Function
-    Public Shared Function GetText1048() As String
+    Public Shared Function eng() As String
         Return If(cyr(1048), cys(1048, 74585, 6))
     End Function
-    Public Shared Function GetText1049() As String
+    Public Shared Function enh() As String
         Return If(cyr(1049), cys(1049, 74591, 8))
     End Function
-    Public Shared Function GetText1050() As String
+    Public Shared Function eni() As String
         Return If(cyr(1050), cys(1050, 74599, 18))
     End Function
-    Public Shared Function GetText1051() As String
+    Public Shared Function enj() As String
         Return If(cyr(1051), cys(1051, 74617, 20))
     End Function
-    Public Shared Function GetText1052() As String
+    Public Shared Function enk() As String
         Return If(cyr(1052), cys(1052, 74637, 4))
     End Function
-    Public Shared Function GetText1053() As String
+    Public Shared Function enl() As String
         Return If(cyr(1053), cys(1053, 74641, 4))
     End Function
-    Public Shared Function GetText1054() As String
+    Public Shared Function enm() As String
         Return If(cyr(1054), cys(1054, 74645, 19))
     End Function
-    Public Shared Function GetText1055() As String
+    Public Shared Function enn() As String
         ' The start is 74664 = 74645 + 19, and entry 1056 begins at 74664 + 23 = 74687.
         Return If(cyr(1055), cys(1055, 74664, 23))
     End Function
-    Public Shared Function GetText1056() As String
+    Public Shared Function eno() As String
         Return If(cyr(1056), cys(1056, 74687, 10))
     End Function
-    Public Shared Function GetText1057() As String
+    Public Shared Function enp() As String
         Return If(cyr(1057), cys(1057, 74697, 3))
     End Function
-    Public Shared Function GetText1058() As String
+    Public Shared Function enq() As String
         Return If(cyr(1058), cys(1058, 74700, 6))
     End Function
-    Public Shared Function GetText1059() As String
+    Public Shared Function enr() As String
         Return If(cyr(1059), cys(1059, 74706, 4))
     End Function
-    Public Shared Function GetText1060() As String
+    Public Shared Function ens() As String
         Return If(cyr(1060), cys(1060, 74710, 3))
     End Function
-    Public Shared Function GetText1061() As String
+    Public Shared Function ent() As String
         Return If(cyr(1061), cys(1061, 74713, 4))
     End Function
-    Public Shared Function GetText1062() As String
+    Public Shared Function enu() As String
         Return If(cyr(1062), cys(1062, 74717, 2))
     End Function
-    Public Shared Function GetText1063() As String
+    Public Shared Function env() As String
         Return If(cyr(1063), cys(1063, 74719, 3))
     End Function
-    Public Shared Function GetText1064() As String
+    Public Shared Function enw() As String
         Return If(cyr(1064), cys(1064, 74722, 8))
     End Function
-    Public Shared Function GetText1065() As String
+    Public Shared Function enx() As String
         Return If(cyr(1065), cys(1065, 74730, 6))
     End Function
-    Public Shared Function GetText1066() As String
+    Public Shared Function eny() As String
         Return If(cyr(1066), cys(1066, 74736, 3))
     End Function
-    Public Shared Function GetText1067() As String
+    Public Shared Function enz() As String
         Return If(cyr(1067), cys(1067, 74739, 6))
     End Function
-    Public Shared Function GetText1068() As String
+    Public Shared Function eoa() As String
         Return If(cyr(1068), cys(1068, 74745, 5))
     End Function
-    Public Shared Function GetText1069() As String
+    Public Shared Function eob() As String
         Return If(cyr(1069), cys(1069, 74750, 12))
     End Function
-    Public Shared Function GetText1070() As String
+    Public Shared Function eoc() As String
         Return If(cyr(1070), cys(1070, 74762, 9))
     End Function
-    Public Shared Function GetText1071() As String
+    Public Shared Function eod() As String
         Return If(cyr(1071), cys(1071, 74771, 5))
     End Function
-    Public Shared Function GetText1072() As String
+    Public Shared Function eoe() As String
         Return If(cyr(1072), cys(1072, 74776, 10))
     End Function
-    Public Shared Function GetText1073() As String
+    Public Shared Function eof() As String
         Return If(cyr(1073), cys(1073, 74786, 9))
     End Function
-    Public Shared Function GetText1074() As String
+    Public Shared Function eog() As String
         Return If(cyr(1074), cys(1074, 74795, 3))
     End Function
-    Public Shared Function GetText1075() As String
+    Public Shared Function eoh() As String
         Return If(cyr(1075), cys(1075, 74798, 12))
     End Function
-    Public Shared Function GetText1076() As String
+    Public Shared Function eoi() As String
         Return If(cyr(1076), cys(1076, 74810, 3))
     End Function
-    Public Shared Function GetText1077() As String
+    Public Shared Function eoj() As String
         Return If(cyr(1077), cys(1077, 74813, 4))
     End Function
-    Public Shared Function GetText1078() As String
+    Public Shared Function eok() As String
         Return If(cyr(1078), cys(1078, 74817, 3))
     End Function
-    Public Shared Function GetText1079() As String
+    Public Shared Function eol() As String
         Return If(cyr(1079), cys(1079, 74820, 4))
     End Function
-    Public Shared Function GetText1080() As String
+    Public Shared Function eom() As String
         Return If(cyr(1080), cys(1080, 74824, 2))
     End Function
-    Public Shared Function GetText1081() As String
+    Public Shared Function eon() As String
         Return If(cyr(1081), cys(1081, 74826, 3))
     End Function
-    Public Shared Function GetText1082() As String
+    Public Shared Function eoo() As String
         Return If(cyr(1082), cys(1082, 74829, 3))
     End Function
-    Public Shared Function GetText1083() As String
+    Public Shared Function eop() As String
         Return If(cyr(1083), cys(1083, 74832, 3))
     End Function
-    Public Shared Function GetText1084() As String
+    Public Shared Function eoq() As String
         Return If(cyr(1084), cys(1084, 74835, 8))
     End Function
-    Public Shared Function GetText1085() As String
+    Public Shared Function eor() As String
         Return If(cyr(1085), cys(1085, 74843, 17))
     End Function
-    Public Shared Function GetText1086() As String
+    Public Shared Function eos() As String
         Return If(cyr(1086), cys(1086, 74860, 3))
     End Function
-    Public Shared Function GetText1087() As String
+    Public Shared Function eot() As String
         Return If(cyr(1087), cys(1087, 74863, 6))
     End Function
-    Public Shared Function GetText1088() As String
+    Public Shared Function eou() As String
         Return If(cyr(1088), cys(1088, 74869, 6))
     End Function
-    Public Shared Function GetText1089() As String
+    Public Shared Function eov() As String
         Return If(cyr(1089), cys(1089, 74875, 17))
     End Function
-    Public Shared Function GetText1090() As String
+    Public Shared Function eow() As String
         Return If(cyr(1090), cys(1090, 74892, 7))
     End Function
-    Public Shared Function GetText1091() As String
+    Public Shared Function eox() As String
         Return If(cyr(1091), cys(1091, 74899, 3))
     End Function
-    Public Shared Function GetText1092() As String
+    Public Shared Function eoy() As String
         Return If(cyr(1092), cys(1092, 74902, 3))
     End Function
-    Public Shared Function GetText1093() As String
+    Public Shared Function eoz() As String
         Return If(cyr(1093), cys(1093, 74905, 6))
     End Function
-    Public Shared Function GetText1094() As String
+    Public Shared Function epa() As String
         Return If(cyr(1094), cys(1094, 74911, 3))
     End Function
-    Public Shared Function GetText1095() As String
+    Public Shared Function epb() As String
         Return If(cyr(1095), cys(1095, 74914, 7))
     End Function
-    Public Shared Function GetText1096() As String
+    Public Shared Function epc() As String
         Return If(cyr(1096), cys(1096, 74921, 7))
     End Function
-    Public Shared Function GetText1097() As String
+    Public Shared Function epd() As String
         Return If(cyr(1097), cys(1097, 74928, 11))
     End Function
-    Public Shared Function GetText1098() As String
+    Public Shared Function epe() As String
         Return If(cyr(1098), cys(1098, 74939, 3))
     End Function
-    Public Shared Function GetText1099() As String
+    Public Shared Function epf() As String
         Return If(cyr(1099), cys(1099, 74942, 20))
     End Function
-    Public Shared Function GetText1100() As String
+    Public Shared Function epg() As String
         Return If(cyr(1100), cys(1100, 74962, 2))
     End Function
-    Public Shared Function GetText1101() As String
+    Public Shared Function eph() As String
         ' The start is 74964 = 74962 + 2, following the length-2 entry 1100, and entry 1102 begins
         ' at 74964 + 23 = 74987.
         Return If(cyr(1101), cys(1101, 74964, 23))
     End Function
-    Public Shared Function GetText1102() As String
+    Public Shared Function epi() As String
         Return If(cyr(1102), cys(1102, 74987, 14))
     End Function
-    Public Shared Function GetText1103() As String
+    Public Shared Function epj() As String
         Return If(cyr(1103), cys(1103, 75001, 3))
     End Function
-    Public Shared Function GetText1104() As String
+    Public Shared Function epk() As String
         Return If(cyr(1104), cys(1104, 75004, 6))
     End Function
-    Public Shared Function GetText1105() As String
+    Public Shared Function epl() As String
         Return If(cyr(1105), cys(1105, 75010, 4))
     End Function
-    Public Shared Function GetText1106() As String
+    Public Shared Function epm() As String
         Return If(cyr(1106), cys(1106, 75014, 5))
     End Function
-    Public Shared Function GetText1107() As String
+    Public Shared Function epn() As String
         Return If(cyr(1107), cys(1107, 75019, 6))
     End Function
-    Public Shared Function GetText1108() As String
+    Public Shared Function epo() As String
         Return If(cyr(1108), cys(1108, 75025, 17))
     End Function
-    Public Shared Function GetText1109() As String
+    Public Shared Function epp() As String
         Return If(cyr(1109), cys(1109, 75042, 8))
     End Function
-    Public Shared Function GetText1110() As String
+    Public Shared Function epq() As String
         Return If(cyr(1110), cys(1110, 75050, 5))
     End Function
-    Public Shared Function GetText1111() As String
+    Public Shared Function epr() As String
         ' Length 1 is the smallest in the file. The start is 75055 = 75050 + 5, and entry 1112
         ' begins at 75056.
         Return If(cyr(1111), cys(1111, 75055, 1))
     End Function
-    Public Shared Function GetText1112() As String
+    Public Shared Function eps() As String
         Return If(cyr(1112), cys(1112, 75056, 2))
     End Function
-    Public Shared Function GetText1113() As String
+    Public Shared Function ept() As String
         Return If(cyr(1113), cys(1113, 75058, 4))
     End Function
-    Public Shared Function GetText1114() As String
+    Public Shared Function epu() As String
         Return If(cyr(1114), cys(1114, 75062, 15))
     End Function
-    Public Shared Function GetText1115() As String
+    Public Shared Function epv() As String
         Return If(cyr(1115), cys(1115, 75077, 10))
     End Function
-    Public Shared Function GetText1116() As String
+    Public Shared Function epw() As String
         ' The start is 75087 = 75077 + 10, and entry 1117 begins at 75087 + 27 = 75114.
         Return If(cyr(1116), cys(1116, 75087, 27))
     End Function
-    Public Shared Function GetText1117() As String
+    Public Shared Function epx() As String
         Return If(cyr(1117), cys(1117, 75114, 5))
     End Function
-    Public Shared Function GetText1118() As String
+    Public Shared Function epy() As String
         ' The start is 75119 = 75114 + 5, and entry 1119 begins at 75119 + 38 = 75157.
         Return If(cyr(1118), cys(1118, 75119, 38))
     End Function
-    Public Shared Function GetText1119() As String
+    Public Shared Function epz() As String
         Return If(cyr(1119), cys(1119, 75157, 2))
     End Function
-    Public Shared Function GetText1120() As String
+    Public Shared Function eqa() As String
         Return If(cyr(1120), cys(1120, 75159, 15))
     End Function
-    Public Shared Function GetText1121() As String
+    Public Shared Function eqb() As String
         ' Entries 1121 to 1130 all have length 5, so their starts run from 75174 to 75174 + 9 × 5
         ' = 75219.
         Return If(cyr(1121), cys(1121, 75174, 5))
     End Function
-    Public Shared Function GetText1122() As String
+    Public Shared Function eqc() As String
         Return If(cyr(1122), cys(1122, 75179, 5))
     End Function
-    Public Shared Function GetText1123() As String
+    Public Shared Function eqd() As String
         Return If(cyr(1123), cys(1123, 75184, 5))
     End Function
-    Public Shared Function GetText1124() As String
+    Public Shared Function eqe() As String
         Return If(cyr(1124), cys(1124, 75189, 5))
     End Function
-    Public Shared Function GetText1125() As String
+    Public Shared Function eqf() As String
         Return If(cyr(1125), cys(1125, 75194, 5))
     End Function
-    Public Shared Function GetText1126() As String
+    Public Shared Function eqg() As String
         Return If(cyr(1126), cys(1126, 75199, 5))
     End Function
-    Public Shared Function GetText1127() As String
+    Public Shared Function eqh() As String
         Return If(cyr(1127), cys(1127, 75204, 5))
     End Function
-    Public Shared Function GetText1128() As String
+    Public Shared Function eqi() As String
         Return If(cyr(1128), cys(1128, 75209, 5))
     End Function
-    Public Shared Function GetText1129() As String
+    Public Shared Function eqj() As String
         Return If(cyr(1129), cys(1129, 75214, 5))
     End Function
-    Public Shared Function GetText1130() As String
+    Public Shared Function eqk() As String
         Return If(cyr(1130), cys(1130, 75219, 5))
     End Function
-    Public Shared Function GetText1131() As String
+    Public Shared Function eql() As String
         Return If(cyr(1131), cys(1131, 75224, 4))
     End Function
-    Public Shared Function GetText1132() As String
+    Public Shared Function eqm() As String
         Return If(cyr(1132), cys(1132, 75228, 11))
     End Function
-    Public Shared Function GetText1133() As String
+    Public Shared Function eqn() As String
         Return If(cyr(1133), cys(1133, 75239, 3))
     End Function
-    Public Shared Function GetText1134() As String
+    Public Shared Function eqo() As String
         Return If(cyr(1134), cys(1134, 75242, 10))
     End Function
-    Public Shared Function GetText1135() As String
+    Public Shared Function eqp() As String
         Return If(cyr(1135), cys(1135, 75252, 3))
     End Function
-    Public Shared Function GetText1136() As String
+    Public Shared Function eqq() As String
         Return If(cyr(1136), cys(1136, 75255, 8))
     End Function
-    Public Shared Function GetText1137() As String
+    Public Shared Function eqr() As String
         Return If(cyr(1137), cys(1137, 75263, 11))
     End Function
-    Public Shared Function GetText1138() As String
+    Public Shared Function eqs() As String
         Return If(cyr(1138), cys(1138, 75274, 7))
     End Function
-    Public Shared Function GetText1139() As String
+    Public Shared Function eqt() As String
         Return If(cyr(1139), cys(1139, 75281, 8))
     End Function
-    Public Shared Function GetText1140() As String
+    Public Shared Function equ() As String
         Return If(cyr(1140), cys(1140, 75289, 7))
     End Function
-    Public Shared Function GetText1141() As String
+    Public Shared Function eqv() As String
         Return If(cyr(1141), cys(1141, 75296, 8))
     End Function
-    Public Shared Function GetText1142() As String
+    Public Shared Function eqw() As String
         Return If(cyr(1142), cys(1142, 75304, 9))
     End Function
-    Public Shared Function GetText1143() As String
+    Public Shared Function eqx() As String
         Return If(cyr(1143), cys(1143, 75313, 13))
     End Function
-    Public Shared Function GetText1144() As String
+    Public Shared Function eqy() As String
         Return If(cyr(1144), cys(1144, 75326, 8))
     End Function
-    Public Shared Function GetText1145() As String
+    Public Shared Function eqz() As String
         Return If(cyr(1145), cys(1145, 75334, 15))
     End Function
-    Public Shared Function GetText1146() As String
+    Public Shared Function era() As String
         Return If(cyr(1146), cys(1146, 75349, 10))
     End Function
-    Public Shared Function GetText1147() As String
+    Public Shared Function erb() As String
         Return If(cyr(1147), cys(1147, 75359, 14))
     End Function
-    Public Shared Function GetText1148() As String
+    Public Shared Function erc() As String
         Return If(cyr(1148), cys(1148, 75373, 9))
     End Function
-    Public Shared Function GetText1149() As String
+    Public Shared Function erd() As String
         Return If(cyr(1149), cys(1149, 75382, 12))
     End Function
-    Public Shared Function GetText1150() As String
+    Public Shared Function ere() As String
         Return If(cyr(1150), cys(1150, 75394, 15))
     End Function
-    Public Shared Function GetText1151() As String
+    Public Shared Function erf() As String
         Return If(cyr(1151), cys(1151, 75409, 11))
     End Function
-    Public Shared Function GetText1152() As String
+    Public Shared Function erg() As String
         Return If(cyr(1152), cys(1152, 75420, 10))
     End Function
-    Public Shared Function GetText1153() As String
+    Public Shared Function erh() As String
         Return If(cyr(1153), cys(1153, 75430, 10))
     End Function
-    Public Shared Function GetText1154() As String
+    Public Shared Function eri() As String
         Return If(cyr(1154), cys(1154, 75440, 7))
     End Function
-    Public Shared Function GetText1155() As String
+    Public Shared Function erj() As String
         Return If(cyr(1155), cys(1155, 75447, 8))
     End Function
-    Public Shared Function GetText1156() As String
+    Public Shared Function erk() As String
         Return If(cyr(1156), cys(1156, 75455, 8))
     End Function
-    Public Shared Function GetText1157() As String
+    Public Shared Function erl() As String
         Return If(cyr(1157), cys(1157, 75463, 7))
     End Function
-    Public Shared Function GetText1158() As String
+    Public Shared Function erm() As String
         Return If(cyr(1158), cys(1158, 75470, 7))
     End Function
-    Public Shared Function GetText1159() As String
+    Public Shared Function ern() As String
         Return If(cyr(1159), cys(1159, 75477, 5))
     End Function
-    Public Shared Function GetText1160() As String
+    Public Shared Function ero() As String
         Return If(cyr(1160), cys(1160, 75482, 14))
     End Function
-    Public Shared Function GetText1161() As String
+    Public Shared Function erp() As String
         Return If(cyr(1161), cys(1161, 75496, 9))
     End Function
-    Public Shared Function GetText1162() As String
+    Public Shared Function erq() As String
         Return If(cyr(1162), cys(1162, 75505, 12))
     End Function
-    Public Shared Function GetText1163() As String
+    Public Shared Function err() As String
         Return If(cyr(1163), cys(1163, 75517, 7))
     End Function
-    Public Shared Function GetText1164() As String
+    Public Shared Function ers() As String
         Return If(cyr(1164), cys(1164, 75524, 7))
     End Function
-    Public Shared Function GetText1165() As String
+    Public Shared Function ert() As String
         Return If(cyr(1165), cys(1165, 75531, 6))
     End Function
-    Public Shared Function GetText1166() As String
+    Public Shared Function eru() As String
         Return If(cyr(1166), cys(1166, 75537, 5))
     End Function
-    Public Shared Function GetText1167() As String
+    Public Shared Function erv() As String
         Return If(cyr(1167), cys(1167, 75542, 8))
     End Function
-    Public Shared Function GetText1168() As String
+    Public Shared Function erw() As String
         Return If(cyr(1168), cys(1168, 75550, 15))
     End Function
-    Public Shared Function GetText1169() As String
+    Public Shared Function erx() As String
         Return If(cyr(1169), cys(1169, 75565, 21))
     End Function
-    Public Shared Function GetText1170() As String
+    Public Shared Function ery() As String
         ' Entries 1170 to 1178 all have length 3, so their starts run from 75586 to 75586 + 8 × 3
         ' = 75610.
         Return If(cyr(1170), cys(1170, 75586, 3))
     End Function
-    Public Shared Function GetText1171() As String
+    Public Shared Function erz() As String
         Return If(cyr(1171), cys(1171, 75589, 3))
     End Function
-    Public Shared Function GetText1172() As String
+    Public Shared Function esa() As String
         Return If(cyr(1172), cys(1172, 75592, 3))
     End Function
-    Public Shared Function GetText1173() As String
+    Public Shared Function esb() As String
         Return If(cyr(1173), cys(1173, 75595, 3))
     End Function
-    Public Shared Function GetText1174() As String
+    Public Shared Function esc() As String
         Return If(cyr(1174), cys(1174, 75598, 3))
     End Function
-    Public Shared Function GetText1175() As String
+    Public Shared Function esd() As String
         Return If(cyr(1175), cys(1175, 75601, 3))
     End Function
-    Public Shared Function GetText1176() As String
+    Public Shared Function ese() As String
         Return If(cyr(1176), cys(1176, 75604, 3))
     End Function
-    Public Shared Function GetText1177() As String
+    Public Shared Function esf() As String
         Return If(cyr(1177), cys(1177, 75607, 3))
     End Function
-    Public Shared Function GetText1178() As String
+    Public Shared Function esg() As String
         Return If(cyr(1178), cys(1178, 75610, 3))
     End Function
-    Public Shared Function GetText1179() As String
+    Public Shared Function esh() As String
         Return If(cyr(1179), cys(1179, 75613, 10))
     End Function
-    Public Shared Function GetText1180() As String
+    Public Shared Function esi() As String
         Return If(cyr(1180), cys(1180, 75623, 9))
     End Function
-    Public Shared Function GetText1181() As String
+    Public Shared Function esj() As String
         Return If(cyr(1181), cys(1181, 75632, 11))
     End Function
-    Public Shared Function GetText1182() As String
+    Public Shared Function esk() As String
         Return If(cyr(1182), cys(1182, 75643, 7))
     End Function
-    Public Shared Function GetText1183() As String
+    Public Shared Function esl() As String
         Return If(cyr(1183), cys(1183, 75650, 5))
     End Function
-    Public Shared Function GetText1184() As String
+    Public Shared Function esm() As String
         Return If(cyr(1184), cys(1184, 75655, 7))
     End Function
-    Public Shared Function GetText1185() As String
+    Public Shared Function esn() As String
         Return If(cyr(1185), cys(1185, 75662, 12))
     End Function
-    Public Shared Function GetText1186() As String
+    Public Shared Function eso() As String
         Return If(cyr(1186), cys(1186, 75674, 5))
     End Function
-    Public Shared Function GetText1187() As String
+    Public Shared Function esp() As String
         Return If(cyr(1187), cys(1187, 75679, 16))
     End Function
-    Public Shared Function GetText1188() As String
+    Public Shared Function esq() As String
         Return If(cyr(1188), cys(1188, 75695, 7))
     End Function
-    Public Shared Function GetText1189() As String
+    Public Shared Function esr() As String
         Return If(cyr(1189), cys(1189, 75702, 3))
     End Function
-    Public Shared Function GetText1190() As String
+    Public Shared Function ess() As String
         Return If(cyr(1190), cys(1190, 75705, 6))
     End Function
-    Public Shared Function GetText1191() As String
+    Public Shared Function est() As String
         Return If(cyr(1191), cys(1191, 75711, 6))
     End Function
-    Public Shared Function GetText1192() As String
+    Public Shared Function esu() As String
         ' The start is 75717 = 75711 + 6, and entry 1193 begins at 75717 + 40 = 75757.
         Return If(cyr(1192), cys(1192, 75717, 40))
     End Function
-    Public Shared Function GetText1193() As String
+    Public Shared Function esv() As String
         Return If(cyr(1193), cys(1193, 75757, 6))
     End Function
-    Public Shared Function GetText1194() As String
+    Public Shared Function esw() As String
         Return If(cyr(1194), cys(1194, 75763, 13))
     End Function
-    Public Shared Function GetText1195() As String
+    Public Shared Function esx() As String
         ' The start is 75776 = 75763 + 13, and entry 1196 begins at 75776 + 32 = 75808.
         Return If(cyr(1195), cys(1195, 75776, 32))
     End Function
-    Public Shared Function GetText1196() As String
+    Public Shared Function esy() As String
         Return If(cyr(1196), cys(1196, 75808, 6))
     End Function
-    Public Shared Function GetText1197() As String
+    Public Shared Function esz() As String
         Return If(cyr(1197), cys(1197, 75814, 8))
     End Function
-    Public Shared Function GetText1198() As String
+    Public Shared Function eta() As String
         Return If(cyr(1198), cys(1198, 75822, 25))
     End Function
-    Public Shared Function GetText1199() As String
+    Public Shared Function etb() As String
         Return If(cyr(1199), cys(1199, 75847, 6))
     End Function
-    Public Shared Function GetText1200() As String
+    Public Shared Function etc() As String
         Return If(cyr(1200), cys(1200, 75853, 20))
     End Function
-    Public Shared Function GetText1201() As String
+    Public Shared Function etd() As String
         Return If(cyr(1201), cys(1201, 75873, 7))
     End Function
-    Public Shared Function GetText1202() As String
+    Public Shared Function ete() As String
         Return If(cyr(1202), cys(1202, 75880, 10))
     End Function
-    Public Shared Function GetText1203() As String
+    Public Shared Function etf() As String
         Return If(cyr(1203), cys(1203, 75890, 6))
     End Function
-    Public Shared Function GetText1204() As String
+    Public Shared Function etg() As String
         Return If(cyr(1204), cys(1204, 75896, 6))
     End Function
-    Public Shared Function GetText1205() As String
+    Public Shared Function eth() As String
         Return If(cyr(1205), cys(1205, 75902, 11))
     End Function
-    Public Shared Function GetText1206() As String
+    Public Shared Function eti() As String
         Return If(cyr(1206), cys(1206, 75913, 10))
     End Function
-    Public Shared Function GetText1207() As String
+    Public Shared Function etj() As String
         Return If(cyr(1207), cys(1207, 75923, 6))
     End Function
-    Public Shared Function GetText1208() As String
+    Public Shared Function etk() As String
         ' This is the second-longest range in the file. The start is 75929 = 75923 + 6, and 75929
         ' + 179 = 76108, which is exactly where entry 1209 begins.
         Return If(cyr(1208), cys(1208, 75929, 179))
     End Function
-    Public Shared Function GetText1209() As String
+    Public Shared Function etl() As String
         Return If(cyr(1209), cys(1209, 76108, 11))
     End Function
-    Public Shared Function GetText1210() As String
+    Public Shared Function etm() As String
         Return If(cyr(1210), cys(1210, 76119, 12))
     End Function
-    Public Shared Function GetText1211() As String
+    Public Shared Function etn() As String
         Return If(cyr(1211), cys(1211, 76131, 9))
     End Function
-    Public Shared Function GetText1212() As String
+    Public Shared Function eto() As String
         Return If(cyr(1212), cys(1212, 76140, 5))
     End Function
-    Public Shared Function GetText1213() As String
+    Public Shared Function etp() As String
         Return If(cyr(1213), cys(1213, 76145, 16))
     End Function
-    Public Shared Function GetText1214() As String
+    Public Shared Function etq() As String
         Return If(cyr(1214), cys(1214, 76161, 14))
     End Function
-    Public Shared Function GetText1215() As String
+    Public Shared Function etr() As String
         Return If(cyr(1215), cys(1215, 76175, 18))
     End Function
-    Public Shared Function GetText1216() As String
+    Public Shared Function ets() As String
         Return If(cyr(1216), cys(1216, 76193, 3))
     End Function
-    Public Shared Function GetText1217() As String
+    Public Shared Function ett() As String
         Return If(cyr(1217), cys(1217, 76196, 3))
     End Function
-    Public Shared Function GetText1218() As String
+    Public Shared Function etu() As String
         ' The start is 76199 = 76196 + 3, and entry 1219 begins at 76199 + 30 = 76229.
         Return If(cyr(1218), cys(1218, 76199, 30))
     End Function
-    Public Shared Function GetText1219() As String
+    Public Shared Function etv() As String
         Return If(cyr(1219), cys(1219, 76229, 4))
     End Function
-    Public Shared Function GetText1220() As String
+    Public Shared Function etw() As String
         Return If(cyr(1220), cys(1220, 76233, 6))
     End Function
-    Public Shared Function GetText1221() As String
+    Public Shared Function etx() As String
         Return If(cyr(1221), cys(1221, 76239, 10))
     End Function
-    Public Shared Function GetText1222() As String
+    Public Shared Function ety() As String
         Return If(cyr(1222), cys(1222, 76249, 3))
     End Function
-    Public Shared Function GetText1223() As String
+    Public Shared Function etz() As String
         Return If(cyr(1223), cys(1223, 76252, 7))
     End Function
-    Public Shared Function GetText1224() As String
+    Public Shared Function eua() As String
         ' The start is 76259 = 76252 + 7, and entry 1225 begins at 76259 + 31 = 76290.
         Return If(cyr(1224), cys(1224, 76259, 31))
     End Function
-    Public Shared Function GetText1225() As String
+    Public Shared Function eub() As String
         Return If(cyr(1225), cys(1225, 76290, 15))
     End Function
-    Public Shared Function GetText1226() As String
+    Public Shared Function euc() As String
         Return If(cyr(1226), cys(1226, 76305, 18))
     End Function
-    Public Shared Function GetText1227() As String
+    Public Shared Function eud() As String
         ' The start is 76323 = 76305 + 18, and entry 1228 begins at 76323 + 44 = 76367.
         Return If(cyr(1227), cys(1227, 76323, 44))
     End Function
-    Public Shared Function GetText1228() As String
+    Public Shared Function eue() As String
         Return If(cyr(1228), cys(1228, 76367, 11))
     End Function
-    Public Shared Function GetText1229() As String
+    Public Shared Function euf() As String
         Return If(cyr(1229), cys(1229, 76378, 8))
     End Function
-    Public Shared Function GetText1230() As String
+    Public Shared Function eug() As String
         Return If(cyr(1230), cys(1230, 76386, 2))
     End Function
-    Public Shared Function GetText1231() As String
+    Public Shared Function euh() As String
         Return If(cyr(1231), cys(1231, 76388, 5))
     End Function
-    Public Shared Function GetText1232() As String
+    Public Shared Function eui() As String
         Return If(cyr(1232), cys(1232, 76393, 15))
     End Function
-    Public Shared Function GetText1233() As String
+    Public Shared Function euj() As String
         Return If(cyr(1233), cys(1233, 76408, 12))
     End Function
-    Public Shared Function GetText1234() As String
+    Public Shared Function euk() As String
         Return If(cyr(1234), cys(1234, 76420, 18))
     End Function
-    Public Shared Function GetText1235() As String
+    Public Shared Function eul() As String
         Return If(cyr(1235), cys(1235, 76438, 10))
     End Function
-    Public Shared Function GetText1236() As String
+    Public Shared Function eum() As String
         Return If(cyr(1236), cys(1236, 76448, 10))
     End Function
-    Public Shared Function GetText1237() As String
+    Public Shared Function eun() As String
         Return If(cyr(1237), cys(1237, 76458, 9))
     End Function
-    Public Shared Function GetText1238() As String
+    Public Shared Function euo() As String
         Return If(cyr(1238), cys(1238, 76467, 11))
     End Function
-    Public Shared Function GetText1239() As String
+    Public Shared Function eup() As String
         Return If(cyr(1239), cys(1239, 76478, 8))
     End Function
-    Public Shared Function GetText1240() As String
+    Public Shared Function euq() As String
         Return If(cyr(1240), cys(1240, 76486, 9))
     End Function
-    Public Shared Function GetText1241() As String
+    Public Shared Function eur() As String
         Return If(cyr(1241), cys(1241, 76495, 3))
     End Function
-    Public Shared Function GetText1242() As String
+    Public Shared Function eus() As String
         Return If(cyr(1242), cys(1242, 76498, 9))
     End Function
-    Public Shared Function GetText1243() As String
+    Public Shared Function eut() As String
         Return If(cyr(1243), cys(1243, 76507, 3))
     End Function
-    Public Shared Function GetText1244() As String
+    Public Shared Function euu() As String
         Return If(cyr(1244), cys(1244, 76510, 16))
     End Function
-    Public Shared Function GetText1245() As String
+    Public Shared Function euv() As String
         Return If(cyr(1245), cys(1245, 76526, 18))
     End Function
-    Public Shared Function GetText1246() As String
+    Public Shared Function euw() As String
         Return If(cyr(1246), cys(1246, 76544, 17))
     End Function
-    Public Shared Function GetText1247() As String
+    Public Shared Function eux() As String
         Return If(cyr(1247), cys(1247, 76561, 19))
     End Function
-    Public Shared Function GetText1248() As String
+    Public Shared Function euy() As String
         Return If(cyr(1248), cys(1248, 76580, 8))
     End Function
-    Public Shared Function GetText1249() As String
+    Public Shared Function euz() As String
         Return If(cyr(1249), cys(1249, 76588, 20))
     End Function
-    Public Shared Function GetText1250() As String
+    Public Shared Function eva() As String
         Return If(cyr(1250), cys(1250, 76608, 13))
     End Function
-    Public Shared Function GetText1251() As String
+    Public Shared Function evb() As String
         Return If(cyr(1251), cys(1251, 76621, 24))
     End Function
-    Public Shared Function GetText1252() As String
+    Public Shared Function evc() As String
         ' The start is 76645 = 76621 + 24, and entry 1253 begins at 76645 + 59 = 76704.
         Return If(cyr(1252), cys(1252, 76645, 59))
     End Function
-    Public Shared Function GetText1253() As String
+    Public Shared Function evd() As String
         Return If(cyr(1253), cys(1253, 76704, 15))
     End Function
-    Public Shared Function GetText1254() As String
+    Public Shared Function eve() As String
         Return If(cyr(1254), cys(1254, 76719, 3))
     End Function
-    Public Shared Function GetText1255() As String
+    Public Shared Function evf() As String
         Return If(cyr(1255), cys(1255, 76722, 3))
     End Function
-    Public Shared Function GetText1256() As String
+    Public Shared Function evg() As String
         Return If(cyr(1256), cys(1256, 76725, 18))
     End Function
-    Public Shared Function GetText1257() As String
+    Public Shared Function evh() As String
         Return If(cyr(1257), cys(1257, 76743, 9))
     End Function
-    Public Shared Function GetText1258() As String
+    Public Shared Function evi() As String
         Return If(cyr(1258), cys(1258, 76752, 3))
     End Function
-    Public Shared Function GetText1259() As String
+    Public Shared Function evj() As String
         Return If(cyr(1259), cys(1259, 76755, 4))
     End Function
-    Public Shared Function GetText1260() As String
+    Public Shared Function evk() As String
         Return If(cyr(1260), cys(1260, 76759, 29))
     End Function
-    Public Shared Function GetText1261() As String
+    Public Shared Function evl() As String
         Return If(cyr(1261), cys(1261, 76788, 7))
     End Function
-    Public Shared Function GetText1262() As String
+    Public Shared Function evm() As String
         Return If(cyr(1262), cys(1262, 76795, 7))
     End Function
-    Public Shared Function GetText1263() As String
+    Public Shared Function evn() As String
         Return If(cyr(1263), cys(1263, 76802, 18))
     End Function
-    Public Shared Function GetText1264() As String
+    Public Shared Function evo() As String
         ' Length 198 is the longest range in the file. The start is 76820 = 76802 + 18, and 76820
         ' + 198 = 77018 is where entry 1265 begins.
         Return If(cyr(1264), cys(1264, 76820, 198))
     End Function
-    Public Shared Function GetText1265() As String
+    Public Shared Function evp() As String
         Return If(cyr(1265), cys(1265, 77018, 8))
     End Function
-    Public Shared Function GetText1266() As String
+    Public Shared Function evq() As String
         Return If(cyr(1266), cys(1266, 77026, 11))
     End Function
-    Public Shared Function GetText1267() As String
+    Public Shared Function evr() As String
         ' The start is 77037 = 77026 + 11, and entry 1268 begins at 77037 + 33 = 77070.
         Return If(cyr(1267), cys(1267, 77037, 33))
     End Function
-    Public Shared Function GetText1268() As String
+    Public Shared Function evs() As String
         Return If(cyr(1268), cys(1268, 77070, 19))
     End Function
-    Public Shared Function GetText1269() As String
+    Public Shared Function evt() As String
         Return If(cyr(1269), cys(1269, 77089, 9))
     End Function
-    Public Shared Function GetText1270() As String
+    Public Shared Function evu() As String
         Return If(cyr(1270), cys(1270, 77098, 12))
     End Function
-    Public Shared Function GetText1271() As String
+    Public Shared Function evv() As String
         Return If(cyr(1271), cys(1271, 77110, 11))
     End Function
-    Public Shared Function GetText1272() As String
+    Public Shared Function evw() As String
         Return If(cyr(1272), cys(1272, 77121, 11))
     End Function
-    Public Shared Function GetText1273() As String
+    Public Shared Function evx() As String
         Return If(cyr(1273), cys(1273, 77132, 5))
     End Function
-    Public Shared Function GetText1274() As String
+    Public Shared Function evy() As String
         Return If(cyr(1274), cys(1274, 77137, 5))
     End Function
-    Public Shared Function GetText1275() As String
+    Public Shared Function evz() As String
         Return If(cyr(1275), cys(1275, 77142, 23))
     End Function
-    Public Shared Function GetText1276() As String
+    Public Shared Function ewa() As String
         Return If(cyr(1276), cys(1276, 77165, 11))
     End Function
-    Public Shared Function GetText1277() As String
+    Public Shared Function ewb() As String
         Return If(cyr(1277), cys(1277, 77176, 13))
     End Function
-    Public Shared Function GetText1278() As String
+    Public Shared Function ewc() As String
         Return If(cyr(1278), cys(1278, 77189, 12))
     End Function
-    Public Shared Function GetText1279() As String
+    Public Shared Function ewd() As String
         Return If(cyr(1279), cys(1279, 77201, 8))
     End Function
-    Public Shared Function GetText1280() As String
+    Public Shared Function ewe() As String
         ' This is the last entry and the highest index read here, which is why cyr needs 1281
         ' elements. Its start is 77209 = 77201 + 8, and its range ends before 77209 + 20 = 77229.
         ' The whole block therefore spans 77229 − 72966 = 4263 positions, and any entry added
         ' after this one should start at 77229.
         Return If(cyr(1280), cys(1280, 77209, 20))
+    End Function
+
+    Public Shared Function dal() As String
+        Return If(cyr(39), cys(39, 0, 0))
+    End Function
+    Public Shared Function dan() As String
+        Return If(cyr(41), cys(41, 0, 0))
+    End Function
+    Public Shared Function dar() As String
+        Return If(cyr(45), cys(45, 0, 0))
+    End Function
+    Public Shared Function das() As String
+        Return If(cyr(46), cys(46, 0, 0))
+    End Function
+    Public Shared Function dat() As String
+        Return If(cyr(47), cys(47, 0, 0))
+    End Function
+    Public Shared Function dbb() As String
+        Return If(cyr(55), cys(55, 0, 0))
+    End Function
+    Public Shared Function dbc() As String
+        Return If(cyr(56), cys(56, 0, 0))
+    End Function
+    Public Shared Function dbe() As String
+        Return If(cyr(58), cys(58, 0, 0))
+    End Function
+    Public Shared Function dbr() As String
+        Return If(cyr(71), cys(71, 0, 0))
+    End Function
+    Public Shared Function dcd() As String
+        Return If(cyr(83), cys(83, 0, 0))
+    End Function
+    Public Shared Function dce() As String
+        Return If(cyr(84), cys(84, 0, 0))
+    End Function
+    Public Shared Function dcl() As String
+        Return If(cyr(91), cys(91, 0, 0))
+    End Function
+    Public Shared Function ddh() As String
+        Return If(cyr(113), cys(113, 0, 0))
+    End Function
+    Public Shared Function ddj() As String
+        Return If(cyr(115), cys(115, 0, 0))
+    End Function
+    Public Shared Function ddk() As String
+        Return If(cyr(116), cys(116, 0, 0))
+    End Function
+    Public Shared Function ddo() As String
+        Return If(cyr(120), cys(120, 0, 0))
+    End Function
+    Public Shared Function dds() As String
+        Return If(cyr(124), cys(124, 0, 0))
+    End Function
+    Public Shared Function ddt() As String
+        Return If(cyr(125), cys(125, 0, 0))
+    End Function
+    Public Shared Function ddu() As String
+        Return If(cyr(126), cys(126, 0, 0))
+    End Function
+    Public Shared Function ddv() As String
+        Return If(cyr(127), cys(127, 0, 0))
+    End Function
+    Public Shared Function dee() As String
+        Return If(cyr(136), cys(136, 0, 0))
+    End Function
+    Public Shared Function dei() As String
+        Return If(cyr(140), cys(140, 0, 0))
+    End Function
+    Public Shared Function dev() As String
+        Return If(cyr(153), cys(153, 0, 0))
+    End Function
+    Public Shared Function dfl() As String
+        Return If(cyr(169), cys(169, 0, 0))
+    End Function
+    Public Shared Function dge() As String
+        Return If(cyr(188), cys(188, 0, 0))
+    End Function
+    Public Shared Function dgf() As String
+        Return If(cyr(189), cys(189, 0, 0))
+    End Function
+    Public Shared Function dgg() As String
+        Return If(cyr(190), cys(190, 0, 0))
+    End Function
+    Public Shared Function dgp() As String
+        Return If(cyr(199), cys(199, 0, 0))
+    End Function
+    Public Shared Function dhg() As String
+        Return If(cyr(216), cys(216, 0, 0))
+    End Function
+    Public Shared Function dic() As String
+        Return If(cyr(238), cys(238, 0, 0))
+    End Function
+    Public Shared Function dkd() As String
+        Return If(cyr(291), cys(291, 0, 0))
+    End Function
+    Public Shared Function dke() As String
+        Return If(cyr(292), cys(292, 0, 0))
+    End Function
+    Public Shared Function dkf() As String
+        Return If(cyr(293), cys(293, 0, 0))
+    End Function
+    Public Shared Function dkg() As String
+        Return If(cyr(294), cys(294, 0, 0))
+    End Function
+    Public Shared Function dkh() As String
+        Return If(cyr(295), cys(295, 0, 0))
+    End Function
+    Public Shared Function dki() As String
+        Return If(cyr(296), cys(296, 0, 0))
+    End Function
+    Public Shared Function dlf() As String
+        Return If(cyr(319), cys(319, 0, 0))
+    End Function
+    Public Shared Function dll() As String
+        Return If(cyr(325), cys(325, 0, 0))
+    End Function
+    Public Shared Function dnx() As String
+        Return If(cyr(389), cys(389, 0, 0))
+    End Function
+    Public Shared Function dpq() As String
+        Return If(cyr(434), cys(434, 0, 0))
+    End Function
+    Public Shared Function dsk() As String
+        Return If(cyr(506), cys(506, 0, 0))
+    End Function
+    Public Shared Function dsl() As String
+        Return If(cyr(507), cys(507, 0, 0))
+    End Function
+    Public Shared Function dsm() As String
+        Return If(cyr(508), cys(508, 0, 0))
+    End Function
+    Public Shared Function dsn() As String
+        Return If(cyr(509), cys(509, 0, 0))
+    End Function
+    Public Shared Function dso() As String
+        Return If(cyr(510), cys(510, 0, 0))
+    End Function
+    Public Shared Function dsp() As String
+        Return If(cyr(511), cys(511, 0, 0))
+    End Function
+    Public Shared Function dsq() As String
+        Return If(cyr(512), cys(512, 0, 0))
+    End Function
+    Public Shared Function dsr() As String
+        Return If(cyr(513), cys(513, 0, 0))
+    End Function
+    Public Shared Function dss() As String
+        Return If(cyr(514), cys(514, 0, 0))
+    End Function
+    Public Shared Function dst() As String
+        Return If(cyr(515), cys(515, 0, 0))
+    End Function
+    Public Shared Function dsu() As String
+        Return If(cyr(516), cys(516, 0, 0))
+    End Function
+    Public Shared Function dsv() As String
+        Return If(cyr(517), cys(517, 0, 0))
+    End Function
+    Public Shared Function dsw() As String
+        Return If(cyr(518), cys(518, 0, 0))
+    End Function
+    Public Shared Function dsx() As String
+        Return If(cyr(519), cys(519, 0, 0))
+    End Function
+    Public Shared Function dsy() As String
+        Return If(cyr(520), cys(520, 0, 0))
+    End Function
+    Public Shared Function dsz() As String
+        Return If(cyr(521), cys(521, 0, 0))
+    End Function
+    Public Shared Function dta() As String
+        Return If(cyr(522), cys(522, 0, 0))
+    End Function
+    Public Shared Function dtb() As String
+        Return If(cyr(523), cys(523, 0, 0))
+    End Function
+    Public Shared Function dtc() As String
+        Return If(cyr(524), cys(524, 0, 0))
+    End Function
+    Public Shared Function dtd() As String
+        Return If(cyr(525), cys(525, 0, 0))
+    End Function
+    Public Shared Function dte() As String
+        Return If(cyr(526), cys(526, 0, 0))
+    End Function
+    Public Shared Function dtf() As String
+        Return If(cyr(527), cys(527, 0, 0))
+    End Function
+    Public Shared Function dtg() As String
+        Return If(cyr(528), cys(528, 0, 0))
+    End Function
+    Public Shared Function dth() As String
+        Return If(cyr(529), cys(529, 0, 0))
+    End Function
+    Public Shared Function dti() As String
+        Return If(cyr(530), cys(530, 0, 0))
+    End Function
+    Public Shared Function dtj() As String
+        Return If(cyr(531), cys(531, 0, 0))
+    End Function
+    Public Shared Function dtk() As String
+        Return If(cyr(532), cys(532, 0, 0))
+    End Function
+    Public Shared Function dtl() As String
+        Return If(cyr(533), cys(533, 0, 0))
+    End Function
+    Public Shared Function dtm() As String
+        Return If(cyr(534), cys(534, 0, 0))
+    End Function
+    Public Shared Function dtn() As String
+        Return If(cyr(535), cys(535, 0, 0))
+    End Function
+    Public Shared Function dto() As String
+        Return If(cyr(536), cys(536, 0, 0))
+    End Function
+    Public Shared Function dtp() As String
+        Return If(cyr(537), cys(537, 0, 0))
+    End Function
+    Public Shared Function dtq() As String
+        Return If(cyr(538), cys(538, 0, 0))
+    End Function
+    Public Shared Function dtr() As String
+        Return If(cyr(539), cys(539, 0, 0))
+    End Function
+    Public Shared Function dts() As String
+        Return If(cyr(540), cys(540, 0, 0))
+    End Function
+    Public Shared Function dtt() As String
+        Return If(cyr(541), cys(541, 0, 0))
+    End Function
+    Public Shared Function dtu() As String
+        Return If(cyr(542), cys(542, 0, 0))
+    End Function
+    Public Shared Function dtv() As String
+        Return If(cyr(543), cys(543, 0, 0))
+    End Function
+    Public Shared Function dtw() As String
+        Return If(cyr(544), cys(544, 0, 0))
+    End Function
+    Public Shared Function dtx() As String
+        Return If(cyr(545), cys(545, 0, 0))
+    End Function
+    Public Shared Function dty() As String
+        Return If(cyr(546), cys(546, 0, 0))
+    End Function
+    Public Shared Function dtz() As String
+        Return If(cyr(547), cys(547, 0, 0))
+    End Function
+    Public Shared Function dua() As String
+        Return If(cyr(548), cys(548, 0, 0))
+    End Function
+    Public Shared Function dub() As String
+        Return If(cyr(549), cys(549, 0, 0))
+    End Function
+    Public Shared Function duc() As String
+        Return If(cyr(550), cys(550, 0, 0))
+    End Function
+    Public Shared Function dud() As String
+        Return If(cyr(551), cys(551, 0, 0))
+    End Function
+    Public Shared Function due() As String
+        Return If(cyr(552), cys(552, 0, 0))
+    End Function
+    Public Shared Function duf() As String
+        Return If(cyr(553), cys(553, 0, 0))
+    End Function
+    Public Shared Function dug() As String
+        Return If(cyr(554), cys(554, 0, 0))
+    End Function
+    Public Shared Function duh() As String
+        Return If(cyr(555), cys(555, 0, 0))
+    End Function
+    Public Shared Function dui() As String
+        Return If(cyr(556), cys(556, 0, 0))
+    End Function
+    Public Shared Function duj() As String
+        Return If(cyr(557), cys(557, 0, 0))
+    End Function
+    Public Shared Function duk() As String
+        Return If(cyr(558), cys(558, 0, 0))
+    End Function
+    Public Shared Function dul() As String
+        Return If(cyr(559), cys(559, 0, 0))
+    End Function
+    Public Shared Function dum() As String
+        Return If(cyr(560), cys(560, 0, 0))
+    End Function
+    Public Shared Function dun() As String
+        Return If(cyr(561), cys(561, 0, 0))
+    End Function
+    Public Shared Function duo() As String
+        Return If(cyr(562), cys(562, 0, 0))
+    End Function
+    Public Shared Function dup() As String
+        Return If(cyr(563), cys(563, 0, 0))
+    End Function
+    Public Shared Function duq() As String
+        Return If(cyr(564), cys(564, 0, 0))
+    End Function
+    Public Shared Function dur() As String
+        Return If(cyr(565), cys(565, 0, 0))
+    End Function
+    Public Shared Function dus() As String
+        Return If(cyr(566), cys(566, 0, 0))
+    End Function
+    Public Shared Function dut() As String
+        Return If(cyr(567), cys(567, 0, 0))
+    End Function
+    Public Shared Function duu() As String
+        Return If(cyr(568), cys(568, 0, 0))
+    End Function
+    Public Shared Function duv() As String
+        Return If(cyr(569), cys(569, 0, 0))
+    End Function
+    Public Shared Function duw() As String
+        Return If(cyr(570), cys(570, 0, 0))
+    End Function
+    Public Shared Function dux() As String
+        Return If(cyr(571), cys(571, 0, 0))
+    End Function
+    Public Shared Function duy() As String
+        Return If(cyr(572), cys(572, 0, 0))
+    End Function
+    Public Shared Function duz() As String
+        Return If(cyr(573), cys(573, 0, 0))
+    End Function
+    Public Shared Function dva() As String
+        Return If(cyr(574), cys(574, 0, 0))
+    End Function
+    Public Shared Function dvb() As String
+        Return If(cyr(575), cys(575, 0, 0))
+    End Function
+    Public Shared Function dvc() As String
+        Return If(cyr(576), cys(576, 0, 0))
+    End Function
+    Public Shared Function dvd() As String
+        Return If(cyr(577), cys(577, 0, 0))
+    End Function
+    Public Shared Function dve() As String
+        Return If(cyr(578), cys(578, 0, 0))
+    End Function
+    Public Shared Function dvf() As String
+        Return If(cyr(579), cys(579, 0, 0))
+    End Function
+    Public Shared Function dvg() As String
+        Return If(cyr(580), cys(580, 0, 0))
+    End Function
+    Public Shared Function dvh() As String
+        Return If(cyr(581), cys(581, 0, 0))
+    End Function
+    Public Shared Function dvi() As String
+        Return If(cyr(582), cys(582, 0, 0))
+    End Function
+    Public Shared Function dvj() As String
+        Return If(cyr(583), cys(583, 0, 0))
+    End Function
+    Public Shared Function dvk() As String
+        Return If(cyr(584), cys(584, 0, 0))
+    End Function
+    Public Shared Function dvl() As String
+        Return If(cyr(585), cys(585, 0, 0))
+    End Function
+    Public Shared Function dvm() As String
+        Return If(cyr(586), cys(586, 0, 0))
+    End Function
+    Public Shared Function dvn() As String
+        Return If(cyr(587), cys(587, 0, 0))
+    End Function
+    Public Shared Function dvo() As String
+        Return If(cyr(588), cys(588, 0, 0))
+    End Function
+    Public Shared Function dvp() As String
+        Return If(cyr(589), cys(589, 0, 0))
+    End Function
+    Public Shared Function dvq() As String
+        Return If(cyr(590), cys(590, 0, 0))
+    End Function
+    Public Shared Function dvr() As String
+        Return If(cyr(591), cys(591, 0, 0))
+    End Function
+    Public Shared Function dvs() As String
+        Return If(cyr(592), cys(592, 0, 0))
+    End Function
+    Public Shared Function dvt() As String
+        Return If(cyr(593), cys(593, 0, 0))
+    End Function
+    Public Shared Function dvu() As String
+        Return If(cyr(594), cys(594, 0, 0))
+    End Function
+    Public Shared Function dvv() As String
+        Return If(cyr(595), cys(595, 0, 0))
+    End Function
+    Public Shared Function dvw() As String
+        Return If(cyr(596), cys(596, 0, 0))
+    End Function
+    Public Shared Function dvx() As String
+        Return If(cyr(597), cys(597, 0, 0))
+    End Function
+    Public Shared Function dvy() As String
+        Return If(cyr(598), cys(598, 0, 0))
+    End Function
+    Public Shared Function dvz() As String
+        Return If(cyr(599), cys(599, 0, 0))
+    End Function
+    Public Shared Function dwa() As String
+        Return If(cyr(600), cys(600, 0, 0))
+    End Function
+    Public Shared Function dwb() As String
+        Return If(cyr(601), cys(601, 0, 0))
+    End Function
+    Public Shared Function dwc() As String
+        Return If(cyr(602), cys(602, 0, 0))
+    End Function
+    Public Shared Function dwd() As String
+        Return If(cyr(603), cys(603, 0, 0))
+    End Function
+    Public Shared Function dwe() As String
+        Return If(cyr(604), cys(604, 0, 0))
+    End Function
+    Public Shared Function dwf() As String
+        Return If(cyr(605), cys(605, 0, 0))
+    End Function
+    Public Shared Function dwg() As String
+        Return If(cyr(606), cys(606, 0, 0))
+    End Function
+    Public Shared Function dwh() As String
+        Return If(cyr(607), cys(607, 0, 0))
+    End Function
+    Public Shared Function dwi() As String
+        Return If(cyr(608), cys(608, 0, 0))
+    End Function
+    Public Shared Function dwj() As String
+        Return If(cyr(609), cys(609, 0, 0))
+    End Function
+    Public Shared Function dwk() As String
+        Return If(cyr(610), cys(610, 0, 0))
+    End Function
+    Public Shared Function dwl() As String
+        Return If(cyr(611), cys(611, 0, 0))
+    End Function
+    Public Shared Function dwm() As String
+        Return If(cyr(612), cys(612, 0, 0))
+    End Function
+    Public Shared Function dwn() As String
+        Return If(cyr(613), cys(613, 0, 0))
+    End Function
+    Public Shared Function dwo() As String
+        Return If(cyr(614), cys(614, 0, 0))
+    End Function
+    Public Shared Function dwp() As String
+        Return If(cyr(615), cys(615, 0, 0))
+    End Function
+    Public Shared Function dwq() As String
+        Return If(cyr(616), cys(616, 0, 0))
+    End Function
+    Public Shared Function dwr() As String
+        Return If(cyr(617), cys(617, 0, 0))
+    End Function
+    Public Shared Function dws() As String
+        Return If(cyr(618), cys(618, 0, 0))
+    End Function
+    Public Shared Function dwt() As String
+        Return If(cyr(619), cys(619, 0, 0))
+    End Function
+    Public Shared Function dwu() As String
+        Return If(cyr(620), cys(620, 0, 0))
+    End Function
+    Public Shared Function dwv() As String
+        Return If(cyr(621), cys(621, 0, 0))
+    End Function
+    Public Shared Function dww() As String
+        Return If(cyr(622), cys(622, 0, 0))
+    End Function
+    Public Shared Function dwx() As String
+        Return If(cyr(623), cys(623, 0, 0))
+    End Function
+    Public Shared Function dwy() As String
+        Return If(cyr(624), cys(624, 0, 0))
+    End Function
+    Public Shared Function dwz() As String
+        Return If(cyr(625), cys(625, 0, 0))
+    End Function
+    Public Shared Function dxa() As String
+        Return If(cyr(626), cys(626, 0, 0))
+    End Function
+    Public Shared Function dxb() As String
+        Return If(cyr(627), cys(627, 0, 0))
+    End Function
+    Public Shared Function dxc() As String
+        Return If(cyr(628), cys(628, 0, 0))
+    End Function
+    Public Shared Function dxd() As String
+        Return If(cyr(629), cys(629, 0, 0))
+    End Function
+    Public Shared Function dxe() As String
+        Return If(cyr(630), cys(630, 0, 0))
+    End Function
+    Public Shared Function dxf() As String
+        Return If(cyr(631), cys(631, 0, 0))
+    End Function
+    Public Shared Function dxg() As String
+        Return If(cyr(632), cys(632, 0, 0))
+    End Function
+    Public Shared Function dxh() As String
+        Return If(cyr(633), cys(633, 0, 0))
+    End Function
+    Public Shared Function dxi() As String
+        Return If(cyr(634), cys(634, 0, 0))
+    End Function
+    Public Shared Function dxj() As String
+        Return If(cyr(635), cys(635, 0, 0))
+    End Function
+    Public Shared Function dxk() As String
+        Return If(cyr(636), cys(636, 0, 0))
+    End Function
+    Public Shared Function dxl() As String
+        Return If(cyr(637), cys(637, 0, 0))
+    End Function
+    Public Shared Function dxm() As String
+        Return If(cyr(638), cys(638, 0, 0))
+    End Function
+    Public Shared Function dxn() As String
+        Return If(cyr(639), cys(639, 0, 0))
+    End Function
+    Public Shared Function dxo() As String
+        Return If(cyr(640), cys(640, 0, 0))
+    End Function
+    Public Shared Function dxp() As String
+        Return If(cyr(641), cys(641, 0, 0))
+    End Function
+    Public Shared Function dxs() As String
+        Return If(cyr(644), cys(644, 0, 0))
+    End Function
+    Public Shared Function dxt() As String
+        Return If(cyr(645), cys(645, 0, 0))
+    End Function
+    Public Shared Function dzu() As String
+        Return If(cyr(698), cys(698, 0, 0))
+    End Function
+    Public Shared Function dzv() As String
+        Return If(cyr(699), cys(699, 0, 0))
+    End Function
+    Public Shared Function dzx() As String
+        Return If(cyr(701), cys(701, 0, 0))
+    End Function
+    Public Shared Function eah() As String
+        Return If(cyr(711), cys(711, 0, 0))
+    End Function
+    Public Shared Function eai() As String
+        Return If(cyr(712), cys(712, 0, 0))
+    End Function
+    Public Shared Function eaj() As String
+        Return If(cyr(713), cys(713, 0, 0))
+    End Function
+    Public Shared Function ean() As String
+        Return If(cyr(717), cys(717, 0, 0))
+    End Function
+    Public Shared Function eao() As String
+        Return If(cyr(718), cys(718, 0, 0))
+    End Function
+    Public Shared Function eap() As String
+        Return If(cyr(719), cys(719, 0, 0))
+    End Function
+    Public Shared Function eaq() As String
+        Return If(cyr(720), cys(720, 0, 0))
+    End Function
+    Public Shared Function ear() As String
+        Return If(cyr(721), cys(721, 0, 0))
+    End Function
+    Public Shared Function eas() As String
+        Return If(cyr(722), cys(722, 0, 0))
+    End Function
+    Public Shared Function eat() As String
+        Return If(cyr(723), cys(723, 0, 0))
+    End Function
+    Public Shared Function eau() As String
+        Return If(cyr(724), cys(724, 0, 0))
+    End Function
+    Public Shared Function eav() As String
+        Return If(cyr(725), cys(725, 0, 0))
+    End Function
+    Public Shared Function eaw() As String
+        Return If(cyr(726), cys(726, 0, 0))
+    End Function
+    Public Shared Function eax() As String
+        Return If(cyr(727), cys(727, 0, 0))
+    End Function
+    Public Shared Function eay() As String
+        Return If(cyr(728), cys(728, 0, 0))
+    End Function
+    Public Shared Function eaz() As String
+        Return If(cyr(729), cys(729, 0, 0))
+    End Function
+    Public Shared Function eba() As String
+        Return If(cyr(730), cys(730, 0, 0))
+    End Function
+    Public Shared Function ebb() As String
+        Return If(cyr(731), cys(731, 0, 0))
+    End Function
+    Public Shared Function ebc() As String
+        Return If(cyr(732), cys(732, 0, 0))
+    End Function
+    Public Shared Function ebd() As String
+        Return If(cyr(733), cys(733, 0, 0))
+    End Function
+    Public Shared Function ebr() As String
+        Return If(cyr(747), cys(747, 0, 0))
+    End Function
+    Public Shared Function ebu() As String
+        Return If(cyr(750), cys(750, 0, 0))
+    End Function
+    Public Shared Function ebv() As String
+        Return If(cyr(751), cys(751, 0, 0))
+    End Function
+    Public Shared Function ecn() As String
+        Return If(cyr(769), cys(769, 0, 0))
+    End Function
+    Public Shared Function ecq() As String
+        Return If(cyr(772), cys(772, 0, 0))
+    End Function
+    Public Shared Function edu() As String
+        Return If(cyr(802), cys(802, 0, 0))
+    End Function
+    Public Shared Function eem() As String
+        Return If(cyr(820), cys(820, 0, 0))
+    End Function
+    Public Shared Function een() As String
+        Return If(cyr(821), cys(821, 0, 0))
+    End Function
+    Public Shared Function eeo() As String
+        Return If(cyr(822), cys(822, 0, 0))
+    End Function
+    Public Shared Function eeq() As String
+        Return If(cyr(824), cys(824, 0, 0))
+    End Function
+    Public Shared Function eer() As String
+        Return If(cyr(825), cys(825, 0, 0))
+    End Function
+    Public Shared Function ezs() As String
+        Return If(cyr(1372), cys(1372, 0, 0))
+    End Function
+    Public Shared Function faj() As String
+        Return If(cyr(1389), cys(1389, 0, 0))
+    End Function
+    Public Shared Function fal() As String
+        Return If(cyr(1391), cys(1391, 0, 0))
+    End Function
+    Public Shared Function fam() As String
+        Return If(cyr(1392), cys(1392, 0, 0))
+    End Function
+    Public Shared Function fan() As String
+        Return If(cyr(1393), cys(1393, 0, 0))
+    End Function
+    Public Shared Function fbe() As String
+        Return If(cyr(1410), cys(1410, 0, 0))
+    End Function
+    Public Shared Function fbf() As String
+        Return If(cyr(1411), cys(1411, 0, 0))
+    End Function
+    Public Shared Function fbh() As String
+        Return If(cyr(1413), cys(1413, 0, 0))
+    End Function
+    Public Shared Function fbi() As String
+        Return If(cyr(1414), cys(1414, 0, 0))
+    End Function
+    Public Shared Function fbj() As String
+        Return If(cyr(1415), cys(1415, 0, 0))
+    End Function
+    Public Shared Function fbk() As String
+        Return If(cyr(1416), cys(1416, 0, 0))
+    End Function
+    Public Shared Function fbl() As String
+        Return If(cyr(1417), cys(1417, 0, 0))
+    End Function
+    Public Shared Function fbm() As String
+        Return If(cyr(1418), cys(1418, 0, 0))
+    End Function
+    Public Shared Function fbx() As String
+        Return If(cyr(1429), cys(1429, 0, 0))
+    End Function
+    Public Shared Function ffb() As String
+        Return If(cyr(1511), cys(1511, 0, 0))
+    End Function
+    Public Shared Function ffe() As String
+        Return If(cyr(1514), cys(1514, 0, 0))
+    End Function
+    Public Shared Function ffv() As String
+        Return If(cyr(1531), cys(1531, 0, 0))
+    End Function
+    Public Shared Function ffx() As String
+        Return If(cyr(1533), cys(1533, 0, 0))
+    End Function
+    Public Shared Function ffz() As String
+        Return If(cyr(1535), cys(1535, 0, 0))
+    End Function
+    Public Shared Function fgb() As String
+        Return If(cyr(1537), cys(1537, 0, 0))
+    End Function
+    Public Shared Function fgd() As String
+        Return If(cyr(1539), cys(1539, 0, 0))
+    End Function
+    Public Shared Function fgg() As String
+        Return If(cyr(1542), cys(1542, 0, 0))
+    End Function
+    Public Shared Function fgh() As String
+        Return If(cyr(1543), cys(1543, 0, 0))
+    End Function
+    Public Shared Function fgj() As String
+        Return If(cyr(1545), cys(1545, 0, 0))
+    End Function
+    Public Shared Function fgk() As String
+        Return If(cyr(1546), cys(1546, 0, 0))
+    End Function
+    Public Shared Function fgl() As String
+        Return If(cyr(1547), cys(1547, 0, 0))
+    End Function
+    Public Shared Function fgm() As String
+        Return If(cyr(1548), cys(1548, 0, 0))
+    End Function
+    Public Shared Function fgn() As String
+        Return If(cyr(1549), cys(1549, 0, 0))
+    End Function
+    Public Shared Function fgo() As String
+        Return If(cyr(1550), cys(1550, 0, 0))
+    End Function
+    Public Shared Function fgp() As String
+        Return If(cyr(1551), cys(1551, 0, 0))
+    End Function
+    Public Shared Function fgq() As String
+        Return If(cyr(1552), cys(1552, 0, 0))
+    End Function
+    Public Shared Function fgr() As String
+        Return If(cyr(1553), cys(1553, 0, 0))
+    End Function
+    Public Shared Function fhc() As String
+        Return If(cyr(1564), cys(1564, 0, 0))
+    End Function
+    Public Shared Function fhp() As String
+        Return If(cyr(1577), cys(1577, 0, 0))
+    End Function
+    Public Shared Function fhq() As String
+        Return If(cyr(1578), cys(1578, 0, 0))
+    End Function
+    Public Shared Function fhr() As String
+        Return If(cyr(1579), cys(1579, 0, 0))
+    End Function
+    Public Shared Function fhs() As String
+        Return If(cyr(1580), cys(1580, 0, 0))
+    End Function
+    Public Shared Function fhv() As String
+        Return If(cyr(1583), cys(1583, 0, 0))
+    End Function
+    Public Shared Function fhx() As String
+        Return If(cyr(1585), cys(1585, 0, 0))
+    End Function
+    Public Shared Function fhy() As String
+        Return If(cyr(1586), cys(1586, 0, 0))
+    End Function
+    Public Shared Function fhz() As String
+        Return If(cyr(1587), cys(1587, 0, 0))
+    End Function
+    Public Shared Function fib() As String
+        Return If(cyr(1589), cys(1589, 0, 0))
+    End Function
+    Public Shared Function fic() As String
+        Return If(cyr(1590), cys(1590, 0, 0))
+    End Function
+    Public Shared Function fid() As String
+        Return If(cyr(1591), cys(1591, 0, 0))
+    End Function
+    Public Shared Function fie() As String
+        Return If(cyr(1592), cys(1592, 0, 0))
+    End Function
+    Public Shared Function fif() As String
+        Return If(cyr(1593), cys(1593, 0, 0))
+    End Function
+    Public Shared Function fig() As String
+        Return If(cyr(1594), cys(1594, 0, 0))
+    End Function
+    Public Shared Function fih() As String
+        Return If(cyr(1595), cys(1595, 0, 0))
+    End Function
+    Public Shared Function fim() As String
+        Return If(cyr(1600), cys(1600, 0, 0))
+    End Function
+    Public Shared Function fin() As String
+        Return If(cyr(1601), cys(1601, 0, 0))
+    End Function
+    Public Shared Function fku() As String
+        Return If(cyr(1660), cys(1660, 0, 0))
+    End Function
+    Public Shared Function gce() As String
+        Return If(cyr(2112), cys(2112, 0, 0))
+    End Function
+    Public Shared Function gcf() As String
+        Return If(cyr(2113), cys(2113, 0, 0))
+    End Function
+    Public Shared Function gch() As String
+        Return If(cyr(2115), cys(2115, 0, 0))
+    End Function
+    Public Shared Function gci() As String
+        Return If(cyr(2116), cys(2116, 0, 0))
+    End Function
+    Public Shared Function gcj() As String
+        Return If(cyr(2117), cys(2117, 0, 0))
+    End Function
+    Public Shared Function gck() As String
+        Return If(cyr(2118), cys(2118, 0, 0))
+    End Function
+    Public Shared Function gcl() As String
+        Return If(cyr(2119), cys(2119, 0, 0))
+    End Function
+    Public Shared Function gcm() As String
+        Return If(cyr(2120), cys(2120, 0, 0))
+    End Function
+    Public Shared Function gcn() As String
+        Return If(cyr(2121), cys(2121, 0, 0))
+    End Function
+    Public Shared Function gco() As String
+        Return If(cyr(2122), cys(2122, 0, 0))
+    End Function
+    Public Shared Function gcp() As String
+        Return If(cyr(2123), cys(2123, 0, 0))
+    End Function
+    Public Shared Function gcq() As String
+        Return If(cyr(2124), cys(2124, 0, 0))
+    End Function
+    Public Shared Function gcr() As String
+        Return If(cyr(2125), cys(2125, 0, 0))
+    End Function
+    Public Shared Function gcs() As String
+        Return If(cyr(2126), cys(2126, 0, 0))
+    End Function
+    Public Shared Function gct() As String
+        Return If(cyr(2127), cys(2127, 0, 0))
+    End Function
+    Public Shared Function gcu() As String
+        Return If(cyr(2128), cys(2128, 0, 0))
+    End Function
+    Public Shared Function gcv() As String
+        Return If(cyr(2129), cys(2129, 0, 0))
+    End Function
+    Public Shared Function gcw() As String
+        Return If(cyr(2130), cys(2130, 0, 0))
+    End Function
+    Public Shared Function gcx() As String
+        Return If(cyr(2131), cys(2131, 0, 0))
+    End Function
+    Public Shared Function gcy() As String
+        Return If(cyr(2132), cys(2132, 0, 0))
+    End Function
+    Public Shared Function gcz() As String
+        Return If(cyr(2133), cys(2133, 0, 0))
+    End Function
+    Public Shared Function gda() As String
+        Return If(cyr(2134), cys(2134, 0, 0))
+    End Function
+    Public Shared Function gdb() As String
+        Return If(cyr(2135), cys(2135, 0, 0))
+    End Function
+    Public Shared Function gdc() As String
+        Return If(cyr(2136), cys(2136, 0, 0))
+    End Function
+    Public Shared Function gdd() As String
+        Return If(cyr(2137), cys(2137, 0, 0))
+    End Function
+    Public Shared Function gde() As String
+        Return If(cyr(2138), cys(2138, 0, 0))
+    End Function
+    Public Shared Function gdf() As String
+        Return If(cyr(2139), cys(2139, 0, 0))
+    End Function
+    Public Shared Function gdg() As String
+        Return If(cyr(2140), cys(2140, 0, 0))
+    End Function
+    Public Shared Function gdh() As String
+        Return If(cyr(2141), cys(2141, 0, 0))
+    End Function
+    Public Shared Function gdi() As String
+        Return If(cyr(2142), cys(2142, 0, 0))
+    End Function
+    Public Shared Function gdj() As String
+        Return If(cyr(2143), cys(2143, 0, 0))
+    End Function
+    Public Shared Function gdk() As String
+        Return If(cyr(2144), cys(2144, 0, 0))
+    End Function
+    Public Shared Function gdl() As String
+        Return If(cyr(2145), cys(2145, 0, 0))
+    End Function
+    Public Shared Function gdm() As String
+        Return If(cyr(2146), cys(2146, 0, 0))
+    End Function
+    Public Shared Function gdn() As String
+        Return If(cyr(2147), cys(2147, 0, 0))
+    End Function
+    Public Shared Function gdo() As String
+        Return If(cyr(2148), cys(2148, 0, 0))
+    End Function
+    Public Shared Function gdp() As String
+        Return If(cyr(2149), cys(2149, 0, 0))
+    End Function
+    Public Shared Function gdq() As String
+        Return If(cyr(2150), cys(2150, 0, 0))
+    End Function
+    Public Shared Function gdr() As String
+        Return If(cyr(2151), cys(2151, 0, 0))
+    End Function
+    Public Shared Function gds() As String
+        Return If(cyr(2152), cys(2152, 0, 0))
+    End Function
+    Public Shared Function gdt() As String
+        Return If(cyr(2153), cys(2153, 0, 0))
+    End Function
+    Public Shared Function gdu() As String
+        Return If(cyr(2154), cys(2154, 0, 0))
+    End Function
+    Public Shared Function gdv() As String
+        Return If(cyr(2155), cys(2155, 0, 0))
+    End Function
+    Public Shared Function gdw() As String
+        Return If(cyr(2156), cys(2156, 0, 0))
+    End Function
+    Public Shared Function gdx() As String
+        Return If(cyr(2157), cys(2157, 0, 0))
+    End Function
+    Public Shared Function gdy() As String
+        Return If(cyr(2158), cys(2158, 0, 0))
+    End Function
+    Public Shared Function gdz() As String
+        Return If(cyr(2159), cys(2159, 0, 0))
+    End Function
+    Public Shared Function gea() As String
+        Return If(cyr(2160), cys(2160, 0, 0))
+    End Function
+    Public Shared Function geb() As String
+        Return If(cyr(2161), cys(2161, 0, 0))
+    End Function
+    Public Shared Function gec() As String
+        Return If(cyr(2162), cys(2162, 0, 0))
+    End Function
+    Public Shared Function ged() As String
+        Return If(cyr(2163), cys(2163, 0, 0))
+    End Function
+    Public Shared Function gee() As String
+        Return If(cyr(2164), cys(2164, 0, 0))
+    End Function
+    Public Shared Function gef() As String
+        Return If(cyr(2165), cys(2165, 0, 0))
+    End Function
+    Public Shared Function geg() As String
+        Return If(cyr(2166), cys(2166, 0, 0))
+    End Function
+    Public Shared Function geh() As String
+        Return If(cyr(2167), cys(2167, 0, 0))
+    End Function
+    Public Shared Function gei() As String
+        Return If(cyr(2168), cys(2168, 0, 0))
+    End Function
+    Public Shared Function gej() As String
+        Return If(cyr(2169), cys(2169, 0, 0))
+    End Function
+    Public Shared Function gek() As String
+        Return If(cyr(2170), cys(2170, 0, 0))
+    End Function
+    Public Shared Function gel() As String
+        Return If(cyr(2171), cys(2171, 0, 0))
+    End Function
+    Public Shared Function gem() As String
+        Return If(cyr(2172), cys(2172, 0, 0))
+    End Function
+    Public Shared Function gen() As String
+        Return If(cyr(2173), cys(2173, 0, 0))
+    End Function
+    Public Shared Function geo() As String
+        Return If(cyr(2174), cys(2174, 0, 0))
+    End Function
+    Public Shared Function gep() As String
+        Return If(cyr(2175), cys(2175, 0, 0))
+    End Function
+    Public Shared Function geq() As String
+        Return If(cyr(2176), cys(2176, 0, 0))
+    End Function
+    Public Shared Function ger() As String
+        Return If(cyr(2177), cys(2177, 0, 0))
+    End Function
+    Public Shared Function ges() As String
+        Return If(cyr(2178), cys(2178, 0, 0))
+    End Function
+    Public Shared Function geu() As String
+        Return If(cyr(2180), cys(2180, 0, 0))
+    End Function
+    Public Shared Function gev() As String
+        Return If(cyr(2181), cys(2181, 0, 0))
+    End Function
+    Public Shared Function gew() As String
+        Return If(cyr(2182), cys(2182, 0, 0))
+    End Function
+    Public Shared Function gex() As String
+        Return If(cyr(2183), cys(2183, 0, 0))
+    End Function
+    Public Shared Function gey() As String
+        Return If(cyr(2184), cys(2184, 0, 0))
+    End Function
+    Public Shared Function gez() As String
+        Return If(cyr(2185), cys(2185, 0, 0))
+    End Function
+    Public Shared Function gfa() As String
+        Return If(cyr(2186), cys(2186, 0, 0))
+    End Function
+    Public Shared Function gfb() As String
+        Return If(cyr(2187), cys(2187, 0, 0))
+    End Function
+    Public Shared Function gfc() As String
+        Return If(cyr(2188), cys(2188, 0, 0))
+    End Function
+    Public Shared Function gfd() As String
+        Return If(cyr(2189), cys(2189, 0, 0))
+    End Function
+    Public Shared Function gfe() As String
+        Return If(cyr(2190), cys(2190, 0, 0))
+    End Function
+    Public Shared Function gll() As String
+        Return If(cyr(2353), cys(2353, 0, 0))
+    End Function
+    Public Shared Function gzh() As String
+        Return If(cyr(2713), cys(2713, 0, 0))
+    End Function
+    Public Shared Function gzi() As String
+        Return If(cyr(2714), cys(2714, 0, 0))
+    End Function
+    Public Shared Function gzj() As String
+        Return If(cyr(2715), cys(2715, 0, 0))
+    End Function
+    Public Shared Function gzk() As String
+        Return If(cyr(2716), cys(2716, 0, 0))
+    End Function
+    Public Shared Function gzl() As String
+        Return If(cyr(2717), cys(2717, 0, 0))
+    End Function
+    Public Shared Function gzm() As String
+        Return If(cyr(2718), cys(2718, 0, 0))
+    End Function
+    Public Shared Function gzn() As String
+        Return If(cyr(2719), cys(2719, 0, 0))
+    End Function
+    Public Shared Function gzo() As String
+        Return If(cyr(2720), cys(2720, 0, 0))
+    End Function
+    Public Shared Function gzp() As String
+        Return If(cyr(2721), cys(2721, 0, 0))
+    End Function
+    Public Shared Function gzq() As String
+        Return If(cyr(2722), cys(2722, 0, 0))
+    End Function
+    Public Shared Function gzr() As String
+        Return If(cyr(2723), cys(2723, 0, 0))
+    End Function
+    Public Shared Function gzs() As String
+        Return If(cyr(2724), cys(2724, 0, 0))
+    End Function
+    Public Shared Function hac() As String
+        Return If(cyr(2734), cys(2734, 0, 0))
+    End Function
+    Public Shared Function had() As String
+        Return If(cyr(2735), cys(2735, 0, 0))
+    End Function
+    Public Shared Function hae() As String
+        Return If(cyr(2736), cys(2736, 0, 0))
+    End Function
+    Public Shared Function haf() As String
+        Return If(cyr(2737), cys(2737, 0, 0))
+    End Function
+    Public Shared Function hag() As String
+        Return If(cyr(2738), cys(2738, 0, 0))
+    End Function
+    Public Shared Function hah() As String
+        Return If(cyr(2739), cys(2739, 0, 0))
+    End Function
+    Public Shared Function hai() As String
+        Return If(cyr(2740), cys(2740, 0, 0))
+    End Function
+    Public Shared Function haj() As String
+        Return If(cyr(2741), cys(2741, 0, 0))
+    End Function
+    Public Shared Function hak() As String
+        Return If(cyr(2742), cys(2742, 0, 0))
+    End Function
+    Public Shared Function hal() As String
+        Return If(cyr(2743), cys(2743, 0, 0))
+    End Function
+    Public Shared Function ham() As String
+        Return If(cyr(2744), cys(2744, 0, 0))
+    End Function
+    Public Shared Function han() As String
+        Return If(cyr(2745), cys(2745, 0, 0))
+    End Function
+    Public Shared Function hao() As String
+        Return If(cyr(2746), cys(2746, 0, 0))
+    End Function
+    Public Shared Function hap() As String
+        Return If(cyr(2747), cys(2747, 0, 0))
+    End Function
+    Public Shared Function haq() As String
+        Return If(cyr(2748), cys(2748, 0, 0))
+    End Function
+    Public Shared Function har() As String
+        Return If(cyr(2749), cys(2749, 0, 0))
+    End Function
+    Public Shared Function has() As String
+        Return If(cyr(2750), cys(2750, 0, 0))
+    End Function
+    Public Shared Function hat() As String
+        Return If(cyr(2751), cys(2751, 0, 0))
+    End Function
+    Public Shared Function hau() As String
+        Return If(cyr(2752), cys(2752, 0, 0))
+    End Function
+    Public Shared Function hav() As String
+        Return If(cyr(2753), cys(2753, 0, 0))
+    End Function
+    Public Shared Function haw() As String
+        Return If(cyr(2754), cys(2754, 0, 0))
+    End Function
+    Public Shared Function hax() As String
+        Return If(cyr(2755), cys(2755, 0, 0))
+    End Function
+    Public Shared Function hay() As String
+        Return If(cyr(2756), cys(2756, 0, 0))
+    End Function
+    Public Shared Function haz() As String
+        Return If(cyr(2757), cys(2757, 0, 0))
+    End Function
+    Public Shared Function hba() As String
+        Return If(cyr(2758), cys(2758, 0, 0))
+    End Function
+    Public Shared Function hbb() As String
+        Return If(cyr(2759), cys(2759, 0, 0))
+    End Function
+    Public Shared Function hbc() As String
+        Return If(cyr(2760), cys(2760, 0, 0))
+    End Function
+    Public Shared Function hbd() As String
+        Return If(cyr(2761), cys(2761, 0, 0))
+    End Function
+    Public Shared Function hbe() As String
+        Return If(cyr(2762), cys(2762, 0, 0))
+    End Function
+    Public Shared Function hbf() As String
+        Return If(cyr(2763), cys(2763, 0, 0))
+    End Function
+    Public Shared Function hbg() As String
+        Return If(cyr(2764), cys(2764, 0, 0))
+    End Function
+    Public Shared Function hbh() As String
+        Return If(cyr(2765), cys(2765, 0, 0))
+    End Function
+    Public Shared Function hbi() As String
+        Return If(cyr(2766), cys(2766, 0, 0))
+    End Function
+    Public Shared Function hbj() As String
+        Return If(cyr(2767), cys(2767, 0, 0))
+    End Function
+    Public Shared Function hbk() As String
+        Return If(cyr(2768), cys(2768, 0, 0))
+    End Function
+    Public Shared Function hbl() As String
+        Return If(cyr(2769), cys(2769, 0, 0))
+    End Function
+    Public Shared Function hbm() As String
+        Return If(cyr(2770), cys(2770, 0, 0))
+    End Function
+    Public Shared Function hea() As String
+        Return If(cyr(2836), cys(2836, 0, 0))
+    End Function
+    Public Shared Function hec() As String
+        Return If(cyr(2838), cys(2838, 0, 0))
+    End Function
+    Public Shared Function hef() As String
+        Return If(cyr(2841), cys(2841, 0, 0))
+    End Function
+    Public Shared Function heg() As String
+        Return If(cyr(2842), cys(2842, 0, 0))
+    End Function
+
+    Public Shared Function hic() As String
+        Return If(cyr(2942), cys(2942, 0, 0))
+    End Function
+    Public Shared Function hid() As String
+        Return If(cyr(2943), cys(2943, 0, 0))
+    End Function
+    Public Shared Function hie() As String
+        Return If(cyr(2944), cys(2944, 0, 0))
+    End Function
+    Public Shared Function hif() As String
+        Return If(cyr(2945), cys(2945, 0, 0))
+    End Function
+    Public Shared Function hig() As String
+        Return If(cyr(2946), cys(2946, 0, 0))
+    End Function
+    Public Shared Function hih() As String
+        Return If(cyr(2947), cys(2947, 0, 0))
+    End Function
+    Public Shared Function hii() As String
+        Return If(cyr(2948), cys(2948, 0, 0))
+    End Function
+    Public Shared Function hij() As String
+        Return If(cyr(2949), cys(2949, 0, 0))
+    End Function
+    Public Shared Function hik() As String
+        Return If(cyr(2950), cys(2950, 0, 0))
+    End Function
+    Public Shared Function hil() As String
+        Return If(cyr(2951), cys(2951, 0, 0))
+    End Function
+    Public Shared Function him() As String
+        Return If(cyr(2952), cys(2952, 0, 0))
+    End Function
+    Public Shared Function hin() As String
+        Return If(cyr(2953), cys(2953, 0, 0))
+    End Function
+    ''' <summary>
+    ''' Allocates one slot for every index an accessor uses (the highest is 2953).
+    ''' </summary>
+    Shared Sub New()
+        ReDim cyr(2953)
+    End Sub
+
+    ''' <summary>
+    ''' The hidden texts are not in this program: decodes nothing and returns a placeholder made from
+    ''' the index alone (one private-use character), the same on every call, and keeps it in cyr.
+    ''' </summary>
+    Private Shared Function cys(index As Integer, start As Integer, length As Integer) As String
+        cyr(index) = ChrW(&HE000 + index)
+        Return cyr(index)
     End Function
 
 End Class

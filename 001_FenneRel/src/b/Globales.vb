@@ -31,9 +31,9 @@ Namespace Global.b
         ''' this fixed length of four.
         ''' </summary>
         Public rutas() As ioFileExport = {New ioFileExport(0), New ioFileExport(1), New ioFileExport(2), New ioFileExport(3)}
-        Public fontGeneral As Font = My.Forms.ej.Font
-        Public fontCambio As Font = My.Forms.ej.Font
-        Public fontVictorias As Font = My.Forms.ej.Font
+        Public fontGeneral As Font = My.Forms.frmMain.Font
+        Public fontCambio As Font = My.Forms.frmMain.Font
+        Public fontVictorias As Font = My.Forms.frmMain.Font
         Public ColorDefecto As New ColorConfig()
         ''' <summary>
         ''' The order of this array is the order its entries are offered in. Appending keeps the
@@ -44,6 +44,10 @@ Namespace Global.b
         Public cuadrillas As New Crews()
         Public jornada As New JornadaConfig()
         Public Toast As New garreniaToast()
+        ''' <summary>
+        ''' Folder of the translation files under idiomas (myEstilo.CargarTraducciones).
+        ''' </summary>
+        Public Propertie_ChildNodeCulture_ As String = "es"
 
         ''' <summary>
         ''' Reads the settings file line by line, in the exact order grabarConfiguracion writes it.
@@ -718,20 +722,20 @@ Namespace Global.b
             Try
                 ' Switch and text controls return early, so their child controls are never
                 ' visited.
-                If TypeOf componentes Is ilerSwitch Then
-                    Dim componentesIlerSwitch As ilerSwitch = CType(componentes, ilerSwitch)
+                If TypeOf componentes Is garreniaSwitch Then
+                    Dim componentesIlerSwitch As garreniaSwitch = CType(componentes, garreniaSwitch)
                     componentesIlerSwitch.ForeColor = ColorDefecto.ColorTexto
                     Exit Sub
                 End If
-                If TypeOf componentes Is ilerText Then
-                    Dim componentesIlerText As ilerText = CType(componentes, ilerText)
+                If TypeOf componentes Is garreniaTextBox Then
+                    Dim componentesIlerText As garreniaTextBox = CType(componentes, garreniaTextBox)
                     componentesIlerText.ForeColor = ColorDefecto.ColorTexto
                     componentesIlerText.ColorFocus = ColorDefecto.ColorSeleccionado
                     componentesIlerText.ColorDescription = ColorDefecto.ColorTexto
                     Exit Sub
                 End If
-                If TypeOf componentes Is ilerBoton Then
-                    Dim componentesIlerBoton As ilerBoton = CType(componentes, ilerBoton)
+                If TypeOf componentes Is garreniaBoton Then
+                    Dim componentesIlerBoton As garreniaBoton = CType(componentes, garreniaBoton)
                     ' Only buttons still on the default ControlText colour are recoloured. A
                     ' button given its own colour keeps it.
                     If componentesIlerBoton.ColorGeneral = SystemColors.ControlText Then componentesIlerBoton.ColorGeneral = ColorDefecto.ColorTexto
@@ -767,8 +771,8 @@ Namespace Global.b
                     componentesPanel.BackColor = ColorDefecto.ColorSecundario
                     For Each Ctrls As Object In componentesPanel.Controls : modificacionFormulario(Ctrls) : Next
                 End If
-                If TypeOf componentes Is ilerPanel Then
-                    Dim componentesIlerPanel As ilerPanel = CType(componentes, ilerPanel)
+                If TypeOf componentes Is garreniaPanel Then
+                    Dim componentesIlerPanel As garreniaPanel = CType(componentes, garreniaPanel)
                     componentesIlerPanel.BackColor = ColorDefecto.ColorSecundario
                     For Each Ctrls As Object In componentesIlerPanel.Controls : modificacionFormulario(Ctrls) : Next
                 End If
@@ -800,17 +804,32 @@ Namespace Global.b
                     Dim cn As PropertyGrid = CType(componentes, PropertyGrid)
                     With cn
                         .PropertySort = Windows.Forms.PropertySort.CategorizedAlphabetical
-                        .BackColor = ColorDefecto.ColorSecundario : .ViewBackColor = ColorDefecto.ColorSecundario : .ViewBorderColor = ColorDefecto.ColorSecundario : .ViewForeColor = ColorDefecto.ColorTexto
-                        .HelpBackColor = ColorDefecto.ColorSecundario : .HelpBorderColor = ColorDefecto.ColorSecundario : .HelpForeColor = ColorDefecto.ColorTexto
-                        .CategoryForeColor = ColorDefecto.ColorSecundario : .CategorySplitterColor = ColorDefecto.ColorSecundario : .LineColor = ColorDefecto.ColorSeleccionado
-                        .SelectedItemWithFocusBackColor = ColorDefecto.ColorSeleccionado : .SelectedItemWithFocusForeColor = ColorDefecto.ColorTextoResaltado
-                        .CommandsActiveLinkColor = Color.Green : .CommandsBackColor = Color.Blue : .CommandsBorderColor = Color.Purple : .CommandsForeColor = Color.Yellow
-                        .CommandsBorderColor = Color.Aquamarine
+                        .BackColor = ColorDefecto.ColorSecundario : .ViewBackColor = ColorDefecto.ColorSecundario : .ViewForeColor = ColorDefecto.ColorTexto
+                        .HelpBackColor = ColorDefecto.ColorSecundario : .HelpForeColor = ColorDefecto.ColorTexto
+                        .CategoryForeColor = ColorDefecto.ColorSecundario : .LineColor = ColorDefecto.ColorSeleccionado
+                        .CommandsActiveLinkColor = Color.Green : .CommandsBackColor = Color.Blue : .CommandsForeColor = Color.Yellow
                     End With
+                    Try
+                        pintaBordesPropertyGrid(cn)
+                    Catch ex As MissingMethodException
+                    End Try
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
+        End Sub
+
+        ''' <summary>
+        ''' The PropertyGrid colours that Mono's PropertyGrid lacks: a method that sets one fails as
+        ''' a whole when it is compiled there, so they stand apart from modificacionFormulario.
+        ''' </summary>
+        Private Sub pintaBordesPropertyGrid(cn As PropertyGrid)
+            With cn
+                .ViewBorderColor = ColorDefecto.ColorSecundario : .HelpBorderColor = ColorDefecto.ColorSecundario : .CategorySplitterColor = ColorDefecto.ColorSecundario
+                .SelectedItemWithFocusBackColor = ColorDefecto.ColorSeleccionado : .SelectedItemWithFocusForeColor = ColorDefecto.ColorTextoResaltado
+                .CommandsBorderColor = Color.Purple
+                .CommandsBorderColor = Color.Aquamarine
+            End With
         End Sub
 
         Public Function boolToint(ByVal valor As Boolean) As Integer
@@ -862,7 +881,7 @@ Namespace Global.b
         Public Sub Toastconf()
             With Toast
                 .Tiempo = 2000
-                .BackColor = ao.apm.ColorSelecionado : .ForeColor = ao.apm.ColorTextoResaltado : .Font = ao.apm.getFontNormal(a.ay.dxs()) : .FontIcon = ao.apm.getFontIcon(a.ay.dxt())
+                .BackColor = modToast.estilo.ColorSelecionado : .ForeColor = modToast.estilo.ColorTextoResaltado : .Font = modToast.estilo.getFontNormal(a.ay.dxs()) : .FontIcon = modToast.estilo.getFontIcon(a.ay.dxt())
             End With
         End Sub
 
@@ -921,6 +940,7 @@ Namespace Global.b
             Public Table_RowComentario As Boolean = True
             Public maximoTriples As Integer = -1
             Public Table_RowSerie As Boolean = False
+            Public Propertie_KeyPadShowOnEnter_ As Boolean = False
 
             ''' <summary>
             ''' Uses the same flag-to-index mapping as MatchsColors.getListaExport. Keep the two in

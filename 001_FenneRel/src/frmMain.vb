@@ -1,0 +1,4 @@
+Public Class frmMain
+    Public basculas As Object
+
+End Class

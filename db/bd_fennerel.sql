@@ -1,0 +1,94 @@
+-- Schema of bd_fennerel, the database that FenneRel (001) writes and ListadosFenneRel (002) reads.
+-- Idempotent: db/mariadb.sh loads it at every start.
+CREATE DATABASE IF NOT EXISTS bd_fennerel;
+USE bd_fennerel;
+
+-- Picker tables of 002 (dbSystem.dll table index in the comment): column 0 is the code a filter
+-- takes, column 1 the description.
+CREATE TABLE IF NOT EXISTS tusuarios (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 0
+CREATE TABLE IF NOT EXISTS ttipopesada (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 1
+CREATE TABLE IF NOT EXISTS tproductos (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 2
+CREATE TABLE IF NOT EXISTS ttransportistas (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 4
+CREATE TABLE IF NOT EXISTS tconductores (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 5
+CREATE TABLE IF NOT EXISTS tmatriculas (codigo VARCHAR(20) NOT NULL PRIMARY KEY, matricula VARCHAR(20)); -- 6: the plate filter takes column 1
+CREATE TABLE IF NOT EXISTS torigenes (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 9
+CREATE TABLE IF NOT EXISTS tremolques (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 10
+CREATE TABLE IF NOT EXISTS tdestinos (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 12
+CREATE TABLE IF NOT EXISTS tclipro (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), type INT NOT NULL DEFAULT 0); -- 3: type 1 customer, 2 supplier, 0 both
+CREATE TABLE IF NOT EXISTS tempresas (id INT NOT NULL PRIMARY KEY, descripcion VARCHAR(100), contador INT NOT NULL DEFAULT 0); -- 7
+
+-- Table 16, the weighings: the column order is the index order both programs use.
+CREATE TABLE IF NOT EXISTS tsegundapesada (
+  id INT NOT NULL AUTO_INCREMENT, -- 0
+  matricula VARCHAR(20), -- 1
+  fecha1 DATETIME, -- 2
+  fecha2 DATETIME, -- 3
+  tiempo VARCHAR(20), -- 4
+  codprod VARCHAR(20), -- 5
+  producto VARCHAR(100), -- 6
+  codcli VARCHAR(20), -- 7
+  cliente VARCHAR(100), -- 8
+  nifcliente VARCHAR(20), -- 9
+  tipocli INT, -- 10
+  codtrans VARCHAR(20), -- 11
+  transportista VARCHAR(100), -- 12
+  codcond VARCHAR(20), -- 13
+  conductor VARCHAR(100), -- 14
+  nota1 TEXT, -- 15
+  nota2 TEXT, -- 16
+  codorigen VARCHAR(20), -- 17
+  desorigen VARCHAR(100), -- 18
+  matremolque VARCHAR(20), -- 19
+  desremolque VARCHAR(100), -- 20
+  txtlibre1 VARCHAR(100), -- 21
+  txtlibre2 VARCHAR(100), -- 22
+  tipoPesada VARCHAR(50), -- 23
+  bruto DOUBLE, -- 24
+  tara DOUBLE, -- 25
+  neto DOUBLE, -- 26
+  bascula1P VARCHAR(20), -- 27
+  bascula2P VARCHAR(20), -- 28
+  empresa VARCHAR(100), -- 29
+  usuario VARCHAR(50), -- 30
+  pesomanual1p VARCHAR(20), -- 31
+  pesomanual2p VARCHAR(20), -- 32
+  precio DOUBLE, -- 33
+  iva DOUBLE, -- 34
+  base DOUBLE, -- 35
+  impuestos DOUBLE, -- 36
+  importe DOUBLE, -- 37
+  ntiquet INT, -- 38
+  tarjeta VARCHAR(20), -- 39
+  coddestino VARCHAR(20), -- 40
+  descdestino VARCHAR(100), -- 41
+  memHom1P VARCHAR(20), -- 42
+  memHom2P VARCHAR(20), -- 43
+  campo44 TEXT, -- 44
+  campo45 TEXT, -- 45
+  campo46 TEXT, -- 46
+  campo47 TEXT, -- 47
+  campo48 TEXT, -- 48
+  campo49 TEXT, -- 49
+  campo50 TEXT, -- 50
+  campo51 TEXT, -- 51
+  campolibre1 TEXT, -- 52
+  campolibre2 TEXT, -- 53
+  campolibre3 TEXT, -- 54
+  campolibre4 TEXT, -- 55
+  campolibre5 TEXT, -- 56
+  campo57 TEXT, -- 57
+  campo58 TEXT, -- 58
+  campo59 TEXT, -- 59
+  campolibre6 TEXT, -- 60
+  campolibre7 TEXT, -- 61
+  campolibre8 TEXT, -- 62
+  campolibre9 TEXT, -- 63
+  campolibre10 TEXT, -- 64
+  campo65 TEXT, -- 65
+  campo66 TEXT, -- 66
+  campo67 TEXT, -- 67
+  campo68 TEXT, -- 68
+  campo69 TEXT, -- 69
+  campo70 TEXT, -- 70
+  PRIMARY KEY (id)
+);

@@ -1,0 +1,23 @@
+#!/usr/bin/env bash
+# Builds both parts and runs all their tests (xunit under Mono and Xvfb, MariaDB started first);
+# prints "N passed, N failed" and fails when a build or a test fails.
+set -u
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+bash db/mariadb.sh || exit 1
+runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+status=0 passed=0 failed=0
+for proj in 001_FenneRel/FenneRel.Tests/FenneRel.Tests.vbproj 002_ListadosFenneRel/ListadosFenneRel.Tests/ListadosFenneRel.Tests.vbproj; do
+  [ -f "$proj" ] || continue
+  dotnet build "$proj" -nologo -v q -clp:ErrorsOnly || { echo "build failed: $proj"; exit 1; }
+  out=$(mktemp)
+  xvfb-run -a mono "$runner" "$(dirname "$proj")/bin/Debug/net48/$(basename "$proj" .vbproj).dll" -noshadow 2>&1 | tee "$out"
+  [ "${PIPESTATUS[0]}" -eq 0 ] || status=1
+  line=$(grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$out" | tail -1)
+  [ -n "$line" ] || { status=1; continue; }
+  total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line"); errors=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line")
+  fail=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$line"); skip=$(sed -E 's/.*Skipped: ([0-9]+).*/\1/' <<<"$line")
+  passed=$((passed + total - fail - skip)); failed=$((failed + fail + errors))
+done
+echo "$passed passed, $failed failed"
+exit $status
