@@ -420,24 +420,18 @@ Public Class myEstilo
                     .PropertySort = PropertySort.CategorizedAlphabetical
                     .BackColor = _colorSuperior  'Fondo general del grid
                     .ViewBackColor = _colorSuperior 'Fondo de los valores de la grid
-                    .ViewBorderColor = _colorSuperior
                     .ViewForeColor = _colorTexto
                     .HelpBackColor = _colorSuperior
-                    .HelpBorderColor = _colorSuperior
                     .HelpForeColor = _colorTexto
                     .CategoryForeColor = _colorSuperior
-                    .CategorySplitterColor = _colorSuperior
                     .LineColor = _colorintermedio
-                    .SelectedItemWithFocusBackColor = _colorSelecionado
-                    .SelectedItemWithFocusForeColor = _colorTextoSeleccionado
                     ' The command area colours are fixed and do not follow the light or dark
                     ' palette. The later CommandsBorderColor assignment wins.
                     .CommandsActiveLinkColor = Color.Green
                     .CommandsBackColor = Color.Blue
-                    .CommandsBorderColor = Color.Purple
                     .CommandsForeColor = Color.Yellow
-                    .CommandsBorderColor = Color.Aquamarine
                 End With
+                pintaYColoreaBordes(cf)
 
             End If
 
@@ -525,6 +519,19 @@ Public Class myEstilo
         End If
     End Sub
 
+    ' The PropertyGrid colours that Mono's PropertyGrid lacks: kept in their own method, so that
+    ' where they are missing only this call fails, not pintaYColorea as a whole.
+    Private Sub pintaYColoreaBordes(cf As PropertyGrid)
+        With cf
+            .ViewBorderColor = _colorSuperior
+            .HelpBorderColor = _colorSuperior
+            .CategorySplitterColor = _colorSuperior
+            .SelectedItemWithFocusBackColor = _colorSelecionado
+            .SelectedItemWithFocusForeColor = _colorTextoSeleccionado
+            .CommandsBorderColor = Color.Purple
+            .CommandsBorderColor = Color.Aquamarine
+        End With
+    End Sub
     ''' <summary>
     ''' Only changes the stored colours. Controls keep their old colours until pintaYColorea runs
     ''' again. _colorTextoSeleccionado is not set here, so it keeps its default or loaded value.

@@ -2540,10 +2540,10 @@ Partial Friend Class ay
         Return If(cyr(2953), cys(2953, 0, 0))
     End Function
     ''' <summary>
-    ''' Allocates one slot for every index an accessor uses (the highest is 2953).
+    ''' Allocates one slot for every index a three-letter accessor can have (zzz is 15575).
     ''' </summary>
     Shared Sub New()
-        ReDim cyr(2953)
+        ReDim cyr(15575)
     End Sub
 
     ''' <summary>
