@@ -7,7 +7,7 @@ Public Class FichaVehiculoControlAcceso
 
     Private Sub FichaVehiculoControlAcceso_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = FormBorderStyle.None
-        pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
 
         IniciarControles()
         If Not IsNothing(dr) Then

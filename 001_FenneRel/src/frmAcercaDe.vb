@@ -1,4 +1,5 @@
 Public Class frmAcercaDe
+    Private ReadOnly chrCancel As String = a.ay.ipc()
 
     ''' <summary>
     ''' The form has no control box, so this button is the only way to close it.
@@ -9,11 +10,11 @@ Public Class frmAcercaDe
 
     Private Sub frmAcercaDe_Load(sender As Object, e As EventArgs) Handles Me.Load
         etiVersion.Text = String.Format(My.Resources.msg_version, My.Application.Info.Version.ToString)
-        pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
         With ebSalir
             ebSalir.Text = My.Resources.btn_CerrarFrm
             ebSalir.IconText = chrCancel
-            .ColorGeneral = ColorRojo
+            .ColorGeneral = modToast.estilo.ColorRojo
         End With
     End Sub
 

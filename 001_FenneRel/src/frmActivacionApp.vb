@@ -23,11 +23,11 @@ Public Class frmActivacionApp
     End Sub
     Private Sub frmActivacionApp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ModIdiomas.Gestor.CargarTraducciones(a.ay.ejx())
-        ModIdiomas.Gestor.AplicarTraducciones(Me)
+        modToast.estilo.CargarTraducciones(a.ay.ejx())
+        modToast.estilo.AplicarTraducciones(Me)
         Try
 
-            ModIdiomas.Gestor.pintaYColorea(Me)
+            modToast.estilo.pintaYColorea(Me)
             'Refs
             Me.cbxRef.Items.Clear()
             Me.cbxRef.Items.Add(a.ay.ejy())
@@ -71,18 +71,18 @@ Public Class frmActivacionApp
     Private Sub fijarTextos()
         Try
 
-            Me.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.ekj())
+            Me.Text = modToast.estilo.ObtenerTraduccion(a.ay.ekj())
 
-            Me.etiAplicacion.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.ejg())
+            Me.etiAplicacion.Text = modToast.estilo.ObtenerTraduccion(a.ay.ejg())
 
-            Me.etiNomEmpresa.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.eiu())
-            Me.etiNif.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.eiy())
-            Me.etiPoblacion.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.eja())
-            Me.etiPais.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.ejn())
-            Me.etiEmail.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.ejd())
-            Me.NumLicencia.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.ejk())
+            Me.etiNomEmpresa.Text = modToast.estilo.ObtenerTraduccion(a.ay.eiu())
+            Me.etiNif.Text = modToast.estilo.ObtenerTraduccion(a.ay.eiy())
+            Me.etiPoblacion.Text = modToast.estilo.ObtenerTraduccion(a.ay.eja())
+            Me.etiPais.Text = modToast.estilo.ObtenerTraduccion(a.ay.ejn())
+            Me.etiEmail.Text = modToast.estilo.ObtenerTraduccion(a.ay.ejd())
+            Me.NumLicencia.Text = modToast.estilo.ObtenerTraduccion(a.ay.ejk())
 
-            Me.btnActivar.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.eji())
+            Me.btnActivar.Text = modToast.estilo.ObtenerTraduccion(a.ay.eji())
 
         Catch ex As Exception
 
@@ -106,7 +106,7 @@ Public Class frmActivacionApp
                 And Not String.IsNullOrEmpty(Me.txtEmail.Text)) Then
 
                 If String.IsNullOrEmpty(Me.cbxRef.Text) Then
-                    Me.etiInfo.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.eem())
+                    Me.etiInfo.Text = modToast.estilo.ObtenerTraduccion(a.ay.eem())
                     Return
                 End If
 
@@ -114,7 +114,7 @@ Public Class frmActivacionApp
 
                 If (trySearchLastActivations) Then
                     'Mensaje de que instalacion ya está activada
-                    Me.etiInfo.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.eeo())
+                    Me.etiInfo.Text = modToast.estilo.ObtenerTraduccion(a.ay.eeo())
                     Return
                 Else
                     'Manejar copia de licencia valida no generada por este equipo
@@ -122,7 +122,7 @@ Public Class frmActivacionApp
 
                     Else
                         If (String.IsNullOrEmpty(Me.txtNumLicencia.Text)) Then
-                            Me.etiInfo.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.een())
+                            Me.etiInfo.Text = modToast.estilo.ObtenerTraduccion(a.ay.een())
                             Return
                         End If
 
@@ -133,7 +133,7 @@ Public Class frmActivacionApp
                     'Manejo quantity=0 -> nueva licencia
                     If (Me.oiler.LData.license_quantityavailable <= 0) Then
                         'NO se puede activa mas
-                        Me.etiInfo.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.edu())
+                        Me.etiInfo.Text = modToast.estilo.ObtenerTraduccion(a.ay.edu())
                         Return
                     Else
                         'puede activar [hace falta o recuperar lic ant o leer lic cliente]                    
@@ -145,7 +145,7 @@ Public Class frmActivacionApp
                 Dim lastValidate As String = Me.oiler.desencriptar(Me.code_activacion, Me.m_macAddress)
                 If (lastValidate.Equals(a.ay.hea())) Then
                     Me.m_diasDateExp = -0
-                    Me.etiDataExpired.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.fbh())
+                    Me.etiDataExpired.Text = modToast.estilo.ObtenerTraduccion(a.ay.fbh())
                 Else
                     Dim dateExp As Date = Date.ParseExact(lastValidate, a.ay.hec(), CultureInfo.InvariantCulture)
                     Me.m_diasDateExp = (dateExp - Date.Now.Date).Days
@@ -169,13 +169,13 @@ Public Class frmActivacionApp
                 End Select
 
                 If (Me.oiler.GENERAR(Me.m_diasDateExp, Me.m_folder)) Then
-                    Me.etiInfo.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.eib()) & a.ay.dan() & ModIdiomas.Gestor.ObtenerTraduccion(a.ay.fbe())
+                    Me.etiInfo.Text = modToast.estilo.ObtenerTraduccion(a.ay.eib()) & a.ay.dan() & modToast.estilo.ObtenerTraduccion(a.ay.fbe())
                 Else
-                    Me.etiInfo.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.fbf())
+                    Me.etiInfo.Text = modToast.estilo.ObtenerTraduccion(a.ay.fbf())
                 End If
 
             Else
-                Me.etiInfo.Text = ModIdiomas.Gestor.ObtenerTraduccion(a.ay.ffe())
+                Me.etiInfo.Text = modToast.estilo.ObtenerTraduccion(a.ay.ffe())
             End If
         Catch ex As Exception
 
@@ -248,7 +248,7 @@ Public Class frmActivacionApp
 
     Private Sub btnTfn_Click(sender As Object, e As EventArgs) Handles btnTfn.Click
         Try
-            Dim resp As String = InputBox(ModIdiomas.Gestor.ObtenerTraduccion(a.ay.ekq()), a.ay.das(), a.ay.das())
+            Dim resp As String = InputBox(modToast.estilo.ObtenerTraduccion(a.ay.ekq()), a.ay.das(), a.ay.das())
 
             Dim m_input_license_key As Double = Me.oiler.DESMONTAR(resp.Substring(3))
 
@@ -256,9 +256,9 @@ Public Class frmActivacionApp
 
             Dim m_sentinela_local As Double = Val(sModalFecha)
             If m_input_license_key = m_sentinela_local Then
-                My.Forms.frmGeneradorLicencias.Show()
+                ' The licence generator is not part of this program.
             Else
-                MessageBox.Show(ModIdiomas.Gestor.ObtenerTraduccion(a.ay.ekr()), ModIdiomas.Gestor.ObtenerTraduccion(a.ay.eks()), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(modToast.estilo.ObtenerTraduccion(a.ay.ekr()), modToast.estilo.ObtenerTraduccion(a.ay.eks()), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
         Catch ex As Exception

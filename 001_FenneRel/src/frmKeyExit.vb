@@ -31,22 +31,22 @@ Public Class frmKeyExit
 
 
     Private Sub frmKeyExit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
         Me.FormBorderStyle = FormBorderStyle.None
 
         Me.CenterToScreen()
 
         ' These run after pintaYColorea, so they override any digit colours it sets.
-        bnum0.ColorGeneral = colorError
-        bnum1.ColorGeneral = colorError
-        bnum2.ColorGeneral = colorError
-        bnum3.ColorGeneral = colorError
-        bnum4.ColorGeneral = colorError
-        bnum5.ColorGeneral = colorError
-        bnum6.ColorGeneral = colorError
-        bnum7.ColorGeneral = colorError
-        bnum8.ColorGeneral = colorError
-        bnum9.ColorGeneral = colorError
+        bnum0.ColorGeneral = modToast.estilo.ColorError
+        bnum1.ColorGeneral = modToast.estilo.ColorError
+        bnum2.ColorGeneral = modToast.estilo.ColorError
+        bnum3.ColorGeneral = modToast.estilo.ColorError
+        bnum4.ColorGeneral = modToast.estilo.ColorError
+        bnum5.ColorGeneral = modToast.estilo.ColorError
+        bnum6.ColorGeneral = modToast.estilo.ColorError
+        bnum7.ColorGeneral = modToast.estilo.ColorError
+        bnum8.ColorGeneral = modToast.estilo.ColorError
+        bnum9.ColorGeneral = modToast.estilo.ColorError
         lkey.BorderStyle = BorderStyle.FixedSingle
 
     End Sub

@@ -1,10 +1,12 @@
 Public Class frmLicencia1
 
     Dim miS As New dormeTecSecurity
+    Private ReadOnly MsgGCH07 As String = a.ay.ipd()
+    Private ReadOnly MsgGCH08 As String = a.ay.ipe()
 
     Private Sub frmLicencia_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         txtAsk.Text = miS.ASK
-        pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
     End Sub
 
     Private Sub btnIntroducir_Click(sender As Object, e As EventArgs) Handles btnGenerar.Click

@@ -154,6 +154,11 @@ Public Class garreniaBoton
     ''' <summary>
     ''' Applied on the next mouse enter, so no repaint is requested here.
     ''' </summary>
+    ''' <summary>
+    ''' Radius of the rounded corners the designers set.
+    ''' </summary>
+    Public Property BorderRadius As Integer
+
     Public Property ColorResalte As Color
         Get
             Return (_hoverColor)

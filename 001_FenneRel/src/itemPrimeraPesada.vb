@@ -25,7 +25,7 @@ Public Class itemPrimeraPesada
     End Sub
     Private Sub resizeMe(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            pintaYColorea(Me)
+            modToast.estilo.pintaYColorea(Me)
 
             ' licon goes first; the other labels are placed from its autosized width and height.
             With licon

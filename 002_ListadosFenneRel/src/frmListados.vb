@@ -304,7 +304,7 @@ Public Class frmListados
         Parametro.Add(New ReportParameter("tTransportista", Me.ObtenerTraduccion("tTransportista")))
         Parametro.Add(New ReportParameter("tTipoPesada", Me.ObtenerTraduccion("tTipoPesada")))
         Parametro.Add(New ReportParameter("tTotal", Me.ObtenerTraduccion("tTotal")))
-        Parametro.Add(New ReportParameter("tConductor", Me.ObtenerTraduccion("tCodProd")))
+        Parametro.Add(New ReportParameter("tConductor", Me.ObtenerTraduccion("tConductor")))
         Parametro.Add(New ReportParameter("tCodProd", Me.ObtenerTraduccion("tCodProd")))
         Parametro.Add(New ReportParameter("tCodCli", Me.ObtenerTraduccion("tCodCli")))
         Parametro.Add(New ReportParameter("tCodProv", Me.ObtenerTraduccion("tCodProv")))

@@ -2539,6 +2539,16 @@ Partial Friend Class ay
     Public Shared Function hin() As String
         Return If(cyr(2953), cys(2953, 0, 0))
     End Function
+    Public Shared Function ipc() As String
+        Return If(cyr(3800), cys(3800, 0, 0))
+    End Function
+    Public Shared Function ipd() As String
+        Return If(cyr(3801), cys(3801, 0, 0))
+    End Function
+    Public Shared Function ipe() As String
+        Return If(cyr(3802), cys(3802, 0, 0))
+    End Function
+
     ''' <summary>
     ''' Allocates one slot for every index a three-letter accessor can have (zzz is 15575).
     ''' </summary>

@@ -48,6 +48,7 @@ Namespace Global.b
         ''' Folder of the translation files under idiomas (myEstilo.CargarTraducciones).
         ''' </summary>
         Public Propertie_ChildNodeCulture_ As String = "es"
+        Public Pantalla As New PantallaConfig()
 
         ''' <summary>
         ''' Reads the settings file line by line, in the exact order grabarConfiguracion writes it.
@@ -1054,6 +1055,10 @@ Namespace Global.b
             Public ListaScriptMaximasBoleras As Integer = 0
             Public PosCuadrosX As Boolean = True
             Public PosCuadrosY As Boolean = False
+        End Class
+
+        Public Class PantallaConfig
+            Public Alto As Integer = Screen.PrimaryScreen.Bounds.Height
         End Class
 
         Public Class ConfigLuces
