@@ -70,7 +70,7 @@ Public Class myScaleNode
             ' never starts.
             bgwAtomatizacion.RunWorkerAsync()
         Catch ex As Exception
-            LogsAdd.addLogError(cBD.cSistema, ex.Message)
+            Globales.log.addLogError(cBD.cSistema, ex.Message)
         End Try
     End Sub
     Private Sub configLoadNeedFilter1P(ByVal svalue As String)
@@ -92,9 +92,9 @@ Public Class myScaleNode
             autofSN = False
             bascula.ComStart()
             visioCam.comStart()
-            LogsAdd.addLogMessage(cBD.cSistema, Me.xname & cBD.cScaleOn)
+            Globales.log.addLogMessage(cBD.cSistema, Me.xname & cBD.cScaleOn)
         Catch ex As Exception
-            LogsAdd.addLogError(cBD.cSistema, ex.Message)
+            Globales.log.addLogError(cBD.cSistema, ex.Message)
         End Try
     End Sub
     Public Sub StartVisioCamFromChat()
@@ -108,9 +108,9 @@ Public Class myScaleNode
             autofSN = True
             bascula.ComStop()
             visioCam.comEnd()
-            LogsAdd.addLogMessage(cBD.cSistema, Me.xname & cBD.cScaleOff)
+            Globales.log.addLogMessage(cBD.cSistema, Me.xname & cBD.cScaleOff)
         Catch ex As Exception
-            LogsAdd.addLogError(cBD.cSistema, xname & ex.Message)
+            Globales.log.addLogError(cBD.cSistema, xname & ex.Message)
         End Try
     End Sub
     Public Function getId() As Integer
@@ -238,16 +238,16 @@ Public Class myScaleNode
                 Case -1 'estado inicial y final de la automatizacion
                     xautoInfo = cBD.cFIN_DE_PROCESO_AUTOMATICO
                     loadTables(New Integer() {0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 12, 13, 14, 15})
-                    LogsAdd.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & autoStep & cBD.cDosPuntos & xautoInfo)
-                    XiscaMovedma.setPasoMessage(xid, -1)
+                    Globales.log.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & autoStep & cBD.cDosPuntos & xautoInfo)
+                    Globales.pis.setPasoMessage(xid, -1)
                     Return 0
                 ' Step 0 waits for the bridge to leave its minimum, and resets both terminal codes
                 ' for the new vehicle.
                 Case 0
                     xautoInfo = cBD.cESPERANDO_INICIO_Y_AVISO_DE_VEHICULO
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                     If Not bascula.getMin Then
-                        LogsAdd.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & autoStep & cBD.cHAYVEHICULOSOBREELPUENTEPASOASIGUIENTEETAPA)
+                        Globales.log.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & autoStep & cBD.cHAYVEHICULOSOBREELPUENTEPASOASIGUIENTEETAPA)
                         currentCodeTerminal1 = cBD.cEST
                         currentCodeTerminal2 = cBD.cEST
                         ' Relay modes 0 and 1 both switch the relay off when a vehicle arrives.
@@ -255,17 +255,17 @@ Public Class myScaleNode
                         ' on in step 101, so it stays on from the end of the weighing until the
                         ' next vehicle.
                         If bascula.ReleMode = 1 Then
-                            Sube.setOff(bascula.Placa, bascula.Rele)
-                            XiscaMovedma.setReleStatus(xid, False)
+                            Globales.boards.setOff(bascula.Placa, bascula.Rele)
+                            Globales.pis.setReleStatus(xid, False)
                         End If
                         If bascula.ReleMode = 0 Then
-                            Sube.setOff(bascula.Placa, bascula.Rele)
-                            XiscaMovedma.setReleStatus(xid, False)
+                            Globales.boards.setOff(bascula.Placa, bascula.Rele)
+                            Globales.pis.setReleStatus(xid, False)
                         End If
                         Return 1
                     End If
                 Case 1
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                     xautoInfo = cBD.cSE_HA_SUBIDO_VEHICULO
                     esperandoCodigo = False
                     ' Both flags are read again in step 3. needPlaste1 holds the cycle until
@@ -280,16 +280,16 @@ Public Class myScaleNode
                     tablesReloadOnEndAuto_Clear()
                     xautoInfo = cBD.cESPERANDO_AVISO_DE_PESO
                     If bascula.ReleMode = 0 Then
-                        Sube.setOn(bascula.Placa, bascula.Rele)
-                        XiscaMovedma.setReleStatus(xid, True)
+                        Globales.boards.setOn(bascula.Placa, bascula.Rele)
+                        Globales.pis.setReleStatus(xid, True)
                     End If
                     Return 2
                 Case 2
                     isCard = False
                     xautoInfo = cBD.cESPERANDO_AVISO_DE_PESO
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                 Case 3
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                     ' Step 3 repeats every tick until the scale is unblocked, the product code has
                     ' arrived and the weight is stable.
                     If bascula.Block Then Return 3
@@ -316,7 +316,7 @@ Public Class myScaleNode
                         End If
                     End If
 
-                    LogsAdd.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & CStr(autoStep) & cBD.cHAI_VEHICULO_SOBRE_EL_PUENTE & xautoInfo)
+                    Globales.log.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & CStr(autoStep) & cBD.cHAI_VEHICULO_SOBRE_EL_PUENTE & xautoInfo)
                     ' esEntrada positions table 8 on the plate's pending row and may delete that
                     ' row. The Current row read below depends on this call coming first.
                     If esEntrada() Then 'Entrada
@@ -367,7 +367,7 @@ Public Class myScaleNode
                         Return 4
                     Else
                         xautoInfo = cBD.cESPERANDO_IMPRESION_DE_MATRICULA_EN_PUNTO_VERDE & lastSavePlate
-                        LogsAdd.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & autoStep & cBD.cDosPuntos & xautoInfo)
+                        Globales.log.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & autoStep & cBD.cDosPuntos & xautoInfo)
                         bgwAtomatizacion.ReportProgress(0)
                         setDisplayMessage(cBD.cDisplayPuntoVerde, 10)
                         If X.lSet.cNumTick <> 0 Then
@@ -376,7 +376,7 @@ Public Class myScaleNode
                         Return 100
                     End If
                 Case 4
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                     xautoInfo = cBD.cCREANDO_REGISTRO_PRIMERA_PESADA & lastSavePlate
                     ' The helper sets the step to 99 and then 100 itself. The assignment to 101
                     ' below is what this tick returns.
@@ -404,7 +404,7 @@ Public Class myScaleNode
                     autoStep = 101
                 Case 5
                     xautoInfo = cBD.cCREANDO_REGISTRO_TARA_PREPROGRAMDA
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                     Dim ntktlast As Integer = crearRegistroTaraPreprogramada(lastSavePlate, base, lastCard, New String() {cBD.cEST, cBD.cEST, cBD.cEST, cBD.cEST, cBD.cEST}, New Double() {0, 0, 0}, True, cBD.cEST, base.tablas(6).BindingSourceMy.Current(cBD.cTara))
                     ' A ticket number of 0 or less means the insert failed. The cycle then
                     ' restarts at -1 without printing.
@@ -426,7 +426,7 @@ Public Class myScaleNode
                         Return -1
                     End If
                 Case 6
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                     xautoInfo = cBD.cCREANDO_REGISTRO_SEGUNDA_PESADA
                     Dim ntktlast As Integer = crearRegistroSegundaPesada(lastSavePlate, base, lastCard, New String() {cBD.cEST, cBD.cEST, cBD.cEST, cBD.cEST, cBD.cEST}, New Double() {0, 0, 0}, True, cBD.cEST, cBD.cEST, 0, 0)
                     If ntktlast > 0 Then
@@ -445,27 +445,27 @@ Public Class myScaleNode
                         Return -1
                     End If
                 Case 100
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                     tablesReloadOnEndAuto_Clear()
                     currentCodeTerminal1 = cBD.cEST
                     currentCodeTerminal2 = cBD.cEST
                     autoStep = 101
                 Case 101
                     bgwAtomatizacion.ReportProgress(3)
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                     xautoInfo = cBD.cESPERANDO_FIN_ESTABLE_DE_PROCESO_AUTOMATICO
                     clearcard()
                     If bascula.ReleMode = 0 Then
-                        Sube.setOff(bascula.Placa, bascula.Rele)
-                        XiscaMovedma.setReleStatus(xid, False)
+                        Globales.boards.setOff(bascula.Placa, bascula.Rele)
+                        Globales.pis.setReleStatus(xid, False)
                     End If
                     If bascula.ReleMode = 1 Then
-                        Sube.setOn(bascula.Placa, bascula.Rele)
-                        XiscaMovedma.setReleStatus(xid, True)
+                        Globales.boards.setOn(bascula.Placa, bascula.Rele)
+                        Globales.pis.setReleStatus(xid, True)
                     End If
                     autoStep = 102
                 Case 102
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                     ' For ten ticks, about 5 s, the display alternates between the custom printer
                     ' data (or the table 12 value) and the net weight. After that the cycle moves
                     ' to 103.
@@ -473,10 +473,10 @@ Public Class myScaleNode
                         If timerCodigoContadorCodigo Then
                             If String.IsNullOrEmpty(X.lSet.cCustomPrinterData) Then
                                 setDisplayMessage(base.getCurrentValue(12, 1) & cBD.cEST, 3)
-                                XiscaMovedma.setDisplayMessage(xid, base.getCurrentValue(12, 1) & cBD.cEST)
+                                Globales.pis.setDisplayMessage(xid, base.getCurrentValue(12, 1) & cBD.cEST)
                             Else
                                 setDisplayMessage(X.lSet.cCustomPrinterData, 3)
-                                XiscaMovedma.setDisplayMessage(xid, X.lSet.cCustomPrinterData)
+                                Globales.pis.setDisplayMessage(xid, X.lSet.cCustomPrinterData)
                             End If
                         Else
                             setDisplayMessage(bascula.getWeightNet, 3)
@@ -488,7 +488,7 @@ Public Class myScaleNode
                         autoStep = 103
                     End If
                     xautoInfo = cBD.cMOSTRANDO_PESO_NETO_EN_DISPLAY
-                    LogsAdd.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & CStr(autoStep) & cBD.cDosPuntos & xautoInfo)
+                    Globales.log.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & CStr(autoStep) & cBD.cDosPuntos & xautoInfo)
                     If bascula.Desbloquear >= 0 Then
                         RaiseEvent onRequestUnblockScale(bascula.Desbloquear)
                     End If
@@ -500,7 +500,7 @@ Public Class myScaleNode
                     End If
                 Case 103
                     Try
-                        XiscaMovedma.setPasoMessage(xid, autoStep)
+                        Globales.pis.setPasoMessage(xid, autoStep)
                         ' Step 103 has no exit of its own. It waits for the bridge to reach its
                         ' minimum, which returns it to 0 through the check at the top.
                         If bascula.getWaitAndroid Then
@@ -514,10 +514,10 @@ Public Class myScaleNode
                     If autoMiniCont2 < 10 Then
                         If timerCodigoContadorCodigo Then
                             setDisplayMessage(cBD.cRetireTaskForAhutoCaption, 3)
-                            XiscaMovedma.setDisplayMessage(xid, cBD.cRetireTaskForAhutoCaption)
+                            Globales.pis.setDisplayMessage(xid, cBD.cRetireTaskForAhutoCaption)
                         Else
                             setDisplayMessage(cBD.cAutoNumTick, 3)
-                            XiscaMovedma.setDisplayMessage(xid, cBD.cAutoNumTick)
+                            Globales.pis.setDisplayMessage(xid, cBD.cAutoNumTick)
                         End If
                         timerCodigoContadorCodigo = Not timerCodigoContadorCodigo
                         autoMiniCont2 += 1
@@ -528,9 +528,9 @@ Public Class myScaleNode
                         autoStep = 104
                     End If
                     xautoInfo = cBD.cMOSTANDO_ALERTA_DE_UTILIUAR_TARJETA_OUT
-                    LogsAdd.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & CStr(autoStep) & cBD.cDosPuntos & xautoInfo)
+                    Globales.log.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & CStr(autoStep) & cBD.cDosPuntos & xautoInfo)
                 Case 105
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                     xautoInfo = cBD.cWITING_EXTRACOUNTER & autoMinCont
                     ' The counter drops by one per tick, then the cycle goes to step 0. Example:
                     ' cAutoExtraCounter 10 gives 11 ticks, about 5.5 s.
@@ -539,7 +539,7 @@ Public Class myScaleNode
                     Else
                         autoStep = 0
                     End If
-                    XiscaMovedma.setDisplayMessage(xid, cBD.cESPERANDO_CONTADOR_DE_FIN_PROCESO_AUTOMATICO & autoMinCont)
+                    Globales.pis.setDisplayMessage(xid, cBD.cESPERANDO_CONTADOR_DE_FIN_PROCESO_AUTOMATICO & autoMinCont)
                 Case 200
                     ' The Android terminal is asked only when the direction differs from
                     ' cAndroidEnEntrada. Otherwise the wait flag is cleared and step 201 returns
@@ -548,10 +548,10 @@ Public Class myScaleNode
                         ' esperandoCodigo makes the request and the plate event go out once per
                         ' vehicle. Step 1 resets it.
                         If Not esperandoCodigo Then
-                            XiscaMovedma.setExternalSeleccion(xid)
+                            Globales.pis.setExternalSeleccion(xid)
                             esperandoCodigo = True
                             xautoInfo = cBD.cESPERANDO_TERMINAL_ANDROID
-                            LogsAdd.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & CStr(autoStep) & cBD.cDosPuntos & xautoInfo)
+                            Globales.log.addLogMessage(cBD.cSistemaAuto & xname, cBD.cEtapa & CStr(autoStep) & cBD.cDosPuntos & xautoInfo)
                             RaiseEvent onRequestTerminalAndroidSendPlate(xid, lastSavePlate)
                         End If
                     Else
@@ -564,7 +564,7 @@ Public Class myScaleNode
                     If Not esperandoRetiradaTarjeta Then Return 3
             End Select
         Catch ex As Exception
-            LogsAdd.addLogError(cBD.cSistemaAuto & xname, cBD.cEtapa & CStr(autoStep) & cBD.cDosPuntos & ex.Message)
+            Globales.log.addLogError(cBD.cSistemaAuto & xname, cBD.cEtapa & CStr(autoStep) & cBD.cDosPuntos & ex.Message)
         End Try
         ' A case that neither returns nor assigns autoStep keeps the current step, so it runs
         ' again on the next tick.
@@ -583,17 +583,17 @@ Public Class myScaleNode
             End Select
             ' The file name is plate_sname_post_type.txt with post = xid + 1, so scale 0 writes
             ' "_1_". An existing file is overwritten.
-            Dim File As String = X.cOutFiles(outfileindex).IoPath & cBD.cBarra & smat & cBD.cGuionBajo & sname & cBD.cGuionBajo & CStr(xid + 1) & cBD.cGuionBajo & stipoOut & cBD.cExtensionTXT
+            Dim File As String = Globales.rutas(outfileindex).IoPath & cBD.cBarra & smat & cBD.cGuionBajo & sname & cBD.cGuionBajo & CStr(xid + 1) & cBD.cGuionBajo & stipoOut & cBD.cExtensionTXT
             Dim outfilesw As New System.IO.StreamWriter(File, False, System.Text.Encoding.Default)
             Dim titol As String = cBD.cEST
-            For Each col As ioFileExport.ioCol In X.cOutFiles(outfileindex).IoCols
+            For Each col As ioFileExport.ioCol In Globales.rutas(outfileindex).IoCols
                 titol &= col.Header & cBD.cCOMA
             Next
             ' One header row and one value row are written, each ending with a comma.
             outfilesw.WriteLine(titol)
             titol = cBD.cEST
-            For Each dr As ioFileExport.ioCol In X.cOutFiles(outfileindex).IoCols
-                titol &= X.ioFiles.getIoColName(dr.TableIndex, dr.ColIndex, sb.getCurrentValue(dr.TableIndex, dr.ColIndex)) & cBD.cCOMA
+            For Each dr As ioFileExport.ioCol In Globales.rutas(outfileindex).IoCols
+                titol &= Globales.traducciones.Traducir(dr.TableIndex, dr.ColIndex, sb.getCurrentValue(dr.TableIndex, dr.ColIndex)) & cBD.cCOMA
             Next
             outfilesw.WriteLine(titol)
             outfilesw.Close()
@@ -687,11 +687,11 @@ Public Class myScaleNode
             lastSavePlate = smatricula
             bgwAtomatizacion.ReportProgress(1)
             autoStep = 100
-            LogsAdd.addLogMessage(cBD.cSistemaAuto & xname, cBD.cCREANDO_REGISTRO_PRIMERA_PESADA & smatricula & cBD.cDosPuntos & cmdSqlIns(3))
+            Globales.log.addLogMessage(cBD.cSistemaAuto & xname, cBD.cCREANDO_REGISTRO_PRIMERA_PESADA & smatricula & cBD.cDosPuntos & cmdSqlIns(3))
             saveVisioCamImage(cBD.cCREANDO_REGISTRO_PRIMERA_PESADA & smatricula & cBD.cSLASH & cmdSqlIns(3), cBD.cFOTO_PRIMERA & smatricula)
             Return True
         Catch ex As Exception
-            LogsAdd.addLogError(cBD.cSistemaAuto & xname, cBD.cERRORCREANDOREGISTROPRIMERAPESADA & ex.Message)
+            Globales.log.addLogError(cBD.cSistemaAuto & xname, cBD.cERRORCREANDOREGISTROPRIMERAPESADA & ex.Message)
             Return False
         End Try
     End Function
@@ -800,19 +800,19 @@ Public Class myScaleNode
             cmdSqlIns(49) = cBD.cVACIO
             cmdSqlIns(50) = cBD.cVACIO
             cmdSqlIns(51) = cBD.cPESADAAUTO
-            cmdSqlIns(52) = CStr(If(Configuracion.camposConfig.Camposlibres(0).LinkTable = -1, slibres(0), sbase.getCurrentValue(Configuracion.camposConfig.Camposlibres(0).LinkTable, Configuracion.camposConfig.Camposlibres(0).LinkCol))) & cBD.cEST
-            cmdSqlIns(53) = CStr(If(Configuracion.camposConfig.Camposlibres(1).LinkTable = -1, slibres(1), sbase.getCurrentValue(Configuracion.camposConfig.Camposlibres(1).LinkTable, Configuracion.camposConfig.Camposlibres(1).LinkCol))) & cBD.cEST
-            cmdSqlIns(54) = CStr(If(Configuracion.camposConfig.Camposlibres(2).LinkTable = -1, slibres(2), sbase.getCurrentValue(Configuracion.camposConfig.Camposlibres(2).LinkTable, Configuracion.camposConfig.Camposlibres(2).LinkCol))) & cBD.cEST
-            cmdSqlIns(55) = CStr(If(Configuracion.camposConfig.Camposlibres(3).LinkTable = -1, slibres(3), sbase.getCurrentValue(Configuracion.camposConfig.Camposlibres(3).LinkTable, Configuracion.camposConfig.Camposlibres(3).LinkCol))) & cBD.cEST
-            cmdSqlIns(56) = CStr(If(Configuracion.camposConfig.Camposlibres(4).LinkTable = -1, slibres(4), sbase.getCurrentValue(Configuracion.camposConfig.Camposlibres(4).LinkTable, Configuracion.camposConfig.Camposlibres(4).LinkCol))) & cBD.cEST
+            cmdSqlIns(52) = CStr(If(modToast.campoLibre.Camposlibres(0).LinkTable = -1, slibres(0), sbase.getCurrentValue(modToast.campoLibre.Camposlibres(0).LinkTable, modToast.campoLibre.Camposlibres(0).LinkCol))) & cBD.cEST
+            cmdSqlIns(53) = CStr(If(modToast.campoLibre.Camposlibres(1).LinkTable = -1, slibres(1), sbase.getCurrentValue(modToast.campoLibre.Camposlibres(1).LinkTable, modToast.campoLibre.Camposlibres(1).LinkCol))) & cBD.cEST
+            cmdSqlIns(54) = CStr(If(modToast.campoLibre.Camposlibres(2).LinkTable = -1, slibres(2), sbase.getCurrentValue(modToast.campoLibre.Camposlibres(2).LinkTable, modToast.campoLibre.Camposlibres(2).LinkCol))) & cBD.cEST
+            cmdSqlIns(55) = CStr(If(modToast.campoLibre.Camposlibres(3).LinkTable = -1, slibres(3), sbase.getCurrentValue(modToast.campoLibre.Camposlibres(3).LinkTable, modToast.campoLibre.Camposlibres(3).LinkCol))) & cBD.cEST
+            cmdSqlIns(56) = CStr(If(modToast.campoLibre.Camposlibres(4).LinkTable = -1, slibres(4), sbase.getCurrentValue(modToast.campoLibre.Camposlibres(4).LinkTable, modToast.campoLibre.Camposlibres(4).LinkCol))) & cBD.cEST
             cmdSqlIns(57) = CStr(0) & cBD.cEST
             cmdSqlIns(58) = CStr(0) & cBD.cEST
             cmdSqlIns(59) = CStr(0) & cBD.cEST
-            cmdSqlIns(60) = CStr(If(Configuracion.camposConfig.Camposlibres(5).LinkTable = -1, cBD.cEST, sbase.getCurrentValue(Configuracion.camposConfig.Camposlibres(5).LinkTable, Configuracion.camposConfig.Camposlibres(5).LinkCol))) & cBD.cEST
-            cmdSqlIns(61) = CStr(If(Configuracion.camposConfig.Camposlibres(6).LinkTable = -1, cBD.cEST, sbase.getCurrentValue(Configuracion.camposConfig.Camposlibres(6).LinkTable, Configuracion.camposConfig.Camposlibres(6).LinkCol))) & cBD.cEST
-            cmdSqlIns(62) = CStr(If(Configuracion.camposConfig.Camposlibres(7).LinkTable = -1, cBD.cEST, sbase.getCurrentValue(Configuracion.camposConfig.Camposlibres(7).LinkTable, Configuracion.camposConfig.Camposlibres(7).LinkCol))) & cBD.cEST
-            cmdSqlIns(63) = CStr(If(Configuracion.camposConfig.Camposlibres(8).LinkTable = -1, cBD.cEST, sbase.getCurrentValue(Configuracion.camposConfig.Camposlibres(8).LinkTable, Configuracion.camposConfig.Camposlibres(8).LinkCol))) & cBD.cEST
-            cmdSqlIns(64) = CStr(If(Configuracion.camposConfig.Camposlibres(9).LinkTable = -1, cBD.cEST, sbase.getCurrentValue(Configuracion.camposConfig.Camposlibres(9).LinkTable, Configuracion.camposConfig.Camposlibres(9).LinkCol))) & cBD.cEST
+            cmdSqlIns(60) = CStr(If(modToast.campoLibre.Camposlibres(5).LinkTable = -1, cBD.cEST, sbase.getCurrentValue(modToast.campoLibre.Camposlibres(5).LinkTable, modToast.campoLibre.Camposlibres(5).LinkCol))) & cBD.cEST
+            cmdSqlIns(61) = CStr(If(modToast.campoLibre.Camposlibres(6).LinkTable = -1, cBD.cEST, sbase.getCurrentValue(modToast.campoLibre.Camposlibres(6).LinkTable, modToast.campoLibre.Camposlibres(6).LinkCol))) & cBD.cEST
+            cmdSqlIns(62) = CStr(If(modToast.campoLibre.Camposlibres(7).LinkTable = -1, cBD.cEST, sbase.getCurrentValue(modToast.campoLibre.Camposlibres(7).LinkTable, modToast.campoLibre.Camposlibres(7).LinkCol))) & cBD.cEST
+            cmdSqlIns(63) = CStr(If(modToast.campoLibre.Camposlibres(8).LinkTable = -1, cBD.cEST, sbase.getCurrentValue(modToast.campoLibre.Camposlibres(8).LinkTable, modToast.campoLibre.Camposlibres(8).LinkCol))) & cBD.cEST
+            cmdSqlIns(64) = CStr(If(modToast.campoLibre.Camposlibres(9).LinkTable = -1, cBD.cEST, sbase.getCurrentValue(modToast.campoLibre.Camposlibres(9).LinkTable, modToast.campoLibre.Camposlibres(9).LinkCol))) & cBD.cEST
             cmdSqlIns(65) = CStr(If(tafo, cBD.cMANUAL, cBD.cVACIO)) & cBD.cEST
             cmdSqlIns(66) = CStr(If(bauto2p, cBD.cMANUAL, cBD.cVACIO)) & cBD.cEST
             cmdSqlIns(67) = CStr(tvehiculo) & cBD.cEST
@@ -922,7 +922,7 @@ Public Class myScaleNode
 
             End Try
             If sbase.tablas(16).setCommandInsert(cmdSqlIns.ToArray) = False Then
-                LogsAdd.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORGENERALSEGUNDAPEZDA & cmdSqlIns.ToArray.ToString)
+                Globales.log.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORGENERALSEGUNDAPEZDA & cmdSqlIns.ToArray.ToString)
                 Return -1
             End If
             ' The first weighing is deleted only after the ticket insert succeeds, so a failed
@@ -933,7 +933,7 @@ Public Class myScaleNode
             lastSavePlate = smatricula
             bgwAtomatizacion.ReportProgress(2)
             autoStep = 100
-            LogsAdd.addLogMessage(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cENVIANDOSEGUNDAPESADA & smatricula & cBD.cPESO & cmdSqlIns(26) & cBD.cTICK & cmdSqlIns(38))
+            Globales.log.addLogMessage(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cENVIANDOSEGUNDAPESADA & smatricula & cBD.cPESO & cmdSqlIns(26) & cBD.cTICK & cmdSqlIns(38))
             saveVisioCamImage(cBD.cENVIANDOSEGUNDAPESADA & smatricula & cBD.cPESO & cmdSqlIns(26), limpiarTexto(cmdSqlIns(1) & cBD.cGuionBajo & cmdSqlIns(38)))
             sendMail(sbase, CStr(lastSaveNtlt))
             generarPdfTicket(sbase, CStr(lastSaveNtlt))
@@ -967,7 +967,7 @@ Public Class myScaleNode
             ' Field 38 holds lastSaveNtlt, so this returns the ticket number taken above.
             Return Integer.Parse(cmdSqlIns(38))
         Catch ex As Exception
-            LogsAdd.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORGENERALSEGUNDAPEZDA & ex.Message)
+            Globales.log.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORGENERALSEGUNDAPEZDA & ex.Message)
             Return -1
         End Try
     End Function
@@ -1005,7 +1005,7 @@ Public Class myScaleNode
             lastSavePlate = smatricula
             Return ntkt
         Catch ex As Exception
-            LogsAdd.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORGENERALSEGUNDAPEZDA & ex.Message)
+            Globales.log.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORGENERALSEGUNDAPEZDA & ex.Message)
             Return -1
         End Try
     End Function
@@ -1040,7 +1040,7 @@ Public Class myScaleNode
             End If
             Return lastNtkTeorico
         Catch ex As Exception
-            LogsAdd.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORBUSCANDOELNUMEROTICKTEORICO & ex.Message)
+            Globales.log.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORBUSCANDOELNUMEROTICKTEORICO & ex.Message)
         End Try
         Return 1                  'devolver un cero puede provocar llamadas posteriores con plate igual a 0
     End Function
@@ -1054,17 +1054,17 @@ Public Class myScaleNode
             If X.lSet.cTareInputMode < 4 Then Return False
             Dim cadenaDirecciones As String = cBD.cEST
             Dim rowselected As DataRowView
-            If X.mailSettings.almailEntrada Then
+            If Globales.correo.EnviarAlFinalizar Then
                 rowselected = c.tablas(3).BindingSourceMy.Current
                 If Not String.IsNullOrEmpty(cBD.cEST & rowselected.Item(cBD.cMailCel)) Then cadenaDirecciones &= rowselected.Item(cBD.cMailCel) & cBD.cCOMA
             End If
 
-            If X.mailSettings.almailchofer Then
+            If Globales.correo.EnviarCopia Then
                 rowselected = c.tablas(5).BindingSourceMy.Current
                 If Not String.IsNullOrEmpty(cBD.cEST & rowselected.Item(cBD.cMailCel)) Then cadenaDirecciones &= rowselected.Item(cBD.cMailCel) & cBD.cCOMA
             End If
 
-            If X.mailSettings.almailTransp Then
+            If Globales.correo.AdjuntarInforme Then
                 rowselected = c.tablas(4).BindingSourceMy.Current
                 If Not String.IsNullOrEmpty(cBD.cEST & rowselected.Item(cBD.cMailCel)) Then cadenaDirecciones &= rowselected.Item(cBD.cMailCel) & cBD.cCOMA
             End If
@@ -1078,14 +1078,14 @@ Public Class myScaleNode
             Dim smtp As New System.Net.Mail.SmtpClient
             Dim msg As New System.Net.Mail.MailMessage
             With smtp
-                .Credentials = New System.Net.NetworkCredential(X.mailSettings.almail, X.mailSettings.almailCode)
-                .Host = X.mailSettings.almailSMPT
-                .Port = X.mailSettings.almailPort
-                .EnableSsl = X.mailSettings.almailTSL
+                .Credentials = New System.Net.NetworkCredential(Globales.correo.Usuario, Globales.correo.Password)
+                .Host = Globales.correo.Host
+                .Port = Globales.correo.Puerto
+                .EnableSsl = Globales.correo.EnableSsl
             End With
             With msg
                 .To.Add(cadenaDirecciones)
-                .From = New System.Net.Mail.MailAddress(X.mailSettings.almail, My.Application.Info.AssemblyName, System.Text.Encoding.UTF8)
+                .From = New System.Net.Mail.MailAddress(Globales.correo.Usuario, My.Application.Info.AssemblyName, System.Text.Encoding.UTF8)
                 .SubjectEncoding = System.Text.Encoding.UTF8
                 .Subject = getNombre()
                 .Body = cBD.cSlaseMsgMail
@@ -1158,7 +1158,7 @@ Public Class myScaleNode
                 Return True
             End If
         Catch ex As Exception
-            LogsAdd.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORBUSCANDOENTRADA & ex.Message)
+            Globales.log.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORBUSCANDOENTRADA & ex.Message)
         End Try
         Return False
     End Function
@@ -1180,7 +1180,7 @@ Public Class myScaleNode
                     Return True
                 End If
             Catch ex As Exception
-                LogsAdd.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORBUSCANDOPREREGISTRO & ex.Message)
+                Globales.log.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORBUSCANDOPREREGISTRO & ex.Message)
             End Try
             Return False
         End If
@@ -1202,7 +1202,7 @@ Public Class myScaleNode
                 lastSavePlate = smat
                 If Not permitido Then
                     xautoInfo = cBD.cMATRICULA_NO_AUTORIZADA & smat & cBD.cMATRICULA_NO_AUTORIZADA2
-                    LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, xautoInfo)
+                    Globales.log.addLogMessage(cBD.cSistemaBascula & xname, xautoInfo)
                     If X.lSet.cNumTick <> 0 Then
                         ' With cNumTick set, frmMain.setPlate decides the return value for a
                         ' refused plate.
@@ -1213,7 +1213,7 @@ Public Class myScaleNode
                     If somosEntradaRele(isCard) Then
                         If base.tablas(6).BindingSourceMy.Current(cBD.cBloqueada) Then
                             xautoInfo = cBD.cMATRICULA_BLOQUEADA & smat
-                            LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, xautoInfo)
+                            Globales.log.addLogMessage(cBD.cSistemaBascula & xname, xautoInfo)
                             If X.lSet.cNumTick <> 0 Then
                                 If Not My.Forms.frmMain.setPlate(smat) Then Return False
                             End If
@@ -1229,7 +1229,7 @@ Public Class myScaleNode
                     If Not String.IsNullOrEmpty(sRelations) Then currentCodeTerminal1 = sRelations
                     autoStep = 3
                     xautoInfo = cBD.cMATRICULA_ACEPTADA & smat
-                    LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, xautoInfo)
+                    Globales.log.addLogMessage(cBD.cSistemaBascula & xname, xautoInfo)
                 End If
             End If
         Catch ex As Exception
@@ -1249,17 +1249,17 @@ Public Class myScaleNode
                 If index >= 0 Then
                     base.tablas(6).BindingSourceMy.Position = index
                     lastCard = scard
-                    LogsAdd.addLogMessage(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cTARJETA_VALIDA & CStr(index) & cBD.cTARJETA_VALIDA2 & scard)
+                    Globales.log.addLogMessage(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cTARJETA_VALIDA & CStr(index) & cBD.cTARJETA_VALIDA2 & scard)
                     ' Table 6 is already on the card row, and fromCard True makes somosEntradaRele
                     ' keep that position.
                     setPlate(base.tablas(6).BindingSourceMy.Current(cBD.cMatricula), True)
-                    XiscaMovedma.setTarjetaValida(xid, scard, base.tablas(6).BindingSourceMy.Current(cBD.cMatricula))
+                    Globales.pis.setTarjetaValida(xid, scard, base.tablas(6).BindingSourceMy.Current(cBD.cMatricula))
                 Else
                     bascula.TarjetaNoValida()
                     xautoInfo = cBD.cTARJETA_NO_VALIDA & scard & cBD.cTARJETA_NO_VALIDA2
-                    LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, xautoInfo)
+                    Globales.log.addLogMessage(cBD.cSistemaBascula & xname, xautoInfo)
                     lastCard = cBD.cSinDato
-                    XiscaMovedma.setTarjetaNoValida(xid, scard)
+                    Globales.pis.setTarjetaNoValida(xid, scard)
                 End If
             Else
                 RaiseEvent onCardReaded(xid, scard)
@@ -1280,15 +1280,15 @@ Public Class myScaleNode
                 ' releases step 3.
                 currentCodeTerminal1 = cBD.cPrefijoProducto & base.tablas(2).BindingSourceMy.Current(0)
                 needPlaste1 = False
-                LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, cBD.cPRODUCTO_VALIDO & CStr(sproductoid))
+                Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cPRODUCTO_VALIDO & CStr(sproductoid))
             Else
                 bascula.CodigoNoValido()
                 ' An unknown product abandons the cycle back to step 0.
                 autoStep = 0
-                LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, cBD.cPRODUCTO_NO_VALIDO & CStr(sproductoid))
+                Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cPRODUCTO_NO_VALIDO & CStr(sproductoid))
             End If
         Catch ex As Exception
-            LogsAdd.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORSELECCIONANDOPRODUCTO & ex.Message)
+            Globales.log.addLogError(cBD.cERRORINSERTANDOREGISTROSEGUNDAPESADA & xname, cBD.cERRORSELECCIONANDOPRODUCTO & ex.Message)
         End Try
     End Sub
     Public Function getWaitAndroid() As Boolean
@@ -1356,7 +1356,7 @@ Public Class myScaleNode
                     Else
                         If X.lSet.cActivatePrintImpromtu Then setPlate(cBD.cfolderImprovedPrint, False)
                     End If
-                    XiscaMovedma.setPasoMessage(xid, autoStep)
+                    Globales.pis.setPasoMessage(xid, autoStep)
                 End If
                 ' While the step is 99 the state machine does not advance. Each tick only counts
                 ' cambioEstadoContolAcesso down, and when it reaches zero the cycle is forced back
@@ -1364,7 +1364,7 @@ Public Class myScaleNode
                 If autoStep = 99 Then
                     cambioEstadoContolAcesso -= 1
                     If cambioEstadoContolAcesso <= 0 Then
-                        LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, cBD.cEtapaEspera & CStr(autoStep) & cBD.cSinEtapaSuperiorLanzarError)
+                        Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cEtapaEspera & CStr(autoStep) & cBD.cSinEtapaSuperiorLanzarError)
                         autoStep = 0
                     End If
                     tlgbo = True
@@ -1376,7 +1376,7 @@ Public Class myScaleNode
                 If tlgbo = False Then autoStep = autoGetNewEtapa()
                 System.Threading.Thread.Sleep(500)
             Catch ex As Exception
-                LogsAdd.addLogError(cBD.cSistemaWorker & xname, cBD.cERRORENAUTO & ex.Message)
+                Globales.log.addLogError(cBD.cSistemaWorker & xname, cBD.cERRORENAUTO & ex.Message)
             End Try
         End While
     End Sub
@@ -1387,13 +1387,13 @@ Public Class myScaleNode
             Select Case e.ProgressPercentage
                 Case 0
                     RaiseEvent onPesadaNoAutorizada(xid, lastSavePlate)
-                    LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, cBD.cTARAAUTOBCD1 & lastSavePlate)
+                    Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cTARAAUTOBCD1 & lastSavePlate)
                 Case 1
                     RaiseEvent onPrimeraPesada(xid, lastSavePlate)
-                    LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, cBD.cTARAAUTOBCD2 & lastSavePlate)
+                    Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cTARAAUTOBCD2 & lastSavePlate)
                 Case 2
                     RaiseEvent onSegundaPesada(xid, lastSavePlate)
-                    LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, cBD.cTARAAUTOBCD3 & lastSavePlate)
+                    Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cTARAAUTOBCD3 & lastSavePlate)
                 Case 3
                     RaiseEvent onRequestActivateRele(xid)
             End Select
@@ -1438,7 +1438,7 @@ Public Class myScaleNode
             Else
                 printer.printAuto(base, bascula.Printer2, xid, xcurrentPoste)
             End If
-            LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, cBD.cIMPRIMIENDO)
+            Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cIMPRIMIENDO)
         Catch ex As Exception
         End Try
     End Sub
@@ -1447,7 +1447,7 @@ Public Class myScaleNode
             ' First-weighing tickets print only when P1print is set on Printer.
             If bascula.Printer.P1print Then
                 printer.printAuto1p(base, bascula.Printer, smatri, xid, xcurrentPoste)
-                LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, cBD.cIMPRIMIENDOPRIMERAPESADA)
+                Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cIMPRIMIENDOPRIMERAPESADA)
             End If
         Catch ex As Exception
         End Try
@@ -1459,7 +1459,7 @@ Public Class myScaleNode
             Else
                 printer.printManual(sbase, bascula.Printer2, ignoreConfig, xid, xcurrentPoste <> 0)
             End If
-            LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, cBD.cIMPRIMIENDO2PARADOMANUAL)
+            Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cIMPRIMIENDO2PARADOMANUAL)
         Catch ex As Exception
         End Try
     End Sub
@@ -1467,7 +1467,7 @@ Public Class myScaleNode
         Try
             If bascula.Printer.P1print Then
                 printer.printManual1p(sbase, bascula.Printer, smatri, xid, xcurrentPoste)
-                LogsAdd.addLogMessage(cBD.cSistemaBascula & xname, cBD.cIMPRIMIENDOPRIMERAMANUAL)
+                Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cIMPRIMIENDOPRIMERAMANUAL)
             End If
         Catch ex As Exception
         End Try

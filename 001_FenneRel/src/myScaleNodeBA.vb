@@ -10,22 +10,22 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     Private seleccionada As Integer = 0 'indice de la bascula seleccionada, siempre 0 en mode standalone y 1 en modo slave, en modo hostMaster se cambia
     Private servidorChat As myServer = Nothing 'servidor de mensajes para los terminales en mode master y standalone
     Private WithEvents chatCliente As myChatCliente = Nothing 'cliente de mensajes para modo slave
-    Private usuarioChat As String = das() 'para mensajes echos localmentr indicamos el remntente, debe ser unico
+    Private usuarioChat As String = ay.das() 'para mensajes echos localmentr indicamos el remntente, debe ser unico
     Private baseAccesos As myDB = Nothing 'basedatos del control de accesos
     Private chatTestMode As Boolean = False 'en testmode dia datos por chat que llegan al slave
     Private camInfo As String = String.Empty 'si estamos chat leyendo, explicacion del estado que salen en el setup 
     Private vparConectado As Boolean = False ' estado de la conexion a la camara de lectura de matriculas
     Private WithEvents basculaEnventos As myScaleNode 'bascula actual desde la que leemos los mensajes de la matricula reconocida
-    Private ultimaMatricula As String = das() 'ultima matricula detectada
+    Private ultimaMatricula As String = ay.das() 'ultima matricula detectada
     Private pararLecturaCam As Boolean = False 'mientras que sea falso estamos en el bucle de lectura de cameras
     Private ultimaFoto As Bitmap 'ultima foto leida por la camara
-    Private ultimoMensajeCam As String = das() 'ultimo mensaje de camara,foto - matriucla al momento de leer,siempre se muestra en el sidescreen
+    Private ultimoMensajeCam As String = ay.das() 'ultimo mensaje de camara,foto - matriucla al momento de leer,siempre se muestra en el sidescreen
     Private WithEvents bgwAnal As BackgroundWorker = New BackgroundWorker ' el background de analisis de fotografias
     Private bufferMatricula As String = New String(vbNullChar, 15) 'buffer con toda la matrucula
     Private confianza As Single 'confianza global de la ultima lectura
     Private alturaCaracter As Single 'altura media de los caracteres de la ultima lectura
     Private rectX0, rectY0, rectX1, rectY1 As Integer 'medidas del rectangulo encontrado
-    Private restoMatricula As String = das() ' resto de plate sin procesar
+    Private restoMatricula As String = ay.das() ' resto de plate sin procesar
     Private modoLectura As Integer = 101 'modo de lectura
     Private tiempoBinarizacion As Integer = -1 'tiempo de binarizacion
     Private pixelesEliminar As Integer = 0 'pixel a eliminar de la foto
@@ -52,7 +52,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
 
     Public Sub New() 'carramos devices
         Try
-            Dim sr As New IO.StreamReader(My.Application.Info.DirectoryPath & dnh)
+            Dim sr As New IO.StreamReader(My.Application.Info.DirectoryPath & ay.dnh)
             Dim cont As Integer = 0
             seleccionada = 0
             Dim ob As myScaleNode
@@ -75,18 +75,18 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                 End If
             Loop
             sr.Close()
-            If IO.Directory.Exists(afx.aja & dni) = False Then
-                IO.Directory.CreateDirectory(afx.aja & dni)
+            If IO.Directory.Exists(Globales.configuracionScript.textoPie & ay.dni) = False Then
+                IO.Directory.CreateDirectory(Globales.configuracionScript.textoPie & ay.dni)
             End If
-            If afx.ait > 1 Then afu.ComStart()
-            If afx.ait > 4 Then
-                baseAccesos = New myDB(dia)
+            If Globales.configuracionScript.numeroBoleras > 1 Then Globales.boards.ComStart()
+            If Globales.configuracionScript.numeroBoleras > 4 Then
+                baseAccesos = New myDB(ay.dia)
                 baseAccesos.tablas(17).FillBindingSource()
-                setAccessCamsTable(My.Application.Info.DirectoryPath & dnj)
+                setAccessCamsTable(My.Application.Info.DirectoryPath & ay.dnj)
             End If
-            If afx.ait >= 4 Then Me.startIOReadFile()
+            If Globales.configuracionScript.numeroBoleras >= 4 Then Me.startIOReadFile()
         Catch ex As Exception
-            afj.addLogError(dnk, dnl)
+            Globales.log.addLogError(ay.dnk, ay.dnl)
         End Try
     End Sub
     Public Sub ComStart()
@@ -95,9 +95,9 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                 Me.basculas.ElementAt(i).ComStart()
             Next
             lectorMatriculasStart()
-            afj.addLogMessage(dnk, dnm)
+            Globales.log.addLogMessage(ay.dnk, ay.dnm)
         Catch ex As Exception
-            afj.addLogError(dnk, dnn & ex.Message)
+            Globales.log.addLogError(ay.dnk, ay.dnn & ex.Message)
         End Try
     End Sub
     Public Sub close()
@@ -110,9 +110,9 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
             For i As Integer = 0 To Me.basculas.Count - 1
                 Me.basculas(i).close()
             Next
-            afj.addLogMessage(dnk, dno)
+            Globales.log.addLogMessage(ay.dnk, ay.dno)
         Catch ex As Exception
-            afj.addLogError(dnk, dnp & ex.Message)
+            Globales.log.addLogError(ay.dnk, ay.dnp & ex.Message)
         End Try
     End Sub
     Public Sub setDemoMode()
@@ -137,7 +137,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
     Public Sub setPlate(ByVal splate As String, Optional fromCameras As Boolean = False)
         Try
-            Me.basculas.ElementAt(Me.seleccionada).setPlate(splate, afx.ajz, das)
+            Me.basculas.ElementAt(Me.seleccionada).setPlate(splate, Globales.configuracionScript.ItemNlucResultados, ay.das)
         Catch ex As Exception
         End Try
     End Sub
@@ -193,14 +193,14 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
         Try
             Return Me.basculas.ElementAt(sindex).getNombre
         Catch ex As Exception
-            Return das()
+            Return ay.das()
         End Try
     End Function
     Public Function getNombre() As String
         Try
             Return Me.basculas.ElementAt(Me.seleccionada).getNombre
         Catch ex As Exception
-            Return das()
+            Return ay.das()
         End Try
     End Function
     Public Function getNombres() As String()
@@ -211,7 +211,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
             Next
             Return lista.ToArray
         Catch ex As Exception
-            Return New String() {das()}
+            Return New String() {ay.das()}
         End Try
     End Function
     Public Function getPeso(ByVal sindex As Integer) As Double
@@ -260,20 +260,20 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
         Try
             If Me.seleccionada = sindex Then
                 RaiseEvent OnPesadaNoAutorizada(smatricula)
-                afj.addLogMessage(dnk, dnq & smatricula)
+                Globales.log.addLogMessage(ay.dnk, ay.dnq & smatricula)
             End If
-            chatSetMessage(dnr & Me.basculas.ElementAt(sindex).getNombre & dns & smatricula)
+            chatSetMessage(ay.dnr & Me.basculas.ElementAt(sindex).getNombre & ay.dns & smatricula)
         Catch ex As Exception
-            afj.addLogError(dnk, dnt & ex.Message)
+            Globales.log.addLogError(ay.dnk, ay.dnt & ex.Message)
         End Try
     End Sub
     Private Sub rebreDatosPesada1p(ByVal sindex As Integer, smatricula As String) 'rebemos notificaciones de carga del valor
         Try
             RaiseEvent OnDataSet1PChange(smatricula)
-            If afx.aiv <> 0 Then chatSetManual(sindex, 0)
+            If Globales.configuracionScript.DistanciaY <> 0 Then chatSetManual(sindex, 0)
             Me.basculas.ElementAt(sindex).setPeso(0, False)
-            afj.addLogMessage(dnk, dnu & sindex & dnv & smatricula)
-            chatSetMessage(dnu & Me.basculas.ElementAt(sindex).getNombre & dns & smatricula)
+            Globales.log.addLogMessage(ay.dnk, ay.dnu & sindex & ay.dnv & smatricula)
+            chatSetMessage(ay.dnu & Me.basculas.ElementAt(sindex).getNombre & ay.dns & smatricula)
 
         Catch ex As Exception
         End Try
@@ -283,14 +283,14 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
             RaiseEvent OnDataSet2PChange(smatricula)
             chatSetManual(sindex, 0)
             Me.basculas.ElementAt(sindex).setPeso(0, False)
-            afj.addLogMessage(dnk, dnw & sindex & dnv & smatricula)
-            chatSetMessage(dnw & Me.basculas.ElementAt(sindex).getNombre & dns & smatricula)
+            Globales.log.addLogMessage(ay.dnk, ay.dnw & sindex & ay.dnv & smatricula)
+            chatSetMessage(ay.dnw & Me.basculas.ElementAt(sindex).getNombre & ay.dns & smatricula)
         Catch ex As Exception
         End Try
     End Sub
     Public Function printFromSlave(ByVal nbascula As Integer, ByVal nntkt As Integer, ByVal nplate As String, ByVal ignoreconfig As Boolean)
         Try
-            nplate = nplate.Replace(dnx, das)
+            nplate = nplate.Replace(ay.dnx, ay.das)
             Return Me.basculas.ElementAt(nbascula).printFromSlave(nntkt, nplate, ignoreconfig)
         Catch ex As Exception
         End Try
@@ -298,14 +298,14 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Function
     Public Function Reprinttkt(ByVal dr As DataRowView, ByVal ismanual As Boolean, ByVal ignoreconfig As Boolean) As Boolean
         Try
-            Dim nbascula As Integer = Integer.Parse(dr(dny))
-            If afx.ait = 1 Then ' si soy slave, la impresion la realiza la bascula en la que se ha pesado y mando un mensaje para que imprima
+            Dim nbascula As Integer = Integer.Parse(dr(ay.dny))
+            If Globales.configuracionScript.numeroBoleras = 1 Then ' si soy slave, la impresion la realiza la bascula en la que se ha pesado y mando un mensaje para que imprima
                 If Me.basculas.ElementAt(nbascula).getPrinterIsENI(ismanual) Then
-                    Me.chatCliente.smsAdd(dnz & nbascula & dam & Integer.Parse(dr(dki)))
+                    Me.chatCliente.smsAdd(ay.dnz & nbascula & ay.dam & Integer.Parse(dr(ay.dki)))
                     Return True
                 End If
             End If
-            Me.basculas.ElementAt(nbascula).printFromSlave(Integer.Parse(dr(dki)), ismanual, ignoreconfig)
+            Me.basculas.ElementAt(nbascula).printFromSlave(Integer.Parse(dr(ay.dki)), ismanual, ignoreconfig)
             Return True
         Catch ex As Exception
         End Try
@@ -313,8 +313,8 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Function
     Public Function ReprinttktAlternative(ByVal dr As DataRowView, ByVal ismanual As Boolean, ByVal ignoreconfig As Boolean) As Boolean
         Try
-            Dim nbascula As Integer = Integer.Parse(dr(dny))
-            Me.basculas.ElementAt(nbascula).printFromSlave(Integer.Parse(dr(dki)), ismanual, ignoreconfig)
+            Dim nbascula As Integer = Integer.Parse(dr(ay.dny))
+            Me.basculas.ElementAt(nbascula).printFromSlave(Integer.Parse(dr(ay.dki)), ismanual, ignoreconfig)
             Return True
         Catch ex As Exception
         End Try
@@ -322,7 +322,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Function
     Public Function crearRegistroPrimeraPesada(ByVal smatricula As String, ByVal sbase As myDB, ByVal snote1 As String, ByVal snote2 As String, ByVal scard As String, ByVal slibres() As String, ByVal stares() As Double, ByVal spauto As Boolean) As Boolean
         Try
-            Return Me.basculas.ElementAt(Me.seleccionada).crearRegistroPrimeraPesada(smatricula, sbase, snote1, snote2, das, slibres, stares, spauto)
+            Return Me.basculas.ElementAt(Me.seleccionada).crearRegistroPrimeraPesada(smatricula, sbase, snote1, snote2, ay.das, slibres, stares, spauto)
         Catch ex As Exception
             Return False
         End Try
@@ -343,9 +343,9 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Function
     Public Sub docManualPrint(ByVal sbase As myDB)
         Try
-            If (afx.ait = 1) Then
+            If (Globales.configuracionScript.numeroBoleras = 1) Then
                 If Me.basculas.ElementAt(Me.seleccionada).getPrinterIsENI(True) Then
-                    Me.chatCliente.smsAdd(doa & Me.seleccionada & dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavedNtlt & dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavePlate)
+                    Me.chatCliente.smsAdd(ay.doa & Me.seleccionada & ay.dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavedNtlt & ay.dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavePlate)
                     Exit Sub
                 End If
             End If
@@ -355,9 +355,9 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
     Public Sub docManualPrint1p(ByVal sbase As myDB, ByVal smatricula As String)
         Try
-            If (afx.ait = 1) Then
+            If (Globales.configuracionScript.numeroBoleras = 1) Then
                 If Me.basculas.ElementAt(Me.seleccionada).getPrinterIsENI(True) Then
-                    Me.chatCliente.smsAdd(dob & Me.seleccionada & dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavedNtlt & dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavePlate)
+                    Me.chatCliente.smsAdd(ay.dob & Me.seleccionada & ay.dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavedNtlt & ay.dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavePlate)
                     Exit Sub
                 End If
             End If
@@ -372,17 +372,17 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
 
     Public Sub chatStart()
         Try
-            If (afx.ait > 1) Then ' maasster and standByone
-                If afx.aiv <> 0 Then ' ni tipo terminal,ni sin chat 
-                    Me.servidorChat = New myServer(afx.aiw)
+            If (Globales.configuracionScript.numeroBoleras > 1) Then ' maasster and standByone
+                If Globales.configuracionScript.DistanciaY <> 0 Then ' ni tipo terminal,ni sin chat 
+                    Me.servidorChat = New myServer(Globales.configuracionScript.formatoNumero)
                     Me.servidorChat.Escuchar()
-                    afj.addLogMessage(doc, dod)
+                    Globales.log.addLogMessage(ay.doc, ay.dod)
                 End If
             End If
-            If (afx.ait > 0) Then 'slave
-                If afx.aiv <> 0 Then 'ni tipo terminal,ni sin chat 
-                    Me.chatCliente = New myChatCliente(0, usuarioChat, afx.aix, CInt(afx.aiw))
-                    afj.addLogMessage(doc, doe)
+            If (Globales.configuracionScript.numeroBoleras > 0) Then 'slave
+                If Globales.configuracionScript.DistanciaY <> 0 Then 'ni tipo terminal,ni sin chat 
+                    Me.chatCliente = New myChatCliente(0, usuarioChat, Globales.configuracionScript.textoCabecera, CInt(Globales.configuracionScript.formatoNumero))
+                    Globales.log.addLogMessage(ay.doc, ay.doe)
                 End If
             End If
         Catch ex As Exception
@@ -390,7 +390,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
     Private Sub rebeConexionChat(suser As String, sconectado As Boolean) Handles chatCliente.onConectionStatusChanged
         Try
-            If afx.ait = 1 And sconectado = False Then 'solo en modo slave
+            If Globales.configuracionScript.numeroBoleras = 1 And sconectado = False Then 'solo en modo slave
                 RaiseEvent OnChatLostConectionOnSlave()
             End If
         Catch ex As Exception
@@ -400,62 +400,62 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
         Try
             Dim dat() As String = smensaje.Split(CChar("$"))
             Dim ami As Boolean = (suser = usuarioChat) 'eco de mi mismo
-            Select Case dat(1).Replace(dnx, das) 'qu es lo que ha llegado
-                Case dof
+            Select Case dat(1).Replace(ay.dnx, ay.das) 'qu es lo que ha llegado
+                Case ay.dof
                     RaiseEvent OnChatSmsRecived(dat(2), ami, suser)
-                Case dog 'recojemos el peso desde los clientes
-                    If afx.ait = 1 Then Me.basculas.ElementAt(Integer.Parse(dat(2))).setPeso(Double.Parse(dat(3)), False)
-                Case doh 'recojemos el peso desde los clientes, es el peso final despues de que se pare
+                Case ay.dog 'recojemos el peso desde los clientes
+                    If Globales.configuracionScript.numeroBoleras = 1 Then Me.basculas.ElementAt(Integer.Parse(dat(2))).setPeso(Double.Parse(dat(3)), False)
+                Case ay.doh 'recojemos el peso desde los clientes, es el peso final despues de que se pare
                     Dim peso As Double = Double.Parse(dat(3))
                     Me.basculas.ElementAt(Integer.Parse(dat(2))).setPeso(peso, Not (peso = 0))
-                Case doi
+                Case ay.doi
                     RaiseEvent OnChatRequestReload()
-                Case doj 'dia tabla
-                    If afx.ait > 1 Then printFromSlave(CInt(dat(2)), CInt(dat(3)), dat(4), False)
-                Case dok 'Master Update Device (desconectamos el usuario)
-                    If afx.ait = 1 Then RaiseEvent OnChatLostConectionOnSlave()
-                Case dol 'reimprimir
+                Case ay.doj 'dia tabla
+                    If Globales.configuracionScript.numeroBoleras > 1 Then printFromSlave(CInt(dat(2)), CInt(dat(3)), dat(4), False)
+                Case ay.dok 'Master Update Device (desconectamos el usuario)
+                    If Globales.configuracionScript.numeroBoleras = 1 Then RaiseEvent OnChatLostConectionOnSlave()
+                Case ay.dol 'reimprimir
                     Me.basculas.ElementAt(Integer.Parse(dat(2))).printFromSlave(Integer.Parse(dat(3)), False, False)
-                Case dom 'pesar desde un slave
-                    If afx.ait > 1 Then
+                Case ay.dom 'pesar desde un slave
+                    If Globales.configuracionScript.numeroBoleras > 1 Then
                         Dim resultado As Integer = Me.basculas.ElementAt(Integer.Parse(dat(2))).pesarFromCHAT()
-                        Me.chatCliente.smsAdd(dor & dat(2) & dam & resultado.ToString() & dam)
+                        Me.chatCliente.smsAdd(ay.dor & dat(2) & ay.dam & resultado.ToString() & ay.dam)
                     End If
-                Case don 'cambiamos el indicador de sitema homologado en bascula master/standaPone
-                    If afx.ait = 1 Then
+                Case ay.don 'cambiamos el indicador de sitema homologado en bascula master/standaPone
+                    If Globales.configuracionScript.numeroBoleras = 1 Then
                         Dim num As Integer = Integer.Parse(dat(3))
                         Me.basculas.ElementAt(CInt(dat(2))).setNumMemHomo(num)
                         RaiseEvent OnMenHomOnSlaveHasChanged(num)
                     End If
-                Case doo 'petcion de versiu
-                    If afx.ait >= 3 Then
-                        Me.chatCliente.smsAdd(dos)
+                Case ay.doo 'petcion de versiu
+                    If Globales.configuracionScript.numeroBoleras >= 3 Then
+                        Me.chatCliente.smsAdd(ay.dos)
                     End If
-                Case dop 'StartCam
-                    If afx.ait = 1 Then
+                Case ay.dop 'StartCam
+                    If Globales.configuracionScript.numeroBoleras = 1 Then
                         For i As Integer = 0 To Me.basculas.Count - 1
                             Me.basculas.ElementAt(i).StartVisioCamFromChat()
                         Next
                     End If
-                Case doq
+                Case ay.doq
                     Try
                         Me.basculas(Integer.Parse(dat.ElementAt(2))).setTerminal(dat.ElementAt(3))
                     Catch ex As Exception
                     End Try
             End Select
-            If Me.chatTestMode Then RaiseEvent OnChatSmsRecived(smensaje, False, dot)
+            If Me.chatTestMode Then RaiseEvent OnChatSmsRecived(smensaje, False, ay.dot)
         Catch ex As Exception
         End Try
     End Sub
     Public Sub chatReloadTransito()
         Try
-            If afx.aiv <> 0 Then Me.chatCliente.smsAdd(doi)
+            If Globales.configuracionScript.DistanciaY <> 0 Then Me.chatCliente.smsAdd(ay.doi)
         Catch ex As Exception
         End Try
     End Sub
     Public Sub chatSetUser(ByVal ssuser As String)
         Try
-            If afx.aiv <> 0 Then 'si es terminal no
+            If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
                 If Me.chatCliente Is Nothing Then Exit Sub
                 Me.usuarioChat = ssuser
                 Me.chatCliente.setChatUser(ssuser)
@@ -465,10 +465,10 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
     Public Sub chatRequestVisioCam()
         Try
-            If afx.aiv <> 0 Then 'si es terminal no
-                If afx.ait = 1 Then ' soy slave 
+            If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
+                If Globales.configuracionScript.numeroBoleras = 1 Then ' soy slave 
                     'enviamso request visiocam al master
-                    Me.chatCliente.smsAdd(dou & 0 & dov)
+                    Me.chatCliente.smsAdd(ay.dou & 0 & ay.dov)
                 End If
             End If
         Catch ex As Exception
@@ -476,34 +476,34 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
     Public Sub chatSetMessage(ByVal smessage As String)
         Try
-            If afx.aiv <> 0 Then 'si es terminal no
-                Me.chatCliente.smsAdd(dow & smessage)
+            If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
+                Me.chatCliente.smsAdd(ay.dow & smessage)
             End If
         Catch ex As Exception
         End Try
     End Sub
     Public Sub chatSetPull()
         Try
-            If afx.aiv <> 0 Then 'si es terminal no
-                Me.chatCliente.smsAdd(dox)
+            If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
+                Me.chatCliente.smsAdd(ay.dox)
             End If
         Catch ex As Exception
         End Try
     End Sub
     Public Sub chatClose()
         Try
-            If afx.aiv <> 0 Then 'si es terminal no
-                Me.chatCliente.smsAdd(doy)
+            If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
+                Me.chatCliente.smsAdd(ay.doy)
             End If
         Catch ex As Exception
         End Try
 
     End Sub
     Public Sub chatSetPeso(ByVal sindex As Integer)
-        Dim nns As String = das
+        Dim nns As String = ay.das
         Try
-            If afx.aiv <> 0 Then 'si es terminal no
-                Me.chatCliente.smsAdd(doz & sindex & dam & Me.basculas.ElementAt(sindex).getPeso)
+            If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
+                Me.chatCliente.smsAdd(ay.doz & sindex & ay.dam & Me.basculas.ElementAt(sindex).getPeso)
             End If
         Catch ex As Exception
         End Try
@@ -512,9 +512,9 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     Public Sub chatSetPesarHomologada()
         Try
             If Me.basculas.ElementAt(Me.seleccionada).isMenHomo = True Then
-                If afx.aiv <> 0 Then 'si es terminal no
-                    If (afx.ait = 1) Then 'solo cuano somos slave 
-                        Me.chatCliente.smsAdd(dpa & Me.seleccionada & dam)
+                If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
+                    If (Globales.configuracionScript.numeroBoleras = 1) Then 'solo cuano somos slave 
+                        Me.chatCliente.smsAdd(ay.dpa & Me.seleccionada & ay.dam)
                     End If
                 End If
             End If
@@ -524,26 +524,26 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
     Public Sub chatSetManual(ByVal sindex As Integer, ByVal speso As Double)
         Try
-            If afx.aiv <> 0 Then 'si es terminal no
-                Me.chatCliente.smsAdd(dpb & sindex & dam & speso)
+            If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
+                Me.chatCliente.smsAdd(ay.dpb & sindex & ay.dam & speso)
             End If
         Catch ex As Exception
         End Try
     End Sub
     Private Sub rebeNewWeight(ByVal sindex As Integer, ByVal speso As Double)
         Try
-            If afx.ait > 1 Then
-                If afx.aiv <> 0 Then 'si es terminal no
+            If Globales.configuracionScript.numeroBoleras > 1 Then
+                If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
                     chatSetPeso(sindex)
                 End If
             End If
-            agi.setPesoMessage(sindex, CStr(speso) & dpc)
+            Globales.pis.setPesoMessage(sindex, CStr(speso) & ay.dpc)
         Catch ex As Exception
         End Try
     End Sub
     Private Sub rebeCardReadedSms(ByVal sindex As Integer, scard As String)
         Try
-            Me.chatCliente.smsAdd(dpd & sindex & dam & scard)
+            Me.chatCliente.smsAdd(ay.dpd & sindex & ay.dam & scard)
         Catch ex As Exception
         End Try
     End Sub
@@ -563,13 +563,13 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
 
     Public Sub lectorMatriculasStart()
         Try
-            If afx.ait >= 4 Then
+            If Globales.configuracionScript.numeroBoleras >= 4 Then
                 pararLecturaCam = False
                 Me.bgwAnal.WorkerReportsProgress = True
                 Me.bgwAnal.WorkerSupportsCancellation = True
                 Me.bgwAnal.RunWorkerAsync()
-                afj.addLogMessage(doc, dpe)
-                camInfo = dpf
+                Globales.log.addLogMessage(ay.doc, ay.dpe)
+                camInfo = ay.dpf
             End If
         Catch ex As Exception
         End Try
@@ -593,18 +593,18 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                                         'Miramos el matriculas valida
                                         Select Case leerCamara(camStrin, ibas)
                                             Case -1 ' error
-                                                camInfo = dpg & ibas & dph
-                                                If afx.aje = 1 Then afj.addLogMessage(doc, dpi & Me.camInfo)
+                                                camInfo = ay.dpg & ibas & ay.dph
+                                                If Globales.configuracionScript.itemNLuzTablaPiramide = 1 Then Globales.log.addLogMessage(ay.doc, ay.dpi & Me.camInfo)
                                                 stopVpar()
                                                 Exit For
                                             Case 0 'foto no buena
-                                                Me.camInfo = dpj & ibas & dpk & Me.ultimoResultadoVpar
-                                                If afx.aje = 1 Then afj.addLogMessage(doc, dpi & Me.camInfo)
+                                                Me.camInfo = ay.dpj & ibas & ay.dpk & Me.ultimoResultadoVpar
+                                                If Globales.configuracionScript.itemNLuzTablaPiramide = 1 Then Globales.log.addLogMessage(ay.doc, ay.dpi & Me.camInfo)
 
                                             Case 1 'matricula leida, la ponemos en el poste
                                                 Me.basculas.ElementAt(ibas).setSelectedPoste(poste)
-                                                camInfo = dpl & ibas & dpm & poste & des
-                                                If afx.aje = 1 Then afj.addLogMessage(doc, dpi & Me.camInfo)
+                                                camInfo = ay.dpl & ibas & ay.dpm & poste & ay.des
+                                                If Globales.configuracionScript.itemNLuzTablaPiramide = 1 Then Globales.log.addLogMessage(ay.doc, ay.dpi & Me.camInfo)
                                                 Exit For
                                         End Select
                                         Threading.Thread.Sleep(500)
@@ -615,20 +615,20 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
 
                             Else ' no estamos esperando matricula
                                 If Me.basculas.ElementAt(ibas).getCamAnalisis.Count = 0 Then
-                                    camInfo = dpn & ibas & dpo
+                                    camInfo = ay.dpn & ibas & ay.dpo
                                 Else
-                                    camInfo = dpp & ibas & dpo
+                                    camInfo = ay.dpp & ibas & ay.dpo
                                 End If
                             End If
                         Catch ex As Exception
                         End Try
                     Next
-                    If afx.ait > 4 Then
-                        If afy.akn Then
+                    If Globales.configuracionScript.numeroBoleras > 4 Then
+                        If Globales.usarLuces.activar Then
                             For Each item In Me.camarasAcceso
                                 If item.allowActivation Then
                                     'leerCamara pensada para leer matricula,no para rele, modificacion para activar imagenes
-                                    Select Case leerCamara(item.source & dee & item.user & dee & item.password, -1)
+                                    Select Case leerCamara(item.source & ay.dee & item.user & ay.dee & item.password, -1)
                                         Case -1 'ERRROR de cmara , analisis en proceso
 
                                             stopVpar()
@@ -636,9 +636,9 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                                         Case 0 'no se coneect con la cmara
 
                                             item.foto = CType(Me.ultimaFoto.Clone(), Bitmap)
-                                            Me.ultimoMensajeCam = dpq
-                                            camInfo = dpr
-                                            If afx.aje = 1 Then afj.addLogMessage(doc, dps & Me.camInfo)
+                                            Me.ultimoMensajeCam = ay.dpq
+                                            camInfo = ay.dpr
+                                            If Globales.configuracionScript.itemNLuzTablaPiramide = 1 Then Globales.log.addLogMessage(ay.doc, ay.dps & Me.camInfo)
                                             Me.bgwAnal.ReportProgress(100, item)
                                         Case 1 ' lo que he rrecivido no son 6 caracteres, no lo tentemos en cuenta 
 
@@ -646,10 +646,10 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                                             item.foto = CType(Me.ultimaFoto.Clone(), Bitmap)
                                             item.setActivation()
                                             If Me.accesoPermitido(Me.bufferMatricula) Then
-                                                afu.setOn(item.grupo, item.releNumero)
+                                                Globales.boards.setOn(item.grupo, item.releNumero)
                                                 Dim lista As New List(Of String)
                                                 Dim dr As DataRowView = CType(Me.baseAccesos.tablas(17).BindingSourceMy.Current, DataRowView)
-                                                lista.Add(dbb)
+                                                lista.Add(ay.dbb)
                                                 lista.Add(myDB.utilDateToStr(Now))
                                                 lista.Add(Me.bufferMatricula)
                                                 lista.Add(dr.Item(1))
@@ -657,11 +657,11 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                                                 lista.Add(dr.Item(3))
                                                 lista.Add(item.nombre)
                                                 baseAccesos.tablas(18).buttonSaveInsert(lista, 0)
-                                                camInfo = dpt & item.grupo
-                                                If afx.aje = 1 Then afj.addLogMessage(doc, dps & Me.camInfo)
+                                                camInfo = ay.dpt & item.grupo
+                                                If Globales.configuracionScript.itemNLuzTablaPiramide = 1 Then Globales.log.addLogMessage(ay.doc, ay.dps & Me.camInfo)
                                             Else
-                                                Me.ultimoMensajeCam = dpu
-                                                If afx.aje = 1 Then afj.addLogMessage(doc, dps & Me.camInfo)
+                                                Me.ultimoMensajeCam = ay.dpu
+                                                If Globales.configuracionScript.itemNLuzTablaPiramide = 1 Then Globales.log.addLogMessage(ay.doc, ay.dps & Me.camInfo)
                                             End If
                                             Me.bgwAnal.ReportProgress(100, item)
 
@@ -674,8 +674,8 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                     End If
                 Else
                     Me.vparConectado = False
-                    camInfo = dpv
-                    If afx.aje = 1 Then afj.addLogMessage(doc, dpw & Me.camInfo)
+                    camInfo = ay.dpv
+                    If Globales.configuracionScript.itemNLuzTablaPiramide = 1 Then Globales.log.addLogMessage(ay.doc, ay.dpw & Me.camInfo)
                     stopVpar()
 
                     Threading.Thread.Sleep(1000)
@@ -696,7 +696,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                     Dim liacceso As itemControlAcceso
                     Dim objaCambiar As MyAccesCam = CType(e.UserState, MyAccesCam)
                     liacceso = CType(My.Forms.frmMain.cat.Controls.Item(objaCambiar.grupo), itemControlAcceso)
-                    liacceso.cjl.Text = objaCambiar.nombre & dan & Me.ultimoMensajeCam
+                    liacceso.cjl.Text = objaCambiar.nombre & ay.dan & Me.ultimoMensajeCam
                     liacceso.accessFoto.BackgroundImage = objaCambiar.foto
                 Catch ex As Exception
                 End Try
@@ -711,7 +711,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
 
 
     Private Function leerCamara(ByVal scamara As String, ByVal sidScale As Integer) As Integer 'leemos una foto de una camara ip
-        Dim err As String = das()
+        Dim err As String = ay.das()
         Dim sdt() As String = scamara.Split(";")
         If Not Me.vparIniciado Then Return -1
         Dim bmp As Bitmap 'nueva instancia de la foto
@@ -739,20 +739,20 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                 Me.alturaCaracter = CSng(VPAR.vparGetAverageCharacterHeight(i))
                 Dim resplate As String = Me.bufferMatricula.Trim(vbNullChar)
 
-                err = err & dpx & resplate & dan
-                resplate = resplate.Replace(dnx, das)
-                err = err & dpy & Me.confianza & dce
-                err = err & dpz & Me.alturaCaracter & dan
+                err = err & ay.dpx & resplate & ay.dan
+                resplate = resplate.Replace(ay.dnx, ay.das)
+                err = err & ay.dpy & Me.confianza & ay.dce
+                err = err & ay.dpz & Me.alturaCaracter & ay.dan
 
                 Me.ultimoResultadoVpar = err 'cada vez que leemnos, lo guardamos para si al final de  vparanalisis no lee nada
-                Dim min As Integer = afx.ajc
+                Dim min As Integer = Globales.configuracionScript.margen
                 If Not resplate.StartsWith(Me.letraDescarte) Then ' si el texto leido no empieza por la letra que le hemos dicho
                     Me.ultimaMatricula = resplate 'LA ULTIMA DETECTADA
 
                     If Me.alturaCaracter > min Then ' tienee la suficiente nitidez
-                        If (Me.confianza >= afx.ajb) Then 'tiene confidencia suficiente al detectar caracteres
-                            RectaglePlate(bmp, resplate, CInt(Me.confianza), afx.aja & dqa & Format(Now, dqb) & dgf & resplate & dgg, i)
-                            err = err & dqc
+                        If (Me.confianza >= Globales.configuracionScript.altoFila) Then 'tiene confidencia suficiente al detectar caracteres
+                            RectaglePlate(bmp, resplate, CInt(Me.confianza), Globales.configuracionScript.textoPie & ay.dqa & Format(Now, ay.dqb) & ay.dgf & resplate & ay.dgg, i)
+                            err = err & ay.dqc
                             Me.ultimaFoto = CType(bmp.Clone(), Bitmap)
                             Me.ultimoMensajeCam = err 'Guardamos la nueva cuando todo esta acabado
                             If sidScale >= 0 Then
@@ -768,16 +768,16 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                             End If
 
                         Else
-                            err = err & dqd 'baja Confidencia
+                            err = err & ay.dqd 'baja Confidencia
                         End If
                     Else
-                        err = err & dqe ' no hay nitidez 'NO EXISTE ALTURA
+                        err = err & ay.dqe ' no hay nitidez 'NO EXISTE ALTURA
                     End If
                 End If
-                err = err & dan
+                err = err & ay.dan
             Next
             If nplates = -1 Then
-                Me.ultimoResultadoVpar = dqf
+                Me.ultimoResultadoVpar = ay.dqf
             End If
         Catch ex As Exception
             Return -1
@@ -836,13 +836,13 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                 graf.DrawLine(lapiz, x1, y1, x1, y0)
                 graf.DrawLine(lapiz, x1, y1, x0, y1)
                 Dim sstext As String
-                sstext = splate & dqg & lastConfidence & dqh
+                sstext = splate & ay.dqg & lastConfidence & ay.dqh
 
                 'aixo posa text a la foto
                 graf.DrawString(sstext, My.Forms.frmMain.Font, Brushes.LimeGreen, New Point(10, 10))
                 'cerramos 
                 graf.Flush()
-                If afx.aiz = 1 Then sbmp.Save(spathtosave) ' guarda imagenes
+                If Globales.configuracionScript.itemNLuzTablaBoleras = 1 Then sbmp.Save(spathtosave) ' guarda imagenes
             Catch ex As Exception
             End Try
             lapiz.Dispose()
@@ -859,7 +859,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
             If Me.vparIniciado = False Then Return False
             VPAR.vparEnd()
             Me.vparIniciado = False
-            If afx.aje = 1 Then afj.addLogMessage(dqi, dqj)
+            If Globales.configuracionScript.itemNLuzTablaPiramide = 1 Then Globales.log.addLogMessage(ay.dqi, ay.dqj)
             Return True
         Catch ex As Exception
             Return False
@@ -870,7 +870,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
 
             Me.vparIniciado = (VPAR.vparInit(Me.modoLectura, Me.tiempoBinarizacion, Me.pixelesEliminar, 1, 0, 0) = 1)
         Catch ex As Exception
-            If afx.aje = 1 Then afj.addLogError(dqk, dql & ex.Message)
+            If Globales.configuracionScript.itemNLuzTablaPiramide = 1 Then Globales.log.addLogError(ay.dqk, ay.dql & ex.Message)
             Me.vparIniciado = False
         End Try
         Return Me.vparIniciado
@@ -904,9 +904,9 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
             End Get
         End Property
 
-        Public Property source As String = das
-        Public Property user As String = das
-        Public Property password As String = das
+        Public Property source As String = ay.das
+        Public Property user As String = ay.das
+        Public Property password As String = ay.das
 
         Public Sub setActivation()
             Me.activacionPermitida = False
@@ -918,7 +918,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
             Me.activacionPermitida = True
         End Sub
 
-        Public ReadOnly Property nombre As String = das
+        Public ReadOnly Property nombre As String = ay.das
         Public ReadOnly Property grupo As Integer = -1
         Public ReadOnly Property releNumero As Integer = -1
         Public ReadOnly Property releTiempo As Integer = 100
@@ -929,7 +929,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
             For Each cam As MyAccesCam In Me.camarasAcceso
                 If cam.grupo = sid Then
                     cam.setActivation()
-                    afu.setOn(cam.grupo, cam.releNumero)
+                    Globales.boards.setOn(cam.grupo, cam.releNumero)
                     Exit For
                 End If
             Next
@@ -981,10 +981,10 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     Private Function accesoPermitido(ByVal smatricula As String) As Boolean
         Try
             baseAccesos.tablas(17).BindingSourceMy.MoveFirst()
-            Dim ndef As Integer = baseAccesos.tablas(17).BindingSourceMy.Find(dki, smatricula)
+            Dim ndef As Integer = baseAccesos.tablas(17).BindingSourceMy.Find(ay.dki, smatricula)
             If ndef >= 0 Then
                 baseAccesos.tablas(17).BindingSourceMy.Position = ndef
-                Return (baseAccesos.tablas(17).BindingSourceMy.Current(dqm) = 1)
+                Return (baseAccesos.tablas(17).BindingSourceMy.Current(ay.dqm) = 1)
             End If
         Catch ex As Exception
         End Try
@@ -1006,7 +1006,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     Private Sub rebeCardReaded(ByVal sindex As Integer, scard As String)
         Try
             If Me.seleccionada = sindex Then RaiseEvent OnCardReaded(scard)
-            chatSetMessage(dqn & scard & dqo & Me.basculas.ElementAt(sindex).getNombre)
+            chatSetMessage(ay.dqn & scard & ay.dqo & Me.basculas.ElementAt(sindex).getNombre)
         Catch ex As Exception
         End Try
     End Sub
@@ -1015,7 +1015,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Function
     Public Function Reset() As Boolean
         Try
-            agi.setReset(Me.seleccionada)
+            Globales.pis.setReset(Me.seleccionada)
             Return Me.basculas.ElementAt(Me.seleccionada).Reset
 
         Catch ex As Exception
@@ -1050,9 +1050,9 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
     Private Sub restOnWaitAndroid(sindex As Integer, smatricula As String)
         Try
-            If (afx.aiv <> 0) Then 'si es terminal no
+            If (Globales.configuracionScript.DistanciaY <> 0) Then 'si es terminal no
                 If Me.basculas(sindex).getWaitAndroid Then
-                    Me.chatCliente.smsAdd(dpd & sindex & dam & smatricula)
+                    Me.chatCliente.smsAdd(ay.dpd & sindex & ay.dam & smatricula)
                 End If
             End If
         Catch ex As Exception
@@ -1060,7 +1060,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
         End Try
     End Sub
     Public Sub setTerminal(ByVal smesage As String)
-        basculas(agg.alg).setTerminal(smesage)
+        basculas(Globales.cuadrillas.NumeroBoleras).setTerminal(smesage)
     End Sub
 
     Public Sub setTerminal(ByVal sgroup As Integer, ByVal smessage As String)
@@ -1071,7 +1071,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
 
     Private Sub rebeRequestTerminalAndroidSendEnd(sindex As Integer)
-        Me.chatCliente.smsAdd(dqp & sindex & dqq & afx.ajt)
+        Me.chatCliente.smsAdd(ay.dqp & sindex & ay.dqq & Globales.configuracionScript.rutaLogo)
     End Sub
 
     Private Sub reberockaccess(sindex As Integer)
@@ -1100,9 +1100,9 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Function
 
     Private Function startIOReadFile() As Boolean
-        If afx.ajv Then
+        If Globales.configuracionScript.Cono1 Then
             Me.pararLecturaIO = False 'activamos el bucle
-            If String.IsNullOrWhiteSpace(afz(0).IoPath) = False Then
+            If String.IsNullOrWhiteSpace(Globales.rutas(0).IoPath) = False Then
                 Me.bgPullIOFile.WorkerReportsProgress = False 'no generermos report
                 Me.bgPullIOFile.WorkerSupportsCancellation = True 'se puede parar
                 Me.bgPullIOFile.RunWorkerAsync() 'lanzamos la busqueda de ficheros
@@ -1117,43 +1117,43 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
         Do While Me.pararLecturaIO = False
             Try
                 For iscl As Integer = 0 To Me.basculas.Count - 1 'hacemosel proceso para cada bascula
-                    Dim sfile As String = afz(0).IoPath & dqr & CStr(iscl + 1) & djw
+                    Dim sfile As String = Globales.rutas(0).IoPath & ay.dqr & CStr(iscl + 1) & ay.djw
                     If IO.File.Exists(sfile) Then
                         Dim nselected As Integer = Me.basculas(iscl).getAutoPaso()
                         If nselected = 2 Then 'entrada de matricula
-                            Dim s() As String = afz(0).processINfile(sfile)
+                            Dim s() As String = Globales.rutas(0).processINfile(sfile)
                             If Not String.IsNullOrEmpty(s(0)) Then
-                                Me.basculas(iscl).setPlate(s(0), afx.ajz, s(1))
+                                Me.basculas(iscl).setPlate(s(0), Globales.configuracionScript.ItemNlucResultados, s(1))
                             Else
-                                My.Computer.FileSystem.RenameFile(sfile, dqs & CStr(iscl + 1) & dqt)
+                                My.Computer.FileSystem.RenameFile(sfile, ay.dqs & CStr(iscl + 1) & ay.dqt)
                             End If
                             My.Computer.FileSystem.DeleteFile(sfile)
                         Else 'salida de matrucla
-                            Dim s() As String = afz(0).processINfile(sfile)
+                            Dim s() As String = Globales.rutas(0).processINfile(sfile)
                             Me.basculas(iscl).base.relationSetRelations(s(1), True)
                             Try
-                                Dim strState As String = das
+                                Dim strState As String = ay.das
                                 If nselected < 2 Then
-                                    strState = dqu
+                                    strState = ay.dqu
                                 Else
-                                    strState = dqv & CStr(nselected)
+                                    strState = ay.dqv & CStr(nselected)
                                 End If
                                 Me.basculas(iscl).base.setMatriIO(s.ElementAt(0))
-                                Dim sfilout As String = afz(3).IoPath & dal & s.ElementAt(0) & dgf & Me.basculas(iscl).base.getCurrentValue(-1, afx.akb + 1) & dgf & CStr(iscl + 1) & dqt
-                                Dim carpetaSalida As String = IO.Path.GetDirectoryName(IO.Path.GetFullPath(afz(3).IoPath & dal & dqt))
+                                Dim sfilout As String = Globales.rutas(3).IoPath & ay.dal & s.ElementAt(0) & ay.dgf & Me.basculas(iscl).base.getCurrentValue(-1, Globales.configuracionScript.GLBDesplazamiento + 1) & ay.dgf & CStr(iscl + 1) & ay.dqt
+                                Dim carpetaSalida As String = IO.Path.GetDirectoryName(IO.Path.GetFullPath(Globales.rutas(3).IoPath & ay.dal & ay.dqt))
                                 If Not String.Equals(IO.Path.GetDirectoryName(IO.Path.GetFullPath(sfilout)), carpetaSalida, StringComparison.OrdinalIgnoreCase) Then Exit Try
                                 Dim myCual As New IO.StreamWriter(sfilout, False, System.Text.Encoding.Default)
-                                Dim hline As String = das
-                                For Each scol As ioFileExport.ioCol In afz(3).IoCols
-                                    hline = hline & scol.Header & dee
+                                Dim hline As String = ay.das
+                                For Each scol As ioFileExport.ioCol In Globales.rutas(3).IoCols
+                                    hline = hline & scol.Header & ay.dee
                                 Next
-                                hline = hline & dqw
+                                hline = hline & ay.dqw
                                 myCual.WriteLine(hline) 'añadir cabecera
-                                Dim msline As String = das
-                                For Each scol As ioFileExport.ioCol In afz(3).IoCols
-                                    msline = msline & agf.akz(scol.TableIndex, scol.ColIndex, Me.basculas(iscl).base.getCurrentValue(scol.TableIndex, scol.ColIndex)) & dee
+                                Dim msline As String = ay.das
+                                For Each scol As ioFileExport.ioCol In Globales.rutas(3).IoCols
+                                    msline = msline & Globales.traducciones.Traducir(scol.TableIndex, scol.ColIndex, Me.basculas(iscl).base.getCurrentValue(scol.TableIndex, scol.ColIndex)) & ay.dee
                                 Next
-                                msline = msline & CStr(iscl + 1) & dee & Format(Now, dqx) & dee & strState ' añadir codigo
+                                msline = msline & CStr(iscl + 1) & ay.dee & Format(Now, ay.dqx) & ay.dee & strState ' añadir codigo
                                 myCual.WriteLine(msline)
                                 myCual.Close()
                             Catch ex As Exception

@@ -2539,6 +2539,297 @@ Partial Friend Class ay
     Public Shared Function hin() As String
         Return If(cyr(2953), cys(2953, 0, 0))
     End Function
+    Public Shared Function dam() As String
+        Return If(cyr(40), cys(40, 0, 0))
+    End Function
+    Public Shared Function des() As String
+        Return If(cyr(150), cys(150, 0, 0))
+    End Function
+    Public Shared Function dia() As String
+        Return If(cyr(236), cys(236, 0, 0))
+    End Function
+    Public Shared Function djw() As String
+        Return If(cyr(284), cys(284, 0, 0))
+    End Function
+    Public Shared Function dnh() As String
+        Return If(cyr(373), cys(373, 0, 0))
+    End Function
+    Public Shared Function dni() As String
+        Return If(cyr(374), cys(374, 0, 0))
+    End Function
+    Public Shared Function dnj() As String
+        Return If(cyr(375), cys(375, 0, 0))
+    End Function
+    Public Shared Function dnk() As String
+        Return If(cyr(376), cys(376, 0, 0))
+    End Function
+    Public Shared Function dnl() As String
+        Return If(cyr(377), cys(377, 0, 0))
+    End Function
+    Public Shared Function dnm() As String
+        Return If(cyr(378), cys(378, 0, 0))
+    End Function
+    Public Shared Function dnn() As String
+        Return If(cyr(379), cys(379, 0, 0))
+    End Function
+    Public Shared Function dno() As String
+        Return If(cyr(380), cys(380, 0, 0))
+    End Function
+    Public Shared Function dnp() As String
+        Return If(cyr(381), cys(381, 0, 0))
+    End Function
+    Public Shared Function dnq() As String
+        Return If(cyr(382), cys(382, 0, 0))
+    End Function
+    Public Shared Function dnr() As String
+        Return If(cyr(383), cys(383, 0, 0))
+    End Function
+    Public Shared Function dns() As String
+        Return If(cyr(384), cys(384, 0, 0))
+    End Function
+    Public Shared Function dnt() As String
+        Return If(cyr(385), cys(385, 0, 0))
+    End Function
+    Public Shared Function dnu() As String
+        Return If(cyr(386), cys(386, 0, 0))
+    End Function
+    Public Shared Function dnv() As String
+        Return If(cyr(387), cys(387, 0, 0))
+    End Function
+    Public Shared Function dnw() As String
+        Return If(cyr(388), cys(388, 0, 0))
+    End Function
+    Public Shared Function dny() As String
+        Return If(cyr(390), cys(390, 0, 0))
+    End Function
+    Public Shared Function dnz() As String
+        Return If(cyr(391), cys(391, 0, 0))
+    End Function
+    Public Shared Function doa() As String
+        Return If(cyr(392), cys(392, 0, 0))
+    End Function
+    Public Shared Function dob() As String
+        Return If(cyr(393), cys(393, 0, 0))
+    End Function
+    Public Shared Function doc() As String
+        Return If(cyr(394), cys(394, 0, 0))
+    End Function
+    Public Shared Function dod() As String
+        Return If(cyr(395), cys(395, 0, 0))
+    End Function
+    Public Shared Function doe() As String
+        Return If(cyr(396), cys(396, 0, 0))
+    End Function
+    Public Shared Function dof() As String
+        Return If(cyr(397), cys(397, 0, 0))
+    End Function
+    Public Shared Function dog() As String
+        Return If(cyr(398), cys(398, 0, 0))
+    End Function
+    Public Shared Function doh() As String
+        Return If(cyr(399), cys(399, 0, 0))
+    End Function
+    Public Shared Function doi() As String
+        Return If(cyr(400), cys(400, 0, 0))
+    End Function
+    Public Shared Function doj() As String
+        Return If(cyr(401), cys(401, 0, 0))
+    End Function
+    Public Shared Function dok() As String
+        Return If(cyr(402), cys(402, 0, 0))
+    End Function
+    Public Shared Function dol() As String
+        Return If(cyr(403), cys(403, 0, 0))
+    End Function
+    Public Shared Function dom() As String
+        Return If(cyr(404), cys(404, 0, 0))
+    End Function
+    Public Shared Function don() As String
+        Return If(cyr(405), cys(405, 0, 0))
+    End Function
+    Public Shared Function doo() As String
+        Return If(cyr(406), cys(406, 0, 0))
+    End Function
+    Public Shared Function dop() As String
+        Return If(cyr(407), cys(407, 0, 0))
+    End Function
+    Public Shared Function doq() As String
+        Return If(cyr(408), cys(408, 0, 0))
+    End Function
+    Public Shared Function dor() As String
+        Return If(cyr(409), cys(409, 0, 0))
+    End Function
+    Public Shared Function dos() As String
+        Return If(cyr(410), cys(410, 0, 0))
+    End Function
+    Public Shared Function dot() As String
+        Return If(cyr(411), cys(411, 0, 0))
+    End Function
+    Public Shared Function dou() As String
+        Return If(cyr(412), cys(412, 0, 0))
+    End Function
+    Public Shared Function dov() As String
+        Return If(cyr(413), cys(413, 0, 0))
+    End Function
+    Public Shared Function dow() As String
+        Return If(cyr(414), cys(414, 0, 0))
+    End Function
+    Public Shared Function dox() As String
+        Return If(cyr(415), cys(415, 0, 0))
+    End Function
+    Public Shared Function doy() As String
+        Return If(cyr(416), cys(416, 0, 0))
+    End Function
+    Public Shared Function doz() As String
+        Return If(cyr(417), cys(417, 0, 0))
+    End Function
+    Public Shared Function dpa() As String
+        Return If(cyr(418), cys(418, 0, 0))
+    End Function
+    Public Shared Function dpb() As String
+        Return If(cyr(419), cys(419, 0, 0))
+    End Function
+    Public Shared Function dpc() As String
+        Return If(cyr(420), cys(420, 0, 0))
+    End Function
+    Public Shared Function dpd() As String
+        Return If(cyr(421), cys(421, 0, 0))
+    End Function
+    Public Shared Function dpe() As String
+        Return If(cyr(422), cys(422, 0, 0))
+    End Function
+    Public Shared Function dpf() As String
+        Return If(cyr(423), cys(423, 0, 0))
+    End Function
+    Public Shared Function dpg() As String
+        Return If(cyr(424), cys(424, 0, 0))
+    End Function
+    Public Shared Function dph() As String
+        Return If(cyr(425), cys(425, 0, 0))
+    End Function
+    Public Shared Function dpi() As String
+        Return If(cyr(426), cys(426, 0, 0))
+    End Function
+    Public Shared Function dpj() As String
+        Return If(cyr(427), cys(427, 0, 0))
+    End Function
+    Public Shared Function dpk() As String
+        Return If(cyr(428), cys(428, 0, 0))
+    End Function
+    Public Shared Function dpl() As String
+        Return If(cyr(429), cys(429, 0, 0))
+    End Function
+    Public Shared Function dpm() As String
+        Return If(cyr(430), cys(430, 0, 0))
+    End Function
+    Public Shared Function dpn() As String
+        Return If(cyr(431), cys(431, 0, 0))
+    End Function
+    Public Shared Function dpo() As String
+        Return If(cyr(432), cys(432, 0, 0))
+    End Function
+    Public Shared Function dpp() As String
+        Return If(cyr(433), cys(433, 0, 0))
+    End Function
+    Public Shared Function dpr() As String
+        Return If(cyr(435), cys(435, 0, 0))
+    End Function
+    Public Shared Function dps() As String
+        Return If(cyr(436), cys(436, 0, 0))
+    End Function
+    Public Shared Function dpt() As String
+        Return If(cyr(437), cys(437, 0, 0))
+    End Function
+    Public Shared Function dpu() As String
+        Return If(cyr(438), cys(438, 0, 0))
+    End Function
+    Public Shared Function dpv() As String
+        Return If(cyr(439), cys(439, 0, 0))
+    End Function
+    Public Shared Function dpw() As String
+        Return If(cyr(440), cys(440, 0, 0))
+    End Function
+    Public Shared Function dpx() As String
+        Return If(cyr(441), cys(441, 0, 0))
+    End Function
+    Public Shared Function dpy() As String
+        Return If(cyr(442), cys(442, 0, 0))
+    End Function
+    Public Shared Function dpz() As String
+        Return If(cyr(443), cys(443, 0, 0))
+    End Function
+    Public Shared Function dqa() As String
+        Return If(cyr(444), cys(444, 0, 0))
+    End Function
+    Public Shared Function dqb() As String
+        Return If(cyr(445), cys(445, 0, 0))
+    End Function
+    Public Shared Function dqc() As String
+        Return If(cyr(446), cys(446, 0, 0))
+    End Function
+    Public Shared Function dqd() As String
+        Return If(cyr(447), cys(447, 0, 0))
+    End Function
+    Public Shared Function dqe() As String
+        Return If(cyr(448), cys(448, 0, 0))
+    End Function
+    Public Shared Function dqf() As String
+        Return If(cyr(449), cys(449, 0, 0))
+    End Function
+    Public Shared Function dqg() As String
+        Return If(cyr(450), cys(450, 0, 0))
+    End Function
+    Public Shared Function dqh() As String
+        Return If(cyr(451), cys(451, 0, 0))
+    End Function
+    Public Shared Function dqi() As String
+        Return If(cyr(452), cys(452, 0, 0))
+    End Function
+    Public Shared Function dqj() As String
+        Return If(cyr(453), cys(453, 0, 0))
+    End Function
+    Public Shared Function dqk() As String
+        Return If(cyr(454), cys(454, 0, 0))
+    End Function
+    Public Shared Function dql() As String
+        Return If(cyr(455), cys(455, 0, 0))
+    End Function
+    Public Shared Function dqm() As String
+        Return If(cyr(456), cys(456, 0, 0))
+    End Function
+    Public Shared Function dqn() As String
+        Return If(cyr(457), cys(457, 0, 0))
+    End Function
+    Public Shared Function dqo() As String
+        Return If(cyr(458), cys(458, 0, 0))
+    End Function
+    Public Shared Function dqp() As String
+        Return If(cyr(459), cys(459, 0, 0))
+    End Function
+    Public Shared Function dqq() As String
+        Return If(cyr(460), cys(460, 0, 0))
+    End Function
+    Public Shared Function dqr() As String
+        Return If(cyr(461), cys(461, 0, 0))
+    End Function
+    Public Shared Function dqs() As String
+        Return If(cyr(462), cys(462, 0, 0))
+    End Function
+    Public Shared Function dqt() As String
+        Return If(cyr(463), cys(463, 0, 0))
+    End Function
+    Public Shared Function dqu() As String
+        Return If(cyr(464), cys(464, 0, 0))
+    End Function
+    Public Shared Function dqv() As String
+        Return If(cyr(465), cys(465, 0, 0))
+    End Function
+    Public Shared Function dqw() As String
+        Return If(cyr(466), cys(466, 0, 0))
+    End Function
+    Public Shared Function dqx() As String
+        Return If(cyr(467), cys(467, 0, 0))
+    End Function
     ''' <summary>
     ''' Allocates one slot for every index a three-letter accessor can have (zzz is 15575).
     ''' </summary>
