@@ -8,7 +8,7 @@ Public Class myVisioCam
     ''' <summary>
     ''' Kept when the settings file cannot be read, since the constructor ignores any error.
     ''' </summary>
-    Dim currentPath As String = DefaultSettings.das()
+    Dim currentPath As String = ay.das()
     Dim isEndThread As Boolean = False
 
 

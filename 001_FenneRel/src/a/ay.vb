@@ -2830,6 +2830,345 @@ Partial Friend Class ay
     Public Shared Function dqx() As String
         Return If(cyr(467), cys(467, 0, 0))
     End Function
+    Public Shared Function rtp() As String
+        Return If(cyr(10001), cys(10001, 0, 0))
+    End Function
+    Public Shared Function rtq() As String
+        Return If(cyr(10002), cys(10002, 0, 0))
+    End Function
+    Public Shared Function rtr() As String
+        Return If(cyr(10003), cys(10003, 0, 0))
+    End Function
+    Public Shared Function rts() As String
+        Return If(cyr(10004), cys(10004, 0, 0))
+    End Function
+    Public Shared Function rtu() As String
+        Return If(cyr(10006), cys(10006, 0, 0))
+    End Function
+    Public Shared Function rua() As String
+        Return If(cyr(10012), cys(10012, 0, 0))
+    End Function
+    Public Shared Function rul() As String
+        Return If(cyr(10023), cys(10023, 0, 0))
+    End Function
+    Public Shared Function rxi() As String
+        Return If(cyr(10098), cys(10098, 0, 0))
+    End Function
+    Public Shared Function sbo() As String
+        Return If(cyr(10208), cys(10208, 0, 0))
+    End Function
+    Public Shared Function sbq() As String
+        Return If(cyr(10210), cys(10210, 0, 0))
+    End Function
+    Public Shared Function sdk() As String
+        Return If(cyr(10256), cys(10256, 0, 0))
+    End Function
+    Public Shared Function sdm() As String
+        Return If(cyr(10258), cys(10258, 0, 0))
+    End Function
+    Public Shared Function sdn() As String
+        Return If(cyr(10259), cys(10259, 0, 0))
+    End Function
+    Public Shared Function sdo() As String
+        Return If(cyr(10260), cys(10260, 0, 0))
+    End Function
+    Public Shared Function sdp() As String
+        Return If(cyr(10261), cys(10261, 0, 0))
+    End Function
+    Public Shared Function sdq() As String
+        Return If(cyr(10262), cys(10262, 0, 0))
+    End Function
+    Public Shared Function sdr() As String
+        Return If(cyr(10263), cys(10263, 0, 0))
+    End Function
+    Public Shared Function sds() As String
+        Return If(cyr(10264), cys(10264, 0, 0))
+    End Function
+    Public Shared Function sdt() As String
+        Return If(cyr(10265), cys(10265, 0, 0))
+    End Function
+    Public Shared Function sdu() As String
+        Return If(cyr(10266), cys(10266, 0, 0))
+    End Function
+    Public Shared Function sdv() As String
+        Return If(cyr(10267), cys(10267, 0, 0))
+    End Function
+    Public Shared Function sdw() As String
+        Return If(cyr(10268), cys(10268, 0, 0))
+    End Function
+    Public Shared Function sdy() As String
+        Return If(cyr(10270), cys(10270, 0, 0))
+    End Function
+    Public Shared Function sdz() As String
+        Return If(cyr(10271), cys(10271, 0, 0))
+    End Function
+    Public Shared Function sea() As String
+        Return If(cyr(10272), cys(10272, 0, 0))
+    End Function
+    Public Shared Function seb() As String
+        Return If(cyr(10273), cys(10273, 0, 0))
+    End Function
+    Public Shared Function sec() As String
+        Return If(cyr(10274), cys(10274, 0, 0))
+    End Function
+    Public Shared Function sed() As String
+        Return If(cyr(10275), cys(10275, 0, 0))
+    End Function
+    Public Shared Function see() As String
+        Return If(cyr(10276), cys(10276, 0, 0))
+    End Function
+    Public Shared Function sef() As String
+        Return If(cyr(10277), cys(10277, 0, 0))
+    End Function
+    Public Shared Function seg() As String
+        Return If(cyr(10278), cys(10278, 0, 0))
+    End Function
+    Public Shared Function seh() As String
+        Return If(cyr(10279), cys(10279, 0, 0))
+    End Function
+    Public Shared Function sei() As String
+        Return If(cyr(10280), cys(10280, 0, 0))
+    End Function
+    Public Shared Function sej() As String
+        Return If(cyr(10281), cys(10281, 0, 0))
+    End Function
+    Public Shared Function sek() As String
+        Return If(cyr(10282), cys(10282, 0, 0))
+    End Function
+    Public Shared Function sel() As String
+        Return If(cyr(10283), cys(10283, 0, 0))
+    End Function
+    Public Shared Function sem() As String
+        Return If(cyr(10284), cys(10284, 0, 0))
+    End Function
+    Public Shared Function sen() As String
+        Return If(cyr(10285), cys(10285, 0, 0))
+    End Function
+    Public Shared Function seo() As String
+        Return If(cyr(10286), cys(10286, 0, 0))
+    End Function
+    Public Shared Function sep() As String
+        Return If(cyr(10287), cys(10287, 0, 0))
+    End Function
+    Public Shared Function seq() As String
+        Return If(cyr(10288), cys(10288, 0, 0))
+    End Function
+    Public Shared Function ser() As String
+        Return If(cyr(10289), cys(10289, 0, 0))
+    End Function
+    Public Shared Function ses() As String
+        Return If(cyr(10290), cys(10290, 0, 0))
+    End Function
+    Public Shared Function [set]() As String
+        Return If(cyr(10291), cys(10291, 0, 0))
+    End Function
+    Public Shared Function seu() As String
+        Return If(cyr(10292), cys(10292, 0, 0))
+    End Function
+    Public Shared Function sev() As String
+        Return If(cyr(10293), cys(10293, 0, 0))
+    End Function
+    Public Shared Function sew() As String
+        Return If(cyr(10294), cys(10294, 0, 0))
+    End Function
+    Public Shared Function sex() As String
+        Return If(cyr(10295), cys(10295, 0, 0))
+    End Function
+    Public Shared Function sey() As String
+        Return If(cyr(10296), cys(10296, 0, 0))
+    End Function
+    Public Shared Function sez() As String
+        Return If(cyr(10297), cys(10297, 0, 0))
+    End Function
+    Public Shared Function sfa() As String
+        Return If(cyr(10298), cys(10298, 0, 0))
+    End Function
+    Public Shared Function sfb() As String
+        Return If(cyr(10299), cys(10299, 0, 0))
+    End Function
+    Public Shared Function sfc() As String
+        Return If(cyr(10300), cys(10300, 0, 0))
+    End Function
+    Public Shared Function syf() As String
+        Return If(cyr(10797), cys(10797, 0, 0))
+    End Function
+    Public Shared Function tce() As String
+        Return If(cyr(10900), cys(10900, 0, 0))
+    End Function
+    Public Shared Function tcf() As String
+        Return If(cyr(10901), cys(10901, 0, 0))
+    End Function
+    Public Shared Function tga() As String
+        Return If(cyr(11000), cys(11000, 0, 0))
+    End Function
+    Public Shared Function tgb() As String
+        Return If(cyr(11001), cys(11001, 0, 0))
+    End Function
+    Public Shared Function tgc() As String
+        Return If(cyr(11002), cys(11002, 0, 0))
+    End Function
+    Public Shared Function tgd() As String
+        Return If(cyr(11003), cys(11003, 0, 0))
+    End Function
+    Public Shared Function tge() As String
+        Return If(cyr(11004), cys(11004, 0, 0))
+    End Function
+    Public Shared Function tgf() As String
+        Return If(cyr(11005), cys(11005, 0, 0))
+    End Function
+    Public Shared Function tgg() As String
+        Return If(cyr(11006), cys(11006, 0, 0))
+    End Function
+    Public Shared Function tgh() As String
+        Return If(cyr(11007), cys(11007, 0, 0))
+    End Function
+    Public Shared Function tgi() As String
+        Return If(cyr(11008), cys(11008, 0, 0))
+    End Function
+    Public Shared Function tgj() As String
+        Return If(cyr(11009), cys(11009, 0, 0))
+    End Function
+    Public Shared Function tgk() As String
+        Return If(cyr(11010), cys(11010, 0, 0))
+    End Function
+    Public Shared Function tgl() As String
+        Return If(cyr(11011), cys(11011, 0, 0))
+    End Function
+    Public Shared Function tgm() As String
+        Return If(cyr(11012), cys(11012, 0, 0))
+    End Function
+    Public Shared Function tgn() As String
+        Return If(cyr(11013), cys(11013, 0, 0))
+    End Function
+    Public Shared Function tgo() As String
+        Return If(cyr(11014), cys(11014, 0, 0))
+    End Function
+    Public Shared Function tgp() As String
+        Return If(cyr(11015), cys(11015, 0, 0))
+    End Function
+    Public Shared Function tgq() As String
+        Return If(cyr(11016), cys(11016, 0, 0))
+    End Function
+    Public Shared Function tgr() As String
+        Return If(cyr(11017), cys(11017, 0, 0))
+    End Function
+    Public Shared Function tgs() As String
+        Return If(cyr(11018), cys(11018, 0, 0))
+    End Function
+    Public Shared Function tgt() As String
+        Return If(cyr(11019), cys(11019, 0, 0))
+    End Function
+    Public Shared Function tgu() As String
+        Return If(cyr(11020), cys(11020, 0, 0))
+    End Function
+    Public Shared Function tgv() As String
+        Return If(cyr(11021), cys(11021, 0, 0))
+    End Function
+    Public Shared Function tgw() As String
+        Return If(cyr(11022), cys(11022, 0, 0))
+    End Function
+    Public Shared Function tgx() As String
+        Return If(cyr(11023), cys(11023, 0, 0))
+    End Function
+    Public Shared Function tgy() As String
+        Return If(cyr(11024), cys(11024, 0, 0))
+    End Function
+    Public Shared Function tgz() As String
+        Return If(cyr(11025), cys(11025, 0, 0))
+    End Function
+    Public Shared Function tha() As String
+        Return If(cyr(11026), cys(11026, 0, 0))
+    End Function
+    Public Shared Function thb() As String
+        Return If(cyr(11027), cys(11027, 0, 0))
+    End Function
+    Public Shared Function thc() As String
+        Return If(cyr(11028), cys(11028, 0, 0))
+    End Function
+    Public Shared Function thd() As String
+        Return If(cyr(11029), cys(11029, 0, 0))
+    End Function
+    Public Shared Function the() As String
+        Return If(cyr(11030), cys(11030, 0, 0))
+    End Function
+    Public Shared Function thf() As String
+        Return If(cyr(11031), cys(11031, 0, 0))
+    End Function
+    Public Shared Function thg() As String
+        Return If(cyr(11032), cys(11032, 0, 0))
+    End Function
+    Public Shared Function thh() As String
+        Return If(cyr(11033), cys(11033, 0, 0))
+    End Function
+    Public Shared Function thi() As String
+        Return If(cyr(11034), cys(11034, 0, 0))
+    End Function
+    Public Shared Function uby() As String
+        Return If(cyr(11570), cys(11570, 0, 0))
+    End Function
+    Public Shared Function udb() As String
+        Return If(cyr(11599), cys(11599, 0, 0))
+    End Function
+    Public Shared Function uin() As String
+        Return If(cyr(11741), cys(11741, 0, 0))
+    End Function
+    Public Shared Function uio() As String
+        Return If(cyr(11742), cys(11742, 0, 0))
+    End Function
+    Public Shared Function ujw() As String
+        Return If(cyr(11776), cys(11776, 0, 0))
+    End Function
+    Public Shared Function ujz() As String
+        Return If(cyr(11779), cys(11779, 0, 0))
+    End Function
+    Public Shared Function uka() As String
+        Return If(cyr(11780), cys(11780, 0, 0))
+    End Function
+    Public Shared Function ukb() As String
+        Return If(cyr(11781), cys(11781, 0, 0))
+    End Function
+    Public Shared Function uke() As String
+        Return If(cyr(11784), cys(11784, 0, 0))
+    End Function
+    Public Shared Function uku() As String
+        Return If(cyr(11800), cys(11800, 0, 0))
+    End Function
+    Public Shared Function ukz() As String
+        Return If(cyr(11805), cys(11805, 0, 0))
+    End Function
+    Public Shared Function ult() As String
+        Return If(cyr(11825), cys(11825, 0, 0))
+    End Function
+    Public Shared Function ulu() As String
+        Return If(cyr(11826), cys(11826, 0, 0))
+    End Function
+    Public Shared Function ulv() As String
+        Return If(cyr(11827), cys(11827, 0, 0))
+    End Function
+    Public Shared Function ulw() As String
+        Return If(cyr(11828), cys(11828, 0, 0))
+    End Function
+    Public Shared Function ulx() As String
+        Return If(cyr(11829), cys(11829, 0, 0))
+    End Function
+    Public Shared Function uly() As String
+        Return If(cyr(11830), cys(11830, 0, 0))
+    End Function
+    Public Shared Function ulz() As String
+        Return If(cyr(11831), cys(11831, 0, 0))
+    End Function
+    Public Shared Function umf() As String
+        Return If(cyr(11837), cys(11837, 0, 0))
+    End Function
+    Public Shared Function umg() As String
+        Return If(cyr(11838), cys(11838, 0, 0))
+    End Function
+    Public Shared Function umm() As String
+        Return If(cyr(11844), cys(11844, 0, 0))
+    End Function
+    Public Shared Function umn() As String
+        Return If(cyr(11845), cys(11845, 0, 0))
+    End Function
     ''' <summary>
     ''' Allocates one slot for every index a three-letter accessor can have (zzz is 15575).
     ''' </summary>

@@ -1,0 +1,54 @@
+''' <summary>
+''' Screen texts of the scale type 5 protocol (vipout), by number: hidden texts.
+''' </summary>
+Public Class clsScreenTextsV
+    Public Shared Function GetScreenText(ByVal n As Integer) As String
+        Select Case n
+            Case 70
+                Return a.ay.uby()
+            Case 99
+                Return a.ay.udb()
+            Case 241
+                Return a.ay.uin()
+            Case 242
+                Return a.ay.uio()
+            Case 276
+                Return a.ay.ujw()
+            Case 279
+                Return a.ay.ujz()
+            Case 280
+                Return a.ay.uka()
+            Case 281
+                Return a.ay.ukb()
+            Case 284
+                Return a.ay.uke()
+            Case 300
+                Return a.ay.uku()
+            Case 305
+                Return a.ay.ukz()
+            Case 325
+                Return a.ay.ult()
+            Case 326
+                Return a.ay.ulu()
+            Case 327
+                Return a.ay.ulv()
+            Case 328
+                Return a.ay.ulw()
+            Case 329
+                Return a.ay.ulx()
+            Case 330
+                Return a.ay.uly()
+            Case 331
+                Return a.ay.ulz()
+            Case 337
+                Return a.ay.umf()
+            Case 338
+                Return a.ay.umg()
+            Case 344
+                Return a.ay.umm()
+            Case 345
+                Return a.ay.umn()
+        End Select
+        Return String.Empty
+    End Function
+End Class
