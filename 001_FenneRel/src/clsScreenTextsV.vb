@@ -5,49 +5,49 @@ Public Class clsScreenTextsV
     Public Shared Function GetScreenText(ByVal n As Integer) As String
         Select Case n
             Case 70
-                Return a.ay.uby()
+                Return a.ay.oag()
             Case 99
-                Return a.ay.udb()
+                Return a.ay.obj()
             Case 241
-                Return a.ay.uin()
+                Return a.ay.ogv()
             Case 242
-                Return a.ay.uio()
+                Return a.ay.ogw()
             Case 276
-                Return a.ay.ujw()
+                Return a.ay.oie()
             Case 279
-                Return a.ay.ujz()
+                Return a.ay.oih()
             Case 280
-                Return a.ay.uka()
+                Return a.ay.oii()
             Case 281
-                Return a.ay.ukb()
+                Return a.ay.oij()
             Case 284
-                Return a.ay.uke()
+                Return a.ay.oim()
             Case 300
-                Return a.ay.uku()
+                Return a.ay.ojc()
             Case 305
-                Return a.ay.ukz()
+                Return a.ay.ojh()
             Case 325
-                Return a.ay.ult()
+                Return a.ay.okb()
             Case 326
-                Return a.ay.ulu()
+                Return a.ay.okc()
             Case 327
-                Return a.ay.ulv()
+                Return a.ay.okd()
             Case 328
-                Return a.ay.ulw()
+                Return a.ay.oke()
             Case 329
-                Return a.ay.ulx()
+                Return a.ay.okf()
             Case 330
-                Return a.ay.uly()
+                Return a.ay.okg()
             Case 331
-                Return a.ay.ulz()
+                Return a.ay.okh()
             Case 337
-                Return a.ay.umf()
+                Return a.ay.okn()
             Case 338
-                Return a.ay.umg()
+                Return a.ay.oko()
             Case 344
-                Return a.ay.umm()
+                Return a.ay.oku()
             Case 345
-                Return a.ay.umn()
+                Return a.ay.okv()
         End Select
         Return String.Empty
     End Function

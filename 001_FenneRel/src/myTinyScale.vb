@@ -751,11 +751,12 @@ Public Class myTinyScale
                     flagEST = True
                 Else
                     Dim chkstable As New List(Of String)
-                    chkstable.AddRange(Trama.getStbChr().Split(","))
+                    chkstable.AddRange(Trama.getStbChr().Select(Function(ch) CStr(ch)))
                     For Each s In chkstable
                         If Mid(c, Trama.getStbChrPos(), 1) = s Then flagEST = True
                     Next
                 End If
+                lastStable = flagEST
 
                 Dim valAux As String = String.Empty
 
@@ -1426,6 +1427,8 @@ Public Class myTinyScale
             ' Gross is rebuilt from the net and tare in the response.
             lasteWc = E.Wnet + E.Wtare
             lastWeight = E.Wnet
+            lastStable = E.StableLed
+            lasteeW = lasteWc
             ZeroWc -= 1
             If lasteWc <> lasteWChanged Or ZeroWc <= 0 Then
                 lasteWChanged = lasteWc

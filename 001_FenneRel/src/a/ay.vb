@@ -2830,344 +2830,344 @@ Partial Friend Class ay
     Public Shared Function dqx() As String
         Return If(cyr(467), cys(467, 0, 0))
     End Function
-    Public Shared Function rtp() As String
-        Return If(cyr(10001), cys(10001, 0, 0))
+    Public Shared Function nif() As String
+        Return If(cyr(7001), cys(7001, 0, 0))
     End Function
-    Public Shared Function rtq() As String
-        Return If(cyr(10002), cys(10002, 0, 0))
+    Public Shared Function nig() As String
+        Return If(cyr(7002), cys(7002, 0, 0))
     End Function
-    Public Shared Function rtr() As String
-        Return If(cyr(10003), cys(10003, 0, 0))
+    Public Shared Function nih() As String
+        Return If(cyr(7003), cys(7003, 0, 0))
     End Function
-    Public Shared Function rts() As String
-        Return If(cyr(10004), cys(10004, 0, 0))
+    Public Shared Function nii() As String
+        Return If(cyr(7004), cys(7004, 0, 0))
     End Function
-    Public Shared Function rtu() As String
-        Return If(cyr(10006), cys(10006, 0, 0))
+    Public Shared Function nik() As String
+        Return If(cyr(7006), cys(7006, 0, 0))
     End Function
-    Public Shared Function rua() As String
-        Return If(cyr(10012), cys(10012, 0, 0))
+    Public Shared Function niq() As String
+        Return If(cyr(7012), cys(7012, 0, 0))
     End Function
-    Public Shared Function rul() As String
-        Return If(cyr(10023), cys(10023, 0, 0))
+    Public Shared Function njb() As String
+        Return If(cyr(7023), cys(7023, 0, 0))
     End Function
-    Public Shared Function rxi() As String
-        Return If(cyr(10098), cys(10098, 0, 0))
+    Public Shared Function nly() As String
+        Return If(cyr(7098), cys(7098, 0, 0))
     End Function
-    Public Shared Function sbo() As String
-        Return If(cyr(10208), cys(10208, 0, 0))
+    Public Shared Function nqe() As String
+        Return If(cyr(7208), cys(7208, 0, 0))
     End Function
-    Public Shared Function sbq() As String
-        Return If(cyr(10210), cys(10210, 0, 0))
+    Public Shared Function nqg() As String
+        Return If(cyr(7210), cys(7210, 0, 0))
     End Function
-    Public Shared Function sdk() As String
-        Return If(cyr(10256), cys(10256, 0, 0))
+    Public Shared Function nsa() As String
+        Return If(cyr(7256), cys(7256, 0, 0))
     End Function
-    Public Shared Function sdm() As String
-        Return If(cyr(10258), cys(10258, 0, 0))
+    Public Shared Function nsc() As String
+        Return If(cyr(7258), cys(7258, 0, 0))
     End Function
-    Public Shared Function sdn() As String
-        Return If(cyr(10259), cys(10259, 0, 0))
+    Public Shared Function nsd() As String
+        Return If(cyr(7259), cys(7259, 0, 0))
     End Function
-    Public Shared Function sdo() As String
-        Return If(cyr(10260), cys(10260, 0, 0))
+    Public Shared Function nse() As String
+        Return If(cyr(7260), cys(7260, 0, 0))
     End Function
-    Public Shared Function sdp() As String
-        Return If(cyr(10261), cys(10261, 0, 0))
+    Public Shared Function nsf() As String
+        Return If(cyr(7261), cys(7261, 0, 0))
     End Function
-    Public Shared Function sdq() As String
-        Return If(cyr(10262), cys(10262, 0, 0))
+    Public Shared Function nsg() As String
+        Return If(cyr(7262), cys(7262, 0, 0))
     End Function
-    Public Shared Function sdr() As String
-        Return If(cyr(10263), cys(10263, 0, 0))
+    Public Shared Function nsh() As String
+        Return If(cyr(7263), cys(7263, 0, 0))
     End Function
-    Public Shared Function sds() As String
-        Return If(cyr(10264), cys(10264, 0, 0))
+    Public Shared Function nsi() As String
+        Return If(cyr(7264), cys(7264, 0, 0))
     End Function
-    Public Shared Function sdt() As String
-        Return If(cyr(10265), cys(10265, 0, 0))
+    Public Shared Function nsj() As String
+        Return If(cyr(7265), cys(7265, 0, 0))
     End Function
-    Public Shared Function sdu() As String
-        Return If(cyr(10266), cys(10266, 0, 0))
+    Public Shared Function nsk() As String
+        Return If(cyr(7266), cys(7266, 0, 0))
     End Function
-    Public Shared Function sdv() As String
-        Return If(cyr(10267), cys(10267, 0, 0))
+    Public Shared Function nsl() As String
+        Return If(cyr(7267), cys(7267, 0, 0))
     End Function
-    Public Shared Function sdw() As String
-        Return If(cyr(10268), cys(10268, 0, 0))
+    Public Shared Function nsm() As String
+        Return If(cyr(7268), cys(7268, 0, 0))
     End Function
-    Public Shared Function sdy() As String
-        Return If(cyr(10270), cys(10270, 0, 0))
+    Public Shared Function nso() As String
+        Return If(cyr(7270), cys(7270, 0, 0))
     End Function
-    Public Shared Function sdz() As String
-        Return If(cyr(10271), cys(10271, 0, 0))
+    Public Shared Function nsp() As String
+        Return If(cyr(7271), cys(7271, 0, 0))
     End Function
-    Public Shared Function sea() As String
-        Return If(cyr(10272), cys(10272, 0, 0))
+    Public Shared Function nsq() As String
+        Return If(cyr(7272), cys(7272, 0, 0))
     End Function
-    Public Shared Function seb() As String
-        Return If(cyr(10273), cys(10273, 0, 0))
+    Public Shared Function nsr() As String
+        Return If(cyr(7273), cys(7273, 0, 0))
     End Function
-    Public Shared Function sec() As String
-        Return If(cyr(10274), cys(10274, 0, 0))
+    Public Shared Function nss() As String
+        Return If(cyr(7274), cys(7274, 0, 0))
     End Function
-    Public Shared Function sed() As String
-        Return If(cyr(10275), cys(10275, 0, 0))
+    Public Shared Function nst() As String
+        Return If(cyr(7275), cys(7275, 0, 0))
     End Function
-    Public Shared Function see() As String
-        Return If(cyr(10276), cys(10276, 0, 0))
+    Public Shared Function nsu() As String
+        Return If(cyr(7276), cys(7276, 0, 0))
     End Function
-    Public Shared Function sef() As String
-        Return If(cyr(10277), cys(10277, 0, 0))
+    Public Shared Function nsv() As String
+        Return If(cyr(7277), cys(7277, 0, 0))
     End Function
-    Public Shared Function seg() As String
-        Return If(cyr(10278), cys(10278, 0, 0))
+    Public Shared Function nsw() As String
+        Return If(cyr(7278), cys(7278, 0, 0))
     End Function
-    Public Shared Function seh() As String
-        Return If(cyr(10279), cys(10279, 0, 0))
+    Public Shared Function nsx() As String
+        Return If(cyr(7279), cys(7279, 0, 0))
     End Function
-    Public Shared Function sei() As String
-        Return If(cyr(10280), cys(10280, 0, 0))
+    Public Shared Function nsy() As String
+        Return If(cyr(7280), cys(7280, 0, 0))
     End Function
-    Public Shared Function sej() As String
-        Return If(cyr(10281), cys(10281, 0, 0))
+    Public Shared Function nsz() As String
+        Return If(cyr(7281), cys(7281, 0, 0))
     End Function
-    Public Shared Function sek() As String
-        Return If(cyr(10282), cys(10282, 0, 0))
+    Public Shared Function nta() As String
+        Return If(cyr(7282), cys(7282, 0, 0))
     End Function
-    Public Shared Function sel() As String
-        Return If(cyr(10283), cys(10283, 0, 0))
+    Public Shared Function ntb() As String
+        Return If(cyr(7283), cys(7283, 0, 0))
     End Function
-    Public Shared Function sem() As String
-        Return If(cyr(10284), cys(10284, 0, 0))
+    Public Shared Function ntc() As String
+        Return If(cyr(7284), cys(7284, 0, 0))
     End Function
-    Public Shared Function sen() As String
-        Return If(cyr(10285), cys(10285, 0, 0))
+    Public Shared Function ntd() As String
+        Return If(cyr(7285), cys(7285, 0, 0))
     End Function
-    Public Shared Function seo() As String
-        Return If(cyr(10286), cys(10286, 0, 0))
+    Public Shared Function nte() As String
+        Return If(cyr(7286), cys(7286, 0, 0))
     End Function
-    Public Shared Function sep() As String
-        Return If(cyr(10287), cys(10287, 0, 0))
+    Public Shared Function ntf() As String
+        Return If(cyr(7287), cys(7287, 0, 0))
     End Function
-    Public Shared Function seq() As String
-        Return If(cyr(10288), cys(10288, 0, 0))
+    Public Shared Function ntg() As String
+        Return If(cyr(7288), cys(7288, 0, 0))
     End Function
-    Public Shared Function ser() As String
-        Return If(cyr(10289), cys(10289, 0, 0))
+    Public Shared Function nth() As String
+        Return If(cyr(7289), cys(7289, 0, 0))
     End Function
-    Public Shared Function ses() As String
-        Return If(cyr(10290), cys(10290, 0, 0))
+    Public Shared Function nti() As String
+        Return If(cyr(7290), cys(7290, 0, 0))
     End Function
-    Public Shared Function [set]() As String
-        Return If(cyr(10291), cys(10291, 0, 0))
+    Public Shared Function ntj() As String
+        Return If(cyr(7291), cys(7291, 0, 0))
     End Function
-    Public Shared Function seu() As String
-        Return If(cyr(10292), cys(10292, 0, 0))
+    Public Shared Function ntk() As String
+        Return If(cyr(7292), cys(7292, 0, 0))
     End Function
-    Public Shared Function sev() As String
-        Return If(cyr(10293), cys(10293, 0, 0))
+    Public Shared Function ntl() As String
+        Return If(cyr(7293), cys(7293, 0, 0))
     End Function
-    Public Shared Function sew() As String
-        Return If(cyr(10294), cys(10294, 0, 0))
+    Public Shared Function ntm() As String
+        Return If(cyr(7294), cys(7294, 0, 0))
     End Function
-    Public Shared Function sex() As String
-        Return If(cyr(10295), cys(10295, 0, 0))
+    Public Shared Function ntn() As String
+        Return If(cyr(7295), cys(7295, 0, 0))
     End Function
-    Public Shared Function sey() As String
-        Return If(cyr(10296), cys(10296, 0, 0))
+    Public Shared Function nto() As String
+        Return If(cyr(7296), cys(7296, 0, 0))
     End Function
-    Public Shared Function sez() As String
-        Return If(cyr(10297), cys(10297, 0, 0))
+    Public Shared Function ntp() As String
+        Return If(cyr(7297), cys(7297, 0, 0))
     End Function
-    Public Shared Function sfa() As String
-        Return If(cyr(10298), cys(10298, 0, 0))
+    Public Shared Function ntq() As String
+        Return If(cyr(7298), cys(7298, 0, 0))
     End Function
-    Public Shared Function sfb() As String
-        Return If(cyr(10299), cys(10299, 0, 0))
+    Public Shared Function ntr() As String
+        Return If(cyr(7299), cys(7299, 0, 0))
     End Function
-    Public Shared Function sfc() As String
-        Return If(cyr(10300), cys(10300, 0, 0))
+    Public Shared Function nts() As String
+        Return If(cyr(7300), cys(7300, 0, 0))
     End Function
-    Public Shared Function syf() As String
-        Return If(cyr(10797), cys(10797, 0, 0))
+    Public Shared Function omv() As String
+        Return If(cyr(7797), cys(7797, 0, 0))
     End Function
-    Public Shared Function tce() As String
-        Return If(cyr(10900), cys(10900, 0, 0))
+    Public Shared Function oqu() As String
+        Return If(cyr(7900), cys(7900, 0, 0))
     End Function
-    Public Shared Function tcf() As String
-        Return If(cyr(10901), cys(10901, 0, 0))
+    Public Shared Function oqv() As String
+        Return If(cyr(7901), cys(7901, 0, 0))
     End Function
-    Public Shared Function tga() As String
-        Return If(cyr(11000), cys(11000, 0, 0))
+    Public Shared Function oss() As String
+        Return If(cyr(7950), cys(7950, 0, 0))
     End Function
-    Public Shared Function tgb() As String
-        Return If(cyr(11001), cys(11001, 0, 0))
+    Public Shared Function ost() As String
+        Return If(cyr(7951), cys(7951, 0, 0))
     End Function
-    Public Shared Function tgc() As String
-        Return If(cyr(11002), cys(11002, 0, 0))
+    Public Shared Function osu() As String
+        Return If(cyr(7952), cys(7952, 0, 0))
     End Function
-    Public Shared Function tgd() As String
-        Return If(cyr(11003), cys(11003, 0, 0))
+    Public Shared Function osv() As String
+        Return If(cyr(7953), cys(7953, 0, 0))
     End Function
-    Public Shared Function tge() As String
-        Return If(cyr(11004), cys(11004, 0, 0))
+    Public Shared Function osw() As String
+        Return If(cyr(7954), cys(7954, 0, 0))
     End Function
-    Public Shared Function tgf() As String
-        Return If(cyr(11005), cys(11005, 0, 0))
+    Public Shared Function osx() As String
+        Return If(cyr(7955), cys(7955, 0, 0))
     End Function
-    Public Shared Function tgg() As String
-        Return If(cyr(11006), cys(11006, 0, 0))
+    Public Shared Function osy() As String
+        Return If(cyr(7956), cys(7956, 0, 0))
     End Function
-    Public Shared Function tgh() As String
-        Return If(cyr(11007), cys(11007, 0, 0))
+    Public Shared Function osz() As String
+        Return If(cyr(7957), cys(7957, 0, 0))
     End Function
-    Public Shared Function tgi() As String
-        Return If(cyr(11008), cys(11008, 0, 0))
+    Public Shared Function ota() As String
+        Return If(cyr(7958), cys(7958, 0, 0))
     End Function
-    Public Shared Function tgj() As String
-        Return If(cyr(11009), cys(11009, 0, 0))
+    Public Shared Function otb() As String
+        Return If(cyr(7959), cys(7959, 0, 0))
     End Function
-    Public Shared Function tgk() As String
-        Return If(cyr(11010), cys(11010, 0, 0))
+    Public Shared Function otc() As String
+        Return If(cyr(7960), cys(7960, 0, 0))
     End Function
-    Public Shared Function tgl() As String
-        Return If(cyr(11011), cys(11011, 0, 0))
+    Public Shared Function otd() As String
+        Return If(cyr(7961), cys(7961, 0, 0))
     End Function
-    Public Shared Function tgm() As String
-        Return If(cyr(11012), cys(11012, 0, 0))
+    Public Shared Function ote() As String
+        Return If(cyr(7962), cys(7962, 0, 0))
     End Function
-    Public Shared Function tgn() As String
-        Return If(cyr(11013), cys(11013, 0, 0))
+    Public Shared Function otf() As String
+        Return If(cyr(7963), cys(7963, 0, 0))
     End Function
-    Public Shared Function tgo() As String
-        Return If(cyr(11014), cys(11014, 0, 0))
+    Public Shared Function otg() As String
+        Return If(cyr(7964), cys(7964, 0, 0))
     End Function
-    Public Shared Function tgp() As String
-        Return If(cyr(11015), cys(11015, 0, 0))
+    Public Shared Function oth() As String
+        Return If(cyr(7965), cys(7965, 0, 0))
     End Function
-    Public Shared Function tgq() As String
-        Return If(cyr(11016), cys(11016, 0, 0))
+    Public Shared Function oti() As String
+        Return If(cyr(7966), cys(7966, 0, 0))
     End Function
-    Public Shared Function tgr() As String
-        Return If(cyr(11017), cys(11017, 0, 0))
+    Public Shared Function otj() As String
+        Return If(cyr(7967), cys(7967, 0, 0))
     End Function
-    Public Shared Function tgs() As String
-        Return If(cyr(11018), cys(11018, 0, 0))
+    Public Shared Function otk() As String
+        Return If(cyr(7968), cys(7968, 0, 0))
     End Function
-    Public Shared Function tgt() As String
-        Return If(cyr(11019), cys(11019, 0, 0))
+    Public Shared Function otl() As String
+        Return If(cyr(7969), cys(7969, 0, 0))
     End Function
-    Public Shared Function tgu() As String
-        Return If(cyr(11020), cys(11020, 0, 0))
+    Public Shared Function otm() As String
+        Return If(cyr(7970), cys(7970, 0, 0))
     End Function
-    Public Shared Function tgv() As String
-        Return If(cyr(11021), cys(11021, 0, 0))
+    Public Shared Function otn() As String
+        Return If(cyr(7971), cys(7971, 0, 0))
     End Function
-    Public Shared Function tgw() As String
-        Return If(cyr(11022), cys(11022, 0, 0))
+    Public Shared Function oto() As String
+        Return If(cyr(7972), cys(7972, 0, 0))
     End Function
-    Public Shared Function tgx() As String
-        Return If(cyr(11023), cys(11023, 0, 0))
+    Public Shared Function otp() As String
+        Return If(cyr(7973), cys(7973, 0, 0))
     End Function
-    Public Shared Function tgy() As String
-        Return If(cyr(11024), cys(11024, 0, 0))
+    Public Shared Function otq() As String
+        Return If(cyr(7974), cys(7974, 0, 0))
     End Function
-    Public Shared Function tgz() As String
-        Return If(cyr(11025), cys(11025, 0, 0))
+    Public Shared Function otr() As String
+        Return If(cyr(7975), cys(7975, 0, 0))
     End Function
-    Public Shared Function tha() As String
-        Return If(cyr(11026), cys(11026, 0, 0))
+    Public Shared Function ots() As String
+        Return If(cyr(7976), cys(7976, 0, 0))
     End Function
-    Public Shared Function thb() As String
-        Return If(cyr(11027), cys(11027, 0, 0))
+    Public Shared Function ott() As String
+        Return If(cyr(7977), cys(7977, 0, 0))
     End Function
-    Public Shared Function thc() As String
-        Return If(cyr(11028), cys(11028, 0, 0))
+    Public Shared Function otu() As String
+        Return If(cyr(7978), cys(7978, 0, 0))
     End Function
-    Public Shared Function thd() As String
-        Return If(cyr(11029), cys(11029, 0, 0))
+    Public Shared Function otv() As String
+        Return If(cyr(7979), cys(7979, 0, 0))
     End Function
-    Public Shared Function the() As String
-        Return If(cyr(11030), cys(11030, 0, 0))
+    Public Shared Function otw() As String
+        Return If(cyr(7980), cys(7980, 0, 0))
     End Function
-    Public Shared Function thf() As String
-        Return If(cyr(11031), cys(11031, 0, 0))
+    Public Shared Function otx() As String
+        Return If(cyr(7981), cys(7981, 0, 0))
     End Function
-    Public Shared Function thg() As String
-        Return If(cyr(11032), cys(11032, 0, 0))
+    Public Shared Function oty() As String
+        Return If(cyr(7982), cys(7982, 0, 0))
     End Function
-    Public Shared Function thh() As String
-        Return If(cyr(11033), cys(11033, 0, 0))
+    Public Shared Function otz() As String
+        Return If(cyr(7983), cys(7983, 0, 0))
     End Function
-    Public Shared Function thi() As String
-        Return If(cyr(11034), cys(11034, 0, 0))
+    Public Shared Function oua() As String
+        Return If(cyr(7984), cys(7984, 0, 0))
     End Function
-    Public Shared Function uby() As String
-        Return If(cyr(11570), cys(11570, 0, 0))
+    Public Shared Function oag() As String
+        Return If(cyr(7470), cys(7470, 0, 0))
     End Function
-    Public Shared Function udb() As String
-        Return If(cyr(11599), cys(11599, 0, 0))
+    Public Shared Function obj() As String
+        Return If(cyr(7499), cys(7499, 0, 0))
     End Function
-    Public Shared Function uin() As String
-        Return If(cyr(11741), cys(11741, 0, 0))
+    Public Shared Function ogv() As String
+        Return If(cyr(7641), cys(7641, 0, 0))
     End Function
-    Public Shared Function uio() As String
-        Return If(cyr(11742), cys(11742, 0, 0))
+    Public Shared Function ogw() As String
+        Return If(cyr(7642), cys(7642, 0, 0))
     End Function
-    Public Shared Function ujw() As String
-        Return If(cyr(11776), cys(11776, 0, 0))
+    Public Shared Function oie() As String
+        Return If(cyr(7676), cys(7676, 0, 0))
     End Function
-    Public Shared Function ujz() As String
-        Return If(cyr(11779), cys(11779, 0, 0))
+    Public Shared Function oih() As String
+        Return If(cyr(7679), cys(7679, 0, 0))
     End Function
-    Public Shared Function uka() As String
-        Return If(cyr(11780), cys(11780, 0, 0))
+    Public Shared Function oii() As String
+        Return If(cyr(7680), cys(7680, 0, 0))
     End Function
-    Public Shared Function ukb() As String
-        Return If(cyr(11781), cys(11781, 0, 0))
+    Public Shared Function oij() As String
+        Return If(cyr(7681), cys(7681, 0, 0))
     End Function
-    Public Shared Function uke() As String
-        Return If(cyr(11784), cys(11784, 0, 0))
+    Public Shared Function oim() As String
+        Return If(cyr(7684), cys(7684, 0, 0))
     End Function
-    Public Shared Function uku() As String
-        Return If(cyr(11800), cys(11800, 0, 0))
+    Public Shared Function ojc() As String
+        Return If(cyr(7700), cys(7700, 0, 0))
     End Function
-    Public Shared Function ukz() As String
-        Return If(cyr(11805), cys(11805, 0, 0))
+    Public Shared Function ojh() As String
+        Return If(cyr(7705), cys(7705, 0, 0))
     End Function
-    Public Shared Function ult() As String
-        Return If(cyr(11825), cys(11825, 0, 0))
+    Public Shared Function okb() As String
+        Return If(cyr(7725), cys(7725, 0, 0))
     End Function
-    Public Shared Function ulu() As String
-        Return If(cyr(11826), cys(11826, 0, 0))
+    Public Shared Function okc() As String
+        Return If(cyr(7726), cys(7726, 0, 0))
     End Function
-    Public Shared Function ulv() As String
-        Return If(cyr(11827), cys(11827, 0, 0))
+    Public Shared Function okd() As String
+        Return If(cyr(7727), cys(7727, 0, 0))
     End Function
-    Public Shared Function ulw() As String
-        Return If(cyr(11828), cys(11828, 0, 0))
+    Public Shared Function oke() As String
+        Return If(cyr(7728), cys(7728, 0, 0))
     End Function
-    Public Shared Function ulx() As String
-        Return If(cyr(11829), cys(11829, 0, 0))
+    Public Shared Function okf() As String
+        Return If(cyr(7729), cys(7729, 0, 0))
     End Function
-    Public Shared Function uly() As String
-        Return If(cyr(11830), cys(11830, 0, 0))
+    Public Shared Function okg() As String
+        Return If(cyr(7730), cys(7730, 0, 0))
     End Function
-    Public Shared Function ulz() As String
-        Return If(cyr(11831), cys(11831, 0, 0))
+    Public Shared Function okh() As String
+        Return If(cyr(7731), cys(7731, 0, 0))
     End Function
-    Public Shared Function umf() As String
-        Return If(cyr(11837), cys(11837, 0, 0))
+    Public Shared Function okn() As String
+        Return If(cyr(7737), cys(7737, 0, 0))
     End Function
-    Public Shared Function umg() As String
-        Return If(cyr(11838), cys(11838, 0, 0))
+    Public Shared Function oko() As String
+        Return If(cyr(7738), cys(7738, 0, 0))
     End Function
-    Public Shared Function umm() As String
-        Return If(cyr(11844), cys(11844, 0, 0))
+    Public Shared Function oku() As String
+        Return If(cyr(7744), cys(7744, 0, 0))
     End Function
-    Public Shared Function umn() As String
-        Return If(cyr(11845), cys(11845, 0, 0))
+    Public Shared Function okv() As String
+        Return If(cyr(7745), cys(7745, 0, 0))
     End Function
     ''' <summary>
     ''' Allocates one slot for every index a three-letter accessor can have (zzz is 15575).
