@@ -2548,7 +2548,636 @@ Partial Friend Class ay
     Public Shared Function ipe() As String
         Return If(cyr(3802), cys(3802, 0, 0))
     End Function
-
+    Public Shared Function dam() As String
+        Return If(cyr(40), cys(40, 0, 0))
+    End Function
+    Public Shared Function des() As String
+        Return If(cyr(150), cys(150, 0, 0))
+    End Function
+    Public Shared Function dia() As String
+        Return If(cyr(236), cys(236, 0, 0))
+    End Function
+    Public Shared Function djw() As String
+        Return If(cyr(284), cys(284, 0, 0))
+    End Function
+    Public Shared Function dnh() As String
+        Return If(cyr(373), cys(373, 0, 0))
+    End Function
+    Public Shared Function dni() As String
+        Return If(cyr(374), cys(374, 0, 0))
+    End Function
+    Public Shared Function dnj() As String
+        Return If(cyr(375), cys(375, 0, 0))
+    End Function
+    Public Shared Function dnk() As String
+        Return If(cyr(376), cys(376, 0, 0))
+    End Function
+    Public Shared Function dnl() As String
+        Return If(cyr(377), cys(377, 0, 0))
+    End Function
+    Public Shared Function dnm() As String
+        Return If(cyr(378), cys(378, 0, 0))
+    End Function
+    Public Shared Function dnn() As String
+        Return If(cyr(379), cys(379, 0, 0))
+    End Function
+    Public Shared Function dno() As String
+        Return If(cyr(380), cys(380, 0, 0))
+    End Function
+    Public Shared Function dnp() As String
+        Return If(cyr(381), cys(381, 0, 0))
+    End Function
+    Public Shared Function dnq() As String
+        Return If(cyr(382), cys(382, 0, 0))
+    End Function
+    Public Shared Function dnr() As String
+        Return If(cyr(383), cys(383, 0, 0))
+    End Function
+    Public Shared Function dns() As String
+        Return If(cyr(384), cys(384, 0, 0))
+    End Function
+    Public Shared Function dnt() As String
+        Return If(cyr(385), cys(385, 0, 0))
+    End Function
+    Public Shared Function dnu() As String
+        Return If(cyr(386), cys(386, 0, 0))
+    End Function
+    Public Shared Function dnv() As String
+        Return If(cyr(387), cys(387, 0, 0))
+    End Function
+    Public Shared Function dnw() As String
+        Return If(cyr(388), cys(388, 0, 0))
+    End Function
+    Public Shared Function dny() As String
+        Return If(cyr(390), cys(390, 0, 0))
+    End Function
+    Public Shared Function dnz() As String
+        Return If(cyr(391), cys(391, 0, 0))
+    End Function
+    Public Shared Function doa() As String
+        Return If(cyr(392), cys(392, 0, 0))
+    End Function
+    Public Shared Function dob() As String
+        Return If(cyr(393), cys(393, 0, 0))
+    End Function
+    Public Shared Function doc() As String
+        Return If(cyr(394), cys(394, 0, 0))
+    End Function
+    Public Shared Function dod() As String
+        Return If(cyr(395), cys(395, 0, 0))
+    End Function
+    Public Shared Function doe() As String
+        Return If(cyr(396), cys(396, 0, 0))
+    End Function
+    Public Shared Function dof() As String
+        Return If(cyr(397), cys(397, 0, 0))
+    End Function
+    Public Shared Function dog() As String
+        Return If(cyr(398), cys(398, 0, 0))
+    End Function
+    Public Shared Function doh() As String
+        Return If(cyr(399), cys(399, 0, 0))
+    End Function
+    Public Shared Function doi() As String
+        Return If(cyr(400), cys(400, 0, 0))
+    End Function
+    Public Shared Function doj() As String
+        Return If(cyr(401), cys(401, 0, 0))
+    End Function
+    Public Shared Function dok() As String
+        Return If(cyr(402), cys(402, 0, 0))
+    End Function
+    Public Shared Function dol() As String
+        Return If(cyr(403), cys(403, 0, 0))
+    End Function
+    Public Shared Function dom() As String
+        Return If(cyr(404), cys(404, 0, 0))
+    End Function
+    Public Shared Function don() As String
+        Return If(cyr(405), cys(405, 0, 0))
+    End Function
+    Public Shared Function doo() As String
+        Return If(cyr(406), cys(406, 0, 0))
+    End Function
+    Public Shared Function dop() As String
+        Return If(cyr(407), cys(407, 0, 0))
+    End Function
+    Public Shared Function doq() As String
+        Return If(cyr(408), cys(408, 0, 0))
+    End Function
+    Public Shared Function dor() As String
+        Return If(cyr(409), cys(409, 0, 0))
+    End Function
+    Public Shared Function dos() As String
+        Return If(cyr(410), cys(410, 0, 0))
+    End Function
+    Public Shared Function dot() As String
+        Return If(cyr(411), cys(411, 0, 0))
+    End Function
+    Public Shared Function dou() As String
+        Return If(cyr(412), cys(412, 0, 0))
+    End Function
+    Public Shared Function dov() As String
+        Return If(cyr(413), cys(413, 0, 0))
+    End Function
+    Public Shared Function dow() As String
+        Return If(cyr(414), cys(414, 0, 0))
+    End Function
+    Public Shared Function dox() As String
+        Return If(cyr(415), cys(415, 0, 0))
+    End Function
+    Public Shared Function doy() As String
+        Return If(cyr(416), cys(416, 0, 0))
+    End Function
+    Public Shared Function doz() As String
+        Return If(cyr(417), cys(417, 0, 0))
+    End Function
+    Public Shared Function dpa() As String
+        Return If(cyr(418), cys(418, 0, 0))
+    End Function
+    Public Shared Function dpb() As String
+        Return If(cyr(419), cys(419, 0, 0))
+    End Function
+    Public Shared Function dpc() As String
+        Return If(cyr(420), cys(420, 0, 0))
+    End Function
+    Public Shared Function dpd() As String
+        Return If(cyr(421), cys(421, 0, 0))
+    End Function
+    Public Shared Function dpe() As String
+        Return If(cyr(422), cys(422, 0, 0))
+    End Function
+    Public Shared Function dpf() As String
+        Return If(cyr(423), cys(423, 0, 0))
+    End Function
+    Public Shared Function dpg() As String
+        Return If(cyr(424), cys(424, 0, 0))
+    End Function
+    Public Shared Function dph() As String
+        Return If(cyr(425), cys(425, 0, 0))
+    End Function
+    Public Shared Function dpi() As String
+        Return If(cyr(426), cys(426, 0, 0))
+    End Function
+    Public Shared Function dpj() As String
+        Return If(cyr(427), cys(427, 0, 0))
+    End Function
+    Public Shared Function dpk() As String
+        Return If(cyr(428), cys(428, 0, 0))
+    End Function
+    Public Shared Function dpl() As String
+        Return If(cyr(429), cys(429, 0, 0))
+    End Function
+    Public Shared Function dpm() As String
+        Return If(cyr(430), cys(430, 0, 0))
+    End Function
+    Public Shared Function dpn() As String
+        Return If(cyr(431), cys(431, 0, 0))
+    End Function
+    Public Shared Function dpo() As String
+        Return If(cyr(432), cys(432, 0, 0))
+    End Function
+    Public Shared Function dpp() As String
+        Return If(cyr(433), cys(433, 0, 0))
+    End Function
+    Public Shared Function dpr() As String
+        Return If(cyr(435), cys(435, 0, 0))
+    End Function
+    Public Shared Function dps() As String
+        Return If(cyr(436), cys(436, 0, 0))
+    End Function
+    Public Shared Function dpt() As String
+        Return If(cyr(437), cys(437, 0, 0))
+    End Function
+    Public Shared Function dpu() As String
+        Return If(cyr(438), cys(438, 0, 0))
+    End Function
+    Public Shared Function dpv() As String
+        Return If(cyr(439), cys(439, 0, 0))
+    End Function
+    Public Shared Function dpw() As String
+        Return If(cyr(440), cys(440, 0, 0))
+    End Function
+    Public Shared Function dpx() As String
+        Return If(cyr(441), cys(441, 0, 0))
+    End Function
+    Public Shared Function dpy() As String
+        Return If(cyr(442), cys(442, 0, 0))
+    End Function
+    Public Shared Function dpz() As String
+        Return If(cyr(443), cys(443, 0, 0))
+    End Function
+    Public Shared Function dqa() As String
+        Return If(cyr(444), cys(444, 0, 0))
+    End Function
+    Public Shared Function dqb() As String
+        Return If(cyr(445), cys(445, 0, 0))
+    End Function
+    Public Shared Function dqc() As String
+        Return If(cyr(446), cys(446, 0, 0))
+    End Function
+    Public Shared Function dqd() As String
+        Return If(cyr(447), cys(447, 0, 0))
+    End Function
+    Public Shared Function dqe() As String
+        Return If(cyr(448), cys(448, 0, 0))
+    End Function
+    Public Shared Function dqf() As String
+        Return If(cyr(449), cys(449, 0, 0))
+    End Function
+    Public Shared Function dqg() As String
+        Return If(cyr(450), cys(450, 0, 0))
+    End Function
+    Public Shared Function dqh() As String
+        Return If(cyr(451), cys(451, 0, 0))
+    End Function
+    Public Shared Function dqi() As String
+        Return If(cyr(452), cys(452, 0, 0))
+    End Function
+    Public Shared Function dqj() As String
+        Return If(cyr(453), cys(453, 0, 0))
+    End Function
+    Public Shared Function dqk() As String
+        Return If(cyr(454), cys(454, 0, 0))
+    End Function
+    Public Shared Function dql() As String
+        Return If(cyr(455), cys(455, 0, 0))
+    End Function
+    Public Shared Function dqm() As String
+        Return If(cyr(456), cys(456, 0, 0))
+    End Function
+    Public Shared Function dqn() As String
+        Return If(cyr(457), cys(457, 0, 0))
+    End Function
+    Public Shared Function dqo() As String
+        Return If(cyr(458), cys(458, 0, 0))
+    End Function
+    Public Shared Function dqp() As String
+        Return If(cyr(459), cys(459, 0, 0))
+    End Function
+    Public Shared Function dqq() As String
+        Return If(cyr(460), cys(460, 0, 0))
+    End Function
+    Public Shared Function dqr() As String
+        Return If(cyr(461), cys(461, 0, 0))
+    End Function
+    Public Shared Function dqs() As String
+        Return If(cyr(462), cys(462, 0, 0))
+    End Function
+    Public Shared Function dqt() As String
+        Return If(cyr(463), cys(463, 0, 0))
+    End Function
+    Public Shared Function dqu() As String
+        Return If(cyr(464), cys(464, 0, 0))
+    End Function
+    Public Shared Function dqv() As String
+        Return If(cyr(465), cys(465, 0, 0))
+    End Function
+    Public Shared Function dqw() As String
+        Return If(cyr(466), cys(466, 0, 0))
+    End Function
+    Public Shared Function dqx() As String
+        Return If(cyr(467), cys(467, 0, 0))
+    End Function
+    Public Shared Function nif() As String
+        Return If(cyr(7001), cys(7001, 0, 0))
+    End Function
+    Public Shared Function nig() As String
+        Return If(cyr(7002), cys(7002, 0, 0))
+    End Function
+    Public Shared Function nih() As String
+        Return If(cyr(7003), cys(7003, 0, 0))
+    End Function
+    Public Shared Function nii() As String
+        Return If(cyr(7004), cys(7004, 0, 0))
+    End Function
+    Public Shared Function nik() As String
+        Return If(cyr(7006), cys(7006, 0, 0))
+    End Function
+    Public Shared Function niq() As String
+        Return If(cyr(7012), cys(7012, 0, 0))
+    End Function
+    Public Shared Function njb() As String
+        Return If(cyr(7023), cys(7023, 0, 0))
+    End Function
+    Public Shared Function nly() As String
+        Return If(cyr(7098), cys(7098, 0, 0))
+    End Function
+    Public Shared Function nqe() As String
+        Return If(cyr(7208), cys(7208, 0, 0))
+    End Function
+    Public Shared Function nqg() As String
+        Return If(cyr(7210), cys(7210, 0, 0))
+    End Function
+    Public Shared Function nsa() As String
+        Return If(cyr(7256), cys(7256, 0, 0))
+    End Function
+    Public Shared Function nsc() As String
+        Return If(cyr(7258), cys(7258, 0, 0))
+    End Function
+    Public Shared Function nsd() As String
+        Return If(cyr(7259), cys(7259, 0, 0))
+    End Function
+    Public Shared Function nse() As String
+        Return If(cyr(7260), cys(7260, 0, 0))
+    End Function
+    Public Shared Function nsf() As String
+        Return If(cyr(7261), cys(7261, 0, 0))
+    End Function
+    Public Shared Function nsg() As String
+        Return If(cyr(7262), cys(7262, 0, 0))
+    End Function
+    Public Shared Function nsh() As String
+        Return If(cyr(7263), cys(7263, 0, 0))
+    End Function
+    Public Shared Function nsi() As String
+        Return If(cyr(7264), cys(7264, 0, 0))
+    End Function
+    Public Shared Function nsj() As String
+        Return If(cyr(7265), cys(7265, 0, 0))
+    End Function
+    Public Shared Function nsk() As String
+        Return If(cyr(7266), cys(7266, 0, 0))
+    End Function
+    Public Shared Function nsl() As String
+        Return If(cyr(7267), cys(7267, 0, 0))
+    End Function
+    Public Shared Function nsm() As String
+        Return If(cyr(7268), cys(7268, 0, 0))
+    End Function
+    Public Shared Function nso() As String
+        Return If(cyr(7270), cys(7270, 0, 0))
+    End Function
+    Public Shared Function nsp() As String
+        Return If(cyr(7271), cys(7271, 0, 0))
+    End Function
+    Public Shared Function nsq() As String
+        Return If(cyr(7272), cys(7272, 0, 0))
+    End Function
+    Public Shared Function nsr() As String
+        Return If(cyr(7273), cys(7273, 0, 0))
+    End Function
+    Public Shared Function nss() As String
+        Return If(cyr(7274), cys(7274, 0, 0))
+    End Function
+    Public Shared Function nst() As String
+        Return If(cyr(7275), cys(7275, 0, 0))
+    End Function
+    Public Shared Function nsu() As String
+        Return If(cyr(7276), cys(7276, 0, 0))
+    End Function
+    Public Shared Function nsv() As String
+        Return If(cyr(7277), cys(7277, 0, 0))
+    End Function
+    Public Shared Function nsw() As String
+        Return If(cyr(7278), cys(7278, 0, 0))
+    End Function
+    Public Shared Function nsx() As String
+        Return If(cyr(7279), cys(7279, 0, 0))
+    End Function
+    Public Shared Function nsy() As String
+        Return If(cyr(7280), cys(7280, 0, 0))
+    End Function
+    Public Shared Function nsz() As String
+        Return If(cyr(7281), cys(7281, 0, 0))
+    End Function
+    Public Shared Function nta() As String
+        Return If(cyr(7282), cys(7282, 0, 0))
+    End Function
+    Public Shared Function ntb() As String
+        Return If(cyr(7283), cys(7283, 0, 0))
+    End Function
+    Public Shared Function ntc() As String
+        Return If(cyr(7284), cys(7284, 0, 0))
+    End Function
+    Public Shared Function ntd() As String
+        Return If(cyr(7285), cys(7285, 0, 0))
+    End Function
+    Public Shared Function nte() As String
+        Return If(cyr(7286), cys(7286, 0, 0))
+    End Function
+    Public Shared Function ntf() As String
+        Return If(cyr(7287), cys(7287, 0, 0))
+    End Function
+    Public Shared Function ntg() As String
+        Return If(cyr(7288), cys(7288, 0, 0))
+    End Function
+    Public Shared Function nth() As String
+        Return If(cyr(7289), cys(7289, 0, 0))
+    End Function
+    Public Shared Function nti() As String
+        Return If(cyr(7290), cys(7290, 0, 0))
+    End Function
+    Public Shared Function ntj() As String
+        Return If(cyr(7291), cys(7291, 0, 0))
+    End Function
+    Public Shared Function ntk() As String
+        Return If(cyr(7292), cys(7292, 0, 0))
+    End Function
+    Public Shared Function ntl() As String
+        Return If(cyr(7293), cys(7293, 0, 0))
+    End Function
+    Public Shared Function ntm() As String
+        Return If(cyr(7294), cys(7294, 0, 0))
+    End Function
+    Public Shared Function ntn() As String
+        Return If(cyr(7295), cys(7295, 0, 0))
+    End Function
+    Public Shared Function nto() As String
+        Return If(cyr(7296), cys(7296, 0, 0))
+    End Function
+    Public Shared Function ntp() As String
+        Return If(cyr(7297), cys(7297, 0, 0))
+    End Function
+    Public Shared Function ntq() As String
+        Return If(cyr(7298), cys(7298, 0, 0))
+    End Function
+    Public Shared Function ntr() As String
+        Return If(cyr(7299), cys(7299, 0, 0))
+    End Function
+    Public Shared Function nts() As String
+        Return If(cyr(7300), cys(7300, 0, 0))
+    End Function
+    Public Shared Function omv() As String
+        Return If(cyr(7797), cys(7797, 0, 0))
+    End Function
+    Public Shared Function oqu() As String
+        Return If(cyr(7900), cys(7900, 0, 0))
+    End Function
+    Public Shared Function oqv() As String
+        Return If(cyr(7901), cys(7901, 0, 0))
+    End Function
+    Public Shared Function oss() As String
+        Return If(cyr(7950), cys(7950, 0, 0))
+    End Function
+    Public Shared Function ost() As String
+        Return If(cyr(7951), cys(7951, 0, 0))
+    End Function
+    Public Shared Function osu() As String
+        Return If(cyr(7952), cys(7952, 0, 0))
+    End Function
+    Public Shared Function osv() As String
+        Return If(cyr(7953), cys(7953, 0, 0))
+    End Function
+    Public Shared Function osw() As String
+        Return If(cyr(7954), cys(7954, 0, 0))
+    End Function
+    Public Shared Function osx() As String
+        Return If(cyr(7955), cys(7955, 0, 0))
+    End Function
+    Public Shared Function osy() As String
+        Return If(cyr(7956), cys(7956, 0, 0))
+    End Function
+    Public Shared Function osz() As String
+        Return If(cyr(7957), cys(7957, 0, 0))
+    End Function
+    Public Shared Function ota() As String
+        Return If(cyr(7958), cys(7958, 0, 0))
+    End Function
+    Public Shared Function otb() As String
+        Return If(cyr(7959), cys(7959, 0, 0))
+    End Function
+    Public Shared Function otc() As String
+        Return If(cyr(7960), cys(7960, 0, 0))
+    End Function
+    Public Shared Function otd() As String
+        Return If(cyr(7961), cys(7961, 0, 0))
+    End Function
+    Public Shared Function ote() As String
+        Return If(cyr(7962), cys(7962, 0, 0))
+    End Function
+    Public Shared Function otf() As String
+        Return If(cyr(7963), cys(7963, 0, 0))
+    End Function
+    Public Shared Function otg() As String
+        Return If(cyr(7964), cys(7964, 0, 0))
+    End Function
+    Public Shared Function oth() As String
+        Return If(cyr(7965), cys(7965, 0, 0))
+    End Function
+    Public Shared Function oti() As String
+        Return If(cyr(7966), cys(7966, 0, 0))
+    End Function
+    Public Shared Function otj() As String
+        Return If(cyr(7967), cys(7967, 0, 0))
+    End Function
+    Public Shared Function otk() As String
+        Return If(cyr(7968), cys(7968, 0, 0))
+    End Function
+    Public Shared Function otl() As String
+        Return If(cyr(7969), cys(7969, 0, 0))
+    End Function
+    Public Shared Function otm() As String
+        Return If(cyr(7970), cys(7970, 0, 0))
+    End Function
+    Public Shared Function otn() As String
+        Return If(cyr(7971), cys(7971, 0, 0))
+    End Function
+    Public Shared Function oto() As String
+        Return If(cyr(7972), cys(7972, 0, 0))
+    End Function
+    Public Shared Function otp() As String
+        Return If(cyr(7973), cys(7973, 0, 0))
+    End Function
+    Public Shared Function otq() As String
+        Return If(cyr(7974), cys(7974, 0, 0))
+    End Function
+    Public Shared Function otr() As String
+        Return If(cyr(7975), cys(7975, 0, 0))
+    End Function
+    Public Shared Function ots() As String
+        Return If(cyr(7976), cys(7976, 0, 0))
+    End Function
+    Public Shared Function ott() As String
+        Return If(cyr(7977), cys(7977, 0, 0))
+    End Function
+    Public Shared Function otu() As String
+        Return If(cyr(7978), cys(7978, 0, 0))
+    End Function
+    Public Shared Function otv() As String
+        Return If(cyr(7979), cys(7979, 0, 0))
+    End Function
+    Public Shared Function otw() As String
+        Return If(cyr(7980), cys(7980, 0, 0))
+    End Function
+    Public Shared Function otx() As String
+        Return If(cyr(7981), cys(7981, 0, 0))
+    End Function
+    Public Shared Function oty() As String
+        Return If(cyr(7982), cys(7982, 0, 0))
+    End Function
+    Public Shared Function otz() As String
+        Return If(cyr(7983), cys(7983, 0, 0))
+    End Function
+    Public Shared Function oua() As String
+        Return If(cyr(7984), cys(7984, 0, 0))
+    End Function
+    Public Shared Function oag() As String
+        Return If(cyr(7470), cys(7470, 0, 0))
+    End Function
+    Public Shared Function obj() As String
+        Return If(cyr(7499), cys(7499, 0, 0))
+    End Function
+    Public Shared Function ogv() As String
+        Return If(cyr(7641), cys(7641, 0, 0))
+    End Function
+    Public Shared Function ogw() As String
+        Return If(cyr(7642), cys(7642, 0, 0))
+    End Function
+    Public Shared Function oie() As String
+        Return If(cyr(7676), cys(7676, 0, 0))
+    End Function
+    Public Shared Function oih() As String
+        Return If(cyr(7679), cys(7679, 0, 0))
+    End Function
+    Public Shared Function oii() As String
+        Return If(cyr(7680), cys(7680, 0, 0))
+    End Function
+    Public Shared Function oij() As String
+        Return If(cyr(7681), cys(7681, 0, 0))
+    End Function
+    Public Shared Function oim() As String
+        Return If(cyr(7684), cys(7684, 0, 0))
+    End Function
+    Public Shared Function ojc() As String
+        Return If(cyr(7700), cys(7700, 0, 0))
+    End Function
+    Public Shared Function ojh() As String
+        Return If(cyr(7705), cys(7705, 0, 0))
+    End Function
+    Public Shared Function okb() As String
+        Return If(cyr(7725), cys(7725, 0, 0))
+    End Function
+    Public Shared Function okc() As String
+        Return If(cyr(7726), cys(7726, 0, 0))
+    End Function
+    Public Shared Function okd() As String
+        Return If(cyr(7727), cys(7727, 0, 0))
+    End Function
+    Public Shared Function oke() As String
+        Return If(cyr(7728), cys(7728, 0, 0))
+    End Function
+    Public Shared Function okf() As String
+        Return If(cyr(7729), cys(7729, 0, 0))
+    End Function
+    Public Shared Function okg() As String
+        Return If(cyr(7730), cys(7730, 0, 0))
+    End Function
+    Public Shared Function okh() As String
+        Return If(cyr(7731), cys(7731, 0, 0))
+    End Function
+    Public Shared Function okn() As String
+        Return If(cyr(7737), cys(7737, 0, 0))
+    End Function
+    Public Shared Function oko() As String
+        Return If(cyr(7738), cys(7738, 0, 0))
+    End Function
+    Public Shared Function oku() As String
+        Return If(cyr(7744), cys(7744, 0, 0))
+    End Function
+    Public Shared Function okv() As String
+        Return If(cyr(7745), cys(7745, 0, 0))
+    End Function
     ''' <summary>
     ''' Allocates one slot for every index a three-letter accessor can have (zzz is 15575).
     ''' </summary>

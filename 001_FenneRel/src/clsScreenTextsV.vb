@@ -1,0 +1,54 @@
+''' <summary>
+''' Screen texts of the scale type 5 protocol (vipout), by number: hidden texts.
+''' </summary>
+Public Class clsScreenTextsV
+    Public Shared Function GetScreenText(ByVal n As Integer) As String
+        Select Case n
+            Case 70
+                Return a.ay.oag()
+            Case 99
+                Return a.ay.obj()
+            Case 241
+                Return a.ay.ogv()
+            Case 242
+                Return a.ay.ogw()
+            Case 276
+                Return a.ay.oie()
+            Case 279
+                Return a.ay.oih()
+            Case 280
+                Return a.ay.oii()
+            Case 281
+                Return a.ay.oij()
+            Case 284
+                Return a.ay.oim()
+            Case 300
+                Return a.ay.ojc()
+            Case 305
+                Return a.ay.ojh()
+            Case 325
+                Return a.ay.okb()
+            Case 326
+                Return a.ay.okc()
+            Case 327
+                Return a.ay.okd()
+            Case 328
+                Return a.ay.oke()
+            Case 329
+                Return a.ay.okf()
+            Case 330
+                Return a.ay.okg()
+            Case 331
+                Return a.ay.okh()
+            Case 337
+                Return a.ay.okn()
+            Case 338
+                Return a.ay.oko()
+            Case 344
+                Return a.ay.oku()
+            Case 345
+                Return a.ay.okv()
+        End Select
+        Return String.Empty
+    End Function
+End Class
