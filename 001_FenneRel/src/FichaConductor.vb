@@ -43,14 +43,14 @@ Public Class FichaConductor
             Try
                 ' If Find throws, the catch moves to the first row. The relations below are then
                 ' loaded for that row rather than for dr.
-                ModDatos.BD.tablas(db.tablas.Conductor).BindingSourceMy.Position = ModDatos.BD.tablas(db.tablas.Conductor).BindingSourceMy.Find(db.conductor.strCodigo, indice_original)
+                Globales.dbsqlite.tablas(db.tablas.Conductor).BindingSourceMy.Position = Globales.dbsqlite.tablas(db.tablas.Conductor).BindingSourceMy.Find(db.conductor.strCodigo, indice_original)
             Catch ex As Exception
-                ModDatos.BD.tablas(db.tablas.Conductor).BindingSourceMy.MoveFirst()
+                Globales.dbsqlite.tablas(db.tablas.Conductor).BindingSourceMy.MoveFirst()
             End Try
             ' Relations are read from the binding source's current row, not from dr.
-            ModDatos.BD.relationSetRelations(ModDatos.BD.tablas(db.tablas.Conductor).BindingSourceMy.Current(db.conductor.cId), False)
+            Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(db.tablas.Conductor).BindingSourceMy.Current(db.conductor.cId), False)
             lrelations.Text = ""
-            lrelations.Text = ModDatos.BD.relationGetAllHumanRelationOnlyOneString
+            lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString
 
 
         Catch ex As Exception
@@ -81,12 +81,12 @@ Public Class FichaConductor
     End Sub
 
     Private Sub FichaConductor_Load(sender As Object, e As EventArgs) Handles Me.Load
-        ModGlobal.App.CargarTraducciones(lang.TempcargaCON)
+        modToast.estilo.CargarTraducciones(lang.TempcargaCON)
 
         ' Sustituimos los textos e iconos, segun el idioma seleccionado
-        ModGlobal.App.AplicarTraducciones(Me)
+        modToast.estilo.AplicarTraducciones(Me)
         configurarEstilo()
-        ModGlobal.App.pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
         configurarToolTips()
 
         If Not IsNothing(dr) Then
@@ -107,18 +107,18 @@ Public Class FichaConductor
             ' This is the My.Forms default instance, shared across calls. Setting lpicker to
             ' Nothing only drops the local reference.
             Dim lpicker As frmPicker = My.Forms.frmPicker
-            lpicker.base = ModDatos.BD
-            lpicker.GarreniaTitulo.Text = ModGlobal.App.ObtenerTraduccion(lang.TempcargaSEC)
+            lpicker.base = Globales.dbsqlite
+            lpicker.ltitulo.Text = modToast.estilo.ObtenerTraduccion(lang.TempcargaSEC)
             lpicker.indexf = db.tablas.Conductor
 
             If lpicker.ShowDialog = DialogResult.OK Then
                 lrelations.Text = ""
                 ' Reads the shared binding source's current row once the picker closes with OK. On
                 ' Cancel, indice_original and the relations text stay unchanged.
-                indice_original = ModDatos.BD.tablas(db.tablas.Conductor).BindingSourceMy.Current(db.conductor.strCodigo)
+                indice_original = Globales.dbsqlite.tablas(db.tablas.Conductor).BindingSourceMy.Current(db.conductor.strCodigo)
 
-                ModDatos.BD.relationSetRelations(ModDatos.BD.tablas(db.tablas.Conductor).BindingSourceMy.Current(db.conductor.cId), False)
-                lrelations.Text = ModDatos.BD.relationGetAllHumanRelationOnlyOneString
+                Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(db.tablas.Conductor).BindingSourceMy.Current(db.conductor.cId), False)
+                lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString
 
             End If
             lpicker = Nothing
@@ -135,22 +135,22 @@ Public Class FichaConductor
         ' Any exception skips the remaining assignments, leaving those buttons with their designer
         ' values.
         Try
-            licon.Font = ModGlobal.App.getFontIcon(key.fuente_titulo)
+            licon.Font = modToast.estilo.getFontIcon(key.fuente_titulo)
             licon.Text = key.icokey_tarjetav
 
-            ltitulo.Font = ModGlobal.App.getFontNormal(key.fuente_titulo)
+            ltitulo.Font = modToast.estilo.getFontNormal(key.fuente_titulo)
             GarreniaTextBoxCodigo.Icono = key.icokey_codtar
 
             GarreniaBotonFiltro.IconText = key.icokey_searchrel
-            GarreniaBotonFiltro.Text = ModGlobal.App.ObtenerTraduccion("GarreniaBotonFiltro")
+            GarreniaBotonFiltro.Text = modToast.estilo.ObtenerTraduccion("GarreniaBotonFiltro")
 
             GarreniaBotonCancel.IconText = key.icokey_cancelar
-            GarreniaBotonCancel.Text = ModGlobal.App.ObtenerTraduccion("GarreniaBotonCancel")
-            GarreniaBotonCancel.ColorGeneral = ModGlobal.App.ColorRojo
+            GarreniaBotonCancel.Text = modToast.estilo.ObtenerTraduccion("GarreniaBotonCancel")
+            GarreniaBotonCancel.ColorGeneral = modToast.estilo.ColorRojo
 
             GarreniaBotonOk.IconText = key.icokey_ok
-            GarreniaBotonOk.Text = ModGlobal.App.ObtenerTraduccion("GarreniaBotonOk")
-            GarreniaBotonOk.ColorGeneral = ModGlobal.App.ColorVerde
+            GarreniaBotonOk.Text = modToast.estilo.ObtenerTraduccion("GarreniaBotonOk")
+            GarreniaBotonOk.ColorGeneral = modToast.estilo.ColorVerde
 
         Catch ex As Exception
 
@@ -160,25 +160,25 @@ Public Class FichaConductor
     End Sub
 
     Private Sub configurarEstilo()
-        Me.Text = ModGlobal.App.ObtenerTraduccion(lang.TempcargaEST)
-        ltitulo.Text = ModGlobal.App.ObtenerTraduccion(lang.TempcargaIDC)
+        Me.Text = modToast.estilo.ObtenerTraduccion(lang.TempcargaEST)
+        ltitulo.Text = modToast.estilo.ObtenerTraduccion(lang.TempcargaIDC)
 
         ' Ahora sustituimos los textos e iconos correspondientes.
-        GarreniaTextBoxCodigo.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxCodigo")
-        GarreniaTextBoxNombre.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxNombre")
-        GarreniaTextBoxDireccion.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxDireccion")
-        GarreniaTextBoxPoblacion.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxPoblacion")
-        GarreniaTextBoxTelf1.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxTelf1")
-        GarreniaTextBoxTelf2.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxTelf2")
-        GarreniaTextBoxMail.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxMail")
-        GarreniaTextBoxt1.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxt1")
-        GarreniaTextBoxt2.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxt2")
-        GarreniaTextBoxt3.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxt3")
-        GarreniaTextBoxt4.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxt4")
-        GarreniaTextBoxt5.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxt5")
-        GarreniaTextBoxNif.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxNif")
-        GarreniaTextBoxCP.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxCP")
-        GarreniaTextBoxGrupo.Description = ModGlobal.App.ObtenerTraduccion("GarreniaTextBoxGrupo")
+        GarreniaTextBoxCodigo.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxCodigo")
+        GarreniaTextBoxNombre.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxNombre")
+        GarreniaTextBoxDireccion.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxDireccion")
+        GarreniaTextBoxPoblacion.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxPoblacion")
+        GarreniaTextBoxTelf1.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxTelf1")
+        GarreniaTextBoxTelf2.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxTelf2")
+        GarreniaTextBoxMail.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxMail")
+        GarreniaTextBoxt1.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxt1")
+        GarreniaTextBoxt2.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxt2")
+        GarreniaTextBoxt3.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxt3")
+        GarreniaTextBoxt4.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxt4")
+        GarreniaTextBoxt5.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxt5")
+        GarreniaTextBoxNif.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxNif")
+        GarreniaTextBoxCP.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxCP")
+        GarreniaTextBoxGrupo.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBoxGrupo")
     End Sub
 
 

@@ -59,9 +59,9 @@ Public Class FichaContenedor
 
     Private Sub FichaMaquinas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ob.ApiTraduccion.CargarTraducciones("Contenedores")
-        ob.ApiTraduccion.AplicarTraducciones(Me)
-        ob.ApiTraduccion.pintaYColorea(Me)
+        modToast.estilo.CargarTraducciones("Contenedores")
+        modToast.estilo.AplicarTraducciones(Me)
+        modToast.estilo.pintaYColorea(Me)
         ' Runs after AplicarTraducciones, so these values are the ones that remain.
         SetTraducTextbox()
         SetFuente()
@@ -97,11 +97,11 @@ Public Class FichaContenedor
 
     Private Sub SetTraducTextbox()
 
-        etcode.Description = ob.ApiTraduccion.ObtenerTraduccion("etcode")
-        etname.Description = ob.ApiTraduccion.ObtenerTraduccion("etname")
-        etinfo.Description = ob.ApiTraduccion.ObtenerTraduccion("etinfo")
+        etcode.Description = modToast.estilo.ObtenerTraduccion("etcode")
+        etname.Description = modToast.estilo.ObtenerTraduccion("etname")
+        etinfo.Description = modToast.estilo.ObtenerTraduccion("etinfo")
         ' etm3 keeps its designer description.
-        ettara.Description = ob.ApiTraduccion.ObtenerTraduccion("ettara")
+        ettara.Description = modToast.estilo.ObtenerTraduccion("ettara")
 
 
     End Sub
@@ -111,11 +111,11 @@ Public Class FichaContenedor
     Private Sub SetFuente()
         Try
             With licon
-                .Font = ob.ApiTraduccion.getFontIcon(Tablas.TGlobal._SIZE_GENERAL)
+                .Font = modToast.estilo.getFontIcon(Tablas.TGlobal._SIZE_GENERAL)
                 .Text = ap.IconChars.edit_
             End With
             With ltitulo
-                .Font = ob.ApiTraduccion.getFontNormal(Tablas.TGlobal._SIZE_GENERAL)
+                .Font = modToast.estilo.getFontNormal(Tablas.TGlobal._SIZE_GENERAL)
 
             End With
             With etcode
@@ -123,13 +123,13 @@ Public Class FichaContenedor
             End With
             With ebcancel
                 .IconText = ap.IconChars.times_
-                .ColorGeneral = ob.ApiTraduccion.ColorRojo
-                .Text = ob.ApiTraduccion.ObtenerTraduccion("ebcancel")
+                .ColorGeneral = modToast.estilo.ColorRojo
+                .Text = modToast.estilo.ObtenerTraduccion("ebcancel")
             End With
             With ebok
                 .IconText = ap.IconChars.accept_
-                .ColorGeneral = ob.ApiTraduccion.ColorVerde
-                .Text = ob.ApiTraduccion.ObtenerTraduccion("ebok")
+                .ColorGeneral = modToast.estilo.ColorVerde
+                .Text = modToast.estilo.ObtenerTraduccion("ebok")
             End With
 
         Catch ex As Exception

@@ -64,13 +64,13 @@ Public Class FichaEmpresa
             ' If the lookup throws, the first price list becomes current, and the relation text
             ' below then describes that row.
             Try
-                BaseVariables.Serr.tablas(13).BindingSourceMy.Position = BaseVariables.Serr.tablas(13).BindingSourceMy.Find(Class1.campModi, idtarifaActual)
+                Globales.dbsqlite.tablas(13).BindingSourceMy.Position = Globales.dbsqlite.tablas(13).BindingSourceMy.Find(Class1.campModi, idtarifaActual)
             Catch ex As Exception
-                BaseVariables.Serr.tablas(13).BindingSourceMy.MoveFirst()
+                Globales.dbsqlite.tablas(13).BindingSourceMy.MoveFirst()
             End Try
-            BaseVariables.Serr.relationSetRelations(BaseVariables.Serr.tablas(13).BindingSourceMy.Current(Class1.campIdLookupT11), False)
+            Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(13).BindingSourceMy.Current(Class1.campIdLookupT11), False)
             lrelations.Text = String.Empty
-            lrelations.Text = BaseVariables.Serr.relationGetAllHumanRelationOnlyOneString
+            lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString
             etplant.Text = dr(Class1.campIcono)
         Catch ex As Exception
         End Try
@@ -99,10 +99,10 @@ Public Class FichaEmpresa
 
     End Sub
     Private Sub FichaEmpresa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        oTraducir.CargarTraducciones("FichaEmpresa")
-        oTraducir.AplicarTraducciones(Me)
+        modToast.estilo.CargarTraducciones("FichaEmpresa")
+        modToast.estilo.AplicarTraducciones(Me)
         TraducirTodo()
-        oTraducir.pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
         AplicarIconos()
         ' Translations are loaded before TraducirTodo and AplicarIconos read them, and the record
         ' is filled last.
@@ -125,17 +125,17 @@ Public Class FichaEmpresa
 
 
             Dim f As frmPicker = My.Forms.frmPicker
-            f.base = BaseVariables.Serr
-            f.Text6.Text = oTraducir.ObtenerTraduccion("Seleccionar Tarifa")
+            f.base = Globales.dbsqlite
+            f.ltitulo.Text = modToast.estilo.ObtenerTraduccion("Seleccionar Tarifa")
             f.indexf = 13
             If f.ShowDialog = DialogResult.OK Then
                 ' The price list changes only when the picker returns OK, and it is taken from the
                 ' row the picker left current.
-                idtarifaActual = BaseVariables.Serr.tablas(13).BindingSourceMy.Current(Class1.campModi)
+                idtarifaActual = Globales.dbsqlite.tablas(13).BindingSourceMy.Current(Class1.campModi)
 
-                BaseVariables.Serr.relationSetRelations(BaseVariables.Serr.tablas(13).BindingSourceMy.Current(Class1.campIdLookupT11), False)
+                Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(13).BindingSourceMy.Current(Class1.campIdLookupT11), False)
                 lrelations.Text = String.Empty
-                lrelations.Text = BaseVariables.Serr.relationGetAllHumanRelationOnlyOneString
+                lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString
 
             End If
             f = Nothing
@@ -149,14 +149,14 @@ Public Class FichaEmpresa
     End Sub
 
     Private Sub beditar_Click(sender As Object, e As EventArgs) Handles beditar.Click
-        Dim ini As String = InputBox(oTraducir.ObtenerTraduccion("Numero para el siguiente numero"), oTraducir.ObtenerTraduccion("Siguiente numero Tickets"), lntkt.Text)
+        Dim ini As String = InputBox(modToast.estilo.ObtenerTraduccion("Numero para el siguiente numero"), modToast.estilo.ObtenerTraduccion("Siguiente numero Tickets"), lntkt.Text)
         ' A cancelled or non-numeric entry fails to parse and leaves the label unchanged.
         Try
             Dim n As Integer = Integer.Parse(ini)
             ' When NumFormEnUso is 0, only the label changes, and the number reaches the caller
             ' through lreg.
             If varGlobal.NumFormEnUso <> 0 Then
-                BaseVariables.Serr.tablas(0).ejecutarOrden(Class1.consEmpre3 & ini & Class1.consEmpre4)
+                Globales.dbsqlite.tablas(0).ejecutarOrden(Class1.consEmpre3 & ini & Class1.consEmpre4)
             End If
         Catch ex As Exception
             Exit Sub
@@ -168,7 +168,7 @@ Public Class FichaEmpresa
 
     Private Sub etruta_ActionClick(sender As Object, e As EventArgs) Handles etruta.ActionClick
         Dim d As OpenFileDialog = New OpenFileDialog
-        d.Title = oTraducir.ObtenerTraduccion(Traduccion.dat_Seleccionar_Ruta)
+        d.Title = modToast.estilo.ObtenerTraduccion(Traduccion.dat_Seleccionar_Ruta)
 
         ' A cancelled file dialog keeps the current path and preview.
         If d.ShowDialog() = DialogResult.OK Then
@@ -191,26 +191,26 @@ Public Class FichaEmpresa
     Private Sub AplicarIconos()
         Try
             With licon
-                .Font = oTraducir.getFontIcon(EnuIconos.bpicon)
+                .Font = modToast.estilo.getFontIcon(EnuIconos.bpicon)
                 .Text = "4"
             End With
             With ltitulo
-                .Font = oTraducir.getFontNormal(EnuIconos.bpicon)
+                .Font = modToast.estilo.getFontNormal(EnuIconos.bpicon)
             End With
             With bexit
                 .IconText = Class1.idm_close
-                .ColorGeneral = oTraducir.ColorRojo
-                .Text = oTraducir.ObtenerTraduccion("bexit")
+                .ColorGeneral = modToast.estilo.ColorRojo
+                .Text = modToast.estilo.ObtenerTraduccion("bexit")
             End With
             With bsave
                 .IconText = Class1.idm_restablecer
-                .ColorGeneral = oTraducir.ColorVerde
-                .Text = oTraducir.ObtenerTraduccion("bsave")
+                .ColorGeneral = modToast.estilo.ColorVerde
+                .Text = modToast.estilo.ObtenerTraduccion("bsave")
 
             End With
             With bfiltro
                 .IconText = Class1.idm_check
-                .Text = oTraducir.ObtenerTraduccion("bfiltro")
+                .Text = modToast.estilo.ObtenerTraduccion("bfiltro")
             End With
             With beditar
                 .IconText = Class1.idm_down
@@ -229,24 +229,24 @@ Public Class FichaEmpresa
 
     Private Sub TraducirTodo()
 
-        Me.Text = oTraducir.ObtenerTraduccion("Ficha Empresa")
-        ltitulo.Text = oTraducir.ObtenerTraduccion("Ficha Empresa")
-        etcode.Description = oTraducir.ObtenerTraduccion("etcode")
-        etname.Description = oTraducir.ObtenerTraduccion("etname")
-        ec1.Description = oTraducir.ObtenerTraduccion("ec1")
-        ec2.Description = oTraducir.ObtenerTraduccion("ec2")
-        ec3.Description = oTraducir.ObtenerTraduccion("ec3")
-        ec4.Description = oTraducir.ObtenerTraduccion("ec4")
-        ec5.Description = oTraducir.ObtenerTraduccion("ec5")
-        ep1.Description = oTraducir.ObtenerTraduccion("ep1")
-        ep2.Description = oTraducir.ObtenerTraduccion("ep2")
-        ep3.Description = oTraducir.ObtenerTraduccion("ep3")
-        ep4.Description = oTraducir.ObtenerTraduccion("ep4")
-        ep5.Description = oTraducir.ObtenerTraduccion("ep5")
-        etruta.Description = oTraducir.ObtenerTraduccion("etruta")
-        swajustar.TextPositive = oTraducir.ObtenerTraduccion(swajustar.TextPositive)
-        swajustar.TextNegative = oTraducir.ObtenerTraduccion(swajustar.TextNegative)
-        etiNumTiquet.Text = oTraducir.ObtenerTraduccion("etiNumTiquet")
+        Me.Text = modToast.estilo.ObtenerTraduccion("Ficha Empresa")
+        ltitulo.Text = modToast.estilo.ObtenerTraduccion("Ficha Empresa")
+        etcode.Description = modToast.estilo.ObtenerTraduccion("etcode")
+        etname.Description = modToast.estilo.ObtenerTraduccion("etname")
+        ec1.Description = modToast.estilo.ObtenerTraduccion("ec1")
+        ec2.Description = modToast.estilo.ObtenerTraduccion("ec2")
+        ec3.Description = modToast.estilo.ObtenerTraduccion("ec3")
+        ec4.Description = modToast.estilo.ObtenerTraduccion("ec4")
+        ec5.Description = modToast.estilo.ObtenerTraduccion("ec5")
+        ep1.Description = modToast.estilo.ObtenerTraduccion("ep1")
+        ep2.Description = modToast.estilo.ObtenerTraduccion("ep2")
+        ep3.Description = modToast.estilo.ObtenerTraduccion("ep3")
+        ep4.Description = modToast.estilo.ObtenerTraduccion("ep4")
+        ep5.Description = modToast.estilo.ObtenerTraduccion("ep5")
+        etruta.Description = modToast.estilo.ObtenerTraduccion("etruta")
+        swajustar.TextPositive = modToast.estilo.ObtenerTraduccion(swajustar.TextPositive)
+        swajustar.TextNegative = modToast.estilo.ObtenerTraduccion(swajustar.TextNegative)
+        etiNumTiquet.Text = modToast.estilo.ObtenerTraduccion("etiNumTiquet")
     End Sub
 
 End Class

@@ -14,9 +14,9 @@ Public Class FichaLugar
         If Not IsNothing(dr) Then
             dr2fm()
         End If
-        apm.CargarTraducciones(XML_WORDS)
-        apm.AplicarTraducciones(Me)
-        apm.pintaYColorea(Me)
+        modToast.estilo.CargarTraducciones(XML_WORDS)
+        modToast.estilo.AplicarTraducciones(Me)
+        modToast.estilo.pintaYColorea(Me)
 
         ' Runs after pintaYColorea, so the fonts and colours set here are the ones that stay.
         Colorea()
@@ -35,15 +35,15 @@ Public Class FichaLugar
             ' If Find throws, the table falls back to its first row so the relation text still has
             ' a current row.
             Try
-                afk.tablas(13).BindingSourceMy.Position = afk.tablas(13).BindingSourceMy.Find(DB_PLACES.IDGROUP, idgroup)
+                Globales.dbsqlite.tablas(13).BindingSourceMy.Position = Globales.dbsqlite.tablas(13).BindingSourceMy.Find(DB_PLACES.IDGROUP, idgroup)
             Catch ex As Exception
-                afk.tablas(13).BindingSourceMy.MoveFirst()
+                Globales.dbsqlite.tablas(13).BindingSourceMy.MoveFirst()
             End Try
 
-            afk.relationSetRelations(CStr(afk.tablas(13).BindingSourceMy.Current(DB_PLACES.IDS)), verboseMsg:=False)
+            Globales.dbsqlite.relationSetRelations(CStr(Globales.dbsqlite.tablas(13).BindingSourceMy.Current(DB_PLACES.IDS)), apply:=False)
 
             lrelations.Text = String.Empty
-            lrelations.Text = afk.relationGetAllHumanRelationOnlyOneString()
+            lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString()
         Catch ex As Exception
         End Try
     End Sub
@@ -70,19 +70,19 @@ Public Class FichaLugar
         Try
             Dim f As frmPicker = frmMain.el
 
-            f.ltitulo.Text = apm.ObtenerTraduccion(ID_SELECT_PLACE)
-            f.base = afk
+            f.ltitulo.Text = modToast.estilo.ObtenerTraduccion(ID_SELECT_PLACE)
+            f.base = Globales.dbsqlite
 
             f.indexf = 13
 
             If f.ShowDialog = DialogResult.OK Then
 
                 lrelations.Text = "&&"
-                idgroup = afk.tablas(13).BindingSourceMy.Current(DB_PLACES.IDGROUP)
+                idgroup = Globales.dbsqlite.tablas(13).BindingSourceMy.Current(DB_PLACES.IDGROUP)
 
-                afk.relationSetRelations(CStr(afk.tablas(13).BindingSourceMy.Current(DB_PLACES.IDS)), verboseMsg:=False)
+                Globales.dbsqlite.relationSetRelations(CStr(Globales.dbsqlite.tablas(13).BindingSourceMy.Current(DB_PLACES.IDS)), apply:=False)
 
-                lrelations.Text = afk.relationGetAllHumanRelationOnlyOneString()
+                lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString()
 
             End If
 
@@ -98,27 +98,27 @@ Public Class FichaLugar
     Private Sub Colorea()
         Try
             With licon
-                .Font = apm.getFontIcon(font_icons_basico)
+                .Font = modToast.estilo.getFontIcon(font_icons_basico)
             End With
             With ltitulo
-                .Font = apm.getFontNormal(font_icons_basico)
+                .Font = modToast.estilo.getFontNormal(font_icons_basico)
             End With
             With etcode
                 .Icono = icono_lugar
             End With
             With bexit
                 .IconText = icono_close
-                .ColorGeneral = apm.ColorRojo
-                .Text = apm.ObtenerTraduccion("bexit")
+                .ColorGeneral = modToast.estilo.ColorRojo
+                .Text = modToast.estilo.ObtenerTraduccion("bexit")
             End With
             With bsave
                 .IconText = icono_save
-                .ColorGeneral = apm.ColorVerde
-                .Text = apm.ObtenerTraduccion("bsave")
+                .ColorGeneral = modToast.estilo.ColorVerde
+                .Text = modToast.estilo.ObtenerTraduccion("bsave")
             End With
             With bfiltro
                 .IconText = icono_blank
-                .Text = apm.ObtenerTraduccion("bfiltro")
+                .Text = modToast.estilo.ObtenerTraduccion("bfiltro")
 
             End With
         Catch ex As Exception

@@ -24,16 +24,16 @@ Public Class FichaPesada
 
                 ' A thrown exception is the only case that falls back to the first row of table
                 ' 13; any other result of Find goes straight into Position.
-                basegeneral.tablas(13).BindingSourceMy.Position = basegeneral.tablas(13).BindingSourceMy.Find(cst_deutors_nif, idtipo)
+                Globales.dbsqlite.tablas(13).BindingSourceMy.Position = Globales.dbsqlite.tablas(13).BindingSourceMy.Find(cst_deutors_nif, idtipo)
 
             Catch ex As Exception
-                basegeneral.tablas(13).BindingSourceMy.MoveFirst()
+                Globales.dbsqlite.tablas(13).BindingSourceMy.MoveFirst()
             End Try
 
-            basegeneral.relationSetRelations(basegeneral.tablas(13).BindingSourceMy.Current(cst_deutors_relations), False)
+            Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(13).BindingSourceMy.Current(cst_deutors_relations), False)
 
             lrelations.Text = String.Empty
-            lrelations.Text = basegeneral.relationGetAllHumanRelationOnlyOneString()
+            lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString()
 
             ' Moves the dialog down by half of relacionalturas.altura, only when a row is loaded.
             Me.Location = New Point(Me.Location.X, Me.Location.Y + (relacionalturas.altura / 2))
@@ -57,10 +57,10 @@ Public Class FichaPesada
     End Sub
 
     Private Sub FichaAlbaraValoradoResumen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Translations.CargarTraducciones(textos.Dialogos_FichaPesada)
-        Translations.AplicarTraducciones(Me)
+        modToast.estilo.CargarTraducciones(textos.Dialogos_FichaPesada)
+        modToast.estilo.AplicarTraducciones(Me)
         CargarTextosBotones()
-        Translations.pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
         pintariconos()
 
         ' With no row the dialog opens with empty fields.
@@ -80,17 +80,17 @@ Public Class FichaPesada
     End Sub
     Private Sub bfiltro_Click(sender As Object, e As EventArgs) Handles bfiltro.Click
         Try
-            Dim f As frmPicker = Fpicker.getFormulario()
-            f.base = basegeneral
-            f.bcancel.Text = Translations.ObtenerTraduccion(traducciones.frmPicker_Tipo_Relacion)
+            Dim f As frmPicker = My.Forms.frmPicker
+            f.base = Globales.dbsqlite
+            f.ebcancel.Text = modToast.estilo.ObtenerTraduccion(textos.frmPicker_Tipo_Relacion)
             f.indexf = 13
 
             If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' The picker moved table 13's current row, so the chosen id is read from there.
-                idtipo = basegeneral.tablas(13).BindingSourceMy.Current(cst_deutors_nif)
-                basegeneral.relationSetRelations(basegeneral.tablas(13).BindingSourceMy.Current(cst_deutors_relations), False)
+                idtipo = Globales.dbsqlite.tablas(13).BindingSourceMy.Current(cst_deutors_nif)
+                Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(13).BindingSourceMy.Current(cst_deutors_relations), False)
                 lrelations.Text = String.Empty
-                lrelations.Text = basegeneral.relationGetAllHumanRelationOnlyOneString()
+                lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString()
 
             End If
 
@@ -106,8 +106,8 @@ Public Class FichaPesada
     End Sub
     Private Sub CargarTextosBotones()
 
-        GarreniaTextBox1.Description = Translations.ObtenerTraduccion("GarreniaTextBox1")
-        GarreniaTextBox2.Description = Translations.ObtenerTraduccion("GarreniaTextBox2")
+        GarreniaTextBox1.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBox1")
+        GarreniaTextBox2.Description = modToast.estilo.ObtenerTraduccion("GarreniaTextBox2")
 
     End Sub
 
@@ -119,10 +119,10 @@ Public Class FichaPesada
     Private Sub pintariconos()
         Try
             With licon
-                .Font = Translations.getFontIcon(iconos.SO_Pizarra)
+                .Font = modToast.estilo.getFontIcon(iconos.SO_Pizarra)
             End With
             With ltitulo
-                .Font = Translations.getFontNormal(iconos.SO_Pizarra)
+                .Font = modToast.estilo.getFontNormal(iconos.SO_Pizarra)
             End With
             With GarreniaTextBox1
                 .Icono = iconos.SO_Teclado
@@ -130,17 +130,17 @@ Public Class FichaPesada
 
             With bsalir
                 .IconText = iconos.BasclasAlmacen_CancelarCambiosMini
-                .ColorGeneral = Translations.ColorRojo
-                .Text = Translations.ObtenerTraduccion("bsalir")
+                .ColorGeneral = modToast.estilo.ColorRojo
+                .Text = modToast.estilo.ObtenerTraduccion("bsalir")
             End With
             With bguardar
                 .IconText = iconos.BasclasAlmacen_GuardarCambiosMini
-                .ColorGeneral = Translations.ColorVerde
-                .Text = Translations.ObtenerTraduccion("bguardar")
+                .ColorGeneral = modToast.estilo.ColorVerde
+                .Text = modToast.estilo.ObtenerTraduccion("bguardar")
             End With
             With bfiltro
                 .IconText = iconos.SO_Filtrarmini
-                .Text = Translations.ObtenerTraduccion("bfiltro")
+                .Text = modToast.estilo.ObtenerTraduccion("bfiltro")
             End With
 
         Catch ex As Exception

@@ -40,14 +40,14 @@ Public Class FichaProducto
             Try
                 ' idgroup holds the group's codein, not its groupid. If the lookup throws, the
                 ' first group is shown instead.
-                bases.tablas(13).BindingSourceMy.Position = bases.tablas(13).BindingSourceMy.Find("codein", idgroup)
+                Globales.dbsqlite.tablas(13).BindingSourceMy.Position = Globales.dbsqlite.tablas(13).BindingSourceMy.Find("codein", idgroup)
             Catch ex As Exception
-                bases.tablas(13).BindingSourceMy.MoveFirst()
+                Globales.dbsqlite.tablas(13).BindingSourceMy.MoveFirst()
             End Try
 
-            bases.relationSetRelations(bases.tablas(13).BindingSourceMy.Current("groupid"), False)
+            Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(13).BindingSourceMy.Current("groupid"), False)
             lrelations.Text = String.Empty
-            lrelations.Text = bases.relationGetAllHumanRelationOnlyOneString()
+            lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString()
 
         Catch ex As Exception
 
@@ -91,10 +91,10 @@ Public Class FichaProducto
     ''' their texts and button colours override the general ones.
     ''' </summary>
     Private Sub FichaDeudas_Load(sender As Object, e As EventArgs) Handles Me.Load
-        ApplyLanguage.CargarTraducciones(es.Detalle)
-        ApplyLanguage.AplicarTraducciones(Me)
+        modToast.estilo.CargarTraducciones(es.Detalle)
+        modToast.estilo.AplicarTraducciones(Me)
         traduce()
-        ApplyLanguage.pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
         cargarficha()
 
         If Not IsNothing(dr) Then
@@ -120,8 +120,8 @@ Public Class FichaProducto
             Dim pick As frmPicker = frmPicker
 
 
-            pick.base = bases
-            pick.bguardar.Text = ApplyLanguage.ObtenerTraduccion("Select")
+            pick.base = Globales.dbsqlite
+            pick.ebok.Text = modToast.estilo.ObtenerTraduccion("Select")
             pick.indexf = 13
 
 
@@ -129,9 +129,9 @@ Public Class FichaProducto
             ' it.
             If pick.ShowDialog() = DialogResult.OK Then
                 lrelations.Text = "]"
-                idgroup = CInt(bases.tablas(13).BindingSourceMy.Current("codein"))
-                bases.relationSetRelations(bases.tablas(13).BindingSourceMy.Current("groupid"), False)
-                lrelations.Text = bases.relationGetAllHumanRelationOnlyOneString()
+                idgroup = CInt(Globales.dbsqlite.tablas(13).BindingSourceMy.Current("codein"))
+                Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(13).BindingSourceMy.Current("groupid"), False)
+                lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString()
 
             End If
             pick = Nothing
@@ -148,37 +148,37 @@ Public Class FichaProducto
 
 #Region "Traducciones"
     Private Sub traduce()
-        Me.Text = ApplyLanguage.ObtenerTraduccion("Informacion Adicional")
-        ltitulo.Text = ApplyLanguage.ObtenerTraduccion("Cliente Ficha")
-        etcode2.Description = ApplyLanguage.ObtenerTraduccion("etcode2")
-        etname.Description = ApplyLanguage.ObtenerTraduccion("etname")
-        et0.Description = ApplyLanguage.ObtenerTraduccion("et0")
-        et1.Description = ApplyLanguage.ObtenerTraduccion("et1")
-        et2.Description = ApplyLanguage.ObtenerTraduccion("et2")
-        et3.Description = ApplyLanguage.ObtenerTraduccion("et3")
-        et4.Description = ApplyLanguage.ObtenerTraduccion("et4")
-        et5.Description = ApplyLanguage.ObtenerTraduccion("et5")
-        et6.Description = ApplyLanguage.ObtenerTraduccion("et6")
-        et7.Description = ApplyLanguage.ObtenerTraduccion("et7")
-        et8.Description = ApplyLanguage.ObtenerTraduccion("et8")
-        et9.Description = ApplyLanguage.ObtenerTraduccion("et9")
-        etcodeext.Description = ApplyLanguage.ObtenerTraduccion("etcodeext")
-        etcodein.Description = ApplyLanguage.ObtenerTraduccion("etcodein")
-        etfam.Description = ApplyLanguage.ObtenerTraduccion("etfam")
+        Me.Text = modToast.estilo.ObtenerTraduccion("Informacion Adicional")
+        ltitulo.Text = modToast.estilo.ObtenerTraduccion("Cliente Ficha")
+        etcode2.Description = modToast.estilo.ObtenerTraduccion("etcode2")
+        etname.Description = modToast.estilo.ObtenerTraduccion("etname")
+        et0.Description = modToast.estilo.ObtenerTraduccion("et0")
+        et1.Description = modToast.estilo.ObtenerTraduccion("et1")
+        et2.Description = modToast.estilo.ObtenerTraduccion("et2")
+        et3.Description = modToast.estilo.ObtenerTraduccion("et3")
+        et4.Description = modToast.estilo.ObtenerTraduccion("et4")
+        et5.Description = modToast.estilo.ObtenerTraduccion("et5")
+        et6.Description = modToast.estilo.ObtenerTraduccion("et6")
+        et7.Description = modToast.estilo.ObtenerTraduccion("et7")
+        et8.Description = modToast.estilo.ObtenerTraduccion("et8")
+        et9.Description = modToast.estilo.ObtenerTraduccion("et9")
+        etcodeext.Description = modToast.estilo.ObtenerTraduccion("etcodeext")
+        etcodein.Description = modToast.estilo.ObtenerTraduccion("etcodein")
+        etfam.Description = modToast.estilo.ObtenerTraduccion("etfam")
 
-        etean.Description = ApplyLanguage.ObtenerTraduccion("etean")
+        etean.Description = modToast.estilo.ObtenerTraduccion("etean")
 
     End Sub
 
     Private Sub cargarficha()
         Try
             With licon
-                .Font = ApplyLanguage.getFontIcon(Configuracion.fontName)
+                .Font = modToast.estilo.getFontIcon(fonts.DefaultSize)
                 .Text = "C"
             End With
 
             With ltitulo
-                .Font = ApplyLanguage.getFontNormal(Configuracion.fontName)
+                .Font = modToast.estilo.getFontNormal(fonts.DefaultSize)
 
             End With
 
@@ -191,22 +191,22 @@ Public Class FichaProducto
             With bsalir
 
                 .IconText = "B " ' Establecer el icono a mostrar en el botón
-                .ColorGeneral = ApplyLanguage.ColorRojo ' Establecer el color general
-                .Text = ApplyLanguage.ObtenerTraduccion("bsalir") ' Establecer el texto del botón
+                .ColorGeneral = modToast.estilo.ColorRojo ' Establecer el color general
+                .Text = modToast.estilo.ObtenerTraduccion("bsalir") ' Establecer el texto del botón
 
             End With
 
 
             With bguardar
                 .IconText = "A "
-                .ColorGeneral = ApplyLanguage.ColorVerde
-                .Text = ApplyLanguage.ObtenerTraduccion("bguardar")
+                .ColorGeneral = modToast.estilo.ColorVerde
+                .Text = modToast.estilo.ObtenerTraduccion("bguardar")
 
             End With
 
             With bfiltro
                 .IconText = "F " ' Establecer el icono a mostrar en el botón
-                .Text = ApplyLanguage.ObtenerTraduccion("bfiltro")
+                .Text = modToast.estilo.ObtenerTraduccion("bfiltro")
 
             End With
 

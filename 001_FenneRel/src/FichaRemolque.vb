@@ -52,10 +52,10 @@ Public Class FichaRemolque
 
     Private Sub Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Translations must be loaded before CargarTextos asks for them.
-        langHlp.CargarTraducciones(My.Resources.Resources.TR_FichaRemolque)
-        langHlp.AplicarTraducciones(Me)
+        modToast.estilo.CargarTraducciones(My.Resources.Resources.TR_FichaRemolque)
+        modToast.estilo.AplicarTraducciones(Me)
         CargarTextos()
-        langHlp.pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
         ' Runs after pintaYColorea so its fonts, icons and colours are the last ones applied.
         CargarEstilosBotnoes()
         If Not IsNothing(dr) Then
@@ -75,10 +75,10 @@ Public Class FichaRemolque
 
     Private Sub CargarTextos()
 
-        etcode.Description = langHlp.ObtenerTraduccion(My.Resources.Resources.txtcodigoCliente)
-        etname.Description = langHlp.ObtenerTraduccion(My.Resources.Resources.etidioma)
-        etinfo.Description = langHlp.ObtenerTraduccion(My.Resources.Resources.txtreg5)
-        ettara.Description = langHlp.ObtenerTraduccion(My.Resources.Resources.txtIdioma_Name)
+        etcode.Description = modToast.estilo.ObtenerTraduccion(My.Resources.Resources.txtcodigoCliente)
+        etname.Description = modToast.estilo.ObtenerTraduccion(My.Resources.Resources.etidioma)
+        etinfo.Description = modToast.estilo.ObtenerTraduccion(My.Resources.Resources.txtreg5)
+        ettara.Description = modToast.estilo.ObtenerTraduccion(My.Resources.Resources.txtIdioma_Name)
 
 
     End Sub
@@ -89,12 +89,12 @@ Public Class FichaRemolque
 
         Try
             With licon
-                .Font = langHlp.getFontIcon(My.Resources.Resources.Tamano_2)
+                .Font = modToast.estilo.getFontIcon(My.Resources.Resources.Tamano_2)
                 .Text = My.Resources.Resources.CI_database
             End With
 
             With ltitulo
-                .Font = langHlp.getFontNormal(My.Resources.Resources.Tamano_2)
+                .Font = modToast.estilo.getFontNormal(My.Resources.Resources.Tamano_2)
             End With
 
             With etcode
@@ -105,15 +105,15 @@ Public Class FichaRemolque
             ' botn cerrar
             With bsalir
                 .IconText = My.Resources.Resources.CI_cerrar_popup
-                .ColorGeneral = langHlp.ColorRojo
-                .Text = langHlp.ObtenerTraduccion(My.Resources.Resources.BT_cerrar)
+                .ColorGeneral = modToast.estilo.ColorRojo
+                .Text = modToast.estilo.ObtenerTraduccion(My.Resources.Resources.BT_cerrar)
             End With
 
             ' botn guardar
             With bguardar
                 .IconText = My.Resources.Resources.CI_save
-                .ColorGeneral = langHlp.ColorVerde
-                .Text = langHlp.ObtenerTraduccion(My.Resources.Resources.bt_aceptar)
+                .ColorGeneral = modToast.estilo.ColorVerde
+                .Text = modToast.estilo.ObtenerTraduccion(My.Resources.Resources.bt_aceptar)
             End With
 
 

@@ -25,7 +25,7 @@ Public Class FichaTransportista
         Try
             ' The form can open with no row, for a new record. The fields then stay empty.
             If IsNothing(dr) Then Return
-            tCodigo.Text = dr(relations.dk.dxt)
+            tCodigo.Text = dr(tt.dk.dxt)
             tNombre.Text = dr(tt.GE.t1)
             tNif.Text = dr("Razón Social")
             tDireccion.Text = dr(tt.GE.t201)
@@ -42,16 +42,16 @@ Public Class FichaTransportista
 
             RowAct = CInt(dr(tt.Rs.PK))
             Try
-                relations.tablas(13).BindingSourceMy.Position = relations.tablas(13).BindingSourceMy.Find(relations.dk.dxt, RowAct)
+                Globales.dbsqlite.tablas(13).BindingSourceMy.Position = Globales.dbsqlite.tablas(13).BindingSourceMy.Find(tt.dk.dxt, RowAct)
             Catch ex As Exception
-                ' If Find throws, the first row is used, so the relations shown may not belong to
+                ' If Find throws, the first row is used, so the Globales.dbsqlite shown may not belong to
                 ' this carrier.
-                relations.tablas(13).BindingSourceMy.MoveFirst()
+                Globales.dbsqlite.tablas(13).BindingSourceMy.MoveFirst()
             End Try
-            relations.relationSetRelations(relations.tablas(13).BindingSourceMy.Current(tt.Rs.PK), False)
+            Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(13).BindingSourceMy.Current(tt.Rs.PK), False)
             lrelaciones.Text = String.Empty
 
-            lrelaciones.Text = relations.relationGetAllHumanRelationOnlyOneString()
+            lrelaciones.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString()
 
         Catch ex As Exception
         End Try
@@ -82,10 +82,10 @@ Public Class FichaTransportista
 
     Private Sub Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Translations must be loaded before anything here calls ObtenerTraduccion.
-        idioma.CargarTraducciones("FichaTransportista-FichaTransportista")
-        idioma.AplicarTraducciones(Me)
+        modToast.estilo.CargarTraducciones("FichaTransportista-FichaTransportista")
+        modToast.estilo.AplicarTraducciones(Me)
         aplicaColoresATextos()
-        idioma.pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
         defineColoresBotones()
         If Not IsNothing(dr) Then
             ver()
@@ -105,18 +105,18 @@ Public Class FichaTransportista
             ' My.Forms gives the shared default instance, so base and indexf set here remain on it
             ' for later callers.
             Dim p As frmPicker = My.Forms.frmPicker
-            p.base = relations
-            p.Button2.Text = idioma.ObtenerTraduccion("GESTIÓN ENTIDADES")
+            p.base = Globales.dbsqlite
+            p.ltitulo.Text = modToast.estilo.ObtenerTraduccion("GESTIÓN ENTIDADES")
             p.indexf = 13
             If p.ShowDialog() = DialogResult.OK Then
                 lrelaciones.Text = ""
 
                 ' After a pick, RowAct holds the picked row's value, and that is what getDatos
                 ' returns.
-                RowAct = CInt(relations.tablas(13).BindingSourceMy.Current(relations.dk.dxt))
+                RowAct = CInt(Globales.dbsqlite.tablas(13).BindingSourceMy.Current(tt.dk.dxt))
 
-                relations.relationSetRelations(relations.tablas(13).BindingSourceMy.Current(tt.Rs.PK), False)
-                lrelaciones.Text = relations.relationGetAllHumanRelationOnlyOneString()
+                Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(13).BindingSourceMy.Current(tt.Rs.PK), False)
+                lrelaciones.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString()
             End If
             p = Nothing
         Catch ex As Exception
@@ -131,11 +131,11 @@ Public Class FichaTransportista
         Try
 
             With lIcon
-                .Font = idioma.getFontIcon(fonts.DefaultSize)
+                .Font = modToast.estilo.getFontIcon(fonts.DefaultSize)
                 .Text = ico.Entidades
             End With
             With lTitulo
-                .Font = idioma.getFontNormal(fonts.DefaultSize)
+                .Font = modToast.estilo.getFontNormal(fonts.DefaultSize)
             End With
             With tCodigo
                 .Icono = ico.usuario
@@ -143,20 +143,20 @@ Public Class FichaTransportista
 
             With bfiltro
                 .IconText = ico.transportista
-                .Text = idioma.ObtenerTraduccion("bfiltro")
+                .Text = modToast.estilo.ObtenerTraduccion("bfiltro")
             End With
 
 
             With bexit
                 .IconText = ico.btCANCELAR
-                .Text = idioma.ObtenerTraduccion("bCancel")
-                .ColorGeneral = idioma.ColorRojo
+                .Text = modToast.estilo.ObtenerTraduccion("bCancel")
+                .ColorGeneral = modToast.estilo.ColorRojo
             End With
 
             With bok
                 .IconText = ico.btOK
-                .Text = idioma.ObtenerTraduccion("bok")
-                .ColorGeneral = idioma.ColorVerde
+                .Text = modToast.estilo.ObtenerTraduccion("bok")
+                .ColorGeneral = modToast.estilo.ColorVerde
             End With
 
 
@@ -165,21 +165,21 @@ Public Class FichaTransportista
     End Sub
 
     Private Sub aplicaColoresATextos()
-        Text = idioma.ObtenerTraduccion("Entidad")
-        lTitulo.Text = idioma.ObtenerTraduccion(ico.btADDTransportistas)
-        tCodigo.Description = idioma.ObtenerTraduccion("tCodigo")
-        tNombre.Description = idioma.ObtenerTraduccion("tNombre")
-        tDireccion.Description = idioma.ObtenerTraduccion("tDireccion")
-        tPoblacion.Description = idioma.ObtenerTraduccion("tPoblacion")
-        tTelf1.Description = idioma.ObtenerTraduccion("tTelf1")
-        tTelf2.Description = idioma.ObtenerTraduccion("tTelf2")
-        tt1.Description = idioma.ObtenerTraduccion("tt1")
-        tt2.Description = idioma.ObtenerTraduccion("tt2")
-        tt3.Description = idioma.ObtenerTraduccion("tt3")
-        tt4.Description = idioma.ObtenerTraduccion("tt4")
-        tt5.Description = idioma.ObtenerTraduccion("tt5")
-        tNif.Description = idioma.ObtenerTraduccion("tNif")
-        tCP.Description = idioma.ObtenerTraduccion("tCP")
+        Text = modToast.estilo.ObtenerTraduccion("Entidad")
+        lTitulo.Text = modToast.estilo.ObtenerTraduccion(ico.btADDTransportistas)
+        tCodigo.Description = modToast.estilo.ObtenerTraduccion("tCodigo")
+        tNombre.Description = modToast.estilo.ObtenerTraduccion("tNombre")
+        tDireccion.Description = modToast.estilo.ObtenerTraduccion("tDireccion")
+        tPoblacion.Description = modToast.estilo.ObtenerTraduccion("tPoblacion")
+        tTelf1.Description = modToast.estilo.ObtenerTraduccion("tTelf1")
+        tTelf2.Description = modToast.estilo.ObtenerTraduccion("tTelf2")
+        tt1.Description = modToast.estilo.ObtenerTraduccion("tt1")
+        tt2.Description = modToast.estilo.ObtenerTraduccion("tt2")
+        tt3.Description = modToast.estilo.ObtenerTraduccion("tt3")
+        tt4.Description = modToast.estilo.ObtenerTraduccion("tt4")
+        tt5.Description = modToast.estilo.ObtenerTraduccion("tt5")
+        tNif.Description = modToast.estilo.ObtenerTraduccion("tNif")
+        tCP.Description = modToast.estilo.ObtenerTraduccion("tCP")
     End Sub
 
 End Class

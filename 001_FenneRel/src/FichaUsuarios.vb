@@ -9,10 +9,10 @@ Public Class FichaUsuarios
         Try
 
             ' Translations must be loaded before Iconos reads them.
-            apm.CargarTraducciones("FichaUsuarios")
-            apm.AplicarTraducciones(Me)
+            modToast.estilo.CargarTraducciones("FichaUsuarios")
+            modToast.estilo.AplicarTraducciones(Me)
             Me.Iconos()
-            apm.pintaYColorea(Me)
+            modToast.estilo.pintaYColorea(Me)
             Me.Aspecto()
 
             ' The order added here defines the level numbers: Admin 0, Management 1, Super User 2,
@@ -78,14 +78,14 @@ Public Class FichaUsuarios
     End Sub
 
     Private Sub Iconos()
-        Me.Text = apm.ObtenerTraduccion("eco6")
-        Me.ltitulo.Text = apm.ObtenerTraduccion("ltitulo")
-        Me.tcode.Description = apm.ObtenerTraduccion("tcode")
-        Me.tname.Description = apm.ObtenerTraduccion("tname")
-        Me.tpassword.Description = apm.ObtenerTraduccion("tpassword")
-        Me.cbNivel.Description = apm.ObtenerTraduccion("cbNivel")
-        Me.switchOculto.TextPositive = apm.ObtenerTraduccion("switchOculto")
-        Me.switchOculto.TextNegative = apm.ObtenerTraduccion("switchOculto")
+        Me.Text = modToast.estilo.ObtenerTraduccion("eco6")
+        Me.ltitulo.Text = modToast.estilo.ObtenerTraduccion("ltitulo")
+        Me.tcode.Description = modToast.estilo.ObtenerTraduccion("tcode")
+        Me.tname.Description = modToast.estilo.ObtenerTraduccion("tname")
+        Me.tpassword.Description = modToast.estilo.ObtenerTraduccion("tpassword")
+        Me.cbNivel.Description = modToast.estilo.ObtenerTraduccion("cbNivel")
+        Me.switchOculto.TextPositive = modToast.estilo.ObtenerTraduccion("switchOculto")
+        Me.switchOculto.TextNegative = modToast.estilo.ObtenerTraduccion("switchOculto")
 
     End Sub
 
@@ -93,12 +93,12 @@ Public Class FichaUsuarios
 
         Try
             With Me.licon
-                .Font = apm.getFontIcon("14")
+                .Font = modToast.estilo.getFontIcon("14")
                 .Text = "ã"
             End With
 
             With Me.ltitulo
-                .Font = apm.getFontNormal("14")
+                .Font = modToast.estilo.getFontNormal("14")
             End With
 
             With Me.tcode
@@ -107,14 +107,14 @@ Public Class FichaUsuarios
 
             With Me.GarreniaBotonCancel
                 .IconText = "è"
-                .Text = apm.ObtenerTraduccion("GarreniaBotonCancel")
-                .ColorGeneral = apm.ColorRojo
+                .Text = modToast.estilo.ObtenerTraduccion("GarreniaBotonCancel")
+                .ColorGeneral = modToast.estilo.ColorRojo
             End With
 
             With Me.GarreniaBotonOk
                 .IconText = "é"
-                .Text = apm.ObtenerTraduccion("GarreniaBotonOk")
-                .ColorGeneral = apm.ColorVerde
+                .Text = modToast.estilo.ObtenerTraduccion("GarreniaBotonOk")
+                .ColorGeneral = modToast.estilo.ColorVerde
             End With
 
 

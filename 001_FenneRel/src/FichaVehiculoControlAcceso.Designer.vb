@@ -36,14 +36,14 @@ Partial Class FichaVehiculoControlAcceso
         Me.itmatricula.ColorFocus = System.Drawing.Color.Orange
         Me.itmatricula.Description = ""
         Me.itmatricula.Font = New System.Drawing.Font("", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.itmatricula.IsNumeric = False
+        Me.itmatricula.SoloNumeros = False
         Me.itmatricula.Location = New System.Drawing.Point(19, 72)
-        Me.itmatricula.MaxChars = 32767
-        Me.itmatricula.MinDescriptionSpace = 200
+        Me.itmatricula.MaxLength = 32767
+        Me.itmatricula.DescSpace = 200
         Me.itmatricula.Name = ""
         Me.itmatricula.Size = New System.Drawing.Size(462, 25)
         Me.itmatricula.TabIndex = 177
-        Me.itmatricula.Texto = ""
+        Me.itmatricula.Text = ""
         '
         'itdescripcion
         '
@@ -51,14 +51,14 @@ Partial Class FichaVehiculoControlAcceso
         Me.itdescripcion.ColorFocus = System.Drawing.Color.Orange
         Me.itdescripcion.Description = ""
         Me.itdescripcion.Font = New System.Drawing.Font("", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.itdescripcion.IsNumeric = False
+        Me.itdescripcion.SoloNumeros = False
         Me.itdescripcion.Location = New System.Drawing.Point(19, 109)
-        Me.itdescripcion.MaxChars = 32767
-        Me.itdescripcion.MinDescriptionSpace = 200
+        Me.itdescripcion.MaxLength = 32767
+        Me.itdescripcion.DescSpace = 200
         Me.itdescripcion.Name = ""
         Me.itdescripcion.Size = New System.Drawing.Size(462, 25)
         Me.itdescripcion.TabIndex = 178
-        Me.itdescripcion.Texto = ""
+        Me.itdescripcion.Text = ""
         '
         'itempresa
         '
@@ -66,14 +66,14 @@ Partial Class FichaVehiculoControlAcceso
         Me.itempresa.ColorFocus = System.Drawing.Color.Orange
         Me.itempresa.Description = ""
         Me.itempresa.Font = New System.Drawing.Font("", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.itempresa.IsNumeric = False
+        Me.itempresa.SoloNumeros = False
         Me.itempresa.Location = New System.Drawing.Point(19, 146)
-        Me.itempresa.MaxChars = 32767
-        Me.itempresa.MinDescriptionSpace = 200
+        Me.itempresa.MaxLength = 32767
+        Me.itempresa.DescSpace = 200
         Me.itempresa.Name = ""
         Me.itempresa.Size = New System.Drawing.Size(462, 25)
         Me.itempresa.TabIndex = 179
-        Me.itempresa.Texto = ""
+        Me.itempresa.Text = ""
         '
         'itgrupo
         '
@@ -81,14 +81,14 @@ Partial Class FichaVehiculoControlAcceso
         Me.itgrupo.ColorFocus = System.Drawing.Color.Orange
         Me.itgrupo.Description = ""
         Me.itgrupo.Font = New System.Drawing.Font("", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.itgrupo.IsNumeric = False
+        Me.itgrupo.SoloNumeros = False
         Me.itgrupo.Location = New System.Drawing.Point(19, 183)
-        Me.itgrupo.MaxChars = 32767
-        Me.itgrupo.MinDescriptionSpace = 200
+        Me.itgrupo.MaxLength = 32767
+        Me.itgrupo.DescSpace = 200
         Me.itgrupo.Name = ""
         Me.itgrupo.Size = New System.Drawing.Size(462, 25)
         Me.itgrupo.TabIndex = 180
-        Me.itgrupo.Texto = ""
+        Me.itgrupo.Text = ""
         '
         'iswpermiso
         '
@@ -109,7 +109,6 @@ Partial Class FichaVehiculoControlAcceso
         'MellazaBoton1
         '
         Me.MellazaBoton1.BackColor = System.Drawing.Color.FromArgb(CType(CType(33, Byte), Integer), CType(CType(33, Byte), Integer), CType(CType(33, Byte), Integer))
-        Me.MellazaBoton1.BorderRadius = 1
         Me.MellazaBoton1.ColorForeIcon = System.Drawing.SystemColors.ControlDark
         Me.MellazaBoton1.ColorGeneral = System.Drawing.Color.YellowGreen
         Me.MellazaBoton1.FlatAppearance.BorderSize = 0
@@ -133,7 +132,6 @@ Partial Class FichaVehiculoControlAcceso
         'bCancel
         '
         Me.bCancel.BackColor = System.Drawing.Color.FromArgb(CType(CType(33, Byte), Integer), CType(CType(33, Byte), Integer), CType(CType(33, Byte), Integer))
-        Me.bCancel.BorderRadius = 1
         Me.bCancel.ColorForeIcon = System.Drawing.SystemColors.ControlDark
         Me.bCancel.ColorGeneral = System.Drawing.Color.Red
         Me.bCancel.FlatAppearance.BorderSize = 0

@@ -7,7 +7,7 @@ Public Class FichaVehiculoControlAcceso
 
     Private Sub FichaVehiculoControlAcceso_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = FormBorderStyle.None
-        pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
 
         IniciarControles()
         If Not IsNothing(dr) Then
@@ -19,13 +19,13 @@ Public Class FichaVehiculoControlAcceso
         ' rellena los campos con los datos de la ficha
         Try
             If IsNothing(dr) Then Exit Sub
-            itmatricula.Texto = dr("")
-            itdescripcion.Texto = dr("")
-            itempresa.Texto = dr("")
-            itgrupo.Texto = dr("")
+            itmatricula.Text = dr(0)
+            itdescripcion.Text = dr(1)
+            itempresa.Text = dr(2)
+            itgrupo.Text = dr(3)
             ' An exception here or above stops the filling silently, leaving the remaining fields
             ' at their defaults.
-            iswpermiso.ValueInteger = Integer.Parse(dr(""))
+            iswpermiso.ValueInteger = Integer.Parse(dr(4))
         Catch ex As Exception
         End Try
 
@@ -35,10 +35,10 @@ Public Class FichaVehiculoControlAcceso
         ' Clearing first keeps exactly five entries per confirm, in the order plate, description,
         ' company, group, permission.
         lreg.Clear()
-        lreg.Add(itmatricula.Texto)
-        lreg.Add(itdescripcion.Texto)
-        lreg.Add(itempresa.Texto)
-        lreg.Add(itgrupo.Texto)
+        lreg.Add(itmatricula.Text)
+        lreg.Add(itdescripcion.Text)
+        lreg.Add(itempresa.Text)
+        lreg.Add(itgrupo.Text)
         ' The integer is stored as its text, so 1 becomes "1".
         lreg.Add(iswpermiso.ValueInteger)
     End Sub

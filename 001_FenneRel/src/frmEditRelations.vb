@@ -13,18 +13,18 @@ Public Class frmEditRelations
         End If
         cbcol.Text = "😊"
         cbcol.Items.Clear()
-        ' The selected table index is also used as the index into myDB.tablas. The combo's item
+        ' The selected table index is also used as the index into base.tablas. The combo's item
         ' order must therefore match getTablasList.
-        cbcol.Items.AddRange(myDB.tablas(cbtablas.SelectedIndex).getColNames.ToArray)
+        cbcol.Items.AddRange(base.tablas(cbtablas.SelectedIndex).getColNames.ToArray)
     End Sub
 
     Private Sub frmEditRelations_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
-            cApariencia.pintaYColorea(Me)
+            modToast.estilo.pintaYColorea(Me)
             base.relationNew()
             create_his_relation()
             With cbtablas
-                .Items.AddRange(myDB.getTablasList.ToArray)
+                .Items.AddRange(base.getTablasList.ToArray)
             End With
         Catch ex As Exception
         End Try
@@ -37,7 +37,7 @@ Public Class frmEditRelations
         cbvalues.Items.Clear()
         ' The column index addresses the row item directly, so getColNames must list columns in
         ' row order. Duplicate values are added as they appear.
-        For Each d As DataRowView In myDB.tablas(cbtablas.SelectedIndex).BindingSourceMy
+        For Each d As DataRowView In base.tablas(cbtablas.SelectedIndex).BindingSourceMy
             cbvalues.Items.Add(d.Item(cbcol.SelectedIndex))
         Next
     End Sub

@@ -40,7 +40,7 @@ Partial Class frmPicker
         Me.ltitulo.AutoSize = True
         Me.ltitulo.BackColor = System.Drawing.Color.FromArgb(CType(CType(66, Byte), Integer), CType(CType(66, Byte), Integer), CType(CType(66, Byte), Integer))
         Me.ltitulo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ltitulo.Font = New System.Drawing.Font(Bp.MyScript.emFonFamily.Text, 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ltitulo.Font = New System.Drawing.Font("Webdings", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ltitulo.ForeColor = System.Drawing.Color.White
         Me.ltitulo.Location = New System.Drawing.Point(9, 8)
         Me.ltitulo.Margin = New System.Windows.Forms.Padding(5)
@@ -58,7 +58,7 @@ Partial Class frmPicker
         Me.dg.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(33, Byte), Integer), CType(CType(33, Byte), Integer), CType(CType(33, Byte), Integer))
-        DataGridViewCellStyle1.Font = New System.Drawing.Font(Bp.MyScript.emFonFamily.Text, 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Webdings", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         DataGridViewCellStyle1.ForeColor = System.Drawing.Color.White
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.Color.Orange
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.Black
@@ -97,8 +97,8 @@ Partial Class frmPicker
         Me.ebcancel.FlatAppearance.BorderSize = 0
         Me.ebcancel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.ebcancel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ebcancel.IconFont = New System.Drawing.Font(Bp.MyScript.emFonFamily.Text, 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ebcancel.IconForeFont = New System.Drawing.Font(Bp.MyScript.emFonFamily.Text, 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ebcancel.IconFont = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ebcancel.IconForeFont = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ebcancel.IconForePosition = New System.Drawing.Point(0, 0)
         Me.ebcancel.IconForeText = "--"
         Me.ebcancel.IconText = "--"
@@ -121,8 +121,8 @@ Partial Class frmPicker
         Me.ebok.FlatAppearance.BorderSize = 0
         Me.ebok.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.ebok.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ebok.IconFont = New System.Drawing.Font(Bp.MyScript.emFonFamily.Text, 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ebok.IconForeFont = New System.Drawing.Font(Bp.MyScript.emFonFamily.Text, 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ebok.IconFont = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ebok.IconForeFont = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ebok.IconForePosition = New System.Drawing.Point(0, 0)
         Me.ebok.IconForeText = "--"
         Me.ebok.IconText = "--"
@@ -140,7 +140,7 @@ Partial Class frmPicker
         Me.etseek.Description = "Filtrar"
         Me.etseek.DescSpace = 150
         Me.etseek.IconAction = "fa-eraser"
-        Me.etseek.IconFont = New System.Drawing.Font(Bp.MyScript.emFonFamily.Text, 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.etseek.IconFont = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.etseek.IconkeyBoard = "fa-reorder"
         Me.etseek.IconKeyClose = "fa-angle-down"
         Me.etseek.IconKeyDelete = "fa-eraser"
@@ -161,7 +161,7 @@ Partial Class frmPicker
         Me.ecbtoseek.DescSpace = 150
         Me.ecbtoseek.IconChar = "fa-eraser"
         Me.ecbtoseek.IconExpant = "fa-search"
-        Me.ecbtoseek.IconFont = New System.Drawing.Font(Bp.MyScript.emFonFamily.Text, 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ecbtoseek.IconFont = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ecbtoseek.Item = CType(resources.GetObject("ecbtoseek.Item"), System.Collections.Generic.List(Of String))
         Me.ecbtoseek.ItemHeigth = 30
         Me.ecbtoseek.Location = New System.Drawing.Point(12, 56)

@@ -25,10 +25,10 @@ Public Class frmPicker
     Private Sub frmpicker_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         'El listado está definido a nivel de sqlcientes. Aquí solo le ponemos el filtro. 
-        LangUtil.CargarTraducciones("Selector")
+        modToast.estilo.CargarTraducciones("Selector")
         ' Runs before AplicoEstiloinicial, which sets the button texts and fonts again afterwards.
         ' The later values are the ones shown.
-        LangUtil.AplicarTraducciones(Me)
+        modToast.estilo.AplicarTraducciones(Me)
         AplicoEstiloinicial()
         ' The grid is unbound before the table is refilled, then bound again. Its columns are
         ' rebuilt from the refreshed binding source.
@@ -52,8 +52,8 @@ Public Class frmPicker
         ecbtoseek.SelectedIndex = base.tablas(indexf).indiceDefecto
         base.tablas(indexf).ArreglarElGrid(dg, True)
 
-        ecbtoseek.Description = LangUtil.ObtenerTraduccion("ecbtoseek")
-        etseek.Description = LangUtil.ObtenerTraduccion("etseek")
+        ecbtoseek.Description = modToast.estilo.ObtenerTraduccion("ecbtoseek")
+        etseek.Description = modToast.estilo.ObtenerTraduccion("etseek")
         ' Applies the filter for whatever text the box holds now. With empty text it removes any
         ' filter still left on the table from an earlier use.
         etseek_TextOnChanged(Nothing, Nothing)
@@ -74,185 +74,185 @@ Public Class frmPicker
 
 
             Case 0
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado Tratamientos")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Código")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Nombre")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("Abrev.")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Color")
-                dg.Columns(4).HeaderText = LangUtil.ObtenerTraduccion("disponible?")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado Tratamientos")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Código")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Nombre")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("Abrev.")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Color")
+                dg.Columns(4).HeaderText = modToast.estilo.ObtenerTraduccion("disponible?")
 
             Case 1
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado Máquinas")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Código")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Nombre")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("Serial")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado Máquinas")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Código")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Nombre")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("Serial")
             Case 2
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado Empresas")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Código")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Nombre")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("Dirección")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Ciudad")
-                dg.Columns(4).HeaderText = LangUtil.ObtenerTraduccion("Pais")
-                dg.Columns(5).HeaderText = LangUtil.ObtenerTraduccion("Zona")
-                dg.Columns(6).HeaderText = LangUtil.ObtenerTraduccion("CIF")
-                dg.Columns(7).HeaderText = LangUtil.ObtenerTraduccion("Tfno1")
-                dg.Columns(8).HeaderText = LangUtil.ObtenerTraduccion("Tfno2")
-                dg.Columns(9).HeaderText = LangUtil.ObtenerTraduccion("Fax")
-                dg.Columns(10).HeaderText = LangUtil.ObtenerTraduccion("E-mail")
-                dg.Columns(11).HeaderText = LangUtil.ObtenerTraduccion("WEB")
-                dg.Columns(12).HeaderText = LangUtil.ObtenerTraduccion("C.Postal")
-                dg.Columns(13).HeaderText = LangUtil.ObtenerTraduccion("Estado")
-                dg.Columns(14).HeaderText = LangUtil.ObtenerTraduccion("Contacto")
-                dg.Columns(15).HeaderText = LangUtil.ObtenerTraduccion("Info Adicional")
-                dg.Columns(16).HeaderText = LangUtil.ObtenerTraduccion("Planta")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado Empresas")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Código")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Nombre")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("Dirección")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Ciudad")
+                dg.Columns(4).HeaderText = modToast.estilo.ObtenerTraduccion("Pais")
+                dg.Columns(5).HeaderText = modToast.estilo.ObtenerTraduccion("Zona")
+                dg.Columns(6).HeaderText = modToast.estilo.ObtenerTraduccion("CIF")
+                dg.Columns(7).HeaderText = modToast.estilo.ObtenerTraduccion("Tfno1")
+                dg.Columns(8).HeaderText = modToast.estilo.ObtenerTraduccion("Tfno2")
+                dg.Columns(9).HeaderText = modToast.estilo.ObtenerTraduccion("Fax")
+                dg.Columns(10).HeaderText = modToast.estilo.ObtenerTraduccion("E-mail")
+                dg.Columns(11).HeaderText = modToast.estilo.ObtenerTraduccion("WEB")
+                dg.Columns(12).HeaderText = modToast.estilo.ObtenerTraduccion("C.Postal")
+                dg.Columns(13).HeaderText = modToast.estilo.ObtenerTraduccion("Estado")
+                dg.Columns(14).HeaderText = modToast.estilo.ObtenerTraduccion("Contacto")
+                dg.Columns(15).HeaderText = modToast.estilo.ObtenerTraduccion("Info Adicional")
+                dg.Columns(16).HeaderText = modToast.estilo.ObtenerTraduccion("Planta")
 
             Case 3
 
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado de Clientes")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Ana Ejemplo")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Código")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("F.Alta")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Nombre")
-                dg.Columns(4).HeaderText = LangUtil.ObtenerTraduccion("Dirección")
-                dg.Columns(5).HeaderText = LangUtil.ObtenerTraduccion("Ciudad")
-                dg.Columns(6).HeaderText = LangUtil.ObtenerTraduccion("Provincia")
-                dg.Columns(7).HeaderText = LangUtil.ObtenerTraduccion("País")
-                dg.Columns(8).HeaderText = LangUtil.ObtenerTraduccion("C. Postal")
-                dg.Columns(9).HeaderText = LangUtil.ObtenerTraduccion("Centro")
-                dg.Columns(10).HeaderText = LangUtil.ObtenerTraduccion("Tfno")
-                dg.Columns(11).HeaderText = LangUtil.ObtenerTraduccion("Fax")
-                dg.Columns(12).HeaderText = LangUtil.ObtenerTraduccion("E-Mail")
-                dg.Columns(13).HeaderText = LangUtil.ObtenerTraduccion("Contacto")
-                dg.Columns(14).HeaderText = LangUtil.ObtenerTraduccion("Cargo")
-                dg.Columns(15).HeaderText = LangUtil.ObtenerTraduccion("Empresa")
-                dg.Columns(16).HeaderText = LangUtil.ObtenerTraduccion("Observaciones")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado de Clientes")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Ana Ejemplo")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Código")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("F.Alta")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Nombre")
+                dg.Columns(4).HeaderText = modToast.estilo.ObtenerTraduccion("Dirección")
+                dg.Columns(5).HeaderText = modToast.estilo.ObtenerTraduccion("Ciudad")
+                dg.Columns(6).HeaderText = modToast.estilo.ObtenerTraduccion("Provincia")
+                dg.Columns(7).HeaderText = modToast.estilo.ObtenerTraduccion("País")
+                dg.Columns(8).HeaderText = modToast.estilo.ObtenerTraduccion("C. Postal")
+                dg.Columns(9).HeaderText = modToast.estilo.ObtenerTraduccion("Centro")
+                dg.Columns(10).HeaderText = modToast.estilo.ObtenerTraduccion("Tfno")
+                dg.Columns(11).HeaderText = modToast.estilo.ObtenerTraduccion("Fax")
+                dg.Columns(12).HeaderText = modToast.estilo.ObtenerTraduccion("E-Mail")
+                dg.Columns(13).HeaderText = modToast.estilo.ObtenerTraduccion("Contacto")
+                dg.Columns(14).HeaderText = modToast.estilo.ObtenerTraduccion("Cargo")
+                dg.Columns(15).HeaderText = modToast.estilo.ObtenerTraduccion("Empresa")
+                dg.Columns(16).HeaderText = modToast.estilo.ObtenerTraduccion("Observaciones")
 
             Case 4
 
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado de Recetas")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Código")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Código Cliente")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("Cartucho")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Revisión")
-                dg.Columns(4).HeaderText = LangUtil.ObtenerTraduccion("Fecha")
-                dg.Columns(5).HeaderText = LangUtil.ObtenerTraduccion("Pab. Mín")
-                dg.Columns(6).HeaderText = LangUtil.ObtenerTraduccion("Pab. Max")
-                dg.Columns(7).HeaderText = LangUtil.ObtenerTraduccion("Fraguado")
-                dg.Columns(8).HeaderText = LangUtil.ObtenerTraduccion("Exp.Min")
-                dg.Columns(9).HeaderText = LangUtil.ObtenerTraduccion("Exp.Max")
-                dg.Columns(10).HeaderText = LangUtil.ObtenerTraduccion("Motor")
-                dg.Columns(11).HeaderText = LangUtil.ObtenerTraduccion("Tipo Dimensiones")
-                dg.Columns(12).HeaderText = LangUtil.ObtenerTraduccion("Ruedas")
-                dg.Columns(13).HeaderText = LangUtil.ObtenerTraduccion("Anchura")
-                dg.Columns(14).HeaderText = LangUtil.ObtenerTraduccion("Altura Fuera")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado de Recetas")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Código")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Código Cliente")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("Cartucho")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Revisión")
+                dg.Columns(4).HeaderText = modToast.estilo.ObtenerTraduccion("Fecha")
+                dg.Columns(5).HeaderText = modToast.estilo.ObtenerTraduccion("Pab. Mín")
+                dg.Columns(6).HeaderText = modToast.estilo.ObtenerTraduccion("Pab. Max")
+                dg.Columns(7).HeaderText = modToast.estilo.ObtenerTraduccion("Fraguado")
+                dg.Columns(8).HeaderText = modToast.estilo.ObtenerTraduccion("Exp.Min")
+                dg.Columns(9).HeaderText = modToast.estilo.ObtenerTraduccion("Exp.Max")
+                dg.Columns(10).HeaderText = modToast.estilo.ObtenerTraduccion("Motor")
+                dg.Columns(11).HeaderText = modToast.estilo.ObtenerTraduccion("Tipo Dimensiones")
+                dg.Columns(12).HeaderText = modToast.estilo.ObtenerTraduccion("Ruedas")
+                dg.Columns(13).HeaderText = modToast.estilo.ObtenerTraduccion("Anchura")
+                dg.Columns(14).HeaderText = modToast.estilo.ObtenerTraduccion("Altura Fuera")
 
 
             Case 5
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado de Parametros de Maquina")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("idMaquina")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("idCliente")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("idReceta")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("velGen")
-                dg.Columns(4).HeaderText = LangUtil.ObtenerTraduccion("humedad")
-                dg.Columns(5).HeaderText = LangUtil.ObtenerTraduccion("distPlato")
-                dg.Columns(6).HeaderText = LangUtil.ObtenerTraduccion("gCuracion")
-                dg.Columns(7).HeaderText = LangUtil.ObtenerTraduccion("velRueda")
-                dg.Columns(8).HeaderText = LangUtil.ObtenerTraduccion("condRueda")
-                dg.Columns(9).HeaderText = LangUtil.ObtenerTraduccion("avMateresina")
-                dg.Columns(10).HeaderText = LangUtil.ObtenerTraduccion("avMateresinaAut")
-                dg.Columns(11).HeaderText = LangUtil.ObtenerTraduccion("Espesor")
-                dg.Columns(12).HeaderText = LangUtil.ObtenerTraduccion("Introf")
-                dg.Columns(13).HeaderText = LangUtil.ObtenerTraduccion("plato")
-                dg.Columns(14).HeaderText = LangUtil.ObtenerTraduccion("prensa")
-                dg.Columns(15).HeaderText = LangUtil.ObtenerTraduccion("Ruedas")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado de Parametros de Maquina")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("idMaquina")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("idCliente")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("idReceta")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("velGen")
+                dg.Columns(4).HeaderText = modToast.estilo.ObtenerTraduccion("humedad")
+                dg.Columns(5).HeaderText = modToast.estilo.ObtenerTraduccion("distPlato")
+                dg.Columns(6).HeaderText = modToast.estilo.ObtenerTraduccion("gCuracion")
+                dg.Columns(7).HeaderText = modToast.estilo.ObtenerTraduccion("velRueda")
+                dg.Columns(8).HeaderText = modToast.estilo.ObtenerTraduccion("condRueda")
+                dg.Columns(9).HeaderText = modToast.estilo.ObtenerTraduccion("avMateresina")
+                dg.Columns(10).HeaderText = modToast.estilo.ObtenerTraduccion("avMateresinaAut")
+                dg.Columns(11).HeaderText = modToast.estilo.ObtenerTraduccion("Espesor")
+                dg.Columns(12).HeaderText = modToast.estilo.ObtenerTraduccion("Introf")
+                dg.Columns(13).HeaderText = modToast.estilo.ObtenerTraduccion("plato")
+                dg.Columns(14).HeaderText = modToast.estilo.ObtenerTraduccion("prensa")
+                dg.Columns(15).HeaderText = modToast.estilo.ObtenerTraduccion("Ruedas")
 
             Case 6
 
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado de Fabricaciones")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Start")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Cod.Barras")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("Orden")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Cliente")
-                dg.Columns(4).HeaderText = LangUtil.ObtenerTraduccion("Pab.Min")
-                dg.Columns(5).HeaderText = LangUtil.ObtenerTraduccion("Pab.Max")
-                dg.Columns(6).HeaderText = LangUtil.ObtenerTraduccion("Espesor")
-                dg.Columns(7).HeaderText = LangUtil.ObtenerTraduccion("Exp.Min")
-                dg.Columns(8).HeaderText = LangUtil.ObtenerTraduccion("Exp.Max")
-                dg.Columns(9).HeaderText = LangUtil.ObtenerTraduccion("Exp.Max")
-                dg.Columns(10).HeaderText = LangUtil.ObtenerTraduccion("Tfrg.")
-                dg.Columns(11).HeaderText = LangUtil.ObtenerTraduccion("Peso")
-                dg.Columns(12).HeaderText = LangUtil.ObtenerTraduccion("Func.")
-                dg.Columns(13).HeaderText = LangUtil.ObtenerTraduccion("Receta")
-                dg.Columns(14).HeaderText = LangUtil.ObtenerTraduccion("Pro.g1")
-                dg.Columns(15).HeaderText = LangUtil.ObtenerTraduccion("Tmp.Pro.g1")
-                dg.Columns(16).HeaderText = LangUtil.ObtenerTraduccion("Pro.g2")
-                dg.Columns(17).HeaderText = LangUtil.ObtenerTraduccion("Tmp.Pro.g2")
-                dg.Columns(18).HeaderText = LangUtil.ObtenerTraduccion("Pro.g3")
-                dg.Columns(19).HeaderText = LangUtil.ObtenerTraduccion("Tmp.Pro.g3")
-                dg.Columns(20).HeaderText = LangUtil.ObtenerTraduccion("Pro.g4")
-                dg.Columns(21).HeaderText = LangUtil.ObtenerTraduccion("Tmp.Pro.g4")
-                dg.Columns(22).HeaderText = LangUtil.ObtenerTraduccion("Nom.Caj.")
-                dg.Columns(23).HeaderText = LangUtil.ObtenerTraduccion("Grp.Fb.")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado de Fabricaciones")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Start")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Cod.Barras")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("Orden")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Cliente")
+                dg.Columns(4).HeaderText = modToast.estilo.ObtenerTraduccion("Pab.Min")
+                dg.Columns(5).HeaderText = modToast.estilo.ObtenerTraduccion("Pab.Max")
+                dg.Columns(6).HeaderText = modToast.estilo.ObtenerTraduccion("Espesor")
+                dg.Columns(7).HeaderText = modToast.estilo.ObtenerTraduccion("Exp.Min")
+                dg.Columns(8).HeaderText = modToast.estilo.ObtenerTraduccion("Exp.Max")
+                dg.Columns(9).HeaderText = modToast.estilo.ObtenerTraduccion("Exp.Max")
+                dg.Columns(10).HeaderText = modToast.estilo.ObtenerTraduccion("Tfrg.")
+                dg.Columns(11).HeaderText = modToast.estilo.ObtenerTraduccion("Peso")
+                dg.Columns(12).HeaderText = modToast.estilo.ObtenerTraduccion("Func.")
+                dg.Columns(13).HeaderText = modToast.estilo.ObtenerTraduccion("Receta")
+                dg.Columns(14).HeaderText = modToast.estilo.ObtenerTraduccion("Pro.g1")
+                dg.Columns(15).HeaderText = modToast.estilo.ObtenerTraduccion("Tmp.Pro.g1")
+                dg.Columns(16).HeaderText = modToast.estilo.ObtenerTraduccion("Pro.g2")
+                dg.Columns(17).HeaderText = modToast.estilo.ObtenerTraduccion("Tmp.Pro.g2")
+                dg.Columns(18).HeaderText = modToast.estilo.ObtenerTraduccion("Pro.g3")
+                dg.Columns(19).HeaderText = modToast.estilo.ObtenerTraduccion("Tmp.Pro.g3")
+                dg.Columns(20).HeaderText = modToast.estilo.ObtenerTraduccion("Pro.g4")
+                dg.Columns(21).HeaderText = modToast.estilo.ObtenerTraduccion("Tmp.Pro.g4")
+                dg.Columns(22).HeaderText = modToast.estilo.ObtenerTraduccion("Nom.Caj.")
+                dg.Columns(23).HeaderText = modToast.estilo.ObtenerTraduccion("Grp.Fb.")
 
             Case 7
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado de Parámetros de Producción")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Orden Fab.")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Fase 1")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("T1")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Fase 2")
-                dg.Columns(4).HeaderText = LangUtil.ObtenerTraduccion("T2")
-                dg.Columns(5).HeaderText = LangUtil.ObtenerTraduccion("Fase 3")
-                dg.Columns(6).HeaderText = LangUtil.ObtenerTraduccion("T3")
-                dg.Columns(7).HeaderText = LangUtil.ObtenerTraduccion("Fase 4")
-                dg.Columns(8).HeaderText = LangUtil.ObtenerTraduccion("T4")
-                dg.Columns(9).HeaderText = LangUtil.ObtenerTraduccion("Fase 5")
-                dg.Columns(10).HeaderText = LangUtil.ObtenerTraduccion("T5")
-                dg.Columns(11).HeaderText = LangUtil.ObtenerTraduccion("Fase 6")
-                dg.Columns(12).HeaderText = LangUtil.ObtenerTraduccion("T6")
-                dg.Columns(13).HeaderText = LangUtil.ObtenerTraduccion("Fase 7")
-                dg.Columns(14).HeaderText = LangUtil.ObtenerTraduccion("T7")
-                dg.Columns(15).HeaderText = LangUtil.ObtenerTraduccion("Fase 8")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado de Parámetros de Producción")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Orden Fab.")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Fase 1")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("T1")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Fase 2")
+                dg.Columns(4).HeaderText = modToast.estilo.ObtenerTraduccion("T2")
+                dg.Columns(5).HeaderText = modToast.estilo.ObtenerTraduccion("Fase 3")
+                dg.Columns(6).HeaderText = modToast.estilo.ObtenerTraduccion("T3")
+                dg.Columns(7).HeaderText = modToast.estilo.ObtenerTraduccion("Fase 4")
+                dg.Columns(8).HeaderText = modToast.estilo.ObtenerTraduccion("T4")
+                dg.Columns(9).HeaderText = modToast.estilo.ObtenerTraduccion("Fase 5")
+                dg.Columns(10).HeaderText = modToast.estilo.ObtenerTraduccion("T5")
+                dg.Columns(11).HeaderText = modToast.estilo.ObtenerTraduccion("Fase 6")
+                dg.Columns(12).HeaderText = modToast.estilo.ObtenerTraduccion("T6")
+                dg.Columns(13).HeaderText = modToast.estilo.ObtenerTraduccion("Fase 7")
+                dg.Columns(14).HeaderText = modToast.estilo.ObtenerTraduccion("T7")
+                dg.Columns(15).HeaderText = modToast.estilo.ObtenerTraduccion("Fase 8")
 
             ' A VB Case with no body does nothing. Index 8 does not run Case 9's code.
             Case 8
             Case 9
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado de Protocolo")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Protocolo")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Nombre")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("Estado")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Descripción")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado de Protocolo")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Protocolo")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Nombre")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("Estado")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Descripción")
 
             Case 10
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado de Operarios")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Código")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Nombre")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("Estado")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Email")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado de Operarios")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Código")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Nombre")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("Estado")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Email")
 
             ' Does nothing for index 11. It does not run Case 12's code.
             Case 11
             Case 12
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado de Logs")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Código")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Tipo")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("Usuario")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Acción")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado de Logs")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Código")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Tipo")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("Usuario")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Acción")
 
             ' Does nothing for index 13. It does not run Case 14's code.
             Case 13
             Case 14
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado de Tipos de Ciclo")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Código")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Nombre")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("Estado")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Colores Imputables")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado de Tipos de Ciclo")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Código")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Nombre")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("Estado")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Colores Imputables")
 
             Case 15
-                ltitulo.Text = LangUtil.ObtenerTraduccion("Listado de Íconos")
-                dg.Columns(0).HeaderText = LangUtil.ObtenerTraduccion("Código")
-                dg.Columns(1).HeaderText = LangUtil.ObtenerTraduccion("Símbolo")
-                dg.Columns(2).HeaderText = LangUtil.ObtenerTraduccion("Expresión")
-                dg.Columns(3).HeaderText = LangUtil.ObtenerTraduccion("Categoría")
+                ltitulo.Text = modToast.estilo.ObtenerTraduccion("Listado de Íconos")
+                dg.Columns(0).HeaderText = modToast.estilo.ObtenerTraduccion("Código")
+                dg.Columns(1).HeaderText = modToast.estilo.ObtenerTraduccion("Símbolo")
+                dg.Columns(2).HeaderText = modToast.estilo.ObtenerTraduccion("Expresión")
+                dg.Columns(3).HeaderText = modToast.estilo.ObtenerTraduccion("Categoría")
 
             Case 16
 
@@ -321,21 +321,21 @@ Public Class frmPicker
     Private Sub AplicoEstiloinicial()
         Try
 
-            LangUtil.pintaYColorea(Me)
+            modToast.estilo.pintaYColorea(Me)
 
             With ltitulo
-                .Font = LangUtil.getFontNormal(eFont.title)
+                .Font = modToast.estilo.getFontNormal(eFont.title)
             End With
 
             'FILTROS Control
             With ecbtoseek
                 .IconChar = eIcon.ArrowDown
-                .Font = LangUtil.getFontNormal(eFont.small)
+                .Font = modToast.estilo.getFontNormal(eFont.small)
             End With
             With etseek
                 ' Replaces the search icon set in the designer.
                 .Icono = "--"
-                .Font = LangUtil.getFontNormal(eFont.small)
+                .Font = modToast.estilo.getFontNormal(eFont.small)
 
                 ' The action icon is the one whose click runs etseek_TextOnChanged.
                 .IconAction = eIcon.cancel
@@ -345,13 +345,13 @@ Public Class frmPicker
             'BOTONERA
             With ebcancel
                 .IconText = eIcon.cancel
-                .ColorGeneral = LangUtil.ColorRojo
-                .Text = LangUtil.ObtenerTraduccion("ebcancel")
+                .ColorGeneral = modToast.estilo.ColorRojo
+                .Text = modToast.estilo.ObtenerTraduccion("ebcancel")
             End With
             With ebok
                 .IconText = eIcon.ok
-                .ColorGeneral = LangUtil.ColorVerde
-                .Text = LangUtil.ObtenerTraduccion("ebok")
+                .ColorGeneral = modToast.estilo.ColorVerde
+                .Text = modToast.estilo.ObtenerTraduccion("ebok")
             End With
 
 

@@ -2539,6 +2539,231 @@ Partial Friend Class ay
     Public Shared Function hin() As String
         Return If(cyr(2953), cys(2953, 0, 0))
     End Function
+    Public Shared Function hzs() As String
+        Return If(cyr(3400), cys(3400, 0, 0))
+    End Function
+    Public Shared Function hzt() As String
+        Return If(cyr(3401), cys(3401, 0, 0))
+    End Function
+    Public Shared Function hzu() As String
+        Return If(cyr(3402), cys(3402, 0, 0))
+    End Function
+    Public Shared Function hzv() As String
+        Return If(cyr(3403), cys(3403, 0, 0))
+    End Function
+    Public Shared Function hzw() As String
+        Return If(cyr(3404), cys(3404, 0, 0))
+    End Function
+    Public Shared Function hzx() As String
+        Return If(cyr(3405), cys(3405, 0, 0))
+    End Function
+    Public Shared Function hzy() As String
+        Return If(cyr(3406), cys(3406, 0, 0))
+    End Function
+    Public Shared Function hzz() As String
+        Return If(cyr(3407), cys(3407, 0, 0))
+    End Function
+    Public Shared Function iaa() As String
+        Return If(cyr(3408), cys(3408, 0, 0))
+    End Function
+    Public Shared Function iab() As String
+        Return If(cyr(3409), cys(3409, 0, 0))
+    End Function
+    Public Shared Function iac() As String
+        Return If(cyr(3410), cys(3410, 0, 0))
+    End Function
+    Public Shared Function iad() As String
+        Return If(cyr(3411), cys(3411, 0, 0))
+    End Function
+    Public Shared Function iae() As String
+        Return If(cyr(3412), cys(3412, 0, 0))
+    End Function
+    Public Shared Function iaf() As String
+        Return If(cyr(3413), cys(3413, 0, 0))
+    End Function
+    Public Shared Function iag() As String
+        Return If(cyr(3414), cys(3414, 0, 0))
+    End Function
+    Public Shared Function iah() As String
+        Return If(cyr(3415), cys(3415, 0, 0))
+    End Function
+    Public Shared Function iai() As String
+        Return If(cyr(3416), cys(3416, 0, 0))
+    End Function
+    Public Shared Function iaj() As String
+        Return If(cyr(3417), cys(3417, 0, 0))
+    End Function
+    Public Shared Function iak() As String
+        Return If(cyr(3418), cys(3418, 0, 0))
+    End Function
+    Public Shared Function ial() As String
+        Return If(cyr(3419), cys(3419, 0, 0))
+    End Function
+    Public Shared Function iam() As String
+        Return If(cyr(3420), cys(3420, 0, 0))
+    End Function
+    Public Shared Function ian() As String
+        Return If(cyr(3421), cys(3421, 0, 0))
+    End Function
+    Public Shared Function iao() As String
+        Return If(cyr(3422), cys(3422, 0, 0))
+    End Function
+    Public Shared Function iap() As String
+        Return If(cyr(3423), cys(3423, 0, 0))
+    End Function
+    Public Shared Function iaq() As String
+        Return If(cyr(3424), cys(3424, 0, 0))
+    End Function
+    Public Shared Function iar() As String
+        Return If(cyr(3425), cys(3425, 0, 0))
+    End Function
+    Public Shared Function ias() As String
+        Return If(cyr(3426), cys(3426, 0, 0))
+    End Function
+    Public Shared Function iat() As String
+        Return If(cyr(3427), cys(3427, 0, 0))
+    End Function
+    Public Shared Function iau() As String
+        Return If(cyr(3428), cys(3428, 0, 0))
+    End Function
+    Public Shared Function iav() As String
+        Return If(cyr(3429), cys(3429, 0, 0))
+    End Function
+    Public Shared Function iaw() As String
+        Return If(cyr(3430), cys(3430, 0, 0))
+    End Function
+    Public Shared Function iax() As String
+        Return If(cyr(3431), cys(3431, 0, 0))
+    End Function
+    Public Shared Function iay() As String
+        Return If(cyr(3432), cys(3432, 0, 0))
+    End Function
+    Public Shared Function iaz() As String
+        Return If(cyr(3433), cys(3433, 0, 0))
+    End Function
+    Public Shared Function iba() As String
+        Return If(cyr(3434), cys(3434, 0, 0))
+    End Function
+    Public Shared Function ibb() As String
+        Return If(cyr(3435), cys(3435, 0, 0))
+    End Function
+    Public Shared Function ibc() As String
+        Return If(cyr(3436), cys(3436, 0, 0))
+    End Function
+    Public Shared Function ibd() As String
+        Return If(cyr(3437), cys(3437, 0, 0))
+    End Function
+    Public Shared Function ibe() As String
+        Return If(cyr(3438), cys(3438, 0, 0))
+    End Function
+    Public Shared Function ibf() As String
+        Return If(cyr(3439), cys(3439, 0, 0))
+    End Function
+    Public Shared Function ibg() As String
+        Return If(cyr(3440), cys(3440, 0, 0))
+    End Function
+    Public Shared Function ibh() As String
+        Return If(cyr(3441), cys(3441, 0, 0))
+    End Function
+    Public Shared Function ibi() As String
+        Return If(cyr(3442), cys(3442, 0, 0))
+    End Function
+    Public Shared Function ibj() As String
+        Return If(cyr(3443), cys(3443, 0, 0))
+    End Function
+    Public Shared Function ibk() As String
+        Return If(cyr(3444), cys(3444, 0, 0))
+    End Function
+    Public Shared Function ibl() As String
+        Return If(cyr(3445), cys(3445, 0, 0))
+    End Function
+    Public Shared Function ibm() As String
+        Return If(cyr(3446), cys(3446, 0, 0))
+    End Function
+    Public Shared Function ibn() As String
+        Return If(cyr(3447), cys(3447, 0, 0))
+    End Function
+    Public Shared Function ibo() As String
+        Return If(cyr(3448), cys(3448, 0, 0))
+    End Function
+    Public Shared Function ibp() As String
+        Return If(cyr(3449), cys(3449, 0, 0))
+    End Function
+    Public Shared Function ibq() As String
+        Return If(cyr(3450), cys(3450, 0, 0))
+    End Function
+    Public Shared Function ibr() As String
+        Return If(cyr(3451), cys(3451, 0, 0))
+    End Function
+    Public Shared Function ibs() As String
+        Return If(cyr(3452), cys(3452, 0, 0))
+    End Function
+    Public Shared Function ibt() As String
+        Return If(cyr(3453), cys(3453, 0, 0))
+    End Function
+    Public Shared Function ibu() As String
+        Return If(cyr(3454), cys(3454, 0, 0))
+    End Function
+    Public Shared Function ibv() As String
+        Return If(cyr(3455), cys(3455, 0, 0))
+    End Function
+    Public Shared Function ibw() As String
+        Return If(cyr(3456), cys(3456, 0, 0))
+    End Function
+    Public Shared Function ibx() As String
+        Return If(cyr(3457), cys(3457, 0, 0))
+    End Function
+    Public Shared Function iby() As String
+        Return If(cyr(3458), cys(3458, 0, 0))
+    End Function
+    Public Shared Function ibz() As String
+        Return If(cyr(3459), cys(3459, 0, 0))
+    End Function
+    Public Shared Function ica() As String
+        Return If(cyr(3460), cys(3460, 0, 0))
+    End Function
+    Public Shared Function icb() As String
+        Return If(cyr(3461), cys(3461, 0, 0))
+    End Function
+    Public Shared Function icc() As String
+        Return If(cyr(3462), cys(3462, 0, 0))
+    End Function
+    Public Shared Function icd() As String
+        Return If(cyr(3463), cys(3463, 0, 0))
+    End Function
+    Public Shared Function ice() As String
+        Return If(cyr(3464), cys(3464, 0, 0))
+    End Function
+    Public Shared Function icf() As String
+        Return If(cyr(3465), cys(3465, 0, 0))
+    End Function
+    Public Shared Function icg() As String
+        Return If(cyr(3466), cys(3466, 0, 0))
+    End Function
+    Public Shared Function ich() As String
+        Return If(cyr(3467), cys(3467, 0, 0))
+    End Function
+    Public Shared Function ici() As String
+        Return If(cyr(3468), cys(3468, 0, 0))
+    End Function
+    Public Shared Function icj() As String
+        Return If(cyr(3469), cys(3469, 0, 0))
+    End Function
+    Public Shared Function ick() As String
+        Return If(cyr(3470), cys(3470, 0, 0))
+    End Function
+    Public Shared Function icl() As String
+        Return If(cyr(3471), cys(3471, 0, 0))
+    End Function
+    Public Shared Function icm() As String
+        Return If(cyr(3472), cys(3472, 0, 0))
+    End Function
+    Public Shared Function icn() As String
+        Return If(cyr(3473), cys(3473, 0, 0))
+    End Function
+    Public Shared Function ico() As String
+        Return If(cyr(3474), cys(3474, 0, 0))
+    End Function
     ''' <summary>
     ''' Allocates one slot for every index a three-letter accessor can have (zzz is 15575).
     ''' </summary>

@@ -1,0 +1,172 @@
+''' <summary>
+''' The resources the trailer and relation screens read: the trailer table's column names, and
+''' texts, glyphs and fonts that nothing here shows (hidden texts, a.ay); the images are blank.
+''' </summary>
+Namespace My.Resources
+    Friend Module Resources
+        Friend Const TR_n_licsenar As String = "codigo"
+        Friend Const TR_n_Invitados As String = "descripcion"
+        Friend Const TR_n_Remolques As String = "info"
+        Friend Const TR_n_Rueda2 As String = "tara"
+        Friend ReadOnly Property BT_cerrar As String
+            Get
+                Return a.ay.ibn()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_Close As String
+            Get
+                Return a.ay.ibo()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_Flag_SpainCustom As String
+            Get
+                Return a.ay.ibp()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_KeyClose As String
+            Get
+                Return a.ay.ibq()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_cerrar As String
+            Get
+                Return a.ay.ibr()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_cerrar_popup As String
+            Get
+                Return a.ay.ibs()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_database As String
+            Get
+                Return a.ay.ibt()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_floppy As String
+            Get
+                Return a.ay.ibu()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_keyboard As String
+            Get
+                Return a.ay.ibv()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_save As String
+            Get
+                Return a.ay.ibw()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_tecladomed As String
+            Get
+                Return a.ay.ibx()
+            End Get
+        End Property
+        Friend ReadOnly Property CI_up As String
+            Get
+                Return a.ay.iby()
+            End Get
+        End Property
+        Friend ReadOnly Property FuenteTitulos As String
+            Get
+                Return a.ay.ibz()
+            End Get
+        End Property
+        Friend ReadOnly Property Fuenteiconos As String
+            Get
+                Return a.ay.ica()
+            End Get
+        End Property
+        Friend ReadOnly Property L_licon As String
+            Get
+                Return a.ay.icb()
+            End Get
+        End Property
+        Friend ReadOnly Property L_ltitulo As String
+            Get
+                Return a.ay.icc()
+            End Get
+        End Property
+        Friend ReadOnly Property PEL_panel As String
+            Get
+                Return a.ay.icd()
+            End Get
+        End Property
+        Friend ReadOnly Property TR_FichaRemolque As String
+            Get
+                Return a.ay.ice()
+            End Get
+        End Property
+        Friend ReadOnly Property TX_GarreniaTextBox As String
+            Get
+                Return a.ay.icf()
+            End Get
+        End Property
+        Friend ReadOnly Property TX_bsalir As String
+            Get
+                Return a.ay.icg()
+            End Get
+        End Property
+        Friend ReadOnly Property TX_ltitulo As String
+            Get
+                Return a.ay.ich()
+            End Get
+        End Property
+        Friend ReadOnly Property Tamano_2 As String
+            Get
+                Return a.ay.ici()
+            End Get
+        End Property
+        Friend ReadOnly Property bt_aceptar As String
+            Get
+                Return a.ay.icj()
+            End Get
+        End Property
+        Friend ReadOnly Property cfg_lenguaje As String
+            Get
+                Return a.ay.ick()
+            End Get
+        End Property
+        Friend ReadOnly Property etidioma As String
+            Get
+                Return a.ay.icl()
+            End Get
+        End Property
+        Friend ReadOnly Property txtIdioma_Name As String
+            Get
+                Return a.ay.icm()
+            End Get
+        End Property
+        Friend ReadOnly Property txtcodigoCliente As String
+            Get
+                Return a.ay.icn()
+            End Get
+        End Property
+        Friend ReadOnly Property txtreg5 As String
+            Get
+                Return a.ay.ico()
+            End Get
+        End Property
+        Friend ReadOnly Property suma As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(16, 16)
+            End Get
+        End Property
+        Friend ReadOnly Property Uncheck As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(16, 16)
+            End Get
+        End Property
+        Friend ReadOnly Property cloud As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(16, 16)
+            End Get
+        End Property
+        Friend ReadOnly Property Icono_Cancel As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(16, 16)
+            End Get
+        End Property
+    End Module
+End Namespace
