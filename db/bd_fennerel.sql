@@ -5,17 +5,17 @@ USE bd_fennerel;
 
 -- Picker tables of 002 (dbSystem.dll table index in the comment): column 0 is the code a filter
 -- takes, column 1 the description.
-CREATE TABLE IF NOT EXISTS tusuarios (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 0
-CREATE TABLE IF NOT EXISTS ttipopesada (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 1
-CREATE TABLE IF NOT EXISTS tproductos (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 2
-CREATE TABLE IF NOT EXISTS ttransportistas (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 4
-CREATE TABLE IF NOT EXISTS tconductores (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 5
+CREATE TABLE IF NOT EXISTS tusuarios (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), usupass VARCHAR(100), usunivel INT, usuoculto VARCHAR(5), usucode VARCHAR(20) AS (codigo) VIRTUAL, usuname VARCHAR(100) AS (descripcion) VIRTUAL); -- 0
+CREATE TABLE IF NOT EXISTS ttipopesada (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), groupid INT); -- 1
+CREATE TABLE IF NOT EXISTS tproductos (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), et15 VARCHAR(100), bpairplanetid VARCHAR(100), code2 VARCHAR(100), et2 VARCHAR(100), et3 VARCHAR(100), et4 VARCHAR(100), et5 VARCHAR(100), et6 VARCHAR(100), et7 VARCHAR(100), et8 VARCHAR(100), sizedesc VARCHAR(100), codeext VARCHAR(100), codeint VARCHAR(100), code VARCHAR(100), groupid INT, price DOUBLE, tax DOUBLE, codein VARCHAR(20) AS (codigo) VIRTUAL, name VARCHAR(100) AS (descripcion) VIRTUAL); -- 2
+CREATE TABLE IF NOT EXISTS ttransportistas (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), nif VARCHAR(100), direccion VARCHAR(100), cp VARCHAR(100), poblacion VARCHAR(100), telefono1 VARCHAR(100), telefono2 VARCHAR(100), mail VARCHAR(100), txt1 VARCHAR(100), txt2 VARCHAR(100), txt3 VARCHAR(100), txt4 VARCHAR(100), txt5 VARCHAR(100), groupid INT, `Razón Social` VARCHAR(100) AS (nif) VIRTUAL, `Código Postal` VARCHAR(100) AS (cp) VIRTUAL, `Correo Electrónico` VARCHAR(100) AS (mail) VIRTUAL); -- 4
+CREATE TABLE IF NOT EXISTS tconductores (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), nif VARCHAR(100), direccion VARCHAR(100), cp VARCHAR(100), poblacion VARCHAR(100), telefono1 VARCHAR(100), telefono2 VARCHAR(100), mail VARCHAR(100), grupo VARCHAR(100), txt1 VARCHAR(100), txt2 VARCHAR(100), txt3 VARCHAR(100), txt4 VARCHAR(100), txt5 VARCHAR(100), groupid INT); -- 5
 CREATE TABLE IF NOT EXISTS tmatriculas (codigo VARCHAR(20) NOT NULL PRIMARY KEY, matricula VARCHAR(20)); -- 6: the plate filter takes column 1
-CREATE TABLE IF NOT EXISTS torigenes (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 9
-CREATE TABLE IF NOT EXISTS tremolques (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 10
-CREATE TABLE IF NOT EXISTS tdestinos (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 12
+CREATE TABLE IF NOT EXISTS torigenes (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), complementario VARCHAR(100), groupid INT); -- 9
+CREATE TABLE IF NOT EXISTS tremolques (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), info VARCHAR(100), tara DOUBLE); -- 10
+CREATE TABLE IF NOT EXISTS tdestinos (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), complementario VARCHAR(100), groupid INT); -- 12
 CREATE TABLE IF NOT EXISTS tclipro (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), type INT NOT NULL DEFAULT 0); -- 3: type 1 customer, 2 supplier, 0 both
-CREATE TABLE IF NOT EXISTS tempresas (id INT NOT NULL PRIMARY KEY, descripcion VARCHAR(100), contador INT NOT NULL DEFAULT 0); -- 7
+CREATE TABLE IF NOT EXISTS tempresas (id INT NOT NULL PRIMARY KEY, descripcion VARCHAR(100), contador INT NOT NULL DEFAULT 0, email VARCHAR(100), web VARCHAR(100), nif VARCHAR(100), euro VARCHAR(100), dolar VARCHAR(100), libra VARCHAR(100), franco VARCHAR(100), literal VARCHAR(100), alfa VARCHAR(100), pais VARCHAR(100), iva INT, url VARCHAR(100), groupid INT, icono VARCHAR(100)); -- 7
 
 -- Table 16, the weighings: the column order is the index order both programs use.
 CREATE TABLE IF NOT EXISTS tsegundapesada (
@@ -92,3 +92,17 @@ CREATE TABLE IF NOT EXISTS tsegundapesada (
   campo70 TEXT, -- 70
   PRIMARY KEY (id)
 );
+
+-- Tables of 001 alone (config file dbSystem.dll, table index in the comment). Table 13 holds the
+-- relations a record points at by id (groupid in the record); id, codein and groupid are the
+-- names the record screens read its key and relation under.
+CREATE TABLE IF NOT EXISTS tprimerapesada (id INT NOT NULL AUTO_INCREMENT, matricula VARCHAR(20), fecha1 DATETIME, peso DOUBLE, nota1 TEXT, nota2 TEXT, poste VARCHAR(20), manual1 VARCHAR(20), tarjeta VARCHAR(20), relacion TEXT, ntk VARCHAR(20), extras TEXT, campolibre1 TEXT, campolibre2 TEXT, campolibre3 TEXT, campolibre4 TEXT, campolibre5 TEXT, tara1 DOUBLE, tara2 DOUBLE, tara3 DOUBLE, automatica VARCHAR(5), PRIMARY KEY (id)); -- 8
+CREATE TABLE IF NOT EXISTS tsinuso11 (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 11: no job uses it
+CREATE TABLE IF NOT EXISTS trelaciones (codigo INT NOT NULL PRIMARY KEY, descripcion VARCHAR(100), relacion TEXT, id INT AS (codigo) VIRTUAL, codein INT AS (codigo) VIRTUAL, groupid TEXT AS (relacion) VIRTUAL); -- 13
+CREATE TABLE IF NOT EXISTS tcontenedores (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), info VARCHAR(100), tara DOUBLE, m3 VARCHAR(100)); -- 14
+CREATE TABLE IF NOT EXISTS ttextoslibres (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), complementario VARCHAR(100), groupid INT); -- 15
+CREATE TABLE IF NOT EXISTS taccesos (matricula VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100), empresa VARCHAR(100), grupo VARCHAR(100), permiso INT); -- 17
+CREATE TABLE IF NOT EXISTS tsinuso18 (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 18: no job uses it
+CREATE TABLE IF NOT EXISTS ttratamientos (codigo VARCHAR(20) NOT NULL PRIMARY KEY, descripcion VARCHAR(100)); -- 19
+-- The company screen's ticket counter (myDB.getContadorEmpresa).
+CREATE TABLE IF NOT EXISTS contador (idEmpresa INT NOT NULL PRIMARY KEY, valor INT NOT NULL DEFAULT 0);

@@ -135,7 +135,7 @@ Partial Class FichaUsuarios
         cbNivel.IconChar = "  "
         cbNivel.IconExpant = "ó"
         cbNivel.IconFont = New Font("Segoe UI", 8.25F, FontStyle.Regular, GraphicsUnit.Point, CByte(0))
-        cbNivel.Item = CType(resources.GetObject("cbNivel.Item"), List(Of String))
+        cbNivel.Item = New List(Of String)
         cbNivel.ItemHeigth = 30
         cbNivel.Location = New Point(495, 156)
         cbNivel.Name = "cbNivel"

@@ -62,7 +62,7 @@ End Class
 Public Class DB_PLACES
     Public Const IDGROUP As String = "codigo"
     Public Const NAME As String = "descripcion"
-    Public Const INFO As String = "info"
+    Public Const INFO As String = "complementario"
     Public Const IDS As String = "groupid"
 End Class
 

@@ -162,7 +162,7 @@ Partial Class frmPicker
         Me.ecbtoseek.IconChar = "fa-eraser"
         Me.ecbtoseek.IconExpant = "fa-search"
         Me.ecbtoseek.IconFont = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ecbtoseek.Item = CType(resources.GetObject("ecbtoseek.Item"), System.Collections.Generic.List(Of String))
+        Me.ecbtoseek.Item = New System.Collections.Generic.List(Of String)
         Me.ecbtoseek.ItemHeigth = 30
         Me.ecbtoseek.Location = New System.Drawing.Point(12, 56)
         Me.ecbtoseek.Name = "ecbtoseek"

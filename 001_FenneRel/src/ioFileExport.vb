@@ -12,7 +12,7 @@ Public Class ioFileExport
     Private Const gn_IoExportStrings As String = "ioExportStrings.txt"
     Private Const gn_IoImportData As String = "ioImportData.txt"
     Private Const gn_IoSplistCVS As String = ";"
-    Private Const gn_IoSplistCVSOrigen As String = "{filter}"
+    Private Const gn_IoSplistCVSOrigen As String = "{filtro}"
     Private Const gn_IoSplistCVSfield As String = "}"
     Private Const gn_IoSplistCVEnd As String = ""
     ''' <summary>

@@ -29,7 +29,7 @@ Public Class myDB
             Dim index As Integer = -1
             While Not sr.EndOfStream
                 linea = sr.ReadLine
-                Select Case linea.Substring(0, 1)
+                Select Case Left(linea, 1)
                     Case "["
                         If linea.Contains("ACCESS") Then
                             bAcces = False
@@ -263,11 +263,11 @@ seguimos:
         listacolumnasHuman.Clear()
     End Sub
     Public Sub relationAddMovement(ByVal stable As Integer, ByVal scol As Integer, ByVal svalue As String)
-        listacolumnas.Add("" & stable & ";" & scol & ";" & svalue)
+        listacolumnas.Add("{filtro}" & stable & "}" & scol & "}" & svalue)
         listacolumnasHuman.Add("" & tablas.ElementAt(stable).descriptivo & " " & tablas.ElementAt(stable).getColNames.ElementAt(scol) & " = " & svalue)
     End Sub
     Public Sub relationAddFilter(ByVal stable As Integer, ByVal scol As Integer, ByVal svalue As String)
-        listacolumnas.Add("filter;" & stable & ";" & scol & ";" & svalue)
+        listacolumnas.Add("{filter}" & stable & "}" & scol & "}" & svalue)
         listacolumnasHuman.Add("usar datos de " & tablas.ElementAt(stable).descriptivo & " " & tablas.ElementAt(stable).getColNames.ElementAt(scol) & " = " & svalue)
     End Sub
     Public Sub relationAddDato(ByVal stable As Integer, ByVal pos0 As Integer, ByVal pos1 As Integer)
@@ -276,7 +276,7 @@ seguimos:
             Dim dr As DataRowView = tablas.ElementAt(stable).BindingSourceMy.Current
             Dim dato0 As String = dr(pos0)
             Dim dato1 As String = dr(pos1)
-            listacolumnas.Add("usar#" & dato0 & ";" & dato1 & "#")
+            listacolumnas.Add("{#}" & dato0 & "}" & dato1)
             listacolumnasHuman.Add("dato {" & dato0 & "," & dato1 & "}")
         Catch ex As Exception
 
@@ -286,7 +286,7 @@ seguimos:
         Try
             Dim dato12 As String = dato0
             Dim dato13 As String = dato1
-            listacolumnas.Add("usar#" & dato12 & ";" & dato13 & "#")
+            listacolumnas.Add("{#}" & dato12 & "}" & dato13)
             listacolumnasHuman.Add("dato {" & dato12 & "," & dato13 & "}")
         Catch ex As Exception
 
@@ -313,11 +313,11 @@ seguimos:
         Try
             If Not listacolumnas.Count = 0 Then
                 For Each rel As String In listacolumnas
-                    result = result & "@" & rel
+                    result = result & rel
                 Next
             End If
             If Not String.IsNullOrEmpty(result) Then
-                Return result.Substring(1)
+                Return result
             End If
 
         Catch ex As Exception
@@ -333,7 +333,7 @@ seguimos:
             Dim sDato As String = dr(sproperty)
             Dim adatos As String() = sDato.Split("{")
             For Each sd As String In adatos
-                If sd.ElementAt(0) = "#" Then
+                If sd.StartsWith("#") Then
                     Dim adatoindividual As String() = sd.Split("}")
                     atext(0) = adatoindividual(1)
                     atext(1) = adatoindividual(2)
@@ -382,7 +382,7 @@ seguimos:
                             If ntabla >= 0 Then
                                 tablas.Item(ntabla).BindingSourceMy.RemoveFilter()
                                 Select Case aRegfiltro(0)
-                                    Case "filter"
+                                    Case "filtro"
                                         relationAddMovement(aRegfiltro(1), aRegfiltro(2), aRegfiltro(3))
                                         If apply Then
 
@@ -393,7 +393,7 @@ seguimos:
                                                 tablas(ntabla).BindingSourceMy.MoveFirst()
                                             End If
                                         End If
-                                    Case "filtro"
+                                    Case "filter"
                                         relationAddFilter(aRegfiltro(1), aRegfiltro(2), aRegfiltro(3))
                                         If apply Then
                                             tablas(ntabla).FilterBindingSourceAdd(ncol, svalue)
