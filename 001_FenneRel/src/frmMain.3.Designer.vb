@@ -33,6 +33,7 @@ Partial Class frmMain
         Me.eptabacceso = New garreniaBoton() With {.Name = "eptabacceso"}
         Me.eptabchat = New garreniaBoton() With {.Name = "eptabchat"}
         Me.ebCero = New garreniaBoton() With {.Name = "ebCero"}
+        Me.ebfichas = New garreniaBoton() With {.Name = "ebfichas"}
         Me.ebutilReset = New garreniaBoton() With {.Name = "ebutilReset"}
         Me.ebutilBloquear = New garreniaBoton() With {.Name = "ebutilBloquear"}
         Me.ebutilDesbloquear = New garreniaBoton() With {.Name = "ebutilDesbloquear"}
@@ -70,7 +71,7 @@ Partial Class frmMain
         Me.tlpMenu.AutoScroll = True
         Me.tlpMenu.ColumnCount = 1
         Me.tlpMenu.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100.0!))
-        For Each b As garreniaBoton In {Me.ebCero, Me.ebutilReset, Me.ebutilBloquear, Me.ebutilDesbloquear, Me.ebutilBdImportar, Me.ebutilBdMigrar, Me.ebutilTestTarjeta, Me.ebhelptest, Me.ebhelpModoDemo, Me.ebhelplicencia, Me.ebhelptipolice, Me.ebhelpacerca, Me.ebhelpsalir}
+        For Each b As garreniaBoton In {Me.ebCero, Me.ebfichas, Me.ebutilReset, Me.ebutilBloquear, Me.ebutilDesbloquear, Me.ebutilBdImportar, Me.ebutilBdMigrar, Me.ebutilTestTarjeta, Me.ebhelptest, Me.ebhelpModoDemo, Me.ebhelplicencia, Me.ebhelptipolice, Me.ebhelpacerca, Me.ebhelpsalir}
             b.Dock = DockStyle.Fill
             b.Text = b.Name
             Me.tlpMenu.RowStyles.Add(New RowStyle(SizeType.Absolute, 52.0!))
@@ -155,6 +156,7 @@ Partial Class frmMain
     Friend WithEvents cat As FlowLayoutPanel
     Friend WithEvents lbChat As ListBox
     Friend WithEvents tmrReloj As Timer
+    Friend WithEvents ebfichas As garreniaBoton
 
     Friend WithEvents ebutilReset As garreniaBoton
     Friend WithEvents ebhelpModoDemo As garreniaBoton

@@ -12,10 +12,10 @@ Public Class ListadosTests
         Pesada(8, "X111AAA", "XP1", "XC1", 1, 1000, "XT1", 7001, "libre-a")
         Pesada(9, "X222BBB", "XP2", "XC1", 1, 300, "XT2", 7002)
         Pesada(10, "X333CCC", "XP1", "XC2", 2, 400, "XT1", 7003)
-        Sql("INSERT INTO tproductos VALUES ('XP1', 'prod XP1'), ('XP2', 'prod XP2')")
-        Sql("INSERT INTO tclipro VALUES ('XC1', 'cli XC1', 1), ('XC2', 'cli XC2', 2), ('XC0', 'cli XC0', 0)")
-        Sql("INSERT INTO ttransportistas VALUES ('XT1', 'trans XT1'), ('XT2', 'trans XT2')")
-        Sql("INSERT INTO tmatriculas VALUES ('X1', 'X222BBB')")
+        Sql("INSERT INTO tproductos (codigo, descripcion) VALUES ('XP1', 'prod XP1'), ('XP2', 'prod XP2')")
+        Sql("INSERT INTO tclipro (codigo, descripcion, type) VALUES ('XC1', 'cli XC1', 1), ('XC2', 'cli XC2', 2), ('XC0', 'cli XC0', 0)")
+        Sql("INSERT INTO ttransportistas (codigo, descripcion) VALUES ('XT1', 'trans XT1'), ('XT2', 'trans XT2')")
+        Sql("INSERT INTO tmatriculas (codigo, matricula) VALUES ('X1', 'X222BBB')")
         f = AbrirListados()
     End Sub
 
