@@ -9,9 +9,9 @@ Public Class frmHistorico
 
 
     Private Sub Me_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Traductor.CargarTraducciones(NameOf(frmHistorico))
-        Traductor.AplicarTraducciones(Me)
-        Traductor.pintaYColorea(Me)
+        modToast.estilo.CargarTraducciones(NameOf(frmHistorico))
+        modToast.estilo.AplicarTraducciones(Me)
+        modToast.estilo.pintaYColorea(Me)
 
 
         loadtitulesbyLang()
@@ -22,7 +22,7 @@ Public Class frmHistorico
         ' Both pickers start on the current day, so the first query covers only today.
         DateTimePicker1.Value = Now
         DateTimePicker2.Value = Now
-        Registro.addLogMessage(NameOf(frmHistorico), "Load Historico")
+        Globales.log.addLogMessage(NameOf(frmHistorico), "Load Historico")
 
         ' The grid stays unbound until Shown, after the first query.
         dg.DataSource = Nothing
@@ -45,7 +45,7 @@ Public Class frmHistorico
         If indexf = 18 Then
             cmdoseek = "  Where FechaI >= '" & inicio & "' and  FechaI <= '" & final & "' "
         End If
-        base.tablas(indexf).FillbyOrden(cmdoseek)
+        base.tablas(indexf).FillbyOrden("select * from " & base.tablas(indexf).nombre & cmdoseek)
 
         ' The count is taken after the refill, so it reflects the new date range before any text
         ' filter.
@@ -104,8 +104,8 @@ Public Class frmHistorico
         Dim pi As frmInputBox = mdforms.inputbox()
         pi.ltitulo.Visible = False
         pi.ltitulo.Text = a.ay.dce
-        pi.bsalir.Text = Traductor.ObtenerTraduccion(a.ay.eem)
-        pi.bentrar.Text = Traductor.ObtenerTraduccion(a.ay.een)
+        pi.GarreniaBotonCancel.Text = modToast.estilo.ObtenerTraduccion(a.ay.eem)
+        pi.GarreniaBotonOk.Text = modToast.estilo.ObtenerTraduccion(a.ay.een)
         ' ReprintOldTKT always runs; the dialog answer only decides the flag passed to it.
         mdforms.PrintTiket.ReprintOldTKT(base.tablas(indexf).BindingSourceMy.Current, pi.ShowDialog() <> DialogResult.OK)
 
@@ -118,12 +118,12 @@ Public Class frmHistorico
 
             Dim Alter As PickerDatos2 = mdforms.PickerDatos
             Alter.setBase(base)
-            Alter.bsave.Description = Traductor.ObtenerTraduccion(a.ay.eeo)
+            Alter.bsave.Description = modToast.estilo.ObtenerTraduccion(a.ay.eeo)
             Alter._funcionalidad = 1
             Alter._esEdicion = True
             If Alter.ShowDialog() = DialogResult.OK Then
                 base.tablas(16).buttonSave(Alter.lreg, 0, True)
-                Registro.addLogMessage(NameOf(frmHistorico), "AlterTKT " & Alter.lreg(38) & " Donde Tarea: " & Alter.lreg(0) & " Añadido : " & Alter.lreg(5) & " - " & Alter.lreg(6) & " Vendido " & Alter.lreg(7) & " - " & Alter.lreg(8) & " Descontado")
+                Globales.log.addLogMessage(NameOf(frmHistorico), "AlterTKT " & Alter.lreg(38) & " Donde Tarea: " & Alter.lreg(0) & " Añadido : " & Alter.lreg(5) & " - " & Alter.lreg(6) & " Vendido " & Alter.lreg(7) & " - " & Alter.lreg(8) & " Descontado")
                 FilterElements()
             End If
             Alter.Close()
@@ -137,8 +137,8 @@ Public Class frmHistorico
     Private Sub BtnFormAlter_Click(sender As Object, e As EventArgs) Handles ebdelete.Click
         Try
             Dim inputRef As frmInputBox = mdforms.inputbox()
-            inputRef.bsalir.Text = Traductor.ObtenerTraduccion(a.ay.edu)
-            inputRef.bentrar.Text = Traductor.ObtenerTraduccion(a.ay.eib)
+            inputRef.GarreniaBotonCancel.Text = modToast.estilo.ObtenerTraduccion(a.ay.edu)
+            inputRef.GarreniaBotonOk.Text = modToast.estilo.ObtenerTraduccion(a.ay.eib)
             inputRef.ltitulo.Text = a.ay.dce
             inputRef.ltitulo.Visible = False
             ' Any answer other than OK aborts the delete before anything is changed.
@@ -156,13 +156,13 @@ Public Class frmHistorico
                     Dim order As String = "DELETE from `ventas` WHERE ventas.IdTiket=" & base.tablas(16).BindingSourceMy.Current("IDTiket")
                     base.tablas(16).ejecutarOrden(order)
                     FilterElements()
-                    Registro.addLogMessage(NameOf(frmHistorico), "AlterTKT delete from Venta, IDTiket " & base.tablas(16).BindingSourceMy.Current("teN") & ", N REceipt : " & base.tablas(16).BindingSourceMy.Current("IDTiket"))
+                    Globales.log.addLogMessage(NameOf(frmHistorico), "AlterTKT delete from Venta, IDTiket " & base.tablas(16).BindingSourceMy.Current("teN") & ", N REceipt : " & base.tablas(16).BindingSourceMy.Current("IDTiket"))
                 Case (1)
                     _deleteTiket()
                 Case (2)
                     Dim inputRe As frmInputBox = mdforms.inputbox()
-                    inputRe.bsalir.Text = Traductor.ObtenerTraduccion(a.ay.edu)
-                    inputRe.bentrar.Text = Traductor.ObtenerTraduccion(a.ay.fbe)
+                    inputRe.GarreniaBotonCancel.Text = modToast.estilo.ObtenerTraduccion(a.ay.edu)
+                    inputRe.GarreniaBotonOk.Text = modToast.estilo.ObtenerTraduccion(a.ay.fbe)
                     inputRe.ltitulo.Text = a.ay.dce
                     inputRe.ltitulo.Visible = False
                     inputRe.ShowDialog()
@@ -205,7 +205,7 @@ Public Class frmHistorico
             RowV(46) = a.ay.dbb
             RowV(47) = a.ay.dbb
             base.tablas(16).buttonSave(RowV, 0, False)
-            Registro.addLogMessage(NameOf(frmHistorico), "AlterTKT DELETED TIKET " & base.tablas(16).BindingSourceMy.Current("teN") & " N ticket: , IDTiket : " & base.tablas(16).BindingSourceMy.Current("IDTiket"))
+            Globales.log.addLogMessage(NameOf(frmHistorico), "AlterTKT DELETED TIKET " & base.tablas(16).BindingSourceMy.Current("teN") & " N ticket: , IDTiket : " & base.tablas(16).BindingSourceMy.Current("IDTiket"))
         Catch
         End Try
     End Sub
@@ -243,12 +243,12 @@ Public Class frmHistorico
 
                 ' The path joins RutaExportacion, ven_idticket and teN. The button shows only if
                 ' the file exists, and Tag carries the path to the click handler.
-                Dim ficha As String = Ajustes.RutaExportacion & a.ay.dal & base.tablas(indexf).BindingSourceMy.Current("ven_idticket") & a.ay.dgf & base.tablas(indexf).BindingSourceMy.Current("teN") & a.ay.dgg
+                Dim ficha As String = X.lSet.cSaveResizedImgWithTextFolder & a.ay.dal & base.tablas(indexf).BindingSourceMy.Current("ven_idticket") & a.ay.dgf & base.tablas(indexf).BindingSourceMy.Current("teN") & a.ay.dgg
                 ebphoto2.Visible = (System.IO.File.Exists(ficha))
                 ebphoto2.Tag = ficha
 
                 ' Same path as above but with the dge prefix instead of dal.
-                ficha = Ajustes.RutaExportacion & a.ay.dge & base.tablas(indexf).BindingSourceMy.Current("ven_idticket") & a.ay.dgf & base.tablas(indexf).BindingSourceMy.Current("teN") & a.ay.dgg
+                ficha = X.lSet.cSaveResizedImgWithTextFolder & a.ay.dge & base.tablas(indexf).BindingSourceMy.Current("ven_idticket") & a.ay.dgf & base.tablas(indexf).BindingSourceMy.Current("teN") & a.ay.dgg
                 ebphoto1.Visible = (System.IO.File.Exists(ficha))
                 ebphoto1.Tag = ficha
 
@@ -268,9 +268,9 @@ Public Class frmHistorico
         Try
             Dim p As frmShowImage = mdforms.showimage()
             Dim k As String = ebphoto2.Tag
-            p.ltitulo.Text = k
+            p.linfo.Text = k
             ' Image.FromFile keeps the file locked for as long as the image is alive.
-            p.fotito.Image = Image.FromFile(k)
+            p.PictureBox1.Image = Image.FromFile(k)
             p.ShowDialog()
             p.Close()
             p.Dispose()
@@ -282,8 +282,8 @@ Public Class frmHistorico
         Try
             Dim p As frmShowImage = mdforms.showimage()
             Dim k As String = ebphoto1.Tag
-            p.ltitulo.Text = k
-            p.fotito.Image = Image.FromFile(k)
+            p.linfo.Text = k
+            p.PictureBox1.Image = Image.FromFile(k)
             p.ShowDialog()
             p.Close()
             p.Dispose()
@@ -320,7 +320,7 @@ Public Class frmHistorico
         dg.DataSource = base.tablas(indexf).BindingSourceMy
         cbtoseek.Item.Clear()
         cbtoseek.Item.AddRange(base.tablas(indexf).getColNames.ToArray)
-        ltitulo.Text = Traductor.ObtenerTraduccion(a.ay.ecn)
+        ltitulo.Text = modToast.estilo.ObtenerTraduccion(a.ay.ecn)
         cbtoseek.SelectedIndex = base.tablas(indexf).indiceDefecto
 
         ebedit.Visible = (indexf = 16)
@@ -342,8 +342,8 @@ Public Class frmHistorico
             Dim Cancelar As Boolean = False
             Dim Printer As frmInputBox = mdforms.inputbox()
             Printer.ltitulo.Visible = False
-            Printer.bsalir.Text = Traductor.ObtenerTraduccion(a.ay.ekr)
-            Printer.bentrar.Text = Traductor.ObtenerTraduccion(a.ay.eks)
+            Printer.GarreniaBotonCancel.Text = modToast.estilo.ObtenerTraduccion(a.ay.ekr)
+            Printer.GarreniaBotonOk.Text = modToast.estilo.ObtenerTraduccion(a.ay.eks)
             ' OK sets Cancelar to True, and the send continues only then.
             If Printer.ShowDialog() = DialogResult.OK Then
                 Cancelar = True
@@ -363,11 +363,11 @@ Public Class frmHistorico
             Dim final As String = base.utilidadDateToStr(Format(DateTimePicker2.Value, "yyyy-MM-dd"))
             Dim cmdoseek As String = String.Empty
             cmdoseek = " Where DateSet >= '" & inicio & "' and  DateSet <= '" & final & "' "
-            base.tablas(indexf).FillbyOrden(cmdoseek)
+            base.tablas(indexf).FillbyOrden("select * from " & base.tablas(indexf).nombre & cmdoseek)
 
             Dim ListadoUsu As BindingSource = base.tablas(16).BindingSourceMy
             If ListadoUsu.Count = 0 Then
-                lregs.Text = Traductor.ObtenerTraduccion(a.ay.ekj)
+                lregs.Text = modToast.estilo.ObtenerTraduccion(a.ay.ekj)
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
@@ -376,12 +376,12 @@ Public Class frmHistorico
             For Each revisor As DataRowView In ListadoUsu 'numero de tickets
 
                 Try
-                    lregs.Text = Traductor.ObtenerTraduccion(a.ay.fbh) & a.ay.fhx & revisor(0) & a.ay.fhy & revisor(1)
+                    lregs.Text = modToast.estilo.ObtenerTraduccion(a.ay.fbh) & a.ay.fhx & revisor(0) & a.ay.fhy & revisor(1)
                     cmdoseek = a.ay.fhz & inicio & a.ay.fhc & final & a.ay.fib & revisor(0) & a.ay.dlf
                     base.tablas(indexf).FillbyOrden(cmdoseek)
 
                     myReport.TableIndex = 16
-                    myReport.Titulo = Informes.ListaInformes()(0)
+                    myReport.Titulo = myReport.getListaDisponibles()(0)
 
                     myReport.loadBdfromXML()
 
@@ -389,7 +389,7 @@ Public Class frmHistorico
 
                     respuesta = myReport.generate(False, DateTimePicker1.Value, revisor(0) & a.ay.dgf & revisor(1))
 
-                    lregs.Text = Traductor.ObtenerTraduccion(a.ay.ekq) & respuesta
+                    lregs.Text = modToast.estilo.ObtenerTraduccion(a.ay.ekq) & respuesta
                 Catch ex As Exception
 
                 End Try
@@ -414,19 +414,19 @@ Public Class frmHistorico
                             exportName = myReport.Prefijo & Format(DateTimePicker2.Value, myReport.Formato) & myReport.Sufijo
                             exportName &= a.ay.dgf & revisor(1)
                         End If
-                        If EnviarCorreo(CStr(fila.Item(a.ay.dll)), exportName, Traductor.ObtenerTraduccion(a.ay.fbi), respuesta) Then
-                            lregs.Text = Traductor.ObtenerTraduccion(a.ay.fbj) & fila.Item(a.ay.dll)
+                        If Globales.sendGmail(CStr(fila.Item(a.ay.dll)), exportName, modToast.estilo.ObtenerTraduccion(a.ay.fbi), respuesta) Then
+                            lregs.Text = modToast.estilo.ObtenerTraduccion(a.ay.fbj) & fila.Item(a.ay.dll)
                         Else
-                            lregs.Text = Traductor.ObtenerTraduccion(a.ay.fbk) & fila.Item(a.ay.dll)
+                            lregs.Text = modToast.estilo.ObtenerTraduccion(a.ay.fbk) & fila.Item(a.ay.dll)
                         End If
                     Else
-                        lregs.Text = Traductor.ObtenerTraduccion(a.ay.fbl)
+                        lregs.Text = modToast.estilo.ObtenerTraduccion(a.ay.fbl)
                     End If
                 Catch
                 End Try
 
             Next
-            lregs.Text = Traductor.ObtenerTraduccion(a.ay.fbm)
+            lregs.Text = modToast.estilo.ObtenerTraduccion(a.ay.fbm)
             ' Restores the plain date-range view after the per-user refills.
             FilterElements()
         Catch
@@ -441,15 +441,15 @@ Public Class frmHistorico
 
             With ebfechas
                 .IconText = a.ay.ebr
-                .Text = Traductor.ObtenerTraduccion(a.ay.fgg)
+                .Text = modToast.estilo.ObtenerTraduccion(a.ay.fgg)
             End With
             With ipbSeek
                 .IconText = a.ay.eia
-                .Text = Traductor.ObtenerTraduccion(a.ay.fgh)
+                .Text = modToast.estilo.ObtenerTraduccion(a.ay.fgh)
             End With
             With ebedit
                 .IconText = a.ay.erw
-                .Text = Traductor.ObtenerTraduccion(a.ay.fgk)
+                .Text = modToast.estilo.ObtenerTraduccion(a.ay.fgk)
             End With
             With ebdelete
                 .IconText = a.ay.dzx
@@ -467,9 +467,9 @@ Public Class frmHistorico
             End With
 
             With bexit
-                .ColorGeneral = Traductor.ColorRojo
+                .ColorGeneral = modToast.estilo.ColorRojo
                 .IconText = a.ay.eeq
-                .Text = Traductor.ObtenerTraduccion(a.ay.egp)
+                .Text = modToast.estilo.ObtenerTraduccion(a.ay.egp)
             End With
         Catch
         End Try
@@ -478,24 +478,24 @@ Public Class frmHistorico
         Try
             With ebphoto1
                 .IconText = a.ay.esn
-                .Text = Traductor.ObtenerTraduccion(a.ay.fgd)
+                .Text = modToast.estilo.ObtenerTraduccion(a.ay.fgd)
             End With
             With ebphoto2
                 .IconText = a.ay.esn
-                .Text = Traductor.ObtenerTraduccion(a.ay.ffz)
+                .Text = modToast.estilo.ObtenerTraduccion(a.ay.ffz)
             End With
             With ebsend
                 .IconText = a.ay.fih
-                .Text = Traductor.ObtenerTraduccion(a.ay.fgb)
+                .Text = modToast.estilo.ObtenerTraduccion(a.ay.fgb)
             End With
 
             With ebexport
                 .IconText = a.ay.fbx
-                .Text = Traductor.ObtenerTraduccion(a.ay.ffv)
+                .Text = modToast.estilo.ObtenerTraduccion(a.ay.ffv)
             End With
             With ebexport2
                 .IconText = a.ay.eru
-                .Text = Traductor.ObtenerTraduccion(a.ay.ffx)
+                .Text = modToast.estilo.ObtenerTraduccion(a.ay.ffx)
             End With
 
             With cblistados

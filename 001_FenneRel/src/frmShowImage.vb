@@ -1,9 +1,9 @@
 Public Class frmShowImage
 
     Private Sub frmShowImage_Load(sender As Object, e As EventArgs) Handles Me.Load
-        apm.CargarTraducciones("frmShowImage")                        'CARGO VALORES TRADUCIDOS DEL FORMULARIO
-        apm.AplicarTraducciones(Me)                                  'ASIGNO VALORES TRADUCIDOS AL FORMULARIO
-        apm.pintaYColorea(Me)
+        modToast.estilo.CargarTraducciones("frmShowImage")                        'CARGO VALORES TRADUCIDOS DEL FORMULARIO
+        modToast.estilo.AplicarTraducciones(Me)                                  'ASIGNO VALORES TRADUCIDOS AL FORMULARIO
+        modToast.estilo.pintaYColorea(Me)
 
         ' Runs after the translation pass, so these button texts are the ones left on screen.
         asignarValoresIdioma()
@@ -24,11 +24,11 @@ Public Class frmShowImage
             Dim dlgGuardar As New SaveFileDialog
             With dlgGuardar
                 .Title = "Guardar PDF"
-                .InitialDirectory = DEFAULT_PATH
+                .InitialDirectory = a.ay.kbo
                 If .ShowDialog() = DialogResult.OK Then
                     ' If no picture was assigned, Image is Nothing and the Catch below swallows
                     ' the error.
-                    Me.PictureBox1.Image.Save(.FileName & CINT_EXTENSION_JPG)
+                    Me.PictureBox1.Image.Save(.FileName & cBD.cExtensionJPG)
                 End If
                 .Dispose()
             End With
@@ -41,11 +41,11 @@ Public Class frmShowImage
         Try
             With ebphoto
                 .IconText = ""
-                .Text = MTEXT_SANVEAS_PHOTO_BTN
+                .Text = a.ay.kbp
             End With
             With ebsalir
-                .IconText = BTN_CERRAR
-                .Text = cmGarreniaBoton_btnSalir
+                .IconText = a.ay.kbq
+                .Text = a.ay.kbr
             End With
         Catch ex As Exception
 

@@ -524,7 +524,7 @@ Public Class myCustomReports
                         cel = New PdfPCell(New Phrase(mcsubgrup.Descriptivo & Lit.colon & Lit.ss & sgrup.DataRowViewsSubGrupo.Count & Lit.separador & sgrup.Nombre, fuente_norm_s6))
                         cel.Colspan = listacampos.Count - 1
                         cel.Border = 0
-                        cel.HorizontalAlignment = getAlignment(mcsubgrup.Alinemiento)
+                        cel.HorizontalAlignment = getAlignment(mcsubgrup)
                         tabla.AddCell(cel)
                     End If
                     ' SubagruparSinDetalle drops the row lines but keeps headers and totals.
@@ -825,7 +825,7 @@ Public Class myCustomReports
         ''' </summary>
         Public Function getPDFCelda(_valor As Object, fuente As iTextSharp.text.Font) As PdfPCell
             Dim pcell As New PdfPCell(New Phrase(getValueAsString(_valor), fuente))
-            pcell.BorderColor = BaseColor.LIGHT_GRAY
+            pcell.BorderColor = BaseColor.LightGray
             Select Case alineamiento
                 Case 0
                     pcell.HorizontalAlignment = Element.ALIGN_LEFT
