@@ -182,7 +182,7 @@ Public Class myImpresora
                                 End If
                             End If
                         Catch ex As Exception
-                            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDTEXTO") & ex.Message)
+                            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDTEXTO") & ex.Message)
                         End Try
                     End While
                 End Using
@@ -192,7 +192,7 @@ Public Class myImpresora
                 ' PrintPage calls in the same job.
                 e.Graphics.DrawImage(MatrixFile, 0, 0)
             Catch ex As Exception
-                AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDDB") & ex.Message)
+                Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDDB") & ex.Message)
             End Try
         End SyncLock
         e.HasMorePages = False
@@ -209,7 +209,7 @@ Public Class myImpresora
             Dim objReader As New StreamReader(filename, Encoding.GetEncoding(1252))
             ' Header line skipped. The lines that follow are queue lines.
             Dim sdata As String() = objReader.ReadLine.Split(CChar("|"))
-            ColaImpresora.setPrinterStart(sgroup, sposte)
+            Globales.pis.setPrinterStart(sgroup, sposte)
             While (Not objReader.EndOfStream)
                 Dim sline As String = objReader.ReadLine()
                 If Not String.IsNullOrEmpty(sline) Then
@@ -248,17 +248,17 @@ Public Class myImpresora
                                 numColumnas = CInt((numColumnas - sMessage.Length) / 2)
                                 sMessage = sMessage.PadLeft(numColumnas + sMessage.Length, CChar(" "))
                             End If
-                            ColaImpresora.setPrinterMessage(sgroup, sposte, sMessage, tipoCarac)
+                            Globales.pis.setPrinterMessage(sgroup, sposte, sMessage, tipoCarac)
                         Catch ex As Exception
-                            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERDOCADDLINE") & ex.Message)
+                            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERDOCADDLINE") & ex.Message)
                         End Try
                     End If
                 End If
             End While
             objReader.Close()
-            ColaImpresora.setPrinterEnd(sgroup, sposte)
+            Globales.pis.setPrinterEnd(sgroup, sposte)
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDDB") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDDB") & ex.Message)
         End Try
     End Sub
 
@@ -319,7 +319,7 @@ Public Class myImpresora
                             ' Adding a line to the document
                             le.docAddLine(sMessage, tipoCarac)
                         Catch ex As Exception
-                            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERDOCADDLINEAUTO") & ex.Message)
+                            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERDOCADDLINEAUTO") & ex.Message)
                         End Try
                     End If
                 End If
@@ -328,7 +328,7 @@ Public Class myImpresora
             le.docEnd()
 
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDDB") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDDB") & ex.Message)
         End Try
         Return ilist
     End Function
@@ -389,7 +389,7 @@ Public Class myImpresora
                             ' Adding a line to the document
                             le.docAddLine(sMessage, tipoCarac)
                         Catch ex As Exception
-                            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERDOCADDLINE2P") & ex.Message)
+                            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERDOCADDLINE2P") & ex.Message)
                         End Try
                     End If
                 End If
@@ -398,7 +398,7 @@ Public Class myImpresora
             le.docEnd()
 
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDDB") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDDB") & ex.Message)
         End Try
         Return ilist
     End Function
@@ -412,7 +412,7 @@ Public Class myImpresora
             Dim numCopies As Integer = le.autoCopies
             Dim objReader As New StreamReader(filename, Encoding.GetEncoding(1252))
             Dim sdata As String() = objReader.ReadLine.Split(CChar("|"))
-            ColaImpresora.setPrinterStart(sgroup, sposte)
+            Globales.pis.setPrinterStart(sgroup, sposte)
             While (Not objReader.EndOfStream)
                 Dim sline As String = objReader.ReadLine()
                 If Not String.IsNullOrEmpty(sline) Then
@@ -441,17 +441,17 @@ Public Class myImpresora
                                 numColumnas = CInt((numColumnas - sMessage.Length) / 2)
                                 sMessage = sMessage.PadLeft(numColumnas + sMessage.Length, CChar(" "))
                             End If
-                            ColaImpresora.setPrinterMessage(sgroup, sposte, sMessage, tipoCarac)
+                            Globales.pis.setPrinterMessage(sgroup, sposte, sMessage, tipoCarac)
                         Catch ex As Exception
-                            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERDOCADDLINE2") & ex.Message)
+                            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERDOCADDLINE2") & ex.Message)
                         End Try
                     End If
                 End If
             End While
             objReader.Close()
-            ColaImpresora.setPrinterEnd(sgroup, sposte)
+            Globales.pis.setPrinterEnd(sgroup, sposte)
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDDB") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERADDDB") & ex.Message)
         End Try
     End Sub
 
@@ -500,7 +500,7 @@ Public Class myImpresora
 
             Next
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERAUTO") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERAUTO") & ex.Message)
         End Try
     End Sub
 
@@ -532,7 +532,7 @@ Public Class myImpresora
             End If
 
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERAUTO1P") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERAUTO1P") & ex.Message)
         End Try
     End Sub
 
@@ -614,7 +614,7 @@ Public Class myImpresora
             End If
 
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERMANUAL") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERMANUAL") & ex.Message)
         End Try
     End Sub
 
@@ -667,7 +667,7 @@ Public Class myImpresora
             End If
 
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERMANUAL1P") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERMANUAL1P") & ex.Message)
         End Try
     End Sub
 
@@ -707,7 +707,7 @@ Public Class myImpresora
             End If
 
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERALTERNATIVE") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERALTERNATIVE") & ex.Message)
         End Try
     End Sub
 
@@ -722,7 +722,7 @@ Public Class myImpresora
             Next
 
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERGETPOSADDDB") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERGETPOSADDDB") & ex.Message)
         End Try
         Return True
     End Function
@@ -738,12 +738,12 @@ Public Class myImpresora
                     AsaigXPage.tablas(i).BindingSourceMy.Position = DbPositions.ElementAt(i)
                 Catch ex As Exception
                     AsaigXPage.tablas(i).BindingSourceMy.MoveFirst()
-                    AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERSETPOSADDDB") & i & Trans("MIPRINTERSUSTITUIRBLANCAS") & ex.Message)
+                    Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERSETPOSADDDB") & i & Trans("MIPRINTERSUSTITUIRBLANCAS") & ex.Message)
                 End Try
             Next
             Return True
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERSETPOSADDDB2") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERSETPOSADDDB2") & ex.Message)
         End Try
         Return False
     End Function
@@ -783,7 +783,7 @@ Public Class myImpresora
             End If
 
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERMANUALNOMEMO") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERMANUALNOMEMO") & ex.Message)
         End Try
         Return False
     End Function
@@ -817,7 +817,7 @@ Public Class myImpresora
 
 
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTER1P") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTER1P") & ex.Message)
         End Try
         Return False
     End Function
@@ -853,7 +853,7 @@ Public Class myImpresora
             End If
 
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERTIQUET") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERTIQUET") & ex.Message)
         End Try
     End Sub
 
@@ -899,7 +899,7 @@ Public Class myImpresora
                 Return sdatos(3) & Trans("MIPRINTERSUSTITUIRBLANCAS")
             End If
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERMSGGMSERROR") & sdatos.ToArray().ToString() & Trans("MIPRINTERSUSTITUIRBLANCAS") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERMSGGMSERROR") & sdatos.ToArray().ToString() & Trans("MIPRINTERSUSTITUIRBLANCAS") & ex.Message)
         End Try
         Return Trans("MIPRINTERSUSTITUIRBLANCAS")
     End Function
@@ -995,7 +995,7 @@ Public Class myImpresora
                                 pb.DrawToBitmap(bmp, rect)
 
                                 Dim qrcImage2 As System.Drawing.Image = bmp
-                                Dim imagen As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(qrcImage2, iTextSharp.text.BaseColor.WHITE)
+                                Dim imagen As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(CType((New ImageConverter).ConvertTo(qrcImage2, GetType(Byte())), Byte()))
                                 ' The image is placed by its bottom edge. For example, sizeDoc
                                 ' 800, Y 50 and height 100 give 800 - 50 - 100 - 10 = 640.
                                 imagen.SetAbsolutePosition(CSng(sdata(1)), CSng(sizeDoc - CDbl(sdata(2)) - imagen.Height - 10))
@@ -1022,7 +1022,7 @@ Public Class myImpresora
                 document = Nothing
             End Try
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERPDFADDPDF") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERPDFADDPDF") & ex.Message)
         End Try
 
 
@@ -1061,7 +1061,7 @@ Public Class myImpresora
 
         Catch ex As Exception
             MessageBox.Show(Trans("MIPRINTERPDFADDTEXTO2") & ex.Message)
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERPDFADDTEXTO2ADD") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERPDFADDTEXTO2ADD") & ex.Message)
         End Try
     End Sub
 
@@ -1078,7 +1078,7 @@ Public Class myImpresora
             cb.Stroke()
             writer.Flush()
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERPDFADDTEXTO3") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERPDFADDTEXTO3") & ex.Message)
         End Try
     End Sub
 
@@ -1100,7 +1100,7 @@ Public Class myImpresora
             cb.Stroke()
             writer.Flush()
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERPDFADDTEXTO4") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERPDFADDTEXTO4") & ex.Message)
         End Try
     End Sub
 
@@ -1124,7 +1124,7 @@ Public Class myImpresora
             End While
             sr.Close()
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERSETSUSTITUIR") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERSETSUSTITUIR") & ex.Message)
         End Try
     End Sub
 
@@ -1141,7 +1141,7 @@ Public Class myImpresora
             End If
             Return porigen
         Catch ex As Exception
-            AsaigS.addLogError(Trans("MIPRINTER"), CLng(Trans("MIPRINTERSUSTITUIRADD")) >> tabla & Trans("MIPRINTERSUSTITUIRADD1") & col & Trans("MIPRINTERSUSTITUIRADD2") & porigen & Trans("MIPRINTERSUSTITUIRADD3") & ex.Message)
+            Globales.log.addLogError(Trans("MIPRINTER"), CLng(Trans("MIPRINTERSUSTITUIRADD")) >> tabla & Trans("MIPRINTERSUSTITUIRADD1") & col & Trans("MIPRINTERSUSTITUIRADD2") & porigen & Trans("MIPRINTERSUSTITUIRADD3") & ex.Message)
         End Try
         Return String.Empty
     End Function

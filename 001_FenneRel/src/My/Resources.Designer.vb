@@ -213,5 +213,10 @@ Namespace My.Resources
                 Return New System.Drawing.Bitmap(16, 16)
             End Get
         End Property
+        Friend ReadOnly Property logo As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(16, 16)
+            End Get
+        End Property
     End Module
 End Namespace

@@ -49,6 +49,8 @@ Namespace Global.b
         ''' </summary>
         Public Propertie_ChildNodeCulture_ As String = "es"
         Public Pantalla As New PantallaConfig()
+        Public ImpresoraAlternativa As New ImpresoraConfig()
+        Public ImpresoraNoMemo As New ImpresoraConfig()
 
         ''' <summary>
         ''' Reads the settings file line by line, in the exact order grabarConfiguracion writes it.
@@ -942,6 +944,8 @@ Namespace Global.b
             Public maximoTriples As Integer = -1
             Public Table_RowSerie As Boolean = False
             Public Propertie_KeyPadShowOnEnter_ As Boolean = False
+            Public pathImgCartella As String = String.Empty
+            Public prefijoConductor As String = String.Empty
 
             ''' <summary>
             ''' Uses the same flag-to-index mapping as MatchsColors.getListaExport. Keep the two in
@@ -1059,6 +1063,16 @@ Namespace Global.b
 
         Public Class PantallaConfig
             Public Alto As Integer = Screen.PrimaryScreen.Bounds.Height
+        End Class
+
+        ''' <summary>
+        ''' A printer of myImpresora's own: its name, its template file and whether it prints
+        ''' every ticket directly.
+        ''' </summary>
+        Public Class ImpresoraConfig
+            Public nombre As String = String.Empty
+            Public archivo As String = String.Empty
+            Public siempre As Boolean = False
         End Class
 
         Public Class ConfigLuces
