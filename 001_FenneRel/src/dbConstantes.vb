@@ -118,6 +118,33 @@ Public Class lang
     Public Shared ReadOnly TempcargaEST As String = a.ay.iag()
     Public Shared ReadOnly TempcargaIDC As String = a.ay.iah()
     Public Shared ReadOnly TempcargaSEC As String = a.ay.iai()
+    Public Shared ReadOnly abrirform As String = a.ay.jny()
+    Public Shared ReadOnly agregarelem As String = a.ay.jnz()
+    Public Shared ReadOnly conEni As String = a.ay.joa()
+    Public Shared ReadOnly dashes As String = a.ay.job()
+    Public Shared ReadOnly dtktp As String = a.ay.joc()
+    Public Shared ReadOnly errabfilere As String = a.ay.jod()
+    Public Shared ReadOnly fuente As String = a.ay.joe()
+    Public Shared ReadOnly guardar As String = a.ay.jof()
+    Public Shared ReadOnly pagina As String = a.ay.jog()
+    Public Shared ReadOnly propiedades As String = a.ay.joh()
+    Public Shared ReadOnly reenumer As String = a.ay.joi()
+    Public Shared ReadOnly salid_old As String = a.ay.joj()
+    Public Shared ReadOnly salir As String = a.ay.jok()
+    Public Shared ReadOnly seleccionado As String = a.ay.jol()
+    Public Shared ReadOnly selectt As String = a.ay.jom()
+    Public Shared ReadOnly setpagA4 As String = a.ay.jon()
+    Public Shared ReadOnly setpagA5 As String = a.ay.joo()
+    Public Shared ReadOnly setpagtkt As String = a.ay.jop()
+    Public Shared ReadOnly sgc As String = a.ay.joq()
+    Public Shared ReadOnly sretfile As String = a.ay.jor()
+    Public Shared ReadOnly tabtquet As String = a.ay.jos()
+    Public Shared ReadOnly tikeditando As String = a.ay.jot()
+    Public Shared ReadOnly tikejemp As String = a.ay.jou()
+    Public Shared ReadOnly tiquet As String = a.ay.jov()
+    Public Shared ReadOnly tquet As String = a.ay.jow()
+    Public Const dtkdx As String = "*.tkd|*.tkd"
+    Public Const tkd As String = ".tkd"
 End Class
 
 Public Class iconos

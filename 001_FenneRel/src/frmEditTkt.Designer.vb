@@ -284,7 +284,7 @@ Partial Class frmEditTkt
         '
         'Button1
         '
-        Me.Button1.BackgroundImage = CType(resources.GetObject("Button1.BackgroundImage"), System.Drawing.Image)
+        Me.Button1.BackgroundImage = New System.Drawing.Bitmap(16, 16)
         Me.Button1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Button1.Location = New System.Drawing.Point(41, 257)
         Me.Button1.Name = "Button1"
@@ -324,7 +324,7 @@ Partial Class frmEditTkt
         '
         'Button5
         '
-        Me.Button5.BackgroundImage = CType(resources.GetObject("Button5.BackgroundImage"), System.Drawing.Image)
+        Me.Button5.BackgroundImage = New System.Drawing.Bitmap(16, 16)
         Me.Button5.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Button5.Location = New System.Drawing.Point(164, 66)
         Me.Button5.Name = "Button5"
@@ -346,7 +346,7 @@ Partial Class frmEditTkt
         'fFuente
         '
         Me.fFuente.BackColor = System.Drawing.Color.Transparent
-        Me.fFuente.BackgroundImage = CType(resources.GetObject("fFuente.BackgroundImage"), System.Drawing.Image)
+        Me.fFuente.BackgroundImage = New System.Drawing.Bitmap(16, 16)
         Me.fFuente.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.fFuente.Location = New System.Drawing.Point(167, 52)
         Me.fFuente.Name = "fFuente"

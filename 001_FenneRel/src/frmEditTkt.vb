@@ -125,9 +125,9 @@ Public Class frmEditTkt
   ''' reset to this instance's page at the end.
   ''' </summary>
   Private Sub frmEditTkt_Load(sender As Object, e As EventArgs) Handles Me.Load
-    lg.CargarTraducciones(Me.Name)
-    baseDatos = Globales.MyDB
-    lg.AplicarTraducciones(Me)
+    modToast.estilo.CargarTraducciones(Me.Name)
+    baseDatos = Globales.dbsqlite
+    modToast.estilo.AplicarTraducciones(Me)
     processTableLayout()
     poblarmElementos()
     traducirmenu()
@@ -221,14 +221,14 @@ Public Class frmEditTkt
 #Region "Menu Archivo"
   Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
     Try
-      ' InputBox returns an empty string on cancel, which skips the add. Typed text gets the fixed
-      ' Tag "001", written as its value.
-      Dim t = InputBox(lg.ObtenerTraduccion(LANG.salid_old), LANG.dashes, 1)
+      ' InputBox returns an empty string on cancel, which skips the add. Typed text gets the Tag
+      ' "-1|001": the negative table tells myImpresora to print the text itself.
+      Dim t = InputBox(modToast.estilo.ObtenerTraduccion(LANG.salid_old), LANG.dashes, 1)
       If Not String.IsNullOrEmpty(t) Then
         Dim lb As New Label
         lb.Text = t
         lb.Font = Me.lfont.Font
-        lb.Tag = "001"
+        lb.Tag = "-1|001"
         If Eni_Flag Then
           FL.Controls.Add(lb)
         Else
@@ -249,8 +249,9 @@ Public Class frmEditTkt
 
   ''' <summary>
   ''' Field order per label line: 0 type, 1 Tag, 2 Text, 3 Y, 4 X, 5 alignment, 6 font name, 7 size,
-  ''' 8 style, 9 ARGB colour, 10 width, 11 height. A database-field label's Tag is "table|column",
-  ''' which adds one more separator, so ReadTktdefFile reads each field one index further on. Text
+  ''' 8 style, 9 ARGB colour, 10 width, 11 height. Every label's Tag is "table|column" (typed text
+  ''' "-1|001"), which adds one more separator, so ReadTktdefFile and myImpresora read each field one
+  ''' index further on. Text
   ''' is written raw, so a "|" inside it adds a field and shifts everything after it.
   ''' </summary>
   Private Function getSavelineLabel(ByVal sender As Label) As String
@@ -287,11 +288,10 @@ Public Class frmEditTkt
 
   Private Sub saveTktdefFile(ByVal file As String)
     Try
-      ' Encoding.Default is the system ANSI code page, while both readers decode with code page
-      ' 1252.
-      Dim writer As New IO.StreamWriter(file, False, System.Text.Encoding.Default)
+      ' Code page 1252, the one both readers decode with.
+      Dim writer As New IO.StreamWriter(file, False, System.Text.Encoding.GetEncoding(1252))
       If Eni_Flag Then
-        writer.WriteLine(ENITypes.tiquetimpresora.eni & Me.PanelGeneral.Width & "|" & Me.PanelGeneral.Height)
+        writer.WriteLine(ENITypes.tiquetimpresora.eni & "|" & Me.PanelGeneral.Width & "|" & Me.PanelGeneral.Height)
         ' Lines are written in FL child order, which is the on-screen top-down order after drag
         ' reordering. Every child must be a Label whose Tag is a myLabelEni.
         For Each l As Label In FL.Controls
@@ -299,7 +299,7 @@ Public Class frmEditTkt
           writer.WriteLine(m.getSaveLine)
         Next
       Else
-        writer.WriteLine(ENITypes.tiquetimpresora.tquet & Me.PanelGeneral.Width & "|" & Me.PanelGeneral.Height)
+        writer.WriteLine(ENITypes.tiquetimpresora.tquet & "|" & Me.PanelGeneral.Width & "|" & Me.PanelGeneral.Height)
         ' Elements are written in Controls (z-order) order.
         For Each cadena As Control In Me.PanelGeneral.Controls
           If TypeOf cadena Is Label Then writer.WriteLine(getSavelineLabel(cadena))
@@ -701,23 +701,23 @@ Public Class frmEditTkt
 
 #Region "contenedor General"
   Private Sub traducirmenu()
-    Me.ArchivoToolStripMenuItem.Text = lg.ObtenerTraduccion(LANG.tiquet)
-    Me.PlantillaEjemploToolStripMenuItem.Text = lg.ObtenerTraduccion(LANG.tikejemp)
-    Me.AbrirMisFormatosToolStripMenuItem2.Text = lg.ObtenerTraduccion(LANG.abrirform)
-    Me.GuardarPlantillaComoToolStripMenuItem.Text = lg.ObtenerTraduccion(LANG.guardar)
-    Me.SalirToolStripMenuItem.Text = lg.ObtenerTraduccion(LANG.salir)
-    Me.PáginaToolStripMenuItem.Text = lg.ObtenerTraduccion(LANG.pagina)
-    Me.EstablecerAA4ToolStripMenuItem.Text = lg.ObtenerTraduccion(LANG.setpagA4)
-    Me.EstablecerAA5ToolStripMenuItem.Text = lg.ObtenerTraduccion(LANG.setpagA5)
-    Me.EstablecerTiquet80ToolStripMenuItem.Text = lg.ObtenerTraduccion(LANG.setpagtkt)
-    Me.TquetEniToolStripMenuItem.Text = lg.ObtenerTraduccion(LANG.tquet)
-    Me.TabPage1.Text = lg.ObtenerTraduccion(LANG.agregarelem)
-    Me.TabPage2.Text = lg.ObtenerTraduccion(LANG.propiedades)
-    Me.TabPage3.Text = lg.ObtenerTraduccion(LANG.tabtquet)
-    Me.GroupBox1.Text = lg.ObtenerTraduccion(LANG.fuente)
-    Me.GroupBox2.Text = lg.ObtenerTraduccion(LANG.seleccionado)
-    Me.lselecionado.Text = lg.ObtenerTraduccion(LANG.selectt)
-    Me.btnReordenarLayout.Text = lg.ObtenerTraduccion(LANG.reenumer)
+    Me.ArchivoToolStripMenuItem.Text = modToast.estilo.ObtenerTraduccion(LANG.tiquet)
+    Me.PlantillaEjemploToolStripMenuItem.Text = modToast.estilo.ObtenerTraduccion(LANG.tikejemp)
+    Me.AbrirMisFormatosToolStripMenuItem2.Text = modToast.estilo.ObtenerTraduccion(LANG.abrirform)
+    Me.GuardarPlantillaComoToolStripMenuItem.Text = modToast.estilo.ObtenerTraduccion(LANG.guardar)
+    Me.SalirToolStripMenuItem.Text = modToast.estilo.ObtenerTraduccion(LANG.salir)
+    Me.PáginaToolStripMenuItem.Text = modToast.estilo.ObtenerTraduccion(LANG.pagina)
+    Me.EstablecerAA4ToolStripMenuItem.Text = modToast.estilo.ObtenerTraduccion(LANG.setpagA4)
+    Me.EstablecerAA5ToolStripMenuItem.Text = modToast.estilo.ObtenerTraduccion(LANG.setpagA5)
+    Me.EstablecerTiquet80ToolStripMenuItem.Text = modToast.estilo.ObtenerTraduccion(LANG.setpagtkt)
+    Me.TquetEniToolStripMenuItem.Text = modToast.estilo.ObtenerTraduccion(LANG.tquet)
+    Me.TabPage1.Text = modToast.estilo.ObtenerTraduccion(LANG.agregarelem)
+    Me.TabPage2.Text = modToast.estilo.ObtenerTraduccion(LANG.propiedades)
+    Me.TabPage3.Text = modToast.estilo.ObtenerTraduccion(LANG.tabtquet)
+    Me.GroupBox1.Text = modToast.estilo.ObtenerTraduccion(LANG.fuente)
+    Me.GroupBox2.Text = modToast.estilo.ObtenerTraduccion(LANG.seleccionado)
+    Me.lselecionado.Text = modToast.estilo.ObtenerTraduccion(LANG.selectt)
+    Me.btnReordenarLayout.Text = modToast.estilo.ObtenerTraduccion(LANG.reenumer)
   End Sub
 #End Region
 

@@ -139,4 +139,12 @@ Public Class frmMain
         f.Dispose()
         Return guardado
     End Function
+
+    ''' <summary>
+    ''' The ticket template designer. Its labels and panels reach it through My.Forms, so it opens
+    ''' as that instance.
+    ''' </summary>
+    Private Sub ebtickets_Click(sender As Object, e As EventArgs) Handles ebtickets.Click
+        abrir(My.Forms.frmEditTkt)
+    End Sub
 End Class

@@ -43,8 +43,8 @@ Public Class myImpresora
 
 #End Region
 
-    Public Function Clone() As myDB
-        Return DirectCast(Me.MemberwiseClone, myDB)
+    Public Function Clone() As myImpresora
+        Return DirectCast(Me.MemberwiseClone, myImpresora)
     End Function
 
     ''' <summary>

@@ -218,5 +218,20 @@ Namespace My.Resources
                 Return New System.Drawing.Bitmap(16, 16)
             End Get
         End Property
+        Friend ReadOnly Property x_2_32_32_2 As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(16, 16)
+            End Get
+        End Property
+        Friend ReadOnly Property Minimize_2_32_32 As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(16, 16)
+            End Get
+        End Property
+        Friend ReadOnly Property Maximize_2_32_32 As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(16, 16)
+            End Get
+        End Property
     End Module
 End Namespace

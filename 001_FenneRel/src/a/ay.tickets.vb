@@ -139,5 +139,80 @@ Partial Friend Class ay
     Public Shared Function jnx() As String
         Return If(cyr(4445), cys(4445, 0, 0))
     End Function
+    Public Shared Function jny() As String
+        Return If(cyr(4446), cys(4446, 0, 0))
+    End Function
+    Public Shared Function jnz() As String
+        Return If(cyr(4447), cys(4447, 0, 0))
+    End Function
+    Public Shared Function joa() As String
+        Return If(cyr(4448), cys(4448, 0, 0))
+    End Function
+    Public Shared Function job() As String
+        Return If(cyr(4449), cys(4449, 0, 0))
+    End Function
+    Public Shared Function joc() As String
+        Return If(cyr(4450), cys(4450, 0, 0))
+    End Function
+    Public Shared Function jod() As String
+        Return If(cyr(4451), cys(4451, 0, 0))
+    End Function
+    Public Shared Function joe() As String
+        Return If(cyr(4452), cys(4452, 0, 0))
+    End Function
+    Public Shared Function jof() As String
+        Return If(cyr(4453), cys(4453, 0, 0))
+    End Function
+    Public Shared Function jog() As String
+        Return If(cyr(4454), cys(4454, 0, 0))
+    End Function
+    Public Shared Function joh() As String
+        Return If(cyr(4455), cys(4455, 0, 0))
+    End Function
+    Public Shared Function joi() As String
+        Return If(cyr(4456), cys(4456, 0, 0))
+    End Function
+    Public Shared Function joj() As String
+        Return If(cyr(4457), cys(4457, 0, 0))
+    End Function
+    Public Shared Function jok() As String
+        Return If(cyr(4458), cys(4458, 0, 0))
+    End Function
+    Public Shared Function jol() As String
+        Return If(cyr(4459), cys(4459, 0, 0))
+    End Function
+    Public Shared Function jom() As String
+        Return If(cyr(4460), cys(4460, 0, 0))
+    End Function
+    Public Shared Function jon() As String
+        Return If(cyr(4461), cys(4461, 0, 0))
+    End Function
+    Public Shared Function joo() As String
+        Return If(cyr(4462), cys(4462, 0, 0))
+    End Function
+    Public Shared Function jop() As String
+        Return If(cyr(4463), cys(4463, 0, 0))
+    End Function
+    Public Shared Function joq() As String
+        Return If(cyr(4464), cys(4464, 0, 0))
+    End Function
+    Public Shared Function jor() As String
+        Return If(cyr(4465), cys(4465, 0, 0))
+    End Function
+    Public Shared Function jos() As String
+        Return If(cyr(4466), cys(4466, 0, 0))
+    End Function
+    Public Shared Function jot() As String
+        Return If(cyr(4467), cys(4467, 0, 0))
+    End Function
+    Public Shared Function jou() As String
+        Return If(cyr(4468), cys(4468, 0, 0))
+    End Function
+    Public Shared Function jov() As String
+        Return If(cyr(4469), cys(4469, 0, 0))
+    End Function
+    Public Shared Function jow() As String
+        Return If(cyr(4470), cys(4470, 0, 0))
+    End Function
 End Class
 End Namespace
