@@ -90,8 +90,16 @@ CREATE TABLE IF NOT EXISTS tsegundapesada (
   campo68 TEXT, -- 68
   campo69 TEXT, -- 69
   campo70 TEXT, -- 70
+  -- The names the history (frmHistorico) reads: the day of the second weighing, the row's id,
+  -- the ticket number and the plate (its photos are plate_ticket.jpg).
+  DateSet DATE AS (DATE(fecha2)) VIRTUAL,
+  IDTiket INT AS (id) VIRTUAL,
+  teN INT AS (ntiquet) VIRTUAL,
+  ven_idticket VARCHAR(20) AS (matricula) VIRTUAL,
   PRIMARY KEY (id)
 );
+-- The history deletes a weighing through this name.
+CREATE OR REPLACE VIEW ventas AS SELECT * FROM tsegundapesada;
 
 -- Tables of 001 alone (config file dbSystem.dll, table index in the comment). Table 13 holds the
 -- relations a record points at by id (groupid in the record); id, codein and groupid are the

@@ -91,7 +91,7 @@ Partial Class frmHistorico
         Me.cblistados.IconChar = ""
         Me.cblistados.IconExpant = ""
         Me.cblistados.IconFont = New System.Drawing.Font("Montserrat Medium", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cblistados.Item = CType(resources.GetObject("GarreniaPanel5.Item"), System.Collections.Generic.List(Of String))
+        Me.cblistados.Item = New System.Collections.Generic.List(Of String)
         Me.cblistados.ItemHeigth = 30
         Me.cblistados.Location = New System.Drawing.Point(8, 554)
         Me.cblistados.Name = "GarreniaPanel5"
@@ -467,7 +467,7 @@ Partial Class frmHistorico
         Me.cbtoseek.IconChar = ""
         Me.cbtoseek.IconExpant = ""
         Me.cbtoseek.IconFont = New System.Drawing.Font("Montserrat Medium", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cbtoseek.Item = CType(resources.GetObject(a.ay.fal), System.Collections.Generic.List(Of String))
+        Me.cbtoseek.Item = New System.Collections.Generic.List(Of String)
         Me.cbtoseek.ItemHeigth = 30
         Me.cbtoseek.Location = New System.Drawing.Point(73, 3)
         Me.cbtoseek.Name = a.ay.fam

@@ -106,8 +106,8 @@ Public Class frmHistorico
         pi.ltitulo.Text = a.ay.dce
         pi.GarreniaBotonCancel.Text = modToast.estilo.ObtenerTraduccion(a.ay.eem)
         pi.GarreniaBotonOk.Text = modToast.estilo.ObtenerTraduccion(a.ay.een)
-        ' ReprintOldTKT always runs; the dialog answer only decides the flag passed to it.
-        mdforms.PrintTiket.ReprintOldTKT(base.tablas(indexf).BindingSourceMy.Current, pi.ShowDialog() <> DialogResult.OK)
+        ' Reprinttkt always runs; the dialog answer only decides the flag passed to it.
+        frmMain.basculas.Reprinttkt(base.tablas(indexf).BindingSourceMy.Current, True, pi.ShowDialog() <> DialogResult.OK)
 
         pi.Close()
         pi.Dispose()
@@ -292,10 +292,18 @@ Public Class frmHistorico
         End Try
     End Sub
     ''' <summary>
-    ''' The report is built from table 16's binding source whatever indexf is.
+    ''' The report is built from table 16's binding source whatever indexf is. With no listing
+    ''' chosen, the layout editor makes one, and the list is read again.
     ''' </summary>
     Private Sub ebexport2_Click(sender As Object, e As EventArgs) Handles ebexport2.Click
         Try
+            If cblistados.SelectedIndex < 0 Then
+                Using f As New frmEdicionReportes With {.base = base}
+                    f.ShowDialog(Me)
+                End Using
+                loadtitulesbyLang()
+                Return
+            End If
 
             myRep.Titulo = cblistados.SelectedName
 
@@ -506,10 +514,9 @@ Public Class frmHistorico
                 myRep.TableIndex = 16
                 .Item.Clear()
                 .Item.AddRange(myRep.getListaDisponibles)
-                ' With no reports available, both the list and its export button are hidden.
+                ' With no reports available the list is hidden, and its export button opens the
+                ' layout editor.
                 .Visible = .Item.Count <> 0
-
-                ebexport2.Visible = cblistados.Visible
 
             End With
 

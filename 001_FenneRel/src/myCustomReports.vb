@@ -32,7 +32,7 @@ Public Class myCustomReports
     ''' -1 turns include/exclude filtering off; see shouldAdd.
     ''' </summary>
     Private col_ie_index As Integer = -1
-    Private m_TextEncodingName As String = Encoding.Default.EncodingName
+    Private m_TextEncodingName As String = Encoding.Default.WebName
 
     ''' <summary>
     ''' Shared, so the include and exclude lists belong to the type, not the instance. Loading any
@@ -301,8 +301,8 @@ Public Class myCustomReports
             col_ie_index = CInt(rootNode.Attribute(Lit.ColIncludeExclude).Value)
             Me.TextEncodingName = rootNode.Attribute("defaultencoding").Value
             Dim i As Integer = 0
-            ' Cells are appended and Celdas is not cleared first. Loading into an instance that
-            ' already has cells yields both sets and a wider table.
+            ' The loaded cells replace those of an earlier load, so an instance can load again.
+            listacampos.Clear()
             For Each xe In rootNode.Elements(Lit.celda_tag)
                 Dim newcel As New myCelda
                 newcel.Alinemiento = CInt(xe.Attribute(Lit.alin_tag).Value)
@@ -655,7 +655,7 @@ Public Class myCustomReports
                     If Not m_soloregistros Then
                         enviar = False
                         For Each celda In listacampos
-                            texto = texto & Format(subg.getSuma(celda), celda.Formato) & sep
+                            texto = texto & subg.getSuma(celda) & sep
                             If celda.Sumar Then
                                 enviar = True
                             End If
