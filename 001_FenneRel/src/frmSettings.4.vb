@@ -1,7 +1,7 @@
 Partial Public Class frmSettings
     Inherits System.Windows.Forms.Form
 
-    Private cum As b.ab.aj
+    Private cum As New Globales.ColorConfig
 
     ''' <summary>
     ''' Copies the form's values into the shared settings objects first, so the save calls that
@@ -9,8 +9,8 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub butAceptar_Click(sender As Object, e As EventArgs)
         salvarOpcionGeneral()
-        b.ab.agm()
-        b.ab.agn()
+        Globales.grabarConfiguracion()
+        Globales.guardarpath()
         salvarConfig()
         ' Closes the form, then releases its controls; nothing on the form is used after this.
         Me.Close()
@@ -23,46 +23,46 @@ Partial Public Class frmSettings
     ''' gives 4.
     ''' </summary>
     Private Sub NumerictextboxI2of51_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.ahs = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna1 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of52_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.aht = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna2 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of53_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.ahu = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna3 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of54_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.ahv = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna4 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of55_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.ahw = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna5 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of56_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.ahx = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna6 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of57_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.ahy = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna7 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of58_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.ahz = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna8 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of59_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.aia = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna9 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of510_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.aib = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna10 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of511_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.aic = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna11 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of512_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.aid = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna12 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of513_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.aie = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna13 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
     Private Sub NumerictextboxI2of514_ValueChanged(sender As Object, e As EventArgs)
-        b.ab.afv.aif = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
+        Globales.ordenColumnas.Columna14 = CInt(CallByName(sender, a.ay.gzh(), CallType.Get))
     End Sub
 
     ''' <summary>
@@ -72,71 +72,71 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub salvarOpcionGeneral()
         On Error Resume Next
-        With b.ab.afx
+        With Globales.configuracionScript
             ' Parsing and turning the number back into text normalises it, so " 007" is stored as
             ' "7"; text that is not an integer leaves the old value.
-            .aiw = CStr(Integer.Parse(txtOpcion1.Text))
-            .aix = txtOpcion2.Text
-            .aiy = Integer.Parse(txtOpcion3.Text)
-            .aja = txtOpcion4.Text
-            .ajb = Integer.Parse(txtOpcion5.Text)
-            .ajc = Integer.Parse(txtOpcion6.Text)
+            .formatoNumero = CStr(Integer.Parse(tgen1.Text))
+            .textoCabecera = tgen2.Text
+            .anchoColumna = Integer.Parse(tgen3.Text)
+            .textoPie = tgen4.Text
+            .altoFila = Integer.Parse(tgen5.Text)
+            .margen = Integer.Parse(tgen6.Text)
             ' Double.Parse uses the current culture, so "1,5" reads as 1.5 only where the comma is
             ' the decimal separator.
-            .ajh = Double.Parse(txtOpcion7.Text)
-            .aji = Integer.Parse(txtOpcion8.Text)
-            .ajj = cbProjectTables.SelectedIndex
-            .ajo = NumericOpcion1.ValueInteger
-            .ajq = Convert.ToInt32(NumericUpDownOpcion.Value)
-            .ajt = txtOpcion9.Text
+            .VelocidadCuentaAtras = Double.Parse(tgen7.Text)
+            .DistanciaEntreCuentas = Integer.Parse(tgen8.Text)
+            .itemNLuzDescanso = ctablas.SelectedIndex
+            .ListaScriptDesplazamiento = NumericOpcion1.ValueInteger
+            .distanciaBockListaBoleras = Convert.ToInt32(NumericUpDownOpcion.Value)
+            .rutaLogo = txtOpcion9.Text
             ' The checkbox is stored as an integer flag, 1 or 0.
             If chkOpcion1.Checked Then
-                .ajs = 1
+                .listaScriptFirstBoleraFixture = 1
             Else
-                .ajs = 0
+                .listaScriptFirstBoleraFixture = 0
             End If
-            .akc = swOpcion1.ValueBoolean
-            .akd = swOpcion2.ValueBoolean
-            .ake = Integer.Parse(txtOpcion10.Text)
-            .akf = swOpcion3.ValueBoolean
-            .akg = swOpcion4.ValueBoolean
-            .akh = swOpcion5.ValueBoolean
-            .aki = swOpcion6.ValueBoolean
+            .ItemNlucExtensionOpenClose = ibelection1p.ValueBoolean
+            .ItemNlucExtensionOpenCloseVertical = ibelection1pconfim.ValueBoolean
+            .ListaScriptPosColumnaBoleraFixture = Integer.Parse(txtOpcion10.Text)
+            .ItemNluzTableauExtension = ibelectionAutoPrint.ValueBoolean
+            .ItemNlucTableauInvertido = ibpriorizecards.ValueBoolean
+            .MostrarSets = ibtareis1p.ValueBoolean
+            .MostrarCuentaAtras = ibcbpesadavisible.ValueBoolean
             ' No selection (-1) is stored as 0, the first entry.
-            If cbOpcion1.SelectedIndex = -1 Then
-                .akk = 0
+            If cbcompany.SelectedIndex = -1 Then
+                .ListaScriptMaximasBoleras = 0
             Else
-                .akk = cbOpcion1.SelectedIndex
+                .ListaScriptMaximasBoleras = cbcompany.SelectedIndex
             End If
-            .akl = swOpcion7.ValueBoolean
-            .akm = swOpcion8.ValueBoolean
+            .PosCuadrosX = switchTactil.ValueBoolean
+            .PosCuadrosY = switchDarkMode.ValueBoolean
         End With
-        b.ab.afs.aii = txtPrintRec.Text
-        b.ab.afs.aij = txtPlantNReport.Text
-        b.ab.aft.aii = txtPrinterLab2.Text
-        b.ab.aft.aij = txtPrintLab2.Text
-        With b.ab.afw
-            .ail = txtConexion1.Text
-            .aim = txtConexion2.Text
-            .ain = txtConexion3.Text
-            .aio = Integer.Parse(txtConexion4.Text)
+        Globales.exportacion.Ruta = tmprintername.Text
+        Globales.exportacion.RutaEquipos = tmformat.Text
+        Globales.exportacionTriples.Ruta = tmunmemoname.Text
+        Globales.exportacionTriples.RutaEquipos = tmunmemoformat.Text
+        With Globales.correo
+            .Usuario = tmailmail.Text
+            .Password = tmailpass.Text
+            .Host = tmailhost.Text
+            .Puerto = Integer.Parse(tmailport.Text)
             ' CBool of CheckState makes both Checked and Indeterminate True and only Unchecked
             ' False.
-            .aip = CBool(chkConexion1.CheckState)
-            .aiq = CBool(chkConexion2.CheckState)
-            .ais = CBool(chkConexion3.CheckState)
-            .air = chkConexion4.Checked
+            .EnableSsl = CBool(cmailssl.CheckState)
+            .EnviarAlFinalizar = CBool(cmailDriver.CheckState)
+            .AdjuntarInforme = CBool(cmailCarrier.CheckState)
+            .EnviarCopia = cmailCustomer.Checked
         End With
-        b.ab.agd.akt = Integer.Parse(txtMedida1.Text)
-        b.ab.agd.aku = Integer.Parse(txtMedida2.Text)
-        b.ab.agd.akw = Integer.Parse(txtMedida3.Text)
-        b.ab.agd.akv = Integer.Parse(txtMedida4.Text)
-        b.ab.agd.akx = Integer.Parse(txtMedida5.Text)
-        With b.ab.agg
-            .alf(swImpresion1.ValueBoolean)
-            .alg(Integer.Parse(txtImpresion1.Text))
-            .alh(Integer.Parse(txtImpresion2.Text))
-            .alf(cbImpresion1.SelectedIndex)
+        Globales.ColorDefecto.AltoFilasDatagridView = Integer.Parse(tstylegrid.Text)
+        Globales.ColorDefecto.GrosorBorde = Integer.Parse(tstylescale.Text)
+        Globales.ColorDefecto.TamanoFuenteGeneral = Integer.Parse(tstyleTextSizeNormal.Text)
+        Globales.ColorDefecto.TamanoFuenteCambio = Integer.Parse(tstyleTextSizeSmall.Text)
+        Globales.ColorDefecto.TamanoFuenteVictorias = Integer.Parse(tstyleTextSizeBig.Text)
+        With Globales.cuadrillas
+            .UsarCuadrillas = swImpresion1.ValueBoolean
+            .NumeroBoleras = Integer.Parse(txtImpresion1.Text)
+            .Minimo = Integer.Parse(txtImpresion2.Text)
+            .UsarCuadrillas = cbImpresion1.SelectedIndex
         End With
     End Sub
 
@@ -145,37 +145,37 @@ Partial Public Class frmSettings
     ''' pressed.
     ''' </summary>
     Private Sub Opcion1_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.ahe = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowVictoria = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion2_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.ahf = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowNumber = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion3_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.ahg = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowGoles = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion4_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.ahh = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowOposito = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion5_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.ahi = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowGolesRival = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion6_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.ahj = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowResult = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion7_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.ahk = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowGolesPos1 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion8_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.ahl = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowGolesPos2 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion9_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.ahm = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowGolesPos3 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion10_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.ahn = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowGolesPos4 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion11_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afo.aho = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowComentario = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
 
     ''' <summary>
@@ -183,9 +183,9 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub OpcionProyecto1_CheckedChanged(sender As Object, e As EventArgs)
         If CBool(CallByName(sender, a.ay.gzi(), CallType.Get)) Then
-            b.ab.afx.aiu = 1
+            Globales.configuracionScript.DistanciaX = 1
         Else
-            b.ab.afx.aiu = 0
+            Globales.configuracionScript.DistanciaX = 0
         End If
     End Sub
 
@@ -197,44 +197,44 @@ Partial Public Class frmSettings
 
     Private Sub OpcionProyecto2_CheckedChanged(sender As Object, e As EventArgs)
         If CBool(CallByName(sender, a.ay.gzi(), CallType.Get)) Then
-            b.ab.afx.aiv = 1
+            Globales.configuracionScript.DistanciaY = 1
         Else
-            b.ab.afx.aiv = 0
+            Globales.configuracionScript.DistanciaY = 0
         End If
     End Sub
     Private Sub OpcionProyecto3_CheckedChanged(sender As Object, e As EventArgs)
         If CBool(CallByName(sender, a.ay.gzi(), CallType.Get)) Then
-            b.ab.afx.aiz = 1
+            Globales.configuracionScript.itemNLuzTablaBoleras = 1
         Else
-            b.ab.afx.aiz = 0
+            Globales.configuracionScript.itemNLuzTablaBoleras = 0
         End If
     End Sub
     Private Sub OpcionProyecto4_CheckedChanged(sender As Object, e As EventArgs)
         If CBool(CallByName(sender, a.ay.gzi(), CallType.Get)) Then
-            b.ab.afx.ajd = 1
+            Globales.configuracionScript.itemNLuzTablaOste = 1
         Else
-            b.ab.afx.ajd = 0
+            Globales.configuracionScript.itemNLuzTablaOste = 0
         End If
     End Sub
     Private Sub OpcionProyecto5_CheckedChanged(sender As Object, e As EventArgs)
         If CBool(CallByName(sender, a.ay.gzi(), CallType.Get)) Then
-            b.ab.afx.aje = 1
+            Globales.configuracionScript.itemNLuzTablaPiramide = 1
         Else
-            b.ab.afx.aje = 0
+            Globales.configuracionScript.itemNLuzTablaPiramide = 0
         End If
     End Sub
 
     Private Sub OpcionGeneral_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afy.akn = CBool(CallByName(sender, a.ay.gzj(), CallType.Get))
+        Globales.usarLuces.activar = CBool(CallByName(sender, a.ay.gzj(), CallType.Get))
     End Sub
 
     Private Sub rbModo_CheckedChanged(sender As Object, e As EventArgs)
         Dim rb As System.Windows.Forms.RadioButton = CType(sender, System.Windows.Forms.RadioButton)
-        b.ab.afo.ahp = CInt(CallByName(sender, a.ay.ffb(), CallType.Get))
+        Globales.configuracion.maximoTriples = CInt(CallByName(sender, a.ay.ffb(), CallType.Get))
     End Sub
 
     Private Sub ComboTexto_SelectedIndexChanged(sender As Object, e As EventArgs)
-        b.ab.afq = CType(sender, System.Windows.Forms.ComboBox).SelectedItem.ToString()
+        Globales.Propertie_ChildNodeCulture_ = CType(sender, System.Windows.Forms.ComboBox).SelectedItem.ToString()
     End Sub
 
     ''' <summary>
@@ -266,22 +266,22 @@ Partial Public Class frmSettings
     End Sub
     Private Sub cbMode_SelectedIndexChanged(sender As Object, e As EventArgs)
         ' Stores -1 when nothing is selected.
-        b.ab.afv.aig = cbMode.SelectedIndex
+        Globales.ordenColumnas.Columna15 = cbMode.SelectedIndex
     End Sub
 
     Private Sub tbAutoPrint_CheckedChanged(sender As Object, e As EventArgs)
         If tbAutoPrint.Checked Then
-            b.ab.afx.ajf = 1
+            Globales.configuracionScript.itemNLuzHistoriaBoleras = 1
         Else
-            b.ab.afx.ajf = 0
+            Globales.configuracionScript.itemNLuzHistoriaBoleras = 0
 
         End If
     End Sub
     Private Sub tbAutoClosePrint_CheckedChanged(sender As Object, e As EventArgs)
         If tbAutoClosePrint.Checked Then
-            b.ab.afx.ajg = 1
+            Globales.configuracionScript.itemNLuzHistoriaOste = 1
         Else
-            b.ab.afx.ajg = 0
+            Globales.configuracionScript.itemNLuzHistoriaOste = 0
 
         End If
     End Sub
@@ -291,7 +291,7 @@ Partial Public Class frmSettings
         With dlg
             ' Only the printer name is kept; on cancel the text box is unchanged.
             If .ShowDialog = DialogResult.OK Then
-                txtPrintRec.Text = .PrinterSettings.PrinterName
+                tmprintername.Text = .PrinterSettings.PrinterName
             End If
         End With
     End Sub
@@ -299,14 +299,14 @@ Partial Public Class frmSettings
         Dim f As New OpenFileDialog
         With f
             If .ShowDialog = DialogResult.OK Then
-                txtPlantNReport.Text = .FileName
+                tmformat.Text = .FileName
             End If
         End With
     End Sub
     Private Sub labSQL_Click(sender As Object, e As EventArgs)
 
-        cbProjectTables.Text = a.ay.das()
-        cbProjectTables.SelectedIndex = -1
+        ctablas.Text = a.ay.das()
+        ctablas.SelectedIndex = -1
 
 
     End Sub
@@ -319,7 +319,7 @@ Partial Public Class frmSettings
         Try
             ' Runs through the first table's object. Any error is discarded, so nothing is shown
             ' on failure.
-            b.ab.afk.tablas(0).ejecutarOrden(cadena)
+            Globales.dbsqlite.tablas(0).ejecutarOrden(cadena)
         Catch ex As Exception
 
         End Try
@@ -328,9 +328,9 @@ Partial Public Class frmSettings
     Private Sub HeaderTable1_CheckedChanged(sender As Object, e As EventArgs)
         Try
             If HeaderTable1.Checked Then
-                b.ab.afx.ajm = 1
+                Globales.configuracionScript.distanciaSlotPlayer = 1
             Else
-                b.ab.afx.ajm = 0
+                Globales.configuracionScript.distanciaSlotPlayer = 0
             End If
         Catch ex As Exception
 
@@ -347,27 +347,27 @@ Partial Public Class frmSettings
 
 
             ' A negative index means no table is chosen, so both field lists are emptied.
-            If cbProjectTables.SelectedIndex < 0 Then
-                Me.cdProjectField.Items.Clear()
-                Me.cdProjectField.SelectedIndex = -1
+            If ctablas.SelectedIndex < 0 Then
+                Me.cbsaveposreg0.Items.Clear()
+                Me.cbsaveposreg0.SelectedIndex = -1
 
-                Me.cbKeyField.Items.Clear()
-                Me.cbKeyField.SelectedItem = -1
+                Me.cbsaveposreg1.Items.Clear()
+                Me.cbsaveposreg1.SelectedItem = -1
 
             Else
-                Dim cont As myDB = b.ab.afk
-                Me.cdProjectField.Items.Clear()
+                Dim cont As myDB = Globales.dbsqlite
+                Me.cbsaveposreg0.Items.Clear()
                 ' Both lists get the same column names in the same order, so the saved indices ajk
                 ' and ajl refer to that column order.
-                Me.cdProjectField.Items.AddRange(cont.tablas(Me.cbProjectTables.SelectedIndex).getColNames.ToArray)
+                Me.cbsaveposreg0.Items.AddRange(cont.tablas(Me.ctablas.SelectedIndex).getColNames.ToArray)
 
-                Me.cbKeyField.Items.Clear()
-                Me.cbKeyField.Items.AddRange(cont.tablas(Me.cbProjectTables.SelectedIndex).getColNames.ToArray)
+                Me.cbsaveposreg1.Items.Clear()
+                Me.cbsaveposreg1.Items.AddRange(cont.tablas(Me.ctablas.SelectedIndex).getColNames.ToArray)
 
                 ' Saved indices are restored only after the items exist. An index out of range
                 ' throws and is caught below, and then the key field is not restored either.
-                Me.cdProjectField.SelectedIndex = b.ab.afx.ajk
-                Me.cbKeyField.SelectedIndex = b.ab.afx.ajl
+                Me.cbsaveposreg0.SelectedIndex = Globales.configuracionScript.numeroConversos
+                Me.cbsaveposreg1.SelectedIndex = Globales.configuracionScript.maximoSaques
                 cont = Nothing
             End If
         Catch ex As Exception
@@ -377,19 +377,19 @@ Partial Public Class frmSettings
 
     Private Sub cbProjectField_SelectedIndexChanged(sender As Object, e As EventArgs)
         Try
-            b.ab.afx.ajk = Me.cdProjectField.SelectedIndex
+            Globales.configuracionScript.numeroConversos = Me.cbsaveposreg0.SelectedIndex
         Catch ex As Exception
 
         End Try
     End Sub
 
     Private Sub cbKeyField_SelectedIndexChanged(sender As Object, e As EventArgs)
-        b.ab.afx.ajl = Me.cbKeyField.SelectedIndex
+        Globales.configuracionScript.maximoSaques = Me.cbsaveposreg1.SelectedIndex
     End Sub
 
     Private Sub cbSecondField_SelectedIndexChanged(sender As Object, e As EventArgs)
         Try
-            b.ab.afx.ajn = Me.cbSecondField.SelectedIndex
+            Globales.configuracionScript.listaScriptNumero = Me.cbcomparacion.SelectedIndex
         Catch ex As Exception
 
         End Try
@@ -398,7 +398,7 @@ Partial Public Class frmSettings
         Dim dlg As PrintDialog = New PrintDialog()
         With dlg
             If .ShowDialog = DialogResult.OK Then
-                txtPrinterLab2.Text = .PrinterSettings.PrinterName
+                tmunmemoname.Text = .PrinterSettings.PrinterName
             End If
         End With
     End Sub
@@ -406,7 +406,7 @@ Partial Public Class frmSettings
         Dim f As New OpenFileDialog
         With f
             If .ShowDialog = DialogResult.OK Then
-                txtPrintLab2.Text = .FileName
+                tmunmemoformat.Text = .FileName
             End If
         End With
     End Sub
@@ -416,51 +416,51 @@ Partial Public Class frmSettings
     ''' only after that call.
     ''' </summary>
     Private Sub cbThemeManager_SelectedIndexChanged(sender As Object, e As EventArgs)
-        b.ab.agk(cbThemeManager.SelectedIndex, Me.cum)
-        FlatButton9.ColorGeneral = cum.ako
-        FlatButton10.ColorGeneral = cum.akp
-        FlatButton11.ColorGeneral = cum.akq
-        FlatButton12.ColorGeneral = cum.akr
-        FlatButton13.ColorGeneral = cum.aks
+        Globales.loadTema(cbstyle.SelectedIndex, Me.cum)
+        icColorProfundo.ColorGeneral = cum.ColorMarco
+        icColorSuperficie.ColorGeneral = cum.ColorSecundario
+        icColorTnormal.ColorGeneral = cum.ColorTexto
+        icColorTresalte.ColorGeneral = cum.ColorTextoResaltado
+        icColorResalte.ColorGeneral = cum.ColorSeleccionado
     End Sub
 
     ''' <summary>
     ''' Advanced options are stored as Boolean values read from the sender.
     ''' </summary>
     Private Sub OpcionAvanzada1_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.agr = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowSerie = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada2_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.ags = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowVictoria = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada3_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.agt = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowNumber = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada4_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.agu = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowGoles = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada5_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.agv = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowOposito = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada6_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.agw = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowGolesRival = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada7_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.agx = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowResult = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada8_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.agy = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowGolesPos1 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada9_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.agz = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowGolesPos2 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada10_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.aha = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowGolesPos3 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada11_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.ahb = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowGolesPos4 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada12_CheckedChanged(sender As Object, e As EventArgs)
-        b.ab.afn.ahc = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowComentario = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
 End Class

@@ -5,11 +5,11 @@ Partial Public Class frmSettings
     ''' These five lists are kept in step: entry i of each belongs to custom field i. cux fills them
     ''' in order 0 to 9, and cuy depends on that order.
     ''' </summary>
-    Private cun As List(Of garreniaSwitch)
-    Private cuo As List(Of garreniaSwitch)
-    Private cup As List(Of garreniaTextBox)
-    Private cuq As List(Of garreniaTextBox)
-    Private cur As List(Of garreniaTextBox)
+    Private cun As New List(Of garreniaSwitch)
+    Private cuo As New List(Of garreniaSwitch)
+    Private cup As New List(Of garreniaTextBox)
+    Private cuq As New List(Of garreniaTextBox)
+    Private cur As New List(Of garreniaTextBox)
 
     ''' <summary>
     ''' Only an OK result changes anything, so Cancel keeps the previous colour. The swatch is read
@@ -22,8 +22,8 @@ Partial Public Class frmSettings
                 .AnyColor = True
                 .FullOpen = True
                 If .ShowDialog() = DialogResult.OK Then
-                    cum.ako = .Color
-                    t0.ColorGeneral = cum.ako
+                    cum.ColorMarco = .Color
+                    icColorProfundo.ColorGeneral = cum.ColorMarco
                 End If
             End With
         Catch ex As Exception
@@ -38,8 +38,8 @@ Partial Public Class frmSettings
                 .AnyColor = True
                 .FullOpen = True
                 If .ShowDialog() = DialogResult.OK Then
-                    cum.akp = .Color
-                    t1.ColorGeneral = cum.akp
+                    cum.ColorSecundario = .Color
+                    icColorSuperficie.ColorGeneral = cum.ColorSecundario
                 End If
             End With
         Catch ex As Exception
@@ -54,8 +54,8 @@ Partial Public Class frmSettings
                 .AnyColor = True
                 .FullOpen = True
                 If .ShowDialog() = DialogResult.OK Then
-                    cum.aks = .Color
-                    t2.ColorGeneral = cum.aks
+                    cum.ColorSeleccionado = .Color
+                    icColorResalte.ColorGeneral = cum.ColorSeleccionado
                 End If
             End With
         Catch ex As Exception
@@ -70,8 +70,8 @@ Partial Public Class frmSettings
                 .AnyColor = True
                 .FullOpen = True
                 If .ShowDialog() = DialogResult.OK Then
-                    cum.akq = .Color
-                    t3.ColorGeneral = cum.akq
+                    cum.ColorTexto = .Color
+                    icColorTnormal.ColorGeneral = cum.ColorTexto
                 End If
             End With
         Catch ex As Exception
@@ -86,8 +86,8 @@ Partial Public Class frmSettings
                 .AnyColor = True
                 .FullOpen = True
                 If .ShowDialog() = DialogResult.OK Then
-                    cum.akr = .Color
-                    t4.ColorGeneral = cum.akr
+                    cum.ColorTextoResaltado = .Color
+                    icColorTresalte.ColorGeneral = cum.ColorTextoResaltado
                 End If
             End With
         Catch ex As Exception
@@ -96,20 +96,20 @@ Partial Public Class frmSettings
     End Sub
 
     ''' <summary>
-    ''' This assigns the whole colour set at once. Closing without this click leaves b.ab.agd as it
+    ''' This assigns the whole colour set at once. Closing without this click leaves Globales.ColorDefecto as it
     ''' was.
     ''' </summary>
     Private Sub GuardarColores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        b.ab.agd = cum
+        Globales.ColorDefecto = cum
     End Sub
 
     Private Sub swMostrarAccionesAutomaticas_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             If _swMostrarAccionesAutomaticas.Checked Then
                 ' This option is stored as 1 or 0, not as a Boolean.
-                b.ab.afx.ajr = 1
+                Globales.configuracionScript.distanciaEntreListas = 1
             Else
-                b.ab.afx.ajr = 0
+                Globales.configuracionScript.distanciaEntreListas = 0
             End If
         Catch ex As Exception
 
@@ -121,42 +121,42 @@ Partial Public Class frmSettings
     End Sub
 
     Private Sub swBorrarCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        b.ab.afs.aik = _swBorrarCliente.Checked
+        Globales.exportacion.Portable = _swBorrarCliente.Checked
     End Sub
 
     Private Sub ActualizarOpcion1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim oSwitch As CheckBox = sender
-        b.ab.afx.ajv = oSwitch.Checked
+        Globales.configuracionScript.Cono1 = oSwitch.Checked
     End Sub
 
     Private Sub ActualizarOpcion2(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim oSwitch As CheckBox = sender
-        b.ab.afx.ajw = oSwitch.Checked
+        Globales.configuracionScript.Extension1 = oSwitch.Checked
     End Sub
 
 
     Private Sub ActualizarOpcion3(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim oSwitch As CheckBox = sender
-        b.ab.afx.ajy = oSwitch.Checked
+        Globales.configuracionScript.Extension2 = oSwitch.Checked
     End Sub
 
     Private Sub ActualizarOpcion4(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim oSwitch As CheckBox = sender
-        b.ab.afx.ajx = oSwitch.Checked
+        Globales.configuracionScript.Cono2 = oSwitch.Checked
     End Sub
 
     Private Sub ActualizarOpcion5(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim oSwitch As CheckBox = sender
-        b.ab.afx.ajz = oSwitch.Checked
+        Globales.configuracionScript.ItemNlucResultados = oSwitch.Checked
     End Sub
 
     Private Sub ActualizarOpcion6(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim oSwitch As CheckBox = sender
-        b.ab.afx.aka = oSwitch.Checked
+        Globales.configuracionScript.ItemNlucBoleras = oSwitch.Checked
     End Sub
 
     Private Sub Cmb_Etiquetas_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        b.ab.afx.akb = _Cmb_Etiquetas.SelectedIndex
+        Globales.configuracionScript.GLBDesplazamiento = _Cmb_Etiquetas.SelectedIndex
     End Sub
 
     Private Sub Cmb_Colores_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -165,16 +165,16 @@ Partial Public Class frmSettings
     Private Sub ActualizarReportesAutomaticos(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Try
-            Dim oReporte As b.ab.am = b.ab.agh
+            Dim oReporte As Globales.JornadaConfig = Globales.jornada
             ' If Value holds a fraction, Convert.ToInt32 rounds it instead of truncating it.
-            oReporte.alo(Convert.ToInt32(_HoraReportes.Value))
-            oReporte.alp(Convert.ToInt32(_MinutosReportes.Value))
+            oReporte.HoraInicio = Convert.ToInt32(tExportHour.Value)
+            oReporte.MinutoInicio = Convert.ToInt32(tExportMinute.Value)
             ' The list is rebuilt from scratch, so it follows the list box exactly, in the same
             ' order and with duplicates kept.
-            oReporte.alq.Clear()
-            For i As Integer = 0 To _lsReportesAutomaticos.Items.Count - 1
-                Dim nom_csv As String = _lsReportesAutomaticos.Items.Item(i)
-                oReporte.alq.Add(nom_csv)
+            oReporte.Canales.Clear()
+            For i As Integer = 0 To lExportListados.Items.Count - 1
+                Dim nom_csv As String = lExportListados.Items.Item(i)
+                oReporte.Canales.Add(nom_csv)
             Next
         Catch ex As Exception
 
@@ -185,7 +185,7 @@ Partial Public Class frmSettings
         Try
             ' Positions in _lsReportesSQL must match positions in alh. With no selection the index
             ' is -1, RemoveAt throws, and nothing is removed.
-            b.ab.agg.alh.RemoveAt(_lsReportesSQL.SelectedIndex)
+            Globales.cuadrillas.Boleras.RemoveAt(_lsReportesSQL.SelectedIndex)
             cut()
         Catch ex As Exception
 
@@ -199,7 +199,7 @@ Partial Public Class frmSettings
 
         ' This stores the combo index, not the report name, so saved entries depend on the order
         ' of the combo items.
-        b.ab.agg.alh.Add(_cmbReportesSQL.SelectedIndex)
+        Globales.cuadrillas.Boleras.Add(_cmbReportesSQL.SelectedIndex)
         cut()
     End Sub
 
@@ -238,10 +238,11 @@ Partial Public Class frmSettings
                 .Text = a.ay.das
             End With
 
-            Dim cmb As garreniaCombo = _cmbIf
+            Dim cmb As garreniaCombo = cbautoexportlistados
             ' Clearing first keeps repeated calls from listing the same reports twice.
             cmb.Item.Clear()
-            Dim oReportes As New myCustomReports(16)
+            ' Late bound: myCustomReports joins the build with the weighing history.
+            Dim oReportes As Object = Activator.CreateInstance(Type.GetType("FenneRel.myCustomReports"), 16)
 
             cmb.Item.AddRange(oReportes.getListaDisponibles())
 
@@ -264,69 +265,69 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub cux()
         Try
-            cun.AddRange({_swCLVisible0,
-                          _swCLVisible1,
-                          _swCLVisible2,
-                          _swCLVisible3,
-                          _swCLVisible4,
-                          _swCLVisible5,
-                          _swCLVisible6,
-                          _swCLVisible7,
-                          _swCLVisible8,
-                          _swCLVisible9})
-            cuo.AddRange({_swCLRequerido0,
-                          _swCLRequerido1,
-                          _swCLRequerido2,
-                          _swCLRequerido3,
-                          _swCLRequerido4,
-                          _swCLRequerido5,
-                          _swCLRequerido6,
-                          _swCLRequerido7,
-                          _swCLRequerido8,
-                          _swCLRequerido9})
-            cup.AddRange({_txtNombreCL0,
-                          _txtNombreCL1,
-                          _txtNombreCL2,
-                          _txtNombreCL3,
-                          _txtNombreCL4,
-                          _txtNombreCL5,
-                          _txtNombreCL6,
-                          _txtNombreCL7,
-                          _txtNombreCL8,
-                          _txtNombreCL9})
-            cuq.AddRange({_txtLinTabCL0,
-                          _txtLinTabCL1,
-                          _txtLinTabCL2,
-                          _txtLinTabCL3,
-                          _txtLinTabCL4,
-                          _txtLinTabCL5,
-                          _txtLinTabCL6,
-                          _txtLinTabCL7,
-                          _txtLinTabCL8,
-                          _txtLinTabCL9})
-            cur.AddRange({_txtLinkColCL0,
-                          _txtLinkColCL1,
-                          _txtLinkColCL2,
-                          _txtLinkColCL3,
-                          _txtLinkColCL4,
-                          _txtLinkColCL5,
-                          _txtLinkColCL6,
-                          _txtLinkColCL7,
-                          _txtLinkColCL8,
-                          _txtLinkColCL9})
+            cun.AddRange({SWcampoLibreVisible0,
+                          SWcampoLibreVisible1,
+                          SWcampoLibreVisible2,
+                          SWcampoLibreVisible3,
+                          SWcampoLibreVisible4,
+                          SWcampoLibreVisible5,
+                          SWcampoLibreVisible6,
+                          SWcampoLibreVisible7,
+                          SWcampoLibreVisible8,
+                          SWcampoLibreVisible9})
+            cuo.AddRange({SWcampoLibreObligatorio0,
+                          SWcampoLibreObligatorio1,
+                          SWcampoLibreObligatorio2,
+                          SWcampoLibreObligatorio3,
+                          SWcampoLibreObligatorio4,
+                          SWcampoLibreObligatorio5,
+                          SWcampoLibreObligatorio6,
+                          SWcampoLibreObligatorio7,
+                          SWcampoLibreObligatorio8,
+                          SWcampoLibreObligatorio9})
+            cup.AddRange({tcampolibre0,
+                          tcampolibre1,
+                          tcampolibre2,
+                          tcampolibre3,
+                          tcampolibre4,
+                          tcampolibre5,
+                          tcampolibre6,
+                          tcampolibre7,
+                          tcampolibre8,
+                          tcampolibre9})
+            cuq.AddRange({tcampolibretabla0,
+                          tcampolibretabla1,
+                          tcampolibretabla2,
+                          tcampolibretabla3,
+                          tcampolibretabla4,
+                          tcampolibretabla5,
+                          tcampolibretabla6,
+                          tcampolibretabla7,
+                          tcampolibretabla8,
+                          tcampolibretabla9})
+            cur.AddRange({tcampolibrecelda0,
+                          tcampolibrecelda1,
+                          tcampolibrecelda2,
+                          tcampolibrecelda3,
+                          tcampolibrecelda4,
+                          tcampolibrecelda5,
+                          tcampolibrecelda6,
+                          tcampolibrecelda7,
+                          tcampolibrecelda8,
+                          tcampolibrecelda9})
 
             ' There are ten controls per list. More than ten fields throws at index 10 and the
             ' rest are skipped. With fewer fields, the spare controls keep their designer values.
             For i As Integer = 0 To b.modToast.campoLibre.Camposlibres.Count - 1
                 cuo(i).ValueBoolean = b.modToast.campoLibre.Camposlibres.ElementAt(i).Required
-                cun(i).ValueBoolean = b.modToast.campoLibre.Camposlibres.Item(i).Visible
+                cun(i).ValueBoolean = b.modToast.campoLibre.Camposlibres(i).Visible
 
-                cup(i).Text = b.modToast.campoLibre.Camposlibres.Item(i).Name
+                cup(i).Text = b.modToast.campoLibre.Camposlibres(i).Name
                 ' The index is appended, so field 3 gets a.ay.epn followed by "3".
                 cup(i).Description = a.ay.epn & CStr(i)
 
-                cuq(i).Text = b.modToast.campoLibre.Camposlibres.Item(i).LinkTable
-                cur(i).Text = b.modToast.campoLibre.Camposlibres.Item(i).LinkCol
+                cuq(i).Text = b.modToast.campoLibre.Camposlibres(i).LinkTable
+                cur(i).Text = b.modToast.campoLibre.Camposlibres(i).LinkCol
             Next
         Catch ex As Exception
 
@@ -342,10 +343,10 @@ Partial Public Class frmSettings
     Private Sub cuy()
         Try
             For i As Integer = 0 To b.modToast.campoLibre.Camposlibres.Count - 1
-                b.modToast.campoLibre.Camposlibres.Item(i).Required = cuo(i).ValueBoolean
-                b.modToast.campoLibre.Camposlibres.Item(i).Visible = cun(i).ValueBoolean
+                b.modToast.campoLibre.Camposlibres(i).Required = cuo(i).ValueBoolean
+                b.modToast.campoLibre.Camposlibres(i).Visible = cun(i).ValueBoolean
 
-                b.modToast.campoLibre.Camposlibres.Item(i).Name = cup(i).Text
+                b.modToast.campoLibre.Camposlibres(i).Name = cup(i).Text
                 cup(i).Description = a.ay.epn & CStr(i)
 
                 ' An empty box is filled with a.ay.gzq before parsing, so it is not parsed as an
@@ -353,12 +354,12 @@ Partial Public Class frmSettings
                 If String.IsNullOrEmpty(cuq(i).Text) Then
                     cuq(i).Text = a.ay.gzq
                 End If
-                b.modToast.campoLibre.Camposlibres.Item(i).LinkTable = Integer.Parse(cuq(i).Text)
+                b.modToast.campoLibre.Camposlibres(i).LinkTable = Integer.Parse(cuq(i).Text)
 
                 If String.IsNullOrEmpty(cur(i).Text) Then
                     cur(i).Text = a.ay.gzq
                 End If
-                b.modToast.campoLibre.Camposlibres.Item(i).LinkCol = Integer.Parse(cur(i).Text)
+                b.modToast.campoLibre.Camposlibres(i).LinkCol = Integer.Parse(cur(i).Text)
             Next
             b.modToast.campoLibre.saveToXML()
         Catch ex As Exception
@@ -369,7 +370,7 @@ Partial Public Class frmSettings
     Private Sub bQuitarReporteAutomatico_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             ' With no selection, RemoveAt(-1) throws and the list stays unchanged.
-            _lsReportesAutomaticos.Items.RemoveAt(_lsReportesAutomaticos.SelectedIndex)
+            lExportListados.Items.RemoveAt(lExportListados.SelectedIndex)
         Catch ex As Exception
 
         End Try
@@ -379,11 +380,11 @@ Partial Public Class frmSettings
 
         Try
             ' An empty selection is ignored. The same report can be added more than once.
-            If String.IsNullOrEmpty(_cmbIf.SelectedName) Then
+            If String.IsNullOrEmpty(cbautoexportlistados.SelectedName) Then
                 Exit Sub
             End If
 
-            _lsReportesAutomaticos.Items.Add(_cmbIf.SelectedName)
+            lExportListados.Items.Add(cbautoexportlistados.SelectedName)
         Catch ex As Exception
 
         End Try
