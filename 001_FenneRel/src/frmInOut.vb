@@ -4,11 +4,11 @@ Public Class frmInOut
         pscale.Height = garreniaPanel.HeaderHeight
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         Me.WindowState = Windows.Forms.FormWindowState.Maximized
-        Temas.pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
 
         Try
             cbtable.Items.Clear()
-            cbtable.Items.AddRange(MainIONew.getTablasList)
+            cbtable.Items.AddRange(Globales.dbsqlite.getTablasList)
         Catch ex As Exception
         End Try
 
@@ -16,9 +16,9 @@ Public Class frmInOut
 
             cblibre.Items.Clear()
             cblibre.Items.Add("Nueva columna")
-            For vcl As Integer = 0 To myCampoLibre.Camposlibres.Count - 1
+            For vcl As Integer = 0 To modToast.campoLibre.Camposlibres.Count - 1
 
-                cblibre.Items.Add("Columna " & CStr(vcl + 1) & " Libre " & myCampoLibre.Camposlibres(vcl).Name)
+                cblibre.Items.Add("Columna " & CStr(vcl + 1) & " Libre " & modToast.campoLibre.Camposlibres(vcl).Name)
             Next
         Catch ex As Exception
 
@@ -45,9 +45,9 @@ Public Class frmInOut
             If cbtable.SelectedIndex >= 0 Then
 
                 cbCol.Items.Clear()
-                ' The combo index is used directly into MainIONew.tablas, so cbtable must keep the
+                ' The combo index is used directly into Globales.dbsqlite.tablas, so cbtable must keep the
                 ' order from getTablasList.
-                cbCol.Items.AddRange(MainIONew.tablas(cbtable.SelectedIndex).getColNames.ToArray)
+                cbCol.Items.AddRange(Globales.dbsqlite.tablas(cbtable.SelectedIndex).getColNames.ToArray)
                 cbCol.SelectedIndex = -1
                 cbCol.Text = ""
             End If
@@ -60,7 +60,7 @@ Public Class frmInOut
         ' The free-column button appears only for the first and fourth types.
         ibidadd.Visible = cbtipo.SelectedIndex = 0 Or cbtipo.SelectedIndex = 3
 
-        lruta.Text = ioFiles.IOFiles(cbtipo.SelectedIndex).IoPath
+        lruta.Text = Globales.rutas(cbtipo.SelectedIndex).IoPath
         rellenaCol()
 
     End Sub
@@ -68,7 +68,7 @@ Public Class frmInOut
         Try
             If cbtipo.SelectedIndex = -1 Then Exit Sub
             lbcelda.Items.Clear()
-            For Each vlb In ioFiles.IOFiles(cbtipo.SelectedIndex).IoCols
+            For Each vlb In Globales.rutas(cbtipo.SelectedIndex).IoCols
                 lbcelda.Items.Add("- " & vlb.Header)
             Next
         Catch ex As Exception
@@ -80,7 +80,7 @@ Public Class frmInOut
         Try
             ' lbcelda holds one line per IoCols entry in the same order, so the list index is also
             ' the column index.
-            PropertyGrid1.SelectedObject = ioFiles.IOFiles(cbtipo.SelectedIndex).IoCols(lbcelda.SelectedIndex)
+            PropertyGrid1.SelectedObject = Globales.rutas(cbtipo.SelectedIndex).IoCols(lbcelda.SelectedIndex)
         Catch ex As Exception
 
         End Try
@@ -92,8 +92,8 @@ Public Class frmInOut
         Try
 
             ' Table and column are stored by position, so the order of cbtable and cbCol must
-            ' match MainIONew.tablas and getColNames.
-            ioFiles.IOFiles(cbtipo.SelectedIndex).IoCols.Add(New ioFileExport.ioCol(cbtable.SelectedIndex, cbCol.SelectedIndex, cbCol.Text))
+            ' match Globales.dbsqlite.tablas and getColNames.
+            Globales.rutas(cbtipo.SelectedIndex).IoCols.Add(New ioFileExport.ioCol(cbtable.SelectedIndex, cbCol.SelectedIndex, cbCol.Text))
             rellenaCol()
         Catch ex As Exception
 
@@ -103,7 +103,7 @@ Public Class frmInOut
     Private Sub ibsave_Click(sender As Object, e As EventArgs) Handles ibsave.Click
         If cbtipo.SelectedIndex < 0 Then Exit Sub
 
-        If ioFiles.IOFiles(cbtipo.SelectedIndex).createFile(cbtipo.SelectedIndex, lruta.Text) Then
+        If Globales.rutas(cbtipo.SelectedIndex).createFile(cbtipo.SelectedIndex, lruta.Text) Then
             ' My.Forms creates a new frmToast after Dispose, so each message gets a fresh form.
             With My.Forms.frmToast
                 .Titulo = "Ficheros IO"
@@ -128,7 +128,7 @@ Public Class frmInOut
         Try
             ' A list index of -1, meaning no selection, throws inside the Try, so nothing is
             ' removed.
-            ioFiles.IOFiles(cbtipo.SelectedIndex).IoCols.RemoveAt(lbcelda.SelectedIndex)
+            Globales.rutas(cbtipo.SelectedIndex).IoCols.RemoveAt(lbcelda.SelectedIndex)
             rellenaCol()
         Catch ex As Exception
 
@@ -140,7 +140,7 @@ Public Class frmInOut
             ' Free columns are stored with table index -1. Index 0 of cblibre is "Nueva columna",
             ' so item n maps to Camposlibres(n - 1); with nothing selected, Items(-1) throws and
             ' the add is skipped.
-            ioFiles.IOFiles(cbtipo.SelectedIndex).IoCols.Add(New ioFileExport.ioCol(-1, cblibre.SelectedIndex, cblibre.Items(cblibre.SelectedIndex)))
+            Globales.rutas(cbtipo.SelectedIndex).IoCols.Add(New ioFileExport.ioCol(-1, cblibre.SelectedIndex, cblibre.Items(cblibre.SelectedIndex)))
             rellenaCol()
         Catch ex As Exception
 

@@ -40,6 +40,9 @@ Partial Class frmMain
         Me.ebutilBdImportar = New garreniaBoton() With {.Name = "ebutilBdImportar"}
         Me.ebutilBdMigrar = New garreniaBoton() With {.Name = "ebutilBdMigrar"}
         Me.ebutilTestTarjeta = New garreniaBoton() With {.Name = "ebutilTestTarjeta"}
+        Me.ebconfajustes = New garreniaBoton() With {.Name = "ebconfajustes"}
+        Me.ebconfficheros = New garreniaBoton() With {.Name = "ebconfficheros"}
+        Me.ebconfnodos = New garreniaBoton() With {.Name = "ebconfnodos"}
         Me.ebhelptest = New garreniaBoton() With {.Name = "ebhelptest"}
         Me.ebhelpModoDemo = New garreniaBoton() With {.Name = "ebhelpModoDemo"}
         Me.ebhelplicencia = New garreniaBoton() With {.Name = "ebhelplicencia"}
@@ -71,7 +74,7 @@ Partial Class frmMain
         Me.tlpMenu.AutoScroll = True
         Me.tlpMenu.ColumnCount = 1
         Me.tlpMenu.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100.0!))
-        For Each b As garreniaBoton In {Me.ebCero, Me.ebfichas, Me.ebutilReset, Me.ebutilBloquear, Me.ebutilDesbloquear, Me.ebutilBdImportar, Me.ebutilBdMigrar, Me.ebutilTestTarjeta, Me.ebhelptest, Me.ebhelpModoDemo, Me.ebhelplicencia, Me.ebhelptipolice, Me.ebhelpacerca, Me.ebhelpsalir}
+        For Each b As garreniaBoton In {Me.ebCero, Me.ebfichas, Me.ebutilReset, Me.ebutilBloquear, Me.ebutilDesbloquear, Me.ebutilBdImportar, Me.ebutilBdMigrar, Me.ebutilTestTarjeta, Me.ebconfajustes, Me.ebconfficheros, Me.ebconfnodos, Me.ebhelptest, Me.ebhelpModoDemo, Me.ebhelplicencia, Me.ebhelptipolice, Me.ebhelpacerca, Me.ebhelpsalir}
             b.Dock = DockStyle.Fill
             b.Text = b.Name
             Me.tlpMenu.RowStyles.Add(New RowStyle(SizeType.Absolute, 52.0!))
@@ -166,6 +169,9 @@ Partial Class frmMain
     Friend WithEvents ebutilBloquear As garreniaBoton
     Friend WithEvents ebutilBdBackup As garreniaBoton
     Friend WithEvents ebutilTestTarjeta As garreniaBoton
+    Friend WithEvents ebconfajustes As garreniaBoton
+    Friend WithEvents ebconfficheros As garreniaBoton
+    Friend WithEvents ebconfnodos As garreniaBoton
     Friend WithEvents tlpMenu As TableLayoutPanel
     Friend WithEvents ebCero As garreniaBoton
     Friend WithEvents ebhelptest As garreniaBoton

@@ -139,4 +139,16 @@ Public Class frmMain
         f.Dispose()
         Return guardado
     End Function
+
+    Private Sub ebconfajustes_Click(sender As Object, e As EventArgs) Handles ebconfajustes.Click
+        abrir(New frmSettings)
+    End Sub
+
+    Private Sub ebconfficheros_Click(sender As Object, e As EventArgs) Handles ebconfficheros.Click
+        abrir(New frmInOut)
+    End Sub
+
+    Private Sub ebconfnodos_Click(sender As Object, e As EventArgs) Handles ebconfnodos.Click
+        abrir(New frmNodeEditor)
+    End Sub
 End Class

@@ -8,12 +8,12 @@ Partial Public Class frmNodeEditor
     ''' </summary>
     Private Sub refr_Tmr(c As Object, d As EventArgs)
         Try
-            Ld_board_relè_cmbx.Text = lang.dic.Sel()
-            Ld_board_relè_cmbx.SelectedIndex = -1
-            Ld_board_cmbx.Text = lang.dic.Sel()
-            Ld_board_cmbx.SelectedIndex = -1
-            ld_address_tlp.Text = lang.dic.Sel()
-            ld_address_tlp.SelectedIndex = -1
+            cbRelay.Text = a.ay.kqy()
+            cbRelay.SelectedIndex = -1
+            cbBoard.Text = a.ay.kqy()
+            cbBoard.SelectedIndex = -1
+            cbRelayMode.Text = a.ay.kqy()
+            cbRelayMode.SelectedIndex = -1
         Catch ex As Exception
         End Try
     End Sub
@@ -24,14 +24,14 @@ Partial Public Class frmNodeEditor
             ' With no board chosen, the relay picker only shows the prompt; its old items stay in
             ' the list.
             If cmbx.SelectedIndex = -1 Then
-                Ld_board_relè_cmbx.Text = lang.dic.Sel()
-                Ld_board_relè_cmbx.SelectedIndex = -1
+                cbRelay.Text = a.ay.kqy()
+                cbRelay.SelectedIndex = -1
             Else
-                Ld_board_relè_cmbx.Items.Clear()
-                ' The board picker's index is used directly as a position in bp.afu.Boards, so its
+                cbRelay.Items.Clear()
+                ' The board picker's index is used directly as a position in Globales.boards.Boards, so its
                 ' items must stay in the same order as the configured boards. The relay list is
                 ' replaced, not appended to.
-                Ld_board_relè_cmbx.Items.AddRange(bp.afu.Boards.ElementAt(cmbx.SelectedIndex).getRelesNameList())
+                cbRelay.Items.AddRange(Globales.boards.Boards.ElementAt(cmbx.SelectedIndex).getRelesNameList())
             End If
         Catch ex As Exception
         End Try
@@ -39,10 +39,10 @@ Partial Public Class frmNodeEditor
 
     Private Sub clear_add(c As Object, d As EventArgs)
         Try
-            ldIN2_board_cmbx.SelectedIndex = -1
-            ldAdd_board_relè_cmbx.SelectedIndex = -1
-            ldIN2_board_cmbx.Text = lang.dic.Sel()
-            ldAdd_board_relè_cmbx.Text = lang.dic.Sel()
+            cbblockmode.SelectedIndex = -1
+            cbunblock.SelectedIndex = -1
+            cbblockmode.Text = a.ay.kqy()
+            cbunblock.Text = a.ay.kqy()
         Catch ex As Exception
         End Try
     End Sub
@@ -52,7 +52,7 @@ Partial Public Class frmNodeEditor
         With DialogPrinterSetup
             ' Cancelling leaves the current printer name unchanged.
             If .ShowDialog() = DialogResult.OK Then
-                outPrinter_textbox.Text = .PrinterSettings.PrinterName
+                taprintername.Text = .PrinterSettings.PrinterName
 
             End If
         End With
@@ -64,7 +64,7 @@ Partial Public Class frmNodeEditor
 
         With OpenFileDialog
             If .ShowDialog() = DialogResult.OK Then
-                img_init_textbox.Text = .FileName
+                tautoformat.Text = .FileName
             End If
         End With
 
@@ -75,7 +75,7 @@ Partial Public Class frmNodeEditor
 
         With OpenFileDialog
             If .ShowDialog() = DialogResult.OK Then
-                img_end_textbox.Text = .FileName
+                tautoformat1p.Text = .FileName
             End If
         End With
     End Sub

@@ -476,19 +476,6 @@ Partial Public Class frmSettings
         AddHandler Me.GuardarCamposLibres.Click, AddressOf GuardarCamposLibres_Click
     End Sub
 
-    ''' <summary>
-    ''' One flowing list of controls on a page; each shows its name until its code gives it a text.
-    ''' </summary>
-    Private Sub colocar(destino As Control, controles As Control())
-        Dim flujo As New FlowLayoutPanel() With {.Dock = DockStyle.Fill, .AutoScroll = True}
-        For Each c As Control In controles
-            If TypeOf c Is Label OrElse TypeOf c Is ButtonBase Then c.Text = c.Name
-            If TypeOf c Is Label Then c.AutoSize = True
-        Next
-        flujo.Controls.AddRange(controles)
-        destino.Controls.Add(flujo)
-    End Sub
-
     Private Sub frmSettings_Load(sender As Object, e As EventArgs)
         cargarOpcionGeneral()
         cargarValores()

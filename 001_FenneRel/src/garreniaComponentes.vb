@@ -655,6 +655,15 @@ Public Class garreniaPanel
         End Set
     End Property
 
+    ''' <summary>
+    ''' Height of a panel's title strip: the top padding a titled panel leaves for it.
+    ''' </summary>
+    Public Shared ReadOnly Property HeaderHeight As Integer
+        Get
+            Return 20
+        End Get
+    End Property
+
     Public Property ColorBorde As Color
         Get
             Return _colorbortde
