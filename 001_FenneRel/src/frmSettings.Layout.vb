@@ -476,11 +476,15 @@ Partial Public Class frmSettings
         AddHandler Me.GuardarCamposLibres.Click, AddressOf GuardarCamposLibres_Click
     End Sub
 
+    ''' <summary>
+    ''' The captions last: the mode list takes translations that are found only under the real
+    ''' values of hidden texts, and a missing one stops cargarOpcionGeneral there.
+    ''' </summary>
     Private Sub frmSettings_Load(sender As Object, e As EventArgs)
-        cargarOpcionGeneral()
         cargarValores()
         cuw()
         cux()
+        cargarOpcionGeneral()
     End Sub
 
     ''' <summary>
