@@ -14,6 +14,14 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
+    ''' Deletes the settings, path and free-field files the window saved and reloads the free fields.
+    ''' </summary>
+    Private Shared Sub Limpiar()
+        Borrar(Carpeta & ay.dte(), Carpeta & ay.dto(), Carpeta & My_Settings.CamposLibresFileName())
+        modToast.campoLibre = New myCampoLibre()
+    End Sub
+
+    ''' <summary>
     ''' Opens the settings window, lets cambiar set its controls and accepts it.
     ''' </summary>
     Private Shared Sub Aceptar(cambiar As Action(Of frmSettings))
@@ -36,7 +44,7 @@ Public Class SettingsTests
             Assert.Equal(2, Globales.ordenColumnas.Columna15)
         Finally
             Globales.ordenColumnas.Columna15 = 0
-            Borrar(Carpeta & ay.dte(), Carpeta & ay.dto(), Carpeta & My_Settings.CamposLibresFileName())
+            Limpiar()
         End Try
     End Sub
 
@@ -56,8 +64,7 @@ Public Class SettingsTests
             Assert.True(leido.Visible)
             Assert.False(leido.Required)
         Finally
-            Borrar(Carpeta & ay.dte(), Carpeta & ay.dto(), Carpeta & My_Settings.CamposLibresFileName())
-            modToast.campoLibre = New myCampoLibre()
+            Limpiar()
         End Try
     End Sub
 
@@ -71,8 +78,7 @@ Public Class SettingsTests
                     End Sub)
             Assert.Equal("Primero", New myCampoLibre().Camposlibres(0).Name)
         Finally
-            Borrar(Carpeta & ay.dte(), Carpeta & ay.dto(), Carpeta & My_Settings.CamposLibresFileName())
-            modToast.campoLibre = New myCampoLibre()
+            Limpiar()
         End Try
     End Sub
 
