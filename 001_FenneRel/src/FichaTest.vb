@@ -2,8 +2,9 @@ Public Class FichaTest
     Dim myBoard As myBoards
 
     Public Sub New()
-        ' Created first because InitializeComponent starts Timer1, whose Tick reads myBoard.
-        Me.myBoard = New myBoards(My.Application.Info.DirectoryPath & "")
+        ' Created first because InitializeComponent starts Timer1, whose Tick reads myBoard. The
+        ' boards are the program's own boards file, the one Globales.boards reads.
+        Me.myBoard = New myBoards(My.Application.Info.DirectoryPath & ay.dsk())
         InitializeComponent()
     End Sub
 

@@ -139,4 +139,11 @@ Public Class frmMain
         f.Dispose()
         Return guardado
     End Function
+
+    ''' <summary>
+    ''' The relay boards' test screen.
+    ''' </summary>
+    Private Sub ebhelptest_Click(sender As Object, e As EventArgs) Handles ebhelptest.Click
+        abrir(New FichaTest())
+    End Sub
 End Class
