@@ -18,6 +18,8 @@ Public Class frmMain
         modToast.estilo.pintaYColorea(Me)
         linfouser.Text = Environment.UserName
         mostrarPanel(pPesada)
+        ' The post terminals, started here so that their replies reach basculas on this thread.
+        Globales.pis.ComStart()
         tmrReloj.Start()
     End Sub
 

@@ -584,6 +584,7 @@ Public Class mypis
                         If Instrucciones.Count > 50 Then
                             Instrucciones.Clear()
                         End If
+                        System.Threading.Thread.Sleep(Ticktime)
                     Loop
                 Catch ex As Exception
                 Finally

@@ -12,7 +12,7 @@ Namespace Global.b
         Public Const versionActual As Integer = 702
         Public pathTemplates As String
         Public versionSistema As Integer
-        Public pis As mypis
+        Public pis As New mypis(My.Application.Info.DirectoryPath & a.ay.lvs())
         Public log As New mySuperLog()
         Public dbsqlite As myDB = Nothing
         Public isbn As String = a.ay.das()
