@@ -148,4 +148,11 @@ Public Class frmMain
     Private Sub ebhelptest_Click(sender As Object, e As EventArgs) Handles ebhelptest.Click
         abrir(New FichaTest())
     End Sub
+
+    ''' <summary>
+    ''' The card test: it asks the selected scale for the card and shows what is read.
+    ''' </summary>
+    Private Sub ebutilTestTarjeta_Click(sender As Object, e As EventArgs) Handles ebutilTestTarjeta.Click
+        abrir(New frmTestTarjeta())
+    End Sub
 End Class

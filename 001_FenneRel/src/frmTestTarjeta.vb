@@ -5,33 +5,33 @@ Public Class frmTestTarjeta
     Private Sub timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Runs on the UI thread every 2000 ms while Timer1 is enabled, so each poll of the reader
         ' blocks the screen until it returns.
-        ProtocoloTarjetas.GetInstancia.pillarTarjeta()
+        My.Forms.frmMain.basculas.pillartarjeta()
     End Sub
 
     Private Sub frmTestTarjeta_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ConstruirMenu.textoProgramado.CargarTraducciones(clave:=bcp.constantes.Constantes.clave_clase_dependiente_pago)
-        ConstruirMenu.textoProgramado.AplicarTraducciones(padre:=Me)
-        ConstruirMenu.textoProgramado.pintaYColorea(padre:=Me)
+        modToast.estilo.CargarTraducciones(bcp.constantes.Constantes.clave_clase_dependiente_pago)
+        modToast.estilo.AplicarTraducciones(Me)
+        modToast.estilo.pintaYColorea(Me)
         Timer1.Enabled = True
-        ltitulo.Font = ConstruirMenu.textoProgramado.getFontNormal(bcp.constantes.Constantes.costante_letra_24)
-        ltitulo.Text = ConstruirMenu.textoProgramado.ObtenerTraduccion(texto_original:="ltitulo")
+        ltitulo.Font = modToast.estilo.getFontNormal(bcp.constantes.Constantes.costante_letra_24)
+        ltitulo.Text = modToast.estilo.ObtenerTraduccion("ltitulo")
 
         'icons
         lIcon.Text = bcp.constantes.Constantes.etiquetaCaracterInstruccion
-        lIcon.Font = ConstruirMenu.textoProgramado.getFontIcon(bcp.constantes.Constantes.costante_letra_24)
+        lIcon.Font = modToast.estilo.getFontIcon(bcp.constantes.Constantes.costante_letra_24)
 
         'epeltexbox
         With etlectura
             .IconAction = bcp.constantes.Constantes.etiquetaIconoLapizEscritura
             .Icono = bcp.constantes.Constantes.etiquetaCaracterInstruccion
-            .Description = ConstruirMenu.textoProgramado.ObtenerTraduccion(texto_original:="etlectura")
+            .Description = modToast.estilo.ObtenerTraduccion("etlectura")
         End With
 
         'epelboton salir
         With bexit
             .IconText = bcp.constantes.Constantes.etiquetaIconSalir
-            .Text = ConstruirMenu.textoProgramado.ObtenerTraduccion(texto_original:="bexit")
-            .ColorGeneral = ConstruirMenu.textoProgramado.ColorRojo
+            .Text = modToast.estilo.ObtenerTraduccion("bexit")
+            .ColorGeneral = modToast.estilo.ColorRojo
         End With
     End Sub
 
@@ -46,7 +46,7 @@ Public Class frmTestTarjeta
 
         Try
             ' Any copy failure is ignored, so the click never raises.
-            GenericasSO.Clipboard.SetText(text:=etlectura.Text)
+            Clipboard.SetText(text:=etlectura.Text)
         Catch exe As Exception
 
         End Try
