@@ -160,5 +160,5 @@ Public Class cBD
     Public Const tS_COMPLEMENTARIO2 As String = "complementario2"
     Public Const tS_DESCRIPCION As String = "descripcion"
     Public Const tS_PORC_DESCUENTO As String = "porcdescuento"
-    Public Const tS_TARA As String = "tara"
+    Public Const tS_TARA As String = "type"
 End Class

@@ -1,5 +1,5 @@
 Public Class frmMain
-    Public basculas As Object
+    Public WithEvents basculas As myScaleNodeBA
 
     Public Sub New()
         InitializeComponent()
@@ -12,6 +12,7 @@ Public Class frmMain
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Globales.leerConfiguracion()
         abrirBaseDatos()
+        iniciarBasculas()
         modToast.configurarToast()
         modToast.estilo.CargarTraducciones(Me.Name & ".xml")
         modToast.estilo.AplicarTraducciones(Me)
@@ -23,6 +24,7 @@ Public Class frmMain
 
     Private Sub tmrReloj_Tick(sender As Object, e As EventArgs) Handles tmrReloj.Tick
         linfohora.Text = Now.ToString("g")
+        refrescarBasculas()
     End Sub
 
     Private Sub mostrarPanel(panel As Panel)
@@ -146,5 +148,122 @@ Public Class frmMain
     ''' </summary>
     Private Sub ebtickets_Click(sender As Object, e As EventArgs) Handles ebtickets.Click
         abrir(My.Forms.frmEditTkt)
+    End Sub
+
+    ''' <summary>
+    ''' The scale nodes of the node list, started at start-up: the post terminals they report to,
+    ''' one itemBascula per node in the weighing tab (a click selects the node) and the pending
+    ''' first weighings.
+    ''' </summary>
+    Public Sub iniciarBasculas()
+        Globales.pis = New mypis(My.Application.Info.DirectoryPath & ay.iwv())
+        basculas = New myScaleNodeBA()
+        basculas.ComStart()
+        flpBasculas.Controls.Clear()
+        Dim nombres As String() = basculas.getNombres()
+        For i As Integer = 0 To basculas.getCount() - 1
+            Dim item As New itemBascula With {.Indice = i, .Nombre = nombres(i), .AutoSize = False,
+                .FontIcon = modToast.estilo.getFontIcon(p_con._fcl_Size_Font_Normal_),
+                .FontPeso = modToast.estilo.getFontDigital(p_con._fcl_Size_Font_Big_),
+                .SelectedColor = modToast.estilo.ColorSelecionado}
+            AddHandler item.Click, Sub(s As Object, e As EventArgs) basculas.setSelected(CType(s, itemBascula).Indice)
+            flpBasculas.Controls.Add(item)
+        Next
+        refrescarBasculas()
+        refrescarPrimerasPesadas()
+    End Sub
+
+    ''' <summary>
+    ''' Live weight and connection state of each node, and the step and info of the selected one.
+    ''' </summary>
+    Private Sub refrescarBasculas()
+        If basculas Is Nothing Then Return
+        For Each item As itemBascula In flpBasculas.Controls.OfType(Of itemBascula)()
+            item.Peso = CStr(basculas.getPeso(item.Indice))
+            item.IconCom = If(basculas.getConectionState(item.Indice), cBD.cScaleOn, cBD.cScaleOff)
+            item.setCurrentSelected(basculas.getSelected())
+            item.Repintar()
+        Next
+        If basculas.getCount() = 0 Then Return
+        linfopasos.Text = CStr(basculas.getPaso())
+        linfoinfo.Text = basculas.getAutoInfo()
+    End Sub
+
+    ''' <summary>
+    ''' One itemPrimeraPesada tile per pending first weighing (table 8).
+    ''' </summary>
+    Private Sub refrescarPrimerasPesadas()
+        flp1p.Controls.Clear()
+        dbEdicion.tablas(8).FillBindingSource()
+        For Each fila As DataRowView In dbEdicion.tablas(8).BindingSourceMy
+            Dim tile As New itemPrimeraPesada With {.TopLevel = False, .Visible = True}
+            tile.lmatri.Text = cBD.cEST & fila(cBD.cMatricula)
+            tile.lpeso.Text = cBD.cEST & fila(cBD.cN1EXIT)
+            tile.lfecha.Text = cBD.cEST & fila(cBD.cFecha1)
+            tile.linfo.Text = cBD.cEST & fila(cBD.cNota1)
+            flp1p.Controls.Add(tile)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A picked first weighing's plate goes to the selected node.
+    ''' </summary>
+    Public Sub flp1p_onClickListener(smat As String)
+        basculas.setPlate(smat)
+    End Sub
+
+    ''' <summary>
+    ''' A plate the selected node refused or found blocked (with cNumTick set) is shown to the
+    ''' operator; the node's worker calls it.
+    ''' </summary>
+    Public Function setPlate(smat As String) As Boolean
+        BeginInvoke(Sub() modToast.toast.mostrar(smat))
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The open button of an access-control tile opens its group's barrier.
+    ''' </summary>
+    Public Sub setAccesControlManualRele(sid As Integer)
+        basculas.accesControlAbreManual(sid)
+    End Sub
+
+    Private Sub basculas_OnPesadaNoAutorizada(smatr As String) Handles basculas.OnPesadaNoAutorizada
+        modToast.toast.mostrar(cBD.cMATRICULA_NO_AUTORIZADA & smatr & cBD.cMATRICULA_NO_AUTORIZADA2)
+    End Sub
+
+    Private Sub basculas_OnDataSetChange(smatr As String) Handles basculas.OnDataSet1PChange, basculas.OnDataSet2PChange
+        refrescarPrimerasPesadas()
+    End Sub
+
+    Private Sub basculas_OnCardReaded(scard As String) Handles basculas.OnCardReaded
+        linfoinfo.Text = cBD.cTarjeta & cBD.cDosPuntos & scard
+    End Sub
+
+    Private Sub ebCero_Click(sender As Object, e As EventArgs) Handles ebCero.Click
+        basculas.Zero()
+    End Sub
+
+    Private Sub ebutilReset_Click(sender As Object, e As EventArgs) Handles ebutilReset.Click
+        basculas.Reset()
+    End Sub
+
+    Private Sub ebutilBloquear_Click(sender As Object, e As EventArgs) Handles ebutilBloquear.Click
+        basculas.SetBlockStatus(True)
+    End Sub
+
+    Private Sub ebutilDesbloquear_Click(sender As Object, e As EventArgs) Handles ebutilDesbloquear.Click
+        basculas.SetBlockStatus(False)
+    End Sub
+
+    Private Sub ebhelpModoDemo_Click(sender As Object, e As EventArgs) Handles ebhelpModoDemo.Click
+        basculas.setDemoMode()
+    End Sub
+
+    ''' <summary>
+    ''' The nodes' workers and connections end with the window.
+    ''' </summary>
+    Private Sub frmMain_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        basculas.close()
     End Sub
 End Class

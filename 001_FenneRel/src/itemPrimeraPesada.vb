@@ -29,33 +29,33 @@ Public Class itemPrimeraPesada
 
             ' licon goes first; the other labels are placed from its autosized width and height.
             With licon
-                .Font = getFontIcon("l")
+                .Font = modToast.estilo.getFontIcon("l")
                 .Text = "l"
                 .AutoSize = True
                 .Location = New Point(5, 5)
             End With
 
             With lmatri
-                .Font = fuentes.fuenteGrande
+                .Font = modToast.estilo.getFontNormal(p_con._fcl_Size_Font_Big_)
                 .AutoSize = True
                 .Location = New Point(5 + licon.Width, 5)
             End With
 
             With lpeso
-                .Font = fuentes.fuenteNormal
+                .Font = modToast.estilo.getFontNormal(p_con._fcl_Size_Font_Normal_)
                 .AutoSize = True
                 .Location = New Point(5, 5 + licon.Height)
             End With
 
             With lfecha
-                .Font = fuentes.fuenteNormal
+                .Font = modToast.estilo.getFontNormal(p_con._fcl_Size_Font_Normal_)
                 .Location = New Point(5 + licon.Width, 5 + licon.Height)
             End With
 
             Me.Width = lfecha.Location.Y + lfecha.Width + 30
 
             With linfo
-                .Font = fuentes.fuenteSecundaria
+                .Font = modToast.estilo.getFontNormal(p_con._fcl_Size_Font_small_)
                 .Width = Me.Width - 20
                 .Location = New Point(5, 5 + licon.Height + lpeso.Height)
                 Dim l() = .Text.Split("1"c)

@@ -696,8 +696,8 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                     Dim liacceso As itemControlAcceso
                     Dim objaCambiar As MyAccesCam = CType(e.UserState, MyAccesCam)
                     liacceso = CType(My.Forms.frmMain.cat.Controls.Item(objaCambiar.grupo), itemControlAcceso)
-                    liacceso.cjl.Text = objaCambiar.nombre & ay.dan & Me.ultimoMensajeCam
-                    liacceso.accessFoto.BackgroundImage = objaCambiar.foto
+                    liacceso.Label1.Text = objaCambiar.nombre & ay.dan & Me.ultimoMensajeCam
+                    liacceso.PictureBox1.BackgroundImage = objaCambiar.foto
                 Catch ex As Exception
                 End Try
 
@@ -963,7 +963,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                 Dim childForm As itemControlAcceso = nuevoItemControl
                 With childForm
                     .TopLevel = False
-                    .cjl.Text = camarasAcceso.ElementAt(i).nombre
+                    .Label1.Text = camarasAcceso.ElementAt(i).nombre
                     .Visible = True
                     .Tag = i
                 End With
