@@ -2,12 +2,6 @@ Namespace Global.a
 Partial Friend Class ay
 
     ''' <summary>
-    ''' The post terminals' file, beside the program (Globales.pis).
-    ''' </summary>
-    Public Shared Function lvs() As String
-        Return If(cyr(6000), cys(6000, 0, 0))
-    End Function
-    ''' <summary>
     ''' The card test's translations (bcp.constantes.Constantes).
     ''' </summary>
     Public Shared Function lvt() As String
