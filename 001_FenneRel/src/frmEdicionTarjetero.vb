@@ -8,10 +8,10 @@ Public Class frmEdicionTarjetero
 
     Private Sub Window_Loaded(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 
-        apMensajes.CargarTraducciones(Idiomas.lGrid)
-        apMensajes.AplicarTraducciones(Me)
+        modToast.estilo.CargarTraducciones(a.ay.lvy())
+        modToast.estilo.AplicarTraducciones(Me)
 
-        apMensajes.pintaYColorea(Me)
+        modToast.estilo.pintaYColorea(Me)
 
         loadCards()
     End Sub

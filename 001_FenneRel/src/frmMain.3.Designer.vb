@@ -42,6 +42,7 @@ Partial Class frmMain
         Me.ebutilBdImportar = New garreniaBoton() With {.Name = "ebutilBdImportar"}
         Me.ebutilBdMigrar = New garreniaBoton() With {.Name = "ebutilBdMigrar"}
         Me.ebutilTestTarjeta = New garreniaBoton() With {.Name = "ebutilTestTarjeta"}
+        Me.ebutilTarjetero = New garreniaBoton() With {.Name = "ebutilTarjetero"}
         Me.ebhelptest = New garreniaBoton() With {.Name = "ebhelptest"}
         Me.ebhelpModoDemo = New garreniaBoton() With {.Name = "ebhelpModoDemo"}
         Me.ebhelplicencia = New garreniaBoton() With {.Name = "ebhelplicencia"}
@@ -73,7 +74,7 @@ Partial Class frmMain
         Me.tlpMenu.AutoScroll = True
         Me.tlpMenu.ColumnCount = 1
         Me.tlpMenu.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100.0!))
-        For Each b As garreniaBoton In {Me.ebCero, Me.ebfichas, Me.ebtickets, Me.ebpesadamanual, Me.ebutilReset, Me.ebutilBloquear, Me.ebutilDesbloquear, Me.ebutilBdImportar, Me.ebutilBdMigrar, Me.ebutilTestTarjeta, Me.ebhelptest, Me.ebhelpModoDemo, Me.ebhelplicencia, Me.ebhelptipolice, Me.ebhelpacerca, Me.ebhelpsalir}
+        For Each b As garreniaBoton In {Me.ebCero, Me.ebfichas, Me.ebtickets, Me.ebpesadamanual, Me.ebutilReset, Me.ebutilBloquear, Me.ebutilDesbloquear, Me.ebutilBdImportar, Me.ebutilBdMigrar, Me.ebutilTestTarjeta, Me.ebutilTarjetero, Me.ebhelptest, Me.ebhelpModoDemo, Me.ebhelplicencia, Me.ebhelptipolice, Me.ebhelpacerca, Me.ebhelpsalir}
             b.Dock = DockStyle.Fill
             b.Text = b.Name
             Me.tlpMenu.RowStyles.Add(New RowStyle(SizeType.Absolute, 52.0!))
@@ -170,6 +171,7 @@ Partial Class frmMain
     Friend WithEvents ebutilBloquear As garreniaBoton
     Friend WithEvents ebutilBdBackup As garreniaBoton
     Friend WithEvents ebutilTestTarjeta As garreniaBoton
+    Friend WithEvents ebutilTarjetero As garreniaBoton
     Friend WithEvents tlpMenu As TableLayoutPanel
     Friend WithEvents ebCero As garreniaBoton
     Friend WithEvents ebhelptest As garreniaBoton

@@ -19,8 +19,10 @@ Public Class frmMain
         modToast.estilo.pintaYColorea(Me)
         linfouser.Text = Environment.UserName
         mostrarPanel(pPesada)
-        ' The post terminals, started here so that their replies reach basculas on this thread.
+        ' The post terminals and the RFID readers, started here so that what they read reaches
+        ' basculas on this thread.
         Globales.pis.ComStart()
+        lectores.ComStart()
         tmrReloj.Start()
     End Sub
 
@@ -281,5 +283,21 @@ Public Class frmMain
     ''' </summary>
     Private Sub ebutilTestTarjeta_Click(sender As Object, e As EventArgs) Handles ebutilTestTarjeta.Click
         abrir(New frmTestTarjeta())
+    End Sub
+
+    ''' <summary>
+    ''' The RFID readers' settings (Resources\RFID).
+    ''' </summary>
+    Private Sub ebutilTarjetero_Click(sender As Object, e As EventArgs) Handles ebutilTarjetero.Click
+        abrir(New frmEdicionTarjetero())
+    End Sub
+
+    ''' <summary>
+    ''' The RFID readers: a card read is the card of its reader's scale node, at its post.
+    ''' </summary>
+    Private WithEvents lectores As New myRFIDs()
+
+    Private Sub lectores_onDataRecived(IDTerminal As Integer, sposte As Integer, mensaje As String) Handles lectores.onDataRecived
+        basculas.setCard(IDTerminal, mensaje, sposte)
     End Sub
 End Class

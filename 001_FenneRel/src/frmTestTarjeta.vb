@@ -12,6 +12,7 @@ Public Class frmTestTarjeta
         modToast.estilo.CargarTraducciones(bcp.constantes.Constantes.clave_clase_dependiente_pago)
         modToast.estilo.AplicarTraducciones(Me)
         modToast.estilo.pintaYColorea(Me)
+        AddHandler My.Forms.frmMain.basculas.OnCardReaded, AddressOf tarjetaLeida
         Timer1.Enabled = True
         ltitulo.Font = modToast.estilo.getFontNormal(bcp.constantes.Constantes.costante_letra_24)
         ltitulo.Text = modToast.estilo.ObtenerTraduccion("ltitulo")
@@ -40,6 +41,15 @@ Public Class frmTestTarjeta
         ' A modal form that sets DialogResult is hidden, not disposed, so without this the reader
         ' would keep being polled.
         Timer1.Enabled = False
+        RemoveHandler My.Forms.frmMain.basculas.OnCardReaded, AddressOf tarjetaLeida
+    End Sub
+
+    ''' <summary>
+    ''' The card the selected scale node reads, shown as it arrives.
+    ''' </summary>
+    Private Sub tarjetaLeida(scard As String)
+        lastmessage = scard
+        etlectura.Text = scard
     End Sub
 
     Private Sub etlectura_ActionClick(sender As Object, e As EventArgs) Handles etlectura.ActionClick

@@ -233,5 +233,100 @@ Namespace My.Resources
                 Return New System.Drawing.Bitmap(16, 16)
             End Get
         End Property
+        Friend ReadOnly Property M As String
+            Get
+                Return a.ay.lvz()
+            End Get
+        End Property
+        Friend ReadOnly Property W As String
+            Get
+                Return a.ay.lwa()
+            End Get
+        End Property
+        Friend ReadOnly Property au As String
+            Get
+                Return a.ay.lwb()
+            End Get
+        End Property
+        Friend ReadOnly Property X As String
+            Get
+                Return a.ay.lwc()
+            End Get
+        End Property
+        Friend ReadOnly Property y As String
+            Get
+                Return a.ay.lwd()
+            End Get
+        End Property
+        Friend ReadOnly Property cd As String
+            Get
+                Return a.ay.lwe()
+            End Get
+        End Property
+        Friend ReadOnly Property bb As String
+            Get
+                Return a.ay.lwf()
+            End Get
+        End Property
+        Friend ReadOnly Property bv As String
+            Get
+                Return a.ay.lwg()
+            End Get
+        End Property
+        Friend ReadOnly Property bw As String
+            Get
+                Return a.ay.lwh()
+            End Get
+        End Property
+        Friend ReadOnly Property cc As String
+            Get
+                Return a.ay.lwi()
+            End Get
+        End Property
+        Friend ReadOnly Property ch As String
+            Get
+                Return a.ay.lwj()
+            End Get
+        End Property
+        Friend ReadOnly Property bk As String
+            Get
+                Return a.ay.lwk()
+            End Get
+        End Property
+        Friend ReadOnly Property bl As String
+            Get
+                Return a.ay.lwl()
+            End Get
+        End Property
+        Friend ReadOnly Property bm As String
+            Get
+                Return a.ay.lwm()
+            End Get
+        End Property
+        Friend ReadOnly Property N As String
+            Get
+                Return a.ay.lwn()
+            End Get
+        End Property
+        Friend ReadOnly Property cz As String
+            Get
+                Return a.ay.lwo()
+            End Get
+        End Property
+        Friend ReadOnly Property mnu_font_name As String
+            Get
+                Return a.ay.lwp()
+            End Get
+        End Property
+        Friend ReadOnly Property font_name_ilerico As String
+            Get
+                Return a.ay.lwq()
+            End Get
+        End Property
+        Friend ReadOnly Property font_name_evrinix As String
+            Get
+                Return a.ay.lwr()
+            End Get
+        End Property
     End Module
 End Namespace
