@@ -695,7 +695,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
 
                     Dim liacceso As itemControlAcceso
                     Dim objaCambiar As MyAccesCam = CType(e.UserState, MyAccesCam)
-                    liacceso = CType(My.Forms.frmMain.cat.Controls.Item(objaCambiar.grupo), itemControlAcceso)
+                    liacceso = CType(My.Forms.frmMain.cat.Controls.Item(Me.camarasAcceso.IndexOf(objaCambiar)), itemControlAcceso)
                     liacceso.Label1.Text = objaCambiar.nombre & ay.dan & Me.ultimoMensajeCam
                     liacceso.PictureBox1.BackgroundImage = objaCambiar.foto
                 Catch ex As Exception
@@ -924,15 +924,11 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
         Public ReadOnly Property releTiempo As Integer = 100
     End Class ' objeto que contiene los elementos de una camara o lector
 
-    Public Sub accesControlAbreManual(ByVal sid As Integer)
+    Public Sub accesControlAbreManual(ByVal sid As Integer) 'sid: el tile, su sitio en la lista de camaras (su Tag)
         Try
-            For Each cam As MyAccesCam In Me.camarasAcceso
-                If cam.grupo = sid Then
-                    cam.setActivation()
-                    Globales.boards.setOn(cam.grupo, cam.releNumero)
-                    Exit For
-                End If
-            Next
+            Dim cam As MyAccesCam = Me.camarasAcceso(sid)
+            cam.setActivation()
+            Globales.boards.setOn(cam.grupo, cam.releNumero)
         Catch ex As Exception
         End Try
     End Sub
