@@ -1543,7 +1543,11 @@ Public Class myScaleNode
             Else
                 lfin = (X.lSet.cSaveResizedImgWithTextFolder & cBD.cBarra & sntk & cBD.cExtensionJPG)
             End If
-            bmp.Save(lfin)
+            ' Through a stream, so that the path is the program's own and not given to the native
+            ' image library as it is.
+            Using fs As New System.IO.FileStream(lfin, System.IO.FileMode.Create)
+                bmp.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
         Catch ex As Exception
 
         End Try
