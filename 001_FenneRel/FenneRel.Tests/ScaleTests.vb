@@ -77,4 +77,109 @@ Public Class ScaleTests
             listener.Stop()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The main window started with one type 0 node (the node list beside the program names it;
+    ''' its settings are the shipped node's, pointed at the test's scale).
+    ''' </summary>
+    Private Shared Function AbrirConNodo(nodo As String, port As Integer) As frmMain
+        Dim dir = FenneRel.My.MyProject.Application.Info.DirectoryPath
+        Dim ajustes = Path.Combine(dir, "Basculas", nodo)
+        Directory.CreateDirectory(ajustes)
+        Dim lineas = File.ReadAllLines(Path.Combine(dir, "Basculas", "Bascula1", "bascula.dll"))
+        lineas(2) = "puerto=" & port
+        File.WriteAllLines(Path.Combine(ajustes, "bascula.dll"), lineas)
+        File.WriteAllLines(dir & ay.dnh(), {nodo})
+        Dim f As New frmMain()
+        f.Show()
+        File.Delete(dir & ay.dnh())
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' A scale on a free port answering each request "P" with the frame the test holds at that
+    ''' moment, keeping every other byte it receives.
+    ''' </summary>
+    Private Class Escala
+        Public frame As String = ChrW(2) & "S000000" & vbCr
+        Private datos As New Text.StringBuilder()
+        Private cliente As TcpClient
+        Private listener As New TcpListener(IPAddress.Loopback, 0)
+        Public ReadOnly Property Port As Integer
+            Get
+                Return CType(listener.LocalEndpoint, IPEndPoint).Port
+            End Get
+        End Property
+        Public Sub New()
+            listener.Start()
+            Dim t As New Thread(AddressOf Servir) With {.IsBackground = True}
+            t.Start()
+        End Sub
+        Private Sub Servir()
+            Try
+                cliente = listener.AcceptTcpClient()
+                Using c = cliente
+                    Dim s = c.GetStream()
+                    Dim one(0) As Byte
+                    While s.Read(one, 0, 1) = 1
+                        If one(0) = Asc("P"c) Then
+                            Dim b = Text.Encoding.ASCII.GetBytes(frame)
+                            s.Write(b, 0, b.Length)
+                        Else
+                            SyncLock datos
+                                datos.Append(ChrW(one(0)))
+                            End SyncLock
+                        End If
+                    End While
+                End Using
+            Catch ex As Exception
+            End Try
+        End Sub
+        ''' <summary>
+        ''' The scale gone: no connection, none accepted.
+        ''' </summary>
+        Public Sub Cerrar()
+            listener.Stop()
+            If cliente IsNot Nothing Then cliente.Close()
+        End Sub
+        Public Function Recibido() As String
+            SyncLock datos
+                Return datos.ToString()
+            End SyncLock
+        End Function
+    End Class
+
+    Private Shared Function Esperar(cond As Func(Of Boolean), Optional segundos As Integer = 15) As Boolean
+        Dim hasta = Now.AddSeconds(segundos)
+        While Now < hasta
+            Application.DoEvents()
+            If cond() Then Return True
+            Thread.Sleep(50)
+        End While
+        Return cond()
+    End Function
+
+    <Fact>
+    Public Sub LiveWeightAndMenuCommandsReachTheNode()
+        Dim escala As New Escala() With {.frame = ChrW(2) & "S012340" & vbCr}
+        Using f = AbrirConNodo("t6vivo", escala.Port)
+            Try
+                Dim item = f.flpBasculas.Controls.OfType(Of itemBascula)().Single()
+                Assert.Equal("t6vivo", item.Nombre)
+                Assert.True(Esperar(Function() item.Peso = "12340" AndAlso item.IconCom = cBD.cScaleOn))
+                ' Zero sends the node's zero command (the first command of its settings file).
+                f.ebCero.PerformClick()
+                Assert.True(Esperar(Function() escala.Recibido() = "Z" & vbCr))
+                f.ebutilBloquear.PerformClick()
+                Assert.True(f.basculas.getBlockStatus())
+                f.ebutilDesbloquear.PerformClick()
+                Assert.False(f.basculas.getBlockStatus())
+                ' The scale gone, the tile shows the node disconnected.
+                escala.Cerrar()
+                Assert.True(Esperar(Function() item.IconCom = cBD.cScaleOff))
+            Finally
+                escala.Cerrar()
+            End Try
+        End Using
+    End Sub
 End Class
