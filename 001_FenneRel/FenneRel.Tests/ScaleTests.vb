@@ -182,4 +182,87 @@ Public Class ScaleTests
             End Try
         End Using
     End Sub
+
+    Private Shared Sub Sql(orden As String, ParamArray valores As Object())
+        Using c As New MySql.Data.MySqlClient.MySqlConnection("server=127.0.0.1;port=3316;database=bd_fennerel;user=fennerel;password=fennerel;")
+            c.Open()
+            Using cmd As New MySql.Data.MySqlClient.MySqlCommand(orden, c)
+                For i = 0 To valores.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, valores(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Valor(orden As String, ParamArray valores As Object()) As Object
+        Using c As New MySql.Data.MySqlClient.MySqlConnection("server=127.0.0.1;port=3316;database=bd_fennerel;user=fennerel;password=fennerel;")
+            c.Open()
+            Using cmd As New MySql.Data.MySqlClient.MySqlCommand(orden, c)
+                For i = 0 To valores.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, valores(i))
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' A pre-registered plate (table 6, naming the test's product, customer, carrier, driver,
+    ''' company, trailer, container and relation) on a steady weight: the first weighing goes to
+    ''' table 8 and shows as a tile; off the bridge and on again heavier, picking the tile
+    ''' completes it in table 16 with the net weight and removes the first weighing.
+    ''' </summary>
+    <Fact>
+    Public Sub ASteadyPlateWeighsFirstAndSecond()
+        Const placa As String = "T6SCALE1"
+        Dim borrar As Action =
+            Sub()
+                Sql("DELETE FROM tsegundapesada WHERE matricula=@p0", placa)
+                Sql("DELETE FROM tprimerapesada WHERE matricula=@p0", placa)
+                Sql("DELETE FROM tmatriculas WHERE codigo='T6M'")
+                For Each t In {"tproductos", "tclipro", "ttransportistas", "tconductores"}
+                    Sql("DELETE FROM " & t & " WHERE codigo='T6X'")
+                Next
+                Sql("DELETE FROM tcontenedores WHERE codigo='!T6X'")
+                Sql("DELETE FROM tremolques WHERE codigo='!T6X'")
+                Sql("DELETE FROM tempresas WHERE id=96061")
+                Sql("DELETE FROM trelaciones WHERE codigo=96061")
+            End Sub
+        borrar()
+        For Each t In {"tproductos", "tclipro", "ttransportistas", "tconductores"}
+            Sql("INSERT INTO " & t & " (codigo, descripcion) VALUES ('T6X', 'prueba')")
+        Next
+        Sql("INSERT INTO tcontenedores (codigo, descripcion, tara) VALUES ('!T6X', 'prueba', 0)")
+        Sql("INSERT INTO tremolques (codigo, descripcion, tara) VALUES ('!T6X', 'prueba', 0)")
+        Sql("INSERT INTO tempresas (id, descripcion, contador) VALUES (96061, 'prueba', 41)")
+        Sql("INSERT INTO trelaciones (codigo, descripcion, relacion) VALUES (96061, 'prueba', '')")
+        Sql("INSERT INTO tmatriculas (codigo, matricula, producto, clipro, transportista, conductor, empresa, remolque, contenedor, relacion) VALUES ('T6M', @p0, 'T6X', 'T6X', 'T6X', 'T6X', '96061', '!T6X', '!T6X', '96061')", placa)
+        Dim escala As New Escala()
+        Using f = AbrirConNodo("t6pesa", escala.Port)
+            Try
+                ' On the bridge: the node waits for a plate (step 2).
+                escala.frame = ChrW(2) & "S012000" & vbCr
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.basculas.setPlate(placa)
+                Assert.True(Esperar(Function() f.flp1p.Controls.OfType(Of itemPrimeraPesada)().Any(Function(t) t.lmatri.Text = placa), 20))
+                Assert.Equal(12000.0, CDbl(Valor("SELECT peso FROM tprimerapesada WHERE matricula=@p0", placa)))
+                ' Off the bridge, then on again loaded: the tile sends the plate on.
+                escala.frame = ChrW(2) & "S000000" & vbCr
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
+                escala.frame = ChrW(2) & "S032000" & vbCr
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.flp1p_onClickListener(placa)
+                Assert.True(Esperar(Function() Not f.flp1p.Controls.OfType(Of itemPrimeraPesada)().Any(Function(t) t.lmatri.Text = placa), 20))
+                Assert.Equal(20000.0, CDbl(Valor("SELECT neto FROM tsegundapesada WHERE matricula=@p0", placa)))
+                Assert.Equal(32000.0, CDbl(Valor("SELECT bruto FROM tsegundapesada WHERE matricula=@p0", placa)))
+                Assert.Equal(42, CInt(Valor("SELECT ntiquet FROM tsegundapesada WHERE matricula=@p0", placa)))
+                Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)))
+            Finally
+                escala.Cerrar()
+                f.Close()
+                borrar()
+            End Try
+        End Using
+    End Sub
 End Class
