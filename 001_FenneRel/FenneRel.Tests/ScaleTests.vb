@@ -258,6 +258,10 @@ Public Class ScaleTests
                 Assert.Equal(32000.0, CDbl(Valor("SELECT bruto FROM tsegundapesada WHERE matricula=@p0", placa)))
                 Assert.Equal(42, CInt(Valor("SELECT ntiquet FROM tsegundapesada WHERE matricula=@p0", placa)))
                 Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)))
+                ' A preprogrammed tare (the manual weighing screen's call) completes a ticket at once.
+                Dim ntk = f.basculas.crearRegistroTaraPreprogramada(placa, f.basculas.getElementAt(0).base, "", {"", "", "", "", ""}, {0.0, 0.0, 0.0}, "n1", "n2", 5000)
+                Assert.Equal(43, ntk)
+                Assert.Equal(27000.0, CDbl(Valor("SELECT neto FROM tsegundapesada WHERE ntiquet=43 AND matricula=@p0", placa)))
             Finally
                 escala.Cerrar()
                 f.Close()

@@ -336,7 +336,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Function
     Public Function crearRegistroTaraPreprogramada(ByVal smatricula As String, ByVal sbase As myDB, ByVal scard As String, ByVal slibres() As String, ByVal stares() As Double, Optional ByVal snota1 As String = "", Optional ByVal snota2 As String = "", Optional ByVal tvehiculo As Double = 0, Optional tipoPesada As Integer = 0) As Integer
         Try
-            Return Me.basculas.ElementAt(Me.seleccionada).crearRegistroTaraPreprogramada(smatricula, sbase, scard, slibres, stares, snota1, snota2, tvehiculo, tipoPesada, 0)
+            Return Me.basculas.ElementAt(Me.seleccionada).crearRegistroTaraPreprogramada(smatricula, sbase, scard, slibres, stares, False, snota1, snota2, tvehiculo, tipoPesada)
         Catch ex As Exception
             Return 0
         End Try
