@@ -149,7 +149,7 @@ Public Class ScaleTests
         End Function
     End Class
 
-    Private Shared Function Esperar(cond As Func(Of Boolean), Optional segundos As Integer = 15) As Boolean
+    Private Shared Function Esperar(cond As Func(Of Boolean), Optional segundos As Double = 15) As Boolean
         Dim hasta = Now.AddSeconds(segundos)
         While Now < hasta
             Application.DoEvents()
@@ -207,29 +207,25 @@ Public Class ScaleTests
         End Using
     End Function
 
+    Private Shared Sub Borrar(placa As String)
+        Sql("DELETE FROM tsegundapesada WHERE matricula=@p0", placa)
+        Sql("DELETE FROM tprimerapesada WHERE matricula=@p0", placa)
+        Sql("DELETE FROM tmatriculas WHERE codigo='T6M'")
+        For Each t In {"tproductos", "tclipro", "ttransportistas", "tconductores"}
+            Sql("DELETE FROM " & t & " WHERE codigo='T6X'")
+        Next
+        Sql("DELETE FROM tcontenedores WHERE codigo='!T6X'")
+        Sql("DELETE FROM tremolques WHERE codigo='!T6X'")
+        Sql("DELETE FROM tempresas WHERE id=96061")
+        Sql("DELETE FROM trelaciones WHERE codigo=96061")
+    End Sub
+
     ''' <summary>
-    ''' A pre-registered plate (table 6, naming the test's product, customer, carrier, driver,
-    ''' company, trailer, container and relation) on a steady weight: the first weighing goes to
-    ''' table 8 and shows as a tile; off the bridge and on again heavier, picking the tile
-    ''' completes it in table 16 with the net weight and removes the first weighing.
+    ''' The plate pre-registered in table 6, naming the test's product, customer, carrier,
+    ''' driver, company (ticket counter 41), trailer, container and relation.
     ''' </summary>
-    <Fact>
-    Public Sub ASteadyPlateWeighsFirstAndSecond()
-        Const placa As String = "T6SCALE1"
-        Dim borrar As Action =
-            Sub()
-                Sql("DELETE FROM tsegundapesada WHERE matricula=@p0", placa)
-                Sql("DELETE FROM tprimerapesada WHERE matricula=@p0", placa)
-                Sql("DELETE FROM tmatriculas WHERE codigo='T6M'")
-                For Each t In {"tproductos", "tclipro", "ttransportistas", "tconductores"}
-                    Sql("DELETE FROM " & t & " WHERE codigo='T6X'")
-                Next
-                Sql("DELETE FROM tcontenedores WHERE codigo='!T6X'")
-                Sql("DELETE FROM tremolques WHERE codigo='!T6X'")
-                Sql("DELETE FROM tempresas WHERE id=96061")
-                Sql("DELETE FROM trelaciones WHERE codigo=96061")
-            End Sub
-        borrar()
+    Private Shared Sub Preregistrar(placa As String)
+        Borrar(placa)
         For Each t In {"tproductos", "tclipro", "ttransportistas", "tconductores"}
             Sql("INSERT INTO " & t & " (codigo, descripcion) VALUES ('T6X', 'prueba')")
         Next
@@ -238,6 +234,17 @@ Public Class ScaleTests
         Sql("INSERT INTO tempresas (id, descripcion, contador) VALUES (96061, 'prueba', 41)")
         Sql("INSERT INTO trelaciones (codigo, descripcion, relacion) VALUES (96061, 'prueba', '')")
         Sql("INSERT INTO tmatriculas (codigo, matricula, producto, clipro, transportista, conductor, empresa, remolque, contenedor, relacion) VALUES ('T6M', @p0, 'T6X', 'T6X', 'T6X', 'T6X', '96061', '!T6X', '!T6X', '96061')", placa)
+    End Sub
+
+    ''' <summary>
+    ''' A pre-registered plate on a steady weight: the first weighing goes to
+    ''' table 8 and shows as a tile; off the bridge and on again heavier, picking the tile
+    ''' completes it in table 16 with the net weight and removes the first weighing.
+    ''' </summary>
+    <Fact>
+    Public Sub ASteadyPlateWeighsFirstAndSecond()
+        Const placa As String = "T6SCALE1"
+        Preregistrar(placa)
         Dim escala As New Escala()
         Using f = AbrirConNodo("t6pesa", escala.Port)
             Try
@@ -265,7 +272,56 @@ Public Class ScaleTests
             Finally
                 escala.Cerrar()
                 f.Close()
-                borrar()
+                Borrar(placa)
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Function Trama(peso As Integer) As String
+        Return ChrW(2) & "S" & peso.ToString("000000") & vbCr
+    End Function
+
+    ''' <summary>
+    ''' The rules the cycle rests on: a load under WMin is no vehicle; a plate nobody registered
+    ''' is refused; a registered plate on a weight that keeps moving beyond the tolerance is not
+    ''' weighed until the weight settles.
+    ''' </summary>
+    <Fact>
+    Public Sub MinimumUnknownPlateAndStability()
+        Const placa As String = "T6SCALE2"
+        Preregistrar(placa)
+        Dim escala As New Escala() With {.frame = Trama(150)}
+        Using f = AbrirConNodo("t6reglas", escala.Port)
+            Try
+                ' 150 is under WMin (200): the node keeps waiting for a vehicle.
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
+                Assert.False(Esperar(Function() f.basculas.getPaso() <> 0, 2))
+                escala.frame = Trama(12000)
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.basculas.setPlate("T6NOREG")
+                Assert.True(Esperar(Function() f.basculas.getPaso() >= 100))
+                Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula='T6NOREG'")))
+                escala.frame = Trama(0)
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
+                escala.frame = Trama(12000)
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.basculas.setPlate(placa)
+                ' 50 more at every poll, beyond the tolerance (20): no weighing while it moves.
+                Dim peso = 12000
+                Dim hasta = Now.AddSeconds(5)
+                While Now < hasta
+                    peso += 50
+                    escala.frame = Trama(peso)
+                    Esperar(Function() False, 0.2)
+                End While
+                Assert.Equal(3, f.basculas.getPaso())
+                Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)))
+                Assert.True(Esperar(Function() CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)) = 1, 20))
+                Assert.Equal(CDbl(peso), CDbl(Valor("SELECT peso FROM tprimerapesada WHERE matricula=@p0", placa)))
+            Finally
+                escala.Cerrar()
+                f.Close()
+                Borrar(placa)
             End Try
         End Using
     End Sub
