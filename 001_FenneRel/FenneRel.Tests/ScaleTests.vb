@@ -216,13 +216,13 @@ Public Class ScaleTests
         Next
         Sql("DELETE FROM tcontenedores WHERE codigo='!T6X'")
         Sql("DELETE FROM tremolques WHERE codigo='!T6X'")
-        Sql("DELETE FROM tempresas WHERE id=96061")
-        Sql("DELETE FROM trelaciones WHERE codigo=96061")
+        Sql("DELETE FROM tempresas WHERE id=-96061")
+        Sql("DELETE FROM trelaciones WHERE codigo=-96061")
     End Sub
 
     ''' <summary>
     ''' The plate pre-registered in table 6, naming the test's product, customer, carrier,
-    ''' driver, company (ticket counter 41), trailer, container and relation.
+    ''' driver, company (ticket counter 41, key first in its table), trailer, container and relation.
     ''' </summary>
     Private Shared Sub Preregistrar(placa As String)
         Borrar(placa)
@@ -231,9 +231,9 @@ Public Class ScaleTests
         Next
         Sql("INSERT INTO tcontenedores (codigo, descripcion, tara) VALUES ('!T6X', 'prueba', 0)")
         Sql("INSERT INTO tremolques (codigo, descripcion, tara) VALUES ('!T6X', 'prueba', 0)")
-        Sql("INSERT INTO tempresas (id, descripcion, contador) VALUES (96061, 'prueba', 41)")
-        Sql("INSERT INTO trelaciones (codigo, descripcion, relacion) VALUES (96061, 'prueba', '')")
-        Sql("INSERT INTO tmatriculas (codigo, matricula, producto, clipro, transportista, conductor, empresa, remolque, contenedor, relacion) VALUES ('T6M', @p0, 'T6X', 'T6X', 'T6X', 'T6X', '96061', '!T6X', '!T6X', '96061')", placa)
+        Sql("INSERT INTO tempresas (id, descripcion, contador) VALUES (-96061, 'prueba', 41)")
+        Sql("INSERT INTO trelaciones (codigo, descripcion, relacion) VALUES (-96061, 'prueba', '')")
+        Sql("INSERT INTO tmatriculas (codigo, matricula, producto, clipro, transportista, conductor, empresa, remolque, contenedor, relacion) VALUES ('T6M', @p0, 'T6X', 'T6X', 'T6X', 'T6X', '-96061', '!T6X', '!T6X', '-96061')", placa)
     End Sub
 
     ''' <summary>
