@@ -77,4 +77,252 @@ Public Class ScaleTests
             listener.Stop()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The main window started with one type 0 node (the node list beside the program names it;
+    ''' its settings are the shipped node's, pointed at the test's scale).
+    ''' </summary>
+    Private Shared Function AbrirConNodo(nodo As String, port As Integer) As frmMain
+        Dim dir = FenneRel.My.MyProject.Application.Info.DirectoryPath
+        Dim ajustes = Path.Combine(dir, "Basculas", nodo)
+        Directory.CreateDirectory(ajustes)
+        Dim lineas = File.ReadAllLines(Path.Combine(dir, "Basculas", "Bascula1", "bascula.dll"))
+        lineas(2) = "puerto=" & port
+        File.WriteAllLines(Path.Combine(ajustes, "bascula.dll"), lineas)
+        File.WriteAllLines(dir & ay.dnh(), {nodo})
+        Dim f As New frmMain()
+        f.Show()
+        File.Delete(dir & ay.dnh())
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' A scale on a free port answering each request "P" with the frame the test holds at that
+    ''' moment, keeping every other byte it receives.
+    ''' </summary>
+    Private Class Escala
+        Public frame As String = ChrW(2) & "S000000" & vbCr
+        Private datos As New Text.StringBuilder()
+        Private cliente As TcpClient
+        Private listener As New TcpListener(IPAddress.Loopback, 0)
+        Public ReadOnly Property Port As Integer
+            Get
+                Return CType(listener.LocalEndpoint, IPEndPoint).Port
+            End Get
+        End Property
+        Public Sub New()
+            listener.Start()
+            Dim t As New Thread(AddressOf Servir) With {.IsBackground = True}
+            t.Start()
+        End Sub
+        Private Sub Servir()
+            Try
+                cliente = listener.AcceptTcpClient()
+                Using c = cliente
+                    Dim s = c.GetStream()
+                    Dim one(0) As Byte
+                    While s.Read(one, 0, 1) = 1
+                        If one(0) = Asc("P"c) Then
+                            Dim b = Text.Encoding.ASCII.GetBytes(frame)
+                            s.Write(b, 0, b.Length)
+                        Else
+                            SyncLock datos
+                                datos.Append(ChrW(one(0)))
+                            End SyncLock
+                        End If
+                    End While
+                End Using
+            Catch ex As Exception
+            End Try
+        End Sub
+        ''' <summary>
+        ''' The scale gone: no connection, none accepted.
+        ''' </summary>
+        Public Sub Cerrar()
+            listener.Stop()
+            If cliente IsNot Nothing Then cliente.Close()
+        End Sub
+        Public Function Recibido() As String
+            SyncLock datos
+                Return datos.ToString()
+            End SyncLock
+        End Function
+    End Class
+
+    Private Shared Function Esperar(cond As Func(Of Boolean), Optional segundos As Double = 15) As Boolean
+        Dim hasta = Now.AddSeconds(segundos)
+        While Now < hasta
+            Application.DoEvents()
+            If cond() Then Return True
+            Thread.Sleep(50)
+        End While
+        Return cond()
+    End Function
+
+    <Fact>
+    Public Sub LiveWeightAndMenuCommandsReachTheNode()
+        Dim escala As New Escala() With {.frame = ChrW(2) & "S012340" & vbCr}
+        Using f = AbrirConNodo("t6vivo", escala.Port)
+            Try
+                Dim item = f.flpBasculas.Controls.OfType(Of itemBascula)().Single()
+                Assert.Equal("t6vivo", item.Nombre)
+                Assert.True(Esperar(Function() item.Peso = "12340" AndAlso item.IconCom = cBD.cScaleOn))
+                ' Zero sends the node's zero command (the first command of its settings file).
+                f.ebCero.PerformClick()
+                Assert.True(Esperar(Function() escala.Recibido() = "Z" & vbCr))
+                f.ebutilBloquear.PerformClick()
+                Assert.True(f.basculas.getBlockStatus())
+                f.ebutilDesbloquear.PerformClick()
+                Assert.False(f.basculas.getBlockStatus())
+                ' The scale gone, the tile shows the node disconnected.
+                escala.Cerrar()
+                Assert.True(Esperar(Function() item.IconCom = cBD.cScaleOff))
+            Finally
+                escala.Cerrar()
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Sub Sql(orden As String, ParamArray valores As Object())
+        Using c As New MySql.Data.MySqlClient.MySqlConnection("server=127.0.0.1;port=3316;database=bd_fennerel;user=fennerel;password=fennerel;")
+            c.Open()
+            Using cmd As New MySql.Data.MySqlClient.MySqlCommand(orden, c)
+                For i = 0 To valores.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, valores(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Valor(orden As String, ParamArray valores As Object()) As Object
+        Using c As New MySql.Data.MySqlClient.MySqlConnection("server=127.0.0.1;port=3316;database=bd_fennerel;user=fennerel;password=fennerel;")
+            c.Open()
+            Using cmd As New MySql.Data.MySqlClient.MySqlCommand(orden, c)
+                For i = 0 To valores.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, valores(i))
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    Private Shared Sub Borrar(placa As String)
+        Sql("DELETE FROM tsegundapesada WHERE matricula=@p0", placa)
+        Sql("DELETE FROM tprimerapesada WHERE matricula=@p0", placa)
+        Sql("DELETE FROM tmatriculas WHERE codigo='T6M'")
+        For Each t In {"tproductos", "tclipro", "ttransportistas", "tconductores"}
+            Sql("DELETE FROM " & t & " WHERE codigo='T6X'")
+        Next
+        Sql("DELETE FROM tcontenedores WHERE codigo='!T6X'")
+        Sql("DELETE FROM tremolques WHERE codigo='!T6X'")
+        Sql("DELETE FROM tempresas WHERE id=-96061")
+        Sql("DELETE FROM trelaciones WHERE codigo=-96061")
+    End Sub
+
+    ''' <summary>
+    ''' The plate pre-registered in table 6, naming the test's product, customer, carrier,
+    ''' driver, company (ticket counter 41, key first in its table), trailer, container and relation.
+    ''' </summary>
+    Private Shared Sub Preregistrar(placa As String)
+        Borrar(placa)
+        For Each t In {"tproductos", "tclipro", "ttransportistas", "tconductores"}
+            Sql("INSERT INTO " & t & " (codigo, descripcion) VALUES ('T6X', 'prueba')")
+        Next
+        Sql("INSERT INTO tcontenedores (codigo, descripcion, tara) VALUES ('!T6X', 'prueba', 0)")
+        Sql("INSERT INTO tremolques (codigo, descripcion, tara) VALUES ('!T6X', 'prueba', 0)")
+        Sql("INSERT INTO tempresas (id, descripcion, contador) VALUES (-96061, 'prueba', 41)")
+        Sql("INSERT INTO trelaciones (codigo, descripcion, relacion) VALUES (-96061, 'prueba', '')")
+        Sql("INSERT INTO tmatriculas (codigo, matricula, producto, clipro, transportista, conductor, empresa, remolque, contenedor, relacion) VALUES ('T6M', @p0, 'T6X', 'T6X', 'T6X', 'T6X', '-96061', '!T6X', '!T6X', '-96061')", placa)
+    End Sub
+
+    ''' <summary>
+    ''' A pre-registered plate on a steady weight: the first weighing goes to
+    ''' table 8 and shows as a tile; off the bridge and on again heavier, picking the tile
+    ''' completes it in table 16 with the net weight and removes the first weighing.
+    ''' </summary>
+    <Fact>
+    Public Sub ASteadyPlateWeighsFirstAndSecond()
+        Const placa As String = "T6SCALE1"
+        Preregistrar(placa)
+        Dim escala As New Escala()
+        Using f = AbrirConNodo("t6pesa", escala.Port)
+            Try
+                ' On the bridge: the node waits for a plate (step 2).
+                escala.frame = ChrW(2) & "S012000" & vbCr
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.basculas.setPlate(placa)
+                Assert.True(Esperar(Function() f.flp1p.Controls.OfType(Of itemPrimeraPesada)().Any(Function(t) t.lmatri.Text = placa), 20))
+                Assert.Equal(12000.0, CDbl(Valor("SELECT peso FROM tprimerapesada WHERE matricula=@p0", placa)))
+                ' Off the bridge, then on again loaded: the tile sends the plate on.
+                escala.frame = ChrW(2) & "S000000" & vbCr
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
+                escala.frame = ChrW(2) & "S032000" & vbCr
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.flp1p_onClickListener(placa)
+                Assert.True(Esperar(Function() Not f.flp1p.Controls.OfType(Of itemPrimeraPesada)().Any(Function(t) t.lmatri.Text = placa), 20))
+                Assert.Equal(20000.0, CDbl(Valor("SELECT neto FROM tsegundapesada WHERE matricula=@p0", placa)))
+                Assert.Equal(32000.0, CDbl(Valor("SELECT bruto FROM tsegundapesada WHERE matricula=@p0", placa)))
+                Assert.Equal(42, CInt(Valor("SELECT ntiquet FROM tsegundapesada WHERE matricula=@p0", placa)))
+                Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)))
+                ' A preprogrammed tare (the manual weighing screen's call) completes a ticket at once.
+                Dim ntk = f.basculas.crearRegistroTaraPreprogramada(placa, f.basculas.getElementAt(0).base, "", {"", "", "", "", ""}, {0.0, 0.0, 0.0}, "n1", "n2", 5000)
+                Assert.Equal(43, ntk)
+                Assert.Equal(27000.0, CDbl(Valor("SELECT neto FROM tsegundapesada WHERE ntiquet=43 AND matricula=@p0", placa)))
+            Finally
+                escala.Cerrar()
+                f.Close()
+                Borrar(placa)
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Function Trama(peso As Integer) As String
+        Return ChrW(2) & "S" & peso.ToString("000000") & vbCr
+    End Function
+
+    ''' <summary>
+    ''' The rules the cycle rests on: a load under WMin is no vehicle; a plate nobody registered
+    ''' is refused; a registered plate on a weight that keeps moving beyond the tolerance is not
+    ''' weighed until the weight settles.
+    ''' </summary>
+    <Fact>
+    Public Sub MinimumUnknownPlateAndStability()
+        Const placa As String = "T6SCALE2"
+        Preregistrar(placa)
+        Dim escala As New Escala() With {.frame = Trama(150)}
+        Using f = AbrirConNodo("t6reglas", escala.Port)
+            Try
+                ' 150 is under WMin (200): the node keeps waiting for a vehicle.
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
+                Assert.False(Esperar(Function() f.basculas.getPaso() <> 0, 2))
+                escala.frame = Trama(12000)
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.basculas.setPlate("T6NOREG")
+                Assert.True(Esperar(Function() f.basculas.getPaso() >= 100))
+                Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula='T6NOREG'")))
+                escala.frame = Trama(0)
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
+                escala.frame = Trama(12000)
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.basculas.setPlate(placa)
+                ' 50 more at every poll, beyond the tolerance (20): no weighing while it moves.
+                Dim peso = 12000
+                Dim hasta = Now.AddSeconds(5)
+                While Now < hasta
+                    peso += 50
+                    escala.frame = Trama(peso)
+                    Esperar(Function() False, 0.2)
+                End While
+                Assert.Equal(3, f.basculas.getPaso())
+                Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)))
+                Assert.True(Esperar(Function() CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)) = 1, 20))
+                Assert.Equal(CDbl(peso), CDbl(Valor("SELECT peso FROM tprimerapesada WHERE matricula=@p0", placa)))
+            Finally
+                escala.Cerrar()
+                f.Close()
+                Borrar(placa)
+            End Try
+        End Using
+    End Sub
 End Class
