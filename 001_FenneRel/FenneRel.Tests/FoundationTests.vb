@@ -58,6 +58,9 @@ Public Class FoundationTests
         Assert.False(Globales.configuracion.Table_RowGoles)
         Assert.True(Globales.configuracion.Table_RowGolesRival)
         Assert.Equal(7, Globales.ordenColumnas.Columna3)
+        Globales.configuracion.Table_RowGoles = True
+        Globales.ordenColumnas.Columna3 = 0
+        File.Delete(FenneRel.My.MyProject.Application.Info.DirectoryPath & ay.dte())
     End Sub
 
     <Fact>

@@ -90,6 +90,11 @@ Public Class ScaleTests
         lineas(2) = "puerto=" & port
         File.WriteAllLines(Path.Combine(ajustes, "bascula.dll"), lineas)
         File.WriteAllLines(dir & ay.dnh(), {nodo})
+        ' The node starts from the default settings, whatever an earlier test saved or changed.
+        If File.Exists(dir & ay.dte()) Then File.Delete(dir & ay.dte())
+        Globales.configuracion = New Globales.Master()
+        Globales.configuracionScript = New Globales.ScriptConfig()
+        Globales.ordenColumnas = New Globales.ColumnasConfig()
         Dim f As New frmMain()
         f.Show()
         File.Delete(dir & ay.dnh())
