@@ -8,7 +8,7 @@ Public Class DatabaseTests
     ''' <summary>
     ''' Opens myDB on a copy of the shipped config with the test port and, where asked, empty lines.
     ''' </summary>
-    Private Shared Function Abrir(Optional lineasVacias As Boolean = False) As myDB
+    Friend Shared Function Abrir(Optional lineasVacias As Boolean = False) As myDB
         Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
         Dim enc = System.Text.Encoding.GetEncoding(1252)
         Dim cfg As String = File.ReadAllText(Path.Combine(dir, cBD.cMySqlClientAssemblyName), enc)

@@ -969,8 +969,6 @@ Public Class myImpresora
                 'Cargamos las configuraciones predetermindas
                 Dim t As Integer = CInt(document.LeftMargin)
                 Dim f As Integer = CInt(document.TopMargin)
-                Dim x As Integer = pdoc.DefaultPageSettings.Margins.Top
-                Dim y As Integer = pdoc.DefaultPageSettings.Margins.Left
                 While (Not objReader.EndOfStream)
                     Dim sline As String = objReader.ReadLine()
                     If Not String.IsNullOrEmpty(sline) Then
