@@ -1,7 +1,8 @@
 #!/bin/bash
 # Starts the shared FenneRel database: MariaDB on 127.0.0.1:${FENNEREL_DB_PORT:-3316}, with its own
 # data folder, socket and pid file in ${FENNEREL_DB_DIR:-$HOME/.fennerel-db}; creates the user
-# fennerel/fennerel and loads db/bd_fennerel.sql. Does nothing but load the schema if it already runs.
+# fennerel/fennerel and loads db/bd_fennerel.sql and db/bd_fennerel_import.sql (the import's source).
+# Does nothing but load the schemas if it already runs.
 set -e
 DIR="${FENNEREL_DB_DIR:-$HOME/.fennerel-db}"
 PORT="${FENNEREL_DB_PORT:-3316}"
@@ -24,8 +25,11 @@ if ! client -e 'SELECT 1' >/dev/null 2>&1; then
 fi
 
 client < "$HERE/bd_fennerel.sql"
+client < "$HERE/bd_fennerel_import.sql"
 client -e "CREATE USER IF NOT EXISTS 'fennerel'@'127.0.0.1' IDENTIFIED BY 'fennerel';
            CREATE USER IF NOT EXISTS 'fennerel'@'localhost' IDENTIFIED BY 'fennerel';
            GRANT ALL PRIVILEGES ON bd_fennerel.* TO 'fennerel'@'127.0.0.1';
-           GRANT ALL PRIVILEGES ON bd_fennerel.* TO 'fennerel'@'localhost';"
+           GRANT ALL PRIVILEGES ON bd_fennerel.* TO 'fennerel'@'localhost';
+           GRANT ALL PRIVILEGES ON bd_fennerel_import.* TO 'fennerel'@'127.0.0.1';
+           GRANT ALL PRIVILEGES ON bd_fennerel_import.* TO 'fennerel'@'localhost';"
 echo "MariaDB on 127.0.0.1:$PORT ($DIR)"

@@ -6,10 +6,11 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Start-up: the settings, the database, the style and the translations of the window, then
-    ''' the clock.
+    ''' Start-up: the log, the settings, the database, the style and the translations of the window,
+    ''' then the clock.
     ''' </summary>
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Globales.log.ComStart()
         Globales.leerConfiguracion()
         abrirBaseDatos()
         modToast.configurarToast()
@@ -139,4 +140,19 @@ Public Class frmMain
         f.Dispose()
         Return guardado
     End Function
+
+    Private Sub frmMain_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Globales.log.ComEnd()
+    End Sub
+
+    Private Sub ebutilBdImportar_Click(sender As Object, e As EventArgs) Handles ebutilBdImportar.Click
+        abrir(New frmUtilImportacion())
+    End Sub
+
+    ''' <summary>
+    ''' Runs the database migration steps from the stored version up to versionActual.
+    ''' </summary>
+    Private Sub ebutilBdMigrar_Click(sender As Object, e As EventArgs) Handles ebutilBdMigrar.Click
+        Globales.updateSystem()
+    End Sub
 End Class

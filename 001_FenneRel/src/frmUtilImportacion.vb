@@ -19,7 +19,7 @@ Public Class frmUtilImportacion
 
     Private Sub frmUtilImportacion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Applies the shared look before any data is loaded.
-        modCommon.pintaYColorea(Me) 'propiedades comunes
+        modToast.estilo.pintaYColorea(Me) 'propiedades comunes
 
         Try
             ' bd6 is the target of every write, and bd is the source that every case reads from.
@@ -36,7 +36,7 @@ Public Class frmUtilImportacion
             bd.loadAllBindings()
             ' Set at load with the picker's initial value, so table 9 is filtered even if the date
             ' is never changed.
-            bd.tablas(9).BindingSourceMy.Filter = "mov_fecha >= #" & myDB.utilDateToStr(DateTimePicker1.Value)
+            bd.tablas(9).BindingSourceMy.Filter = "mov_fecha >= #" & myDB.utilDateToStr(DateTimePicker1.Value) & "#"
 
 
         Catch ex As Exception
@@ -517,7 +517,7 @@ Public Class frmUtilImportacion
         Try
             If listTablas.SelectedIndex = 9 Then
                 ' Must stay identical to the filter set in Load.
-                bd.tablas(9).BindingSourceMy.Filter = "mov_fecha >= #" & myDB.utilDateToStr(DateTimePicker1.Value)
+                bd.tablas(9).BindingSourceMy.Filter = "mov_fecha >= #" & myDB.utilDateToStr(DateTimePicker1.Value) & "#"
                 dgv.DataSource = bd.tablas(9).BindingSourceMy
             End If
         Catch ex As Exception

@@ -21,3 +21,16 @@ Public Module myAppConfig
     ''' </summary>
     Public bLogEnable As Integer = 1
 End Module
+
+''' <summary>
+''' mylog's levels: aaq 1 writes its lines, aar 1 its lines with a parameter (0 scarce, 1 normal,
+''' 2 advanced debugging).
+''' </summary>
+Public Module myModVar
+    Public xmIpc As New cIpc()
+
+    Public Class cIpc
+        Public aaq As Integer = 1
+        Public aar As Integer = 1
+    End Class
+End Module

@@ -32,7 +32,7 @@ Public Class mySuperLog
             'procesar el log
             Try
 
-                If CadenaDeLog.Count > 1 Then
+                If CadenaDeLog.Count > 0 Then
 
                     Dim filename As String
                     ' The file name comes from the current time formatted with ConstFormatoMySQL,

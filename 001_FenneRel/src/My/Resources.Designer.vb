@@ -213,5 +213,39 @@ Namespace My.Resources
                 Return New System.Drawing.Bitmap(16, 16)
             End Get
         End Property
+        Friend ReadOnly Property ok80 As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(16, 16)
+            End Get
+        End Property
+        Friend ReadOnly Property exit80 As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(16, 16)
+            End Get
+        End Property
+        '''<summary>
+        '''  The import (frmUtilImportacion): its target is the program's own database, its source
+        '''  the config file shipped beside it; it writes the two error files in the current folder.
+        '''</summary>
+        Friend ReadOnly Property dbBririnoV6Path As String
+            Get
+                Return cBD.cMySqlClientAssemblyName
+            End Get
+        End Property
+        Friend ReadOnly Property dbBririnoAdminPath As String
+            Get
+                Return "dbImportacion.dll"
+            End Get
+        End Property
+        Friend ReadOnly Property trazaErroresIns As String
+            Get
+                Return "importacionErrores.txt"
+            End Get
+        End Property
+        Friend ReadOnly Property dbHdCpath As String
+            Get
+                Return "importacionErroresHDC.txt"
+            End Get
+        End Property
     End Module
 End Namespace
