@@ -74,9 +74,10 @@ Public Class myChatCliente
                     client.ReceiveTimeout = 200
                     client.SendTimeout = 200
                     Dim stream As NetworkStream = client.GetStream()
+                    Dim conectado As Boolean = True
 
                     Me.bgwChatClient.ReportProgress(0, True)
-                    While Not Me._isClosed
+                    While Not Me._isClosed AndAlso conectado
 
                         If Me._smsTosend.Count > 0 Then
                             ' The loop always sends and removes element 0, so messages leave
@@ -100,7 +101,8 @@ Public Class myChatCliente
                                 ' so each reported string is 101 characters with NUL padding,
                                 ' and longer messages arrive split across events.
                                 Dim data As Byte() = New [Byte](100) {}
-                                stream.Read(data, 0, 100)
+                                ' A read of 0 bytes is the server closing the connection: connect again.
+                                If stream.Read(data, 0, 100) = 0 Then conectado = False : Exit While
 
                                 Me._lastMessageRecived = System.Text.Encoding.ASCII.GetString(data)
                                 Me.bgwChatClient.ReportProgress(1, Me._lastMessageRecived)

@@ -62,18 +62,19 @@ Public Class myServer
                 'Iniciamos el hilo que va a estar pendiente de el cliente 
                 clienteNuevo.hilo = New Threading.Thread(AddressOf Servidor_Cliente)
                 ' The table is keyed by remote endpoint. The entry must be stored before the
-                ' thread starts, because Servidor_Cliente reads IPServidor and looks itself up.
+                ' thread starts, because Servidor_Cliente looks itself up by the endpoint it is
+                ' handed (IPServidor is the next client's once another connects).
                 SyncLock Me
                     'Almacenamos el Socket del cliente
                     TablaHash.Add(IPServidor, clienteNuevo)
                 End SyncLock
-                clienteNuevo.hilo.Start()
+                clienteNuevo.hilo.Start(IPServidor)
             End While
         Catch ex As Exception
         End Try
 
     End Sub
-    Private Sub Servidor_Cliente()
+    Private Sub Servidor_Cliente(ByVal IDCliente As Object)
         Try
             'Variable que contiene los datos recibidos del cliente
             Dim PuertoServidor As System.Net.IPEndPoint
@@ -82,7 +83,7 @@ Public Class myServer
             Dim Bytes As Integer = 0
             Dim Cliente As TcpClient
             'Almacenamos el IP del cliente
-            PuertoServidor = IPServidor
+            PuertoServidor = IDCliente
             ' TcpClient is a Structure, so Cliente is a copy, and changes to Datos must be written
             ' back, as is done below.
             Cliente = TablaHash(PuertoServidor)
@@ -106,7 +107,7 @@ Public Class myServer
                             Exit While
                         End If
                     Catch ex As Exception
-                        If Cliente.Client.Connected = False Then Exit While
+                        Exit While
                     End Try
                 End If
             End While

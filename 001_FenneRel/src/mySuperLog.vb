@@ -17,8 +17,8 @@ Public Class mySuperLog
         bToEnd = False   'Aseguramos definir la bandera para que el thread inicie
         bgworker.WorkerReportsProgress = False
         bgworker.WorkerSupportsCancellation = True
-        ' RunWorkerAsync throws if the worker is still busy, so call ComStart again only after the
-        ' previous loop has ended.
+        ' A loop that has not ended yet (another main window started it) goes on with the flag.
+        If bgworker.IsBusy Then Return
         bgworker.RunWorkerAsync()
 
     End Sub
