@@ -16,6 +16,7 @@ Public Class StartTests
             Assert.False(f.pAcceso.Visible)
             f.eptabpesada.PerformClick()
             Assert.True(f.pPesada.Visible)
+            f.Close()
         End Using
     End Sub
 
@@ -68,6 +69,7 @@ Public Class StartTests
             Assert.NotNull(Dialogos.Atender("frmKeyExit", Sub() f.ebhelpsalir.PerformClick()))
             ' Leaving the PIN pad without the PIN keeps the program running.
             Assert.True(f.Visible)
+            f.Close()
         End Using
     End Sub
 End Class

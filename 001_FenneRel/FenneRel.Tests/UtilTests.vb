@@ -176,6 +176,7 @@ Public Class UtilTests
                                 Esperar(Function() Not trabajo.IsBusy, 60)
                             End Sub)
                     End Sub)
+                f.Close()
             End Using
             Assert.NotNull(mensajeFinal)
             destino.tablas(0).FillBindingSource(0, "T11A")
@@ -218,6 +219,7 @@ Public Class UtilTests
             reloj.Dispose()
             Assert.Equal(Globales.versionActual, Globales.versionSistema)
             Assert.Equal(6, mensajes)
+            f.Close()
         End Using
     End Sub
 
@@ -240,6 +242,7 @@ Public Class UtilTests
             f.Show()
             Globales.log.addLogMessage("UtilTests", "abierta " & marca)
             Assert.True(EnElLog("UtilTests | abierta " & marca, 5))
+            f.Close()
         End Using
     End Sub
 End Class

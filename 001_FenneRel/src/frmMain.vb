@@ -327,4 +327,31 @@ Public Class frmMain
     Private Sub ebutilBdMigrar_Click(sender As Object, e As EventArgs) Handles ebutilBdMigrar.Click
         Globales.updateSystem()
     End Sub
+
+    ''' <summary>
+    ''' The chat tab: the messages between terminals, and the typed one sent on its action.
+    ''' </summary>
+    Private Sub basculas_OnChatSmsRecived(sms As String, ami As Boolean, userName As String) Handles basculas.OnChatSmsRecived
+        lbChat.Items.Add(userName & cBD.cDosPuntos & sms)
+    End Sub
+
+    Private Sub etchattosend_ActionClick(sender As Object, e As EventArgs) Handles etchattosend.ActionClick
+        basculas.chatSetMessage(etchattosend.Text)
+        etchattosend.Text = String.Empty
+    End Sub
+
+    ''' <summary>
+    ''' A slave asked for the pending first weighings again.
+    ''' </summary>
+    Private Sub basculas_OnChatRequestReload() Handles basculas.OnChatRequestReload
+        refrescarPrimerasPesadas()
+    End Sub
+
+    Private Sub basculas_OnChatLostConectionOnSlave() Handles basculas.OnChatLostConectionOnSlave
+        linfoinfo.Text = cBD.cScaleOff
+    End Sub
+
+    Private Sub basculas_OnMenHomOnSlaveHasChanged(snum As Integer) Handles basculas.OnMenHomOnSlaveHasChanged
+        linfopasos.Text = CStr(snum)
+    End Sub
 End Class

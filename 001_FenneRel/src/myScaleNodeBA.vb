@@ -95,6 +95,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                 Me.basculas.ElementAt(i).ComStart()
             Next
             lectorMatriculasStart()
+            chatStart()
             Globales.log.addLogMessage(ay.dnk, ay.dnm)
         Catch ex As Exception
             Globales.log.addLogError(ay.dnk, ay.dnn & ex.Message)
