@@ -13,7 +13,7 @@ Partial Public Class PickerDatos2
 
     Public Sub setBase(sbase As myDB)
         Try
-            cxk = sbase
+            db = sbase
         Catch ex As Exception
         End Try
     End Sub
@@ -24,13 +24,13 @@ Partial Public Class PickerDatos2
     ''' </summary>
     Public Sub setMatricula(smatricula As String)
         Try
-            cxl = smatricula
+            _Matricula = smatricula
             If _esEdicion Then
-                tbruto.IconAction = cxm
+                lger_txtPesoBruto.IconAction = cxm
             Else
                 ' Outside edit mode, the gross-weight field gets the search icon and a loading
                 ' mode is chosen.
-                tbruto.IconAction = opcioneshet.imgBuscar
+                lger_txtPesoBruto.IconAction = opcioneshet.imgBuscar
 
                 ' Checked in priority order: 2 when verCargarMalla is true (even if manual loading
                 ' also applies), 1 for manual only, 0 when neither.
@@ -46,7 +46,7 @@ Partial Public Class PickerDatos2
         Catch ex As Exception
             ' Errors are only logged and never reach the caller. If a check throws, _funcionalidad
             ' keeps its previous value.
-            addLogError(appdetails.hncpd, appdetails.apppref & ex.Message)
+            Globales.log.addLogError(appdetails.hncpd, appdetails.apppref & ex.Message)
         End Try
     End Sub
 

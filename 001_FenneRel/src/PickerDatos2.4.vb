@@ -28,7 +28,7 @@ Partial Public Class PickerDatos2
         esHomologadaContinue = True
     End Sub
 
-    Private Sub PickerDatos2_Load(c As Object, d As DataGridViewCellEventArgs) Handles MyBase.Load
+    Private Sub PickerDatos2_Load(c As Object, d As EventArgs) Handles MyBase.Load
         Try
             ' Any failure while loading is ignored, and the form opens with whatever was filled.
             cargarDatos()
@@ -87,11 +87,11 @@ Partial Public Class PickerDatos2
     Private Function mostrarMensaje(c As String, d As String, Optional e As String = "") As Boolean
         Try
             Dim inpFr As frmInputBox = frmInputBox
-            inpFr.String1.Text = d
-            inpFr.txtTitle.Text = c
-            inpFr.txtDatos.Text = My.Resources.pck_txtDatosVacio
-            inpFr.txtDatos.Visible = False
-            If Not String.IsNullOrEmpty(e) Then inpFr.txtPrompt.Text = e
+            inpFr.lmessage.Text = d
+            inpFr.lTitulo.Text = c
+            inpFr.tinput.Text = My.Resources.pck_txtDatosVacio
+            inpFr.tinput.Visible = False
+            If Not String.IsNullOrEmpty(e) Then inpFr.lIcono.Text = e
             ' Returns True only when the user accepts.
             If inpFr.ShowDialog() = System.Windows.Forms.DialogResult.OK Then Return True
             inpFr.Close()
@@ -131,14 +131,14 @@ Partial Public Class PickerDatos2
                     lpeso(2) = Double.Parse(lger_txtPeso3.Text)
                     Dim newFra As Integer = 0
                     If esSegunda Then
-                        newFra = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, Double.Parse(txtTara.Text), cbMotBasc.SelectedIndex)
+                        newFra = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, My.Resources.rpt_txtCheckZero, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, Double.Parse(txtTara.Text), cbMotBasc.SelectedIndex)
                     Else
                         ' A SelectedIndex of -1 (no reason chosen) is sent as 0, the same as the
                         ' first entry.
                         If cbMotBasc.SelectedIndex > 0 Then
-                            newFra = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, 0, cbMotBasc.SelectedIndex)
+                            newFra = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, My.Resources.rpt_txtCheckZero, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, 0, cbMotBasc.SelectedIndex)
                         Else
-                            newFra = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, 0, 0)
+                            newFra = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, My.Resources.rpt_txtCheckZero, lcamposlibres, lpeso, False, txtTar.Text, txtEntPla.Text, 0, 0)
                         End If
 
                     End If
@@ -256,7 +256,7 @@ Partial Public Class PickerDatos2
                         ' A zero tare is never passed on here; it is replaced by 88888.
                         If numManu = 0 Then numManu = 88888
 
-                        Dim newFra As Integer = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, txtObserva.Text, lcamposLibresSeg, lPeso, False, txtTar.Text, txtEntPla.Text, numManu, cbMotBasc.SelectedIndex)
+                        Dim newFra As Integer = frmMain.Basculas.crearRegistroSegundaPesada(_Matricula, db, My.Resources.rpt_txtCheckZero, lcamposLibresSeg, lPeso, False, txtTar.Text, txtEntPla.Text, numManu, cbMotBasc.SelectedIndex)
 
                         Try
                             Dim nOut As Integer = 0
@@ -316,7 +316,8 @@ Partial Public Class PickerDatos2
 
     Private Sub worker_RunWorkerCompleted(c As Object, d As RunWorkerCompletedEventArgs)
         ' Shown again whether or not the record was created.
-        btnAccept.Visible = True
+        bsave.Visible = True
+        frmMain.Basculas.setPeso(0, False)
     End Sub
 
 
@@ -416,14 +417,14 @@ Partial Public Class PickerDatos2
     Private Sub getDatosInputBox(c As garreniaTextBox, d As String, Optional e As String = " ")
         Try
             Dim inpFr As frmInputBox = frmInputBox
-            inpFr.txtDatos.Text = c.Text
-            inpFr.txtDatos.Visible = True
-            inpFr.txtTitle.Text = bpData.rPesosMultiDB.ObtenerTraduccion(My.Resources.ss_NewValue)
-            inpFr.String1.Text = d
-            If Not String.IsNullOrWhiteSpace(e) Then inpFr.txtPrompt.Text = e
+            inpFr.tinput.Text = c.Text
+            inpFr.tinput.Visible = True
+            inpFr.lTitulo.Text = bpData.rPesosMultiDB.ObtenerTraduccion(My.Resources.ss_NewValue)
+            inpFr.lmessage.Text = d
+            If Not String.IsNullOrWhiteSpace(e) Then inpFr.lIcono.Text = e
             inpFr.isNumeric = True
             If inpFr.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                c.Text = inpFr.txtDatos.Text
+                c.Text = inpFr.tinput.Text
                 calcular()
             End If
             inpFr.Close()
@@ -563,7 +564,7 @@ Partial Public Class PickerDatos2
                 For Each iTab As Integer In bpData.lTableRestartRel
                     ' An exception here stops appending the remaining tables but keeps what was
                     ' already built.
-                    sres += db.tablas(iTab).BindingSourceMy.Current(0) & My.Resources.resrProgramadas_2 & db.tablas(iTab).BindingSourceMy.Current(1).ToString() & My.Resources.resrProgramadas_3
+                    sres += db.tablas(iTab).BindingSourceMy.Current(0) & cBD.cDespuesListado & db.tablas(iTab).BindingSourceMy.Current(1).ToString() & cBD.cPuntoYComa
                 Next
             Catch ex As Exception
 

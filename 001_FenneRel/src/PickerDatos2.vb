@@ -43,7 +43,7 @@ Partial Public Class PickerDatos2
     Friend WithEvents tbtseek As garreniaTextBox
     Friend WithEvents cbtoseek As garreniaCombo
     Friend WithEvents bexit As garreniaBoton
-    Friend WithEvents bsave As garreniaBoton
+    Friend WithEvents bsave As garreniaTextBox
     Friend WithEvents pbsetdate2 As garreniaBoton
     Friend WithEvents pbsetdate1 As garreniaBoton
 

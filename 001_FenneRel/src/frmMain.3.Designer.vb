@@ -35,6 +35,8 @@ Partial Class frmMain
         Me.ebCero = New garreniaBoton() With {.Name = "ebCero"}
         Me.ebfichas = New garreniaBoton() With {.Name = "ebfichas"}
         Me.ebtickets = New garreniaBoton() With {.Name = "ebtickets"}
+        Me.ebhistorico = New garreniaBoton() With {.Name = "ebhistorico"}
+        Me.ebpesadamanual = New garreniaBoton() With {.Name = "ebpesadamanual"}
         Me.ebutilReset = New garreniaBoton() With {.Name = "ebutilReset"}
         Me.ebutilBloquear = New garreniaBoton() With {.Name = "ebutilBloquear"}
         Me.ebutilDesbloquear = New garreniaBoton() With {.Name = "ebutilDesbloquear"}
@@ -76,7 +78,7 @@ Partial Class frmMain
         Me.tlpMenu.AutoScroll = True
         Me.tlpMenu.ColumnCount = 1
         Me.tlpMenu.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100.0!))
-        For Each b As garreniaBoton In {Me.ebCero, Me.ebfichas, Me.ebtickets, Me.ebutilReset, Me.ebutilBloquear, Me.ebutilDesbloquear, Me.ebutilBdImportar, Me.ebutilBdMigrar, Me.ebutilTestTarjeta, Me.ebutilTarjetero, Me.ebconfajustes, Me.ebconfficheros, Me.ebconfnodos, Me.ebhelptest, Me.ebhelpModoDemo, Me.ebhelplicencia, Me.ebhelptipolice, Me.ebhelpacerca, Me.ebhelpsalir}
+        For Each b As garreniaBoton In {Me.ebCero, Me.ebfichas, Me.ebtickets, Me.ebhistorico, Me.ebpesadamanual, Me.ebutilReset, Me.ebutilBloquear, Me.ebutilDesbloquear, Me.ebutilBdImportar, Me.ebutilBdMigrar, Me.ebutilTestTarjeta, Me.ebutilTarjetero, Me.ebconfajustes, Me.ebconfficheros, Me.ebconfnodos, Me.ebhelptest, Me.ebhelpModoDemo, Me.ebhelplicencia, Me.ebhelptipolice, Me.ebhelpacerca, Me.ebhelpsalir}
             b.Dock = DockStyle.Fill
             b.Text = b.Name
             Me.tlpMenu.RowStyles.Add(New RowStyle(SizeType.Absolute, 52.0!))
@@ -165,6 +167,8 @@ Partial Class frmMain
 
     Friend WithEvents ebutilReset As garreniaBoton
     Friend WithEvents ebtickets As garreniaBoton
+    Friend WithEvents ebhistorico As garreniaBoton
+    Friend WithEvents ebpesadamanual As garreniaBoton
     Friend WithEvents ebhelpModoDemo As garreniaBoton
     Friend WithEvents ebutilBdMigrar As garreniaBoton
     Friend WithEvents ebutilDesbloquear As garreniaBoton

@@ -327,4 +327,21 @@ Public Class frmMain
     Private Sub ebutilBdMigrar_Click(sender As Object, e As EventArgs) Handles ebutilBdMigrar.Click
         Globales.updateSystem()
     End Sub
+
+    ''' <summary>
+    ''' The weighing history, on table 16 of the open database.
+    ''' </summary>
+    Private Sub ebhistorico_Click(sender As Object, e As EventArgs) Handles ebhistorico.Click
+        abrir(New frmHistorico With {.base = dbEdicion})
+    End Sub
+
+    ''' <summary>
+    ''' A manual weighing of the last plate read, which the user may change.
+    ''' </summary>
+    Private Sub ebpesadamanual_Click(sender As Object, e As EventArgs) Handles ebpesadamanual.Click
+        Dim p As PickerDatos2 = mdforms.PickerDatos
+        p.setBase(dbEdicion)
+        p.setMatricula(basculas.getLastReadedPlate())
+        abrir(p)
+    End Sub
 End Class

@@ -24,7 +24,7 @@ Partial Class frmPickerDatos
     ''' One handler serves all four result labels, so each label's Tag must hold its own section
     ''' number.
     ''' </summary>
-    Private Sub showtooltip(sender As Object, e As EventArgs) Handles lres1.Click, lres2.Click, lres3.Click, lres4.Click
+    Private Sub showtooltip(sender As Object, e As EventArgs) Handles lblValCab1.Click, lblValCab2.Click, lblValCab3.Click, lblValCab4.Click
         Try
             ' The Tag is converted late-bound: a Nothing Tag gives 0, and a non-numeric Tag
             ' throws, so the Catch drops the click and no help is shown.

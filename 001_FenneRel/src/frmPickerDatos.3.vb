@@ -4,26 +4,33 @@ Partial Public Class frmPickerDatos
     ''' <summary>
     ''' Caption labels. Entry i pairs with ccb(i) and ccc(i).
     ''' </summary>
-    Private cca As List(Of Label)
-    Private ccb As List(Of Label)
+    Private cca As New List(Of Label)
+    Private ccb As New List(Of Label)
     ''' <summary>
     ''' Table indices of the enabled ticket fields, in display order.
     ''' </summary>
-    Private ccc As List(Of Integer)
+    Private ccc As New List(Of Integer)
     ''' <summary>
     ''' Table index of the field whose table is shown in the grid. It is matched against the label
     ''' Tags.
     ''' </summary>
     Private cce As Integer
-    Private ccf As myDB
+    ''' <summary>
+    ''' The base given by setBase, else the main window's.
+    ''' </summary>
+    Private ReadOnly Property ccf As myDB
+        Get
+            Return If(cBase, ndb)
+        End Get
+    End Property
     ''' <summary>
     ''' Code of the relation last picked in cbx_MouseClick.
     ''' </summary>
     Private cci As Integer
 
     Private Sub frmPickerDatos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' All steps share one Try, so a failure in any step silently skips the rest, including the
-        ' treatment list.
+        ' All steps share one Try, so a failure in any step silently skips the rest. The first
+        ' field shown is the one chosen in the grid.
         Try
             ' Label7 and cbxUserRecupera are never shown together. btnProdDefault and
             ' btnEdicionProd share one position, and only one of them is visible.
@@ -33,22 +40,12 @@ Partial Public Class frmPickerDatos
             btnProdDefault.Visible = Not esEdicion
             btnEdicionProd.Visible = esEdicion
             cmLoadLabels()
-            ccm()
-            ccu()
+            cmLoadTextBoxs()
+            If ccc.Count > 0 Then cce = ccc(0)
+            cmLoadSetLabels()
             ' Overwrites any value a caller set before showing the form.
-            EsHomologada = MIMFenneRel.guk.oS.oBxConfig.basculas.getIsMenHomo
+            EsHomologada = My.Forms.frmMain.basculas.getIsMenHomo
 
-
-            lblTratamientosMV.Visible = MIMFenneRel.zk.abo
-            If MIMFenneRel.zk.abo Then
-
-                ' Adds each code of table 19 only once, skipping codes already in the list.
-                For Each rdv As DataRowView In ccf.tablas(19).BindingSourceMy
-                    If Not cbxTratamientosMV.Items.Contains(rdv.Item(Literales.Codigo)) Then
-                        cbxTratamientosMV.Items.Add(rdv.Item(Literales.Codigo))
-                    End If
-                Next
-            End If
         Catch ex As Exception
         End Try
     End Sub
@@ -59,18 +56,18 @@ Partial Public Class frmPickerDatos
         Try
 
             ' Works on the relations table (index 13) of dbEdicion, not on ccf.
-            Dim odp As frmPicker = MIMFenneRel.guk.catPicker
+            Dim odp As New frmPicker
 
-            odp.Base = MIMFenneRel.guk.oS.oBxConfig.dbEdicion
-            odp.Label35.Text = MIMFenneRel.zy.pElijaRelacionAEstablecer
+            odp.base = My.Forms.frmMain.dbEdicion
+            odp.ltitulo.Text = MIMFenneRel.zy.pElijaRelacionAEstablecer
             odp.indexf = 13
             If odp.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' cci keeps the code of the chosen relation. That row's relations are then applied
                 ' to dbEdicion and listed in the tooltip. Cancel leaves cci and the relations
                 ' unchanged.
-                cci = CInt(MIMFenneRel.guk.oS.oBxConfig.dbEdicion.tablas(13).bindingsourceMy.Current(Literales.Codigo))
-                MIMFenneRel.guk.oS.oBxConfig.dbEdicion.relationSetRelations(MIMFenneRel.guk.oS.oBxConfig.dbEdicion.tablas(13).bindingsourceMy.Current(CatB.Relaciones), False)
-                ToolTip1.SetToolTip(cbxRelaciones, MIMFenneRel.guk.oS.oBxConfig.dbEdicion.relationGetAllHumanRelationOnlyOneString)
+                cci = CInt(My.Forms.frmMain.dbEdicion.tablas(13).BindingSourceMy.Current(cBD.tS_CODIGO))
+                My.Forms.frmMain.dbEdicion.relationSetRelations(My.Forms.frmMain.dbEdicion.tablas(13).BindingSourceMy.Current(cBD.cRelationKey), False)
+                ToolTip1.SetToolTip(cbxRelaciones, My.Forms.frmMain.dbEdicion.relationGetAllHumanRelationOnlyOneString)
 
 
 
@@ -130,18 +127,18 @@ Partial Public Class frmPickerDatos
         ' ccc is {1, 2}, so slot 0 shows the weighing type and slot 1 the product. Each flag adds
         ' a different table index, so no index repeats.
         ccc.Clear()
-        With MIMFenneRel.zk
-            If .abc Then ccc.Add(7)
-            If .abd Then ccc.Add(1)
-            If .abe Then ccc.Add(3)
-            If .abf Then ccc.Add(2)
-            If .abg Then ccc.Add(4)
-            If .abh Then ccc.Add(5)
-            If .abi Then ccc.Add(9)
-            If .abj Then ccc.Add(12)
-            If .abk Then ccc.Add(15)
-            If .abl Then ccc.Add(10)
-            If .abm Then ccc.Add(14)
+        With Globales.matchRefrech
+            If .Table_RowVictoria Then ccc.Add(7)
+            If .Table_RowNumber Then ccc.Add(1)
+            If .Table_RowGoles Then ccc.Add(3)
+            If .Table_RowOposito Then ccc.Add(2)
+            If .Table_RowGolesRival Then ccc.Add(4)
+            If .Table_RowResult Then ccc.Add(5)
+            If .Table_RowGolesPos1 Then ccc.Add(9)
+            If .Table_RowGolesPos2 Then ccc.Add(12)
+            If .Table_RowGolesPos3 Then ccc.Add(15)
+            If .Table_RowGolesPos4 Then ccc.Add(10)
+            If .Table_RowComentario Then ccc.Add(14)
         End With
 
         ' Slot i of cca and ccb shows the field at ccc(i). The Tag carries the table index so
@@ -437,7 +434,7 @@ Partial Public Class frmPickerDatos
             ' value label. Exit For is enough because each table index appears only once in ccc.
             For i = 0 To ccc.Count - 1
                 If cca(i).Tag = cce Then
-                    ccf.tablas(ccc(i)).mc = ccf.tablas(ccc(i)).bindingsourceMy.Current
+                    ccf.tablas(ccc(i)).drw = ccf.tablas(ccc(i)).bindingsourceMy.Current
 
                     ccb(i).Text = ccf.tablas(ccc(i)).bindingsourceMy.Current(0) & MIMFenneRel.Literales.guion & ccf.tablas(ccc(i)).bindingsourceMy.Current(1)
                     Exit For
@@ -453,7 +450,7 @@ Partial Public Class frmPickerDatos
             ' Lot range check. It is skipped when editing or when no start value is given. ini is
             ' the value in txtBID_PROCE, and ifi is the end value raised to at least txtIDINICI.
             ' Text that does not parse as an integer throws, the handler swallows the exception,
-            ' and ccp is not reached.
+            ' and nothing is accepted.
             If Not esEdicion And Not String.IsNullOrEmpty(txtBID_PROCE.Text) Then
                 Dim ini As Integer = Integer.Parse(txtBID_PROCE.Text)
                 Dim ifi As Integer = Integer.Parse(txtIDDEFIN.Text)
@@ -467,15 +464,15 @@ Partial Public Class frmPickerDatos
                 ' A start value of zero or below turns the range check off.
                 If CDbl(txtBID_PROCE.Text) > 0 Then
 
-                    ' The dialog only informs. The method returns however it is closed, so ccp
-                    ' does not run.
+                    ' The dialog only informs. The method returns however it is closed, so nothing
+                    ' is accepted.
                     If (ifi > ini) Then
-                        Dim oFibo As frmInputBox = MIMFenneRel.guk.facInputBox
+                        Dim oFibo As frmInputBox = mdforms.inputbox()
 
-                        oFibo.lblLabel01.Text = MIMFenneRel.zy.pRespetarRangoLote
-                        oFibo.Button1.Text = MIMFenneRel.zy.pRepetirAsteriscos
-                        oFibo.Button2.Text = MIMFenneRel.zy.pContinuar
-                        oFibo.Button2.Visible = False
+                        oFibo.lmessage.Text = MIMFenneRel.zy.pRespetarRangoLote
+                        oFibo.GarreniaBotonOk.Text = MIMFenneRel.zy.pRepetirAsteriscos
+                        oFibo.GarreniaBotonCancel.Text = MIMFenneRel.zy.pContinuar
+                        oFibo.GarreniaBotonCancel.Visible = False
 
                         oFibo.ShowDialog()
                         oFibo.Close()
@@ -486,17 +483,17 @@ Partial Public Class frmPickerDatos
             End If
 
             ' Expiry check, which runs only when chbBlockMatri is checked and the form is not in
-            ' edit mode. If either date is already in the past, the call to ccp is blocked.
+            ' edit mode. If either date is already in the past, accepting is blocked.
             If chbBlockMatri.Checked And Not esEdicion Then
 
                 If Now > dtpCaducidadIni.Value Or Now > dtpCaducidadFin.Value Then
 
-                    Dim oFibo As frmInputBox = MIMFenneRel.guk.facInputBox
+                    Dim oFibo As frmInputBox = mdforms.inputbox()
 
-                    oFibo.lblLabel01.Text = MIMFenneRel.zy.pSeguroCaducadoAllProduct
-                    oFibo.Button1.Text = MIMFenneRel.zy.pCaducidadCorrecta
-                    oFibo.Button2.Text = MIMFenneRel.zy.pContinuar
-                    oFibo.Button2.Visible = False
+                    oFibo.lmessage.Text = MIMFenneRel.zy.pSeguroCaducadoAllProduct
+                    oFibo.GarreniaBotonOk.Text = MIMFenneRel.zy.pCaducidadCorrecta
+                    oFibo.GarreniaBotonCancel.Text = MIMFenneRel.zy.pContinuar
+                    oFibo.GarreniaBotonCancel.Visible = False
 
                     ' On OK, the warning label and picker are turned on only for a date that has
                     ' passed, so the user can correct that date. The method still returns
@@ -518,7 +515,7 @@ Partial Public Class frmPickerDatos
 
             ' Reached only when editing, or when both the lot range check and the expiry check
             ' have passed.
-            ccp()
+            Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Catch ex As Exception
         End Try

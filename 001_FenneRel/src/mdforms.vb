@@ -10,6 +10,10 @@ Public Class mdforms
     Public Shared Function showimage() As frmShowImage
         Return New frmShowImage
     End Function
+
+    Public Shared Function PickerDatos() As PickerDatos2
+        Return New PickerDatos2
+    End Function
 End Class
 
 ''' <summary>

@@ -362,5 +362,154 @@ Namespace My.Resources
                 Return "importacionErroresHDC.txt"
             End Get
         End Property
+        '''<summary>
+        '''  The manual weighing screen (PickerDatos2): the plate column of table 8, an empty text; the rest
+        '''  are hidden texts.
+        '''</summary>
+        Friend ReadOnly Property param1_tablaRec As String
+            Get
+                Return cBD.cMatricula
+            End Get
+        End Property
+        Friend ReadOnly Property rpt_txtCheckZero As String
+            Get
+                Return ""
+            End Get
+        End Property
+        Friend ReadOnly Property _err_creando_log_err As String
+            Get
+                Return a.ay.mop()
+            End Get
+        End Property
+        Friend ReadOnly Property _err_creando_prog As String
+            Get
+                Return a.ay.moq()
+            End Get
+        End Property
+        Friend ReadOnly Property err_operation_module As String
+            Get
+                Return a.ay.mor()
+            End Get
+        End Property
+        Friend ReadOnly Property lbl_txt_Tar_2 As String
+            Get
+                Return a.ay.mos()
+            End Get
+        End Property
+        Friend ReadOnly Property mnero_recogido_creando As String
+            Get
+                Return a.ay.mot()
+            End Get
+        End Property
+        Friend ReadOnly Property pck_1pesada As String
+            Get
+                Return a.ay.mou()
+            End Get
+        End Property
+        Friend ReadOnly Property pck_caducidad_msg As String
+            Get
+                Return a.ay.mov()
+            End Get
+        End Property
+        Friend ReadOnly Property pck_caducidad_tit As String
+            Get
+                Return a.ay.mow()
+            End Get
+        End Property
+        Friend ReadOnly Property pck_camLibObli_msg As String
+            Get
+                Return a.ay.mox()
+            End Get
+        End Property
+        Friend ReadOnly Property pck_camLibObli_msg2 As String
+            Get
+                Return a.ay.moy()
+            End Get
+        End Property
+        Friend ReadOnly Property pck_camLibObli_tit As String
+            Get
+                Return a.ay.moz()
+            End Get
+        End Property
+        Friend ReadOnly Property pck_pesoMax_msg As String
+            Get
+                Return a.ay.mpa()
+            End Get
+        End Property
+        Friend ReadOnly Property pck_pesoMax_tit As String
+            Get
+                Return a.ay.mpb()
+            End Get
+        End Property
+        Friend ReadOnly Property pck_txtDatosVacio As String
+            Get
+                Return a.ay.mpc()
+            End Get
+        End Property
+        Friend ReadOnly Property pes_1_gross As String
+            Get
+                Return a.ay.mpd()
+            End Get
+        End Property
+        Friend ReadOnly Property pes_2_tare As String
+            Get
+                Return a.ay.mpe()
+            End Get
+        End Property
+        Friend ReadOnly Property pes_3_1manu As String
+            Get
+                Return a.ay.mpf()
+            End Get
+        End Property
+        Friend ReadOnly Property prt_camposqlparams As String
+            Get
+                Return a.ay.mpg()
+            End Get
+        End Property
+        Friend ReadOnly Property prt_camposqlparams1p As String
+            Get
+                Return a.ay.mph()
+            End Get
+        End Property
+        Friend ReadOnly Property prt_errTicket As String
+            Get
+                Return a.ay.mpi()
+            End Get
+        End Property
+        Friend ReadOnly Property prt_rotNameImpresora As String
+            Get
+                Return a.ay.mpj()
+            End Get
+        End Property
+        Friend ReadOnly Property resgen_worker_error As String
+            Get
+                Return a.ay.mpk()
+            End Get
+        End Property
+        Friend ReadOnly Property rpt_houseNotCreate As String
+            Get
+                Return a.ay.mpl()
+            End Get
+        End Property
+        Friend ReadOnly Property rpt_paramOrdenTablaPar As String
+            Get
+                Return a.ay.mpm()
+            End Get
+        End Property
+        Friend ReadOnly Property rpt_paramOrdenTablaPar2 As String
+            Get
+                Return a.ay.mpn()
+            End Get
+        End Property
+        Friend ReadOnly Property ss_NewValue As String
+            Get
+                Return a.ay.mpo()
+            End Get
+        End Property
+        Friend ReadOnly Property txtPesok_Sincro As String
+            Get
+                Return a.ay.mpp()
+            End Get
+        End Property
     End Module
 End Namespace
