@@ -7,9 +7,9 @@ Public Class itemCampo
     Inherits Label
 
     Private _tableIndex As Integer = 0
-    Private _id As String = My.Resources.ObriVik.dki
-    Private _value As String = My.Resources.ObriVik.das
-    Private _tables As String() = {My.Resources.ObriVik.ebe, My.Resources.ObriVik.ebf, My.Resources.ObriVik.ebg, My.Resources.ObriVik.ebh, My.Resources.ObriVik.ebi, My.Resources.ObriVik.ebj, My.Resources.ObriVik.ebk, My.Resources.ObriVik.ebl, My.Resources.ObriVik.ebm, My.Resources.ObriVik.ebn, My.Resources.ObriVik.ebo, My.Resources.ObriVik.ebp, My.Resources.ObriVik.ebq, My.Resources.ObriVik.ebr, My.Resources.ObriVik.ebs, My.Resources.ObriVik.ebt}
+    Private _id As String = a.ay.dki
+    Private _value As String = a.ay.das
+    Private _tables As String() = {a.ay.ebe, a.ay.ebf, a.ay.ebg, a.ay.ebh, a.ay.ebi, a.ay.ebj, a.ay.ebk, a.ay.ebl, a.ay.ebm, a.ay.ebn, a.ay.ebo, a.ay.ebp, a.ay.ebq, a.ay.ebr, a.ay.ebs, a.ay.ebt}
 
     ''' <summary>
     ''' Valid range is 0 to 15, one per entry in _tables; the new symbol only appears on the next
