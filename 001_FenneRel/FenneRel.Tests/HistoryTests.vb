@@ -22,6 +22,125 @@ Public Class HistoryTests
     End Sub
 
     ''' <summary>
+    ''' The history on table 16 as the main window opens it, for a user of level 2 (who may edit),
+    ''' showing the day asked for.
+    ''' </summary>
+    Private Shared Function Historico(db As myDB, dia As Date) As frmHistorico
+        db.tablas(0).buttonSaveInsert(New List(Of String) From {"T8U", "t8", "", "2", ""}, 0)
+        db.tablas(0).FillBindingSource(0, "T8U")
+        Dim f As New frmHistorico With {.base = db}
+        f.Show()
+        f.DateTimePicker1.Value = dia
+        f.DateTimePicker2.Value = dia
+        f.ebfechas.PerformClick()
+        Return f
+    End Function
+
+    Private Shared Function Matriculas(f As frmHistorico) As String()
+        Return f.base.tablas(16).BindingSourceMy.Cast(Of DataRowView).Select(Function(r) CStr(r("matricula"))).OrderBy(Function(m) m).ToArray()
+    End Function
+
+    <Fact(Skip:="The date filter still hangs on FillbyOrden's error box (issue 8 point 3 not mended on this branch).")>
+    Public Sub TheDateFilterShowsTheDaysWeighingsAndTheSearchBoxNarrowsThem()
+        Dim db As myDB = DatabaseTests.Abrir()
+        Try
+            Pesadas(db.tablas(16), {"T8A1", "2003-03-01", "T8P", "1000"}, {"T8A2", "2003-03-01", "T8P", "500"}, {"T8B1", "2003-03-02", "T8P", "7"})
+            Using f = Historico(db, #3/1/2003#)
+                Assert.Equal({"T8A1", "T8A2"}, Matriculas(f))
+                Assert.StartsWith("2 ", f.lregs.Text)
+                Assert.Same(db.tablas(16).BindingSourceMy, f.dg.DataSource)
+                f.cbtoseek.SelectedIndex = 1
+                f.tbtseek.Text = "T8A2"
+                Assert.Equal({"T8A2"}, Matriculas(f))
+            End Using
+        Finally
+            Borrar(db.tablas(16))
+        End Try
+    End Sub
+
+    <Fact(Skip:="The date filter still hangs on FillbyOrden's error box (issue 8 point 3 not mended on this branch).")>
+    Public Sub ExportWritesTheDaysRows()
+        Dim db As myDB = DatabaseTests.Abrir()
+        Dim fichero As String = Path.Combine(Path.GetTempPath(), "t8export")
+        Try
+            Pesadas(db.tablas(16), {"T8A1", "2003-03-03", "T8P", "1000"}, {"T8B1", "2003-03-04", "T8P", "7"})
+            Using f = Historico(db, #3/3/2003#)
+                Dialogos.Atender("MessageBoxForm",
+                    Sub() Dialogos.Atender("DialogForm", Sub() f.ebexport.PerformClick(),
+                        Sub(d)
+                            Dim nombre = Todos(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                            nombre.Text = fichero
+                            Todos(d).OfType(Of Button)().First(Function(b) b.Text.Contains("Save")).PerformClick()
+                        End Sub))
+            End Using
+            Dim lineas As String() = File.ReadAllLines(fichero & ".csv", System.Text.Encoding.Default)
+            Assert.Equal(2, lineas.Length)
+            Assert.StartsWith("id;matricula;", lineas(0))
+            Assert.Contains(";T8A1;", lineas(1))
+        Finally
+            Borrar(db.tablas(16))
+            File.Delete(fichero & ".csv")
+        End Try
+    End Sub
+
+    Private Shared Function Todos(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
+    End Function
+
+    <Fact(Skip:="The date filter still hangs on FillbyOrden's error box (issue 8 point 3 not mended on this branch).")>
+    Public Sub DeleteRemovesTheChosenWeighingOnceConfirmed()
+        Dim db As myDB = DatabaseTests.Abrir()
+        Try
+            Pesadas(db.tablas(16), {"T8A1", "2003-03-05", "T8P", "1000"}, {"T8A2", "2003-03-05", "T8P", "500"})
+            Using f = Historico(db, #3/5/2003#)
+                f.base.tablas(16).BindingSourceMy.Position = Array.IndexOf(Matriculas(f), "T8A2")
+                Dialogos.Atender("frmInputBox", Sub() f.ebdelete.PerformClick(), Sub(d) CType(d, frmInputBox).GarreniaBotonCancel.PerformClick())
+                Assert.Equal({"T8A1", "T8A2"}, Matriculas(f))
+                Dialogos.Atender("frmInputBox", Sub() f.ebdelete.PerformClick(),
+                    Sub(d)
+                        Dim i = CType(d, frmInputBox)
+                        i.tinput.Text = "si"
+                        i.GarreniaBotonOk.PerformClick()
+                    End Sub)
+                Assert.Equal({"T8A1"}, Matriculas(f))
+            End Using
+            db.tablas(16).FillBindingSource(1, "T8A2")
+            Assert.Equal(0, db.tablas(16).BindingSourceMy.Count)
+        Finally
+            Borrar(db.tablas(16))
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The edit button opens the ticket in the manual weighing screen; what it saves goes back to
+    ''' the row through buttonSave, the net weight worked out again.
+    ''' </summary>
+    <Fact(Skip:="Under test the edit dialog does not return yet (not yet found); the run waits on it.")>
+    Public Sub EditSavesTheChangedTicket()
+        Dim db As myDB = DatabaseTests.Abrir()
+        Try
+            Pesadas(db.tablas(16), {"T12ED1", "2003-03-07", "T8P", "1000"})
+            db.tablas(16).ejecutarOrden("UPDATE tsegundapesada SET bruto=3000, tara=2000, campo44='2000' WHERE matricula='T12ED1'")
+            Using f = Historico(db, #3/7/2003#)
+                Dialogos.Atender("PickerDatos2", Sub() f.ebedit.PerformClick(),
+                    Sub(d)
+                        Dim p = CType(d, PickerDatos2)
+                        Assert.Equal("3000", p.lger_txtPesoBruto.Text)
+                        p.txtTar.Text = "t12nota"
+                        p.lger_txtPeso1.Text = "100"
+                        GetType(garreniaTextBox).GetMethod("_labelAction_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p.bsave, {Nothing, EventArgs.Empty})
+                    End Sub)
+            End Using
+            Assert.Equal("t12nota", CStr(ScaleTests.Valor("SELECT nota1 FROM tsegundapesada WHERE matricula='T12ED1'")))
+            Assert.Equal(900.0, CDbl(ScaleTests.Valor("SELECT neto FROM tsegundapesada WHERE matricula='T12ED1'")))
+            Assert.Equal(2100.0, CDbl(ScaleTests.Valor("SELECT tara FROM tsegundapesada WHERE matricula='T12ED1'")))
+        Finally
+            Borrar(db.tablas(16))
+            db.tablas(16).ejecutarOrden("DELETE FROM tsegundapesada WHERE matricula='T12ED1'")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A layout for table 16 saved and read back: product as group, plate as subgroup, net weight
     ''' summed, written into the temp folder.
     ''' </summary>

@@ -105,7 +105,7 @@ Public Class ScaleTests
     ''' A scale on a free port answering each request "P" with the frame the test holds at that
     ''' moment, keeping every other byte it receives.
     ''' </summary>
-    Private Class Escala
+    Friend Class Escala
         Public frame As String = ChrW(2) & "S000000" & vbCr
         Private datos As New Text.StringBuilder()
         Private cliente As TcpClient
@@ -154,7 +154,7 @@ Public Class ScaleTests
         End Function
     End Class
 
-    Private Shared Function Esperar(cond As Func(Of Boolean), Optional segundos As Double = 15) As Boolean
+    Friend Shared Function Esperar(cond As Func(Of Boolean), Optional segundos As Double = 15) As Boolean
         Dim hasta = Now.AddSeconds(segundos)
         While Now < hasta
             Application.DoEvents()
@@ -188,7 +188,7 @@ Public Class ScaleTests
         End Using
     End Sub
 
-    Private Shared Sub Sql(orden As String, ParamArray valores As Object())
+    Friend Shared Sub Sql(orden As String, ParamArray valores As Object())
         Using c As New MySql.Data.MySqlClient.MySqlConnection("server=127.0.0.1;port=3316;database=bd_fennerel;user=fennerel;password=fennerel;")
             c.Open()
             Using cmd As New MySql.Data.MySqlClient.MySqlCommand(orden, c)
@@ -200,7 +200,7 @@ Public Class ScaleTests
         End Using
     End Sub
 
-    Private Shared Function Valor(orden As String, ParamArray valores As Object()) As Object
+    Friend Shared Function Valor(orden As String, ParamArray valores As Object()) As Object
         Using c As New MySql.Data.MySqlClient.MySqlConnection("server=127.0.0.1;port=3316;database=bd_fennerel;user=fennerel;password=fennerel;")
             c.Open()
             Using cmd As New MySql.Data.MySqlClient.MySqlCommand(orden, c)

@@ -144,8 +144,8 @@ Partial Public Class PickerDatos2
             Case 2
                 tipo = 3
             Case Else
-                db.tablas(8).FillBindingSource(1, _Matricula)
-                tipo = If(esSegunda OrElse db.tablas(8).BindingSourceMy.Count > 0, 0, 2)
+                db.tablas(8).FillBindingSource()
+                tipo = If(esSegunda OrElse db.tablas(8).BindingSourceMy.Find(My.Resources.param1_tablaRec, _Matricula) >= 0, 0, 2)
         End Select
         frmMain.Basculas.setPeso(calc(lger_txtPesoBruto.Text), True)
         bsave.Visible = False
