@@ -11,7 +11,7 @@ for proj in 001_FenneRel/FenneRel.Tests/FenneRel.Tests.vbproj 002_ListadosFenneR
   [ -f "$proj" ] || continue
   dotnet build "$proj" -nologo -v q -clp:ErrorsOnly || { echo "build failed: $proj"; exit 1; }
   out=$(mktemp)
-  xvfb-run -a mono "$runner" "$(dirname "$proj")/bin/Debug/net48/$(basename "$proj" .vbproj).dll" -noshadow -parallel none -maxthreads 1 2>&1 | tee "$out"
+  timeout 1500 xvfb-run -a mono "$runner" "$(dirname "$proj")/bin/Debug/net48/$(basename "$proj" .vbproj).dll" -noshadow -parallel none -maxthreads 1 2>&1 | tee "$out"
   [ "${PIPESTATUS[0]}" -eq 0 ] || status=1
   line=$(grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$out" | tail -1)
   [ -n "$line" ] || { status=1; continue; }

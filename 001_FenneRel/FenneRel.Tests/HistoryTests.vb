@@ -40,7 +40,7 @@ Public Class HistoryTests
         Return f.base.tablas(16).BindingSourceMy.Cast(Of DataRowView).Select(Function(r) CStr(r("matricula"))).OrderBy(Function(m) m).ToArray()
     End Function
 
-    <Fact(Skip:="The date filter still hangs on FillbyOrden's error box (issue 8 point 3 not mended on this branch).")>
+    <Fact>
     Public Sub TheDateFilterShowsTheDaysWeighingsAndTheSearchBoxNarrowsThem()
         Dim db As myDB = DatabaseTests.Abrir()
         Try
@@ -58,7 +58,7 @@ Public Class HistoryTests
         End Try
     End Sub
 
-    <Fact(Skip:="The date filter still hangs on FillbyOrden's error box (issue 8 point 3 not mended on this branch).")>
+    <Fact>
     Public Sub ExportWritesTheDaysRows()
         Dim db As myDB = DatabaseTests.Abrir()
         Dim fichero As String = Path.Combine(Path.GetTempPath(), "t8export")
@@ -87,7 +87,7 @@ Public Class HistoryTests
         Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
     End Function
 
-    <Fact(Skip:="The date filter still hangs on FillbyOrden's error box (issue 8 point 3 not mended on this branch).")>
+    <Fact>
     Public Sub DeleteRemovesTheChosenWeighingOnceConfirmed()
         Dim db As myDB = DatabaseTests.Abrir()
         Try
