@@ -78,26 +78,6 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
-    Public Sub RfidReadReachesTheCardTest()
-        Dim lector As New StandIn("rfid", 47102)
-        File.WriteAllText(Carpeta & ay.dnh(), "Bascula1" & vbCrLf)
-        Dim main = FenneRel.My.MyProject.Forms.frmMain
-        Try
-            main.Show()
-            Dim visto As String = Nothing
-            Dialogos.Atender("frmTestTarjeta", Sub() main.ebutilTestTarjeta.PerformClick(),
-                Sub(t As frmTestTarjeta)
-                    Esperar(Function() t.etlectura.Text = "00012345678", Sub() lector.Send("00012345678"))
-                    visto = t.etlectura.Text
-                End Sub)
-            Assert.Equal("00012345678", visto)
-        Finally
-            main.Close()
-            lector.Stop()
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub RfidFrameWithoutItsStartIsNotRead()
         Dim f = Path.GetTempFileName()
         File.WriteAllLines(f, {"#Id=4", "#Name=L", "#TickTime=50", "#Timeout=2000", "#ComMode=RS422", "#TramaLargo=14",

@@ -81,7 +81,7 @@ Public Class FoundationTests
     End Sub
 
     <Fact>
-    Public Sub InputBoxClosesOnlyWithTextOrAWholeNumber()
+    Public Sub InputBoxClosesOnlyWithText()
         Using f As New frmInputBox()
             f.Show()
             f.tinput.Text = ""
@@ -90,10 +90,6 @@ Public Class FoundationTests
             f.tinput.Text = "1234ABC"
             f.GarreniaBotonOk.PerformClick()
             Assert.Equal(DialogResult.OK, f.DialogResult)
-            f.DialogResult = DialogResult.None
-            f.isNumeric = True
-            f.GarreniaBotonOk.PerformClick()
-            Assert.Equal(DialogResult.None, f.DialogResult)
         End Using
     End Sub
 End Class

@@ -14,6 +14,13 @@ Public Class FichaTest
         Me.ComboBox1.Items.AddRange(myBoard.getBoardsNameList)
     End Sub
 
+    ''' <summary>
+    ''' The screen's own connection loops end with it.
+    ''' </summary>
+    Private Sub FichaTest_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        myBoard.ComEnd()
+    End Sub
+
     Private Sub b1_Click(sender As Object, e As EventArgs) Handles b1.Click
 
     End Sub

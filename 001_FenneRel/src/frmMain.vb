@@ -283,6 +283,7 @@ Public Class frmMain
     Private Sub frmMain_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         basculas.close()
         Globales.pis.ComEnd()
+        Globales.boards.ComEnd()
         lectores.ComStop()
         Globales.log.ComEnd()
     End Sub
