@@ -241,6 +241,47 @@ Public Class ScaleTests
         Sql("INSERT INTO tmatriculas (codigo, matricula, producto, clipro, transportista, conductor, empresa, remolque, contenedor, relacion) VALUES ('T6M', @p0, 'T6X', 'T6X', 'T6X', 'T6X', '-96061', '!T6X', '!T6X', '-96061')", placa)
     End Sub
 
+    ''' <summary>
+    ''' A pre-registered plate on a steady weight: the first weighing goes to
+    ''' table 8 and shows as a tile; off the bridge and on again heavier, picking the tile
+    ''' completes it in table 16 with the net weight and removes the first weighing.
+    ''' </summary>
+    <Fact>
+    Public Sub ASteadyPlateWeighsFirstAndSecond()
+        Const placa As String = "T6SCALE1"
+        Preregistrar(placa)
+        Dim escala As New Escala()
+        Using f = AbrirConNodo("t6pesa", escala.Port)
+            Try
+                ' On the bridge: the node waits for a plate (step 2).
+                escala.frame = ChrW(2) & "S012000" & vbCr
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.basculas.setPlate(placa)
+                Assert.True(Esperar(Function() f.flp1p.Controls.OfType(Of itemPrimeraPesada)().Any(Function(t) t.lmatri.Text = placa), 20))
+                Assert.Equal(12000.0, CDbl(Valor("SELECT peso FROM tprimerapesada WHERE matricula=@p0", placa)))
+                ' Off the bridge, then on again loaded: the tile sends the plate on.
+                escala.frame = ChrW(2) & "S000000" & vbCr
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
+                escala.frame = ChrW(2) & "S032000" & vbCr
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.flp1p_onClickListener(placa)
+                Assert.True(Esperar(Function() Not f.flp1p.Controls.OfType(Of itemPrimeraPesada)().Any(Function(t) t.lmatri.Text = placa), 20))
+                Assert.Equal(20000.0, CDbl(Valor("SELECT neto FROM tsegundapesada WHERE matricula=@p0", placa)))
+                Assert.Equal(32000.0, CDbl(Valor("SELECT bruto FROM tsegundapesada WHERE matricula=@p0", placa)))
+                Assert.Equal(42, CInt(Valor("SELECT ntiquet FROM tsegundapesada WHERE matricula=@p0", placa)))
+                Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)))
+                ' A preprogrammed tare (the manual weighing screen's call) completes a ticket at once.
+                Dim ntk = f.basculas.crearRegistroTaraPreprogramada(placa, f.basculas.getElementAt(0).base, "", {"", "", "", "", ""}, {0.0, 0.0, 0.0}, "n1", "n2", 5000)
+                Assert.Equal(43, ntk)
+                Assert.Equal(27000.0, CDbl(Valor("SELECT neto FROM tsegundapesada WHERE ntiquet=43 AND matricula=@p0", placa)))
+            Finally
+                escala.Cerrar()
+                f.Close()
+                Borrar(placa)
+            End Try
+        End Using
+    End Sub
+
     Private Shared Function Trama(peso As Integer) As String
         Return ChrW(2) & "S" & peso.ToString("000000") & vbCr
     End Function
