@@ -34,15 +34,6 @@ Public Class ScaleTests
         End Using
     End Sub
 
-    Private Shared Function WaitFor(cond As Func(Of Boolean)) As Boolean
-        Dim hasta = Now.AddSeconds(5)
-        While Now < hasta
-            If cond() Then Return True
-            Thread.Sleep(50)
-        End While
-        Return cond()
-    End Function
-
     <Fact>
     Public Sub FramesGiveWeightStabilityAndMinimum()
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
@@ -55,18 +46,18 @@ Public Class ScaleTests
         Dim scale As New myTinyScale(SettingsFile(port), "b1")
         scale.ComStart()
         Try
-            Assert.True(WaitFor(Function() scale.getConectionState()))
+            Assert.True(Esperar(Function() scale.getConectionState(), 5))
             ' 50 is under WMin (100), in motion.
-            Assert.True(WaitFor(Function() scale.getWeight() = 50))
+            Assert.True(Esperar(Function() scale.getWeight() = 50, 5))
             Assert.True(scale.getMin())
             Assert.False(scale.getStable())
             ' The second stable character of the list counts as stable too.
             frame = ChrW(2) & "U012340" & vbCr
-            Assert.True(WaitFor(Function() scale.getWeight() = 12340))
-            Assert.True(WaitFor(Function() scale.getStable()))
+            Assert.True(Esperar(Function() scale.getWeight() = 12340, 5))
+            Assert.True(Esperar(Function() scale.getStable(), 5))
             Assert.False(scale.getMin())
             frame = ChrW(2) & "S012360" & vbCr
-            Assert.True(WaitFor(Function() scale.getWeight() = 12360 AndAlso scale.getStable()))
+            Assert.True(Esperar(Function() scale.getWeight() = 12360 AndAlso scale.getStable(), 5))
             ' A frame without the start character is not read: the last weight stays.
             frame = "XS099999" & vbCr
             Thread.Sleep(600)
