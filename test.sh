@@ -14,7 +14,7 @@ for proj in 001_FenneRel/FenneRel.Tests/FenneRel.Tests.vbproj 002_ListadosFenneR
   # stay within the class that started them.
   for cls in $(grep -l '<Fact' "$(dirname "$proj")"/*.vb | xargs grep -ho '^Public Class [A-Za-z0-9_]*' | awk '{print $3}'); do
     out=$(mktemp)
-    timeout 600 xvfb-run -a mono "$runner" "$(dirname "$proj")/bin/Debug/net48/$(basename "$proj" .vbproj).dll" -noshadow -parallel none -maxthreads 1 -class "$(basename "$proj" .vbproj).$cls" 2>&1 | tee "$out"
+    xvfb-run -a timeout 600 mono "$runner" "$(dirname "$proj")/bin/Debug/net48/$(basename "$proj" .vbproj).dll" -noshadow -parallel none -maxthreads 1 -class "$(basename "$proj" .vbproj).$cls" 2>&1 | tee "$out"
     [ "${PIPESTATUS[0]}" -eq 0 ] || status=1
     line=$(grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$out" | tail -1)
     [ -n "$line" ] || { status=1; continue; }

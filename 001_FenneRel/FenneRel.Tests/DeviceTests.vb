@@ -7,12 +7,12 @@ Imports DeviceStandIn
 ''' </summary>
 Public Class DeviceTests
 
-    Private Shared ReadOnly Carpeta As String = FenneRel.My.MyProject.Application.Info.DirectoryPath
+    Friend Shared ReadOnly Carpeta As String = FenneRel.My.MyProject.Application.Info.DirectoryPath
 
     ''' <summary>
     ''' Pumps the window messages (where the devices' workers report) until cond holds or 8 s pass.
     ''' </summary>
-    Private Shared Function Esperar(cond As Func(Of Boolean), Optional cada As Action = Nothing) As Boolean
+    Friend Shared Function Esperar(cond As Func(Of Boolean), Optional cada As Action = Nothing) As Boolean
         Dim hasta = Now.AddSeconds(8)
         While Now < hasta
             If cond() Then Return True
@@ -155,6 +155,33 @@ Public Class DeviceTests
             Globales.configuracionScript.numeroBoleras = 0
             main.Close()
             placa.Stop()
+        End Try
+    End Sub
+End Class
+
+''' <summary>
+''' The card test screen on the main window, in a runner process of its own: after the other device
+''' tests' main window and boards, its run did not end.
+''' </summary>
+Public Class CardTests
+
+    <Fact>
+    Public Sub RfidReadReachesTheCardTest()
+        Dim lector As New StandIn("rfid", 47102)
+        File.WriteAllText(DeviceTests.Carpeta & ay.dnh(), "Bascula1" & vbCrLf)
+        Dim main = FenneRel.My.MyProject.Forms.frmMain
+        Try
+            main.Show()
+            Dim visto As String = Nothing
+            Dialogos.Atender("frmTestTarjeta", Sub() main.ebutilTestTarjeta.PerformClick(),
+                Sub(t As frmTestTarjeta)
+                    DeviceTests.Esperar(Function() t.etlectura.Text = "00012345678", Sub() lector.Send("00012345678"))
+                    visto = t.etlectura.Text
+                End Sub)
+            Assert.Equal("00012345678", visto)
+        Finally
+            main.Close()
+            lector.Stop()
         End Try
     End Sub
 End Class

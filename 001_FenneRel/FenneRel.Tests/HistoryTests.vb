@@ -10,6 +10,7 @@ Public Class HistoryTests
     ''' Weighings of table 16: plate, day of the second weighing, product, net weight.
     ''' </summary>
     Private Shared Sub Pesadas(t As myDB.tabla, ParamArray filas As String()())
+        Borrar(t)
         For Each f In filas
             Dim v As List(Of String) = t.getDefaultValues()
             v(1) = f(0) : v(2) = f(1) : v(3) = f(1) : v(6) = f(2) : v(26) = f(3) : v(38) = "8"
@@ -26,7 +27,7 @@ Public Class HistoryTests
     ''' showing the day asked for.
     ''' </summary>
     Private Shared Function Historico(db As myDB, dia As Date) As frmHistorico
-        db.tablas(0).buttonSaveInsert(New List(Of String) From {"T8U", "t8", "", "2", ""}, 0)
+        db.tablas(0).buttonSave(New List(Of String) From {"T8U", "t8", "", "2", ""}, 0)
         db.tablas(0).FillBindingSource(0, "T8U")
         Dim f As New frmHistorico With {.base = db}
         f.Show()
@@ -40,9 +41,131 @@ Public Class HistoryTests
         Return f.base.tablas(16).BindingSourceMy.Cast(Of DataRowView).Select(Function(r) CStr(r("matricula"))).OrderBy(Function(m) m).ToArray()
     End Function
 
+    <Fact>
+    Public Sub TheDateFilterShowsTheDaysWeighingsAndTheSearchBoxNarrowsThem()
+        Dim db As myDB = DatabaseTests.Abrir()
+        Try
+            Pesadas(db.tablas(16), {"T8A1", "2003-03-01", "T8P", "1000"}, {"T8A2", "2003-03-01", "T8P", "500"}, {"T8B1", "2003-03-02", "T8P", "7"})
+            Using f = Historico(db, #3/1/2003#)
+                Assert.Equal({"T8A1", "T8A2"}, Matriculas(f))
+                Assert.StartsWith("2 ", f.lregs.Text)
+                Assert.Same(db.tablas(16).BindingSourceMy, f.dg.DataSource)
+                f.cbtoseek.SelectedIndex = 1
+                f.tbtseek.Text = "T8A2"
+                Assert.Equal({"T8A2"}, Matriculas(f))
+            End Using
+        Finally
+            Borrar(db.tablas(16))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheDaysRows()
+        Dim db As myDB = DatabaseTests.Abrir()
+        Dim fichero As String = Path.Combine(Path.GetTempPath(), "t8export")
+        Try
+            Pesadas(db.tablas(16), {"T8A1", "2003-03-03", "T8P", "1000"}, {"T8B1", "2003-03-04", "T8P", "7"})
+            Using f = Historico(db, #3/3/2003#)
+                Dialogos.Atender("MessageBoxForm",
+                    Sub() Dialogos.Atender("DialogForm", Sub() f.ebexport.PerformClick(),
+                        Sub(d)
+                            Dim nombre = Todos(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                            nombre.Text = fichero
+                            Todos(d).OfType(Of Button)().First(Function(b) b.Text.Contains("Save")).PerformClick()
+                        End Sub))
+            End Using
+            Dim lineas As String() = File.ReadAllLines(fichero & ".csv", System.Text.Encoding.Default)
+            Assert.Equal(2, lineas.Length)
+            Assert.StartsWith("id;matricula;", lineas(0))
+            Assert.Contains(";T8A1;", lineas(1))
+        Finally
+            Borrar(db.tablas(16))
+            File.Delete(fichero & ".csv")
+        End Try
+    End Sub
+
     Private Shared Function Todos(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
     End Function
+
+    <Fact>
+    Public Sub TheChosenWeighingsPhotoIsShown()
+        Dim db As myDB = DatabaseTests.Abrir()
+        Dim fotos = Path.Combine(Path.GetTempPath(), "fennerel-fotos-t8")
+        Directory.CreateDirectory(fotos)
+        X.lSet.cSaveResizedImgWithTextFolder = fotos
+        ' The photo of ticket 8 of plate T8F1, under the name the history looks for.
+        Using b As New Bitmap(40, 30)
+            b.Save(fotos & ay.dge & "T8F1" & ay.dgf & "8" & ay.dgg, Imaging.ImageFormat.Jpeg)
+        End Using
+        Try
+            Pesadas(db.tablas(16), {"T8F1", "2003-03-08", "T8P", "10"})
+            Using f = Historico(db, #3/8/2003#)
+                GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.dg, {New DataGridViewCellEventArgs(0, 0)})
+                Assert.True(f.ebphoto1.Visible)
+                Assert.False(f.ebphoto2.Visible)
+                Dim ancho As Integer = 0
+                Dialogos.Atender("frmShowImage", Sub() f.ebphoto1.PerformClick(), Sub(d) ancho = CType(d, frmShowImage).PictureBox1.Image.Width)
+                Assert.Equal(40, ancho)
+            End Using
+        Finally
+            Borrar(db.tablas(16))
+            Directory.Delete(fotos, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeleteRemovesTheChosenWeighingOnceConfirmed()
+        Dim db As myDB = DatabaseTests.Abrir()
+        Try
+            Pesadas(db.tablas(16), {"T8A1", "2003-03-05", "T8P", "1000"}, {"T8A2", "2003-03-05", "T8P", "500"})
+            Using f = Historico(db, #3/5/2003#)
+                f.base.tablas(16).BindingSourceMy.Position = Array.IndexOf(Matriculas(f), "T8A2")
+                Dialogos.Atender("frmInputBox", Sub() f.ebdelete.PerformClick(), Sub(d) CType(d, frmInputBox).GarreniaBotonCancel.PerformClick())
+                Assert.Equal({"T8A1", "T8A2"}, Matriculas(f))
+                Dialogos.Atender("frmInputBox", Sub() f.ebdelete.PerformClick(),
+                    Sub(d)
+                        Dim i = CType(d, frmInputBox)
+                        i.tinput.Text = "si"
+                        i.GarreniaBotonOk.PerformClick()
+                    End Sub)
+                Assert.Equal({"T8A1"}, Matriculas(f))
+            End Using
+            db.tablas(16).FillBindingSource(1, "T8A2")
+            Assert.Equal(0, db.tablas(16).BindingSourceMy.Count)
+        Finally
+            Borrar(db.tablas(16))
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The edit button opens the ticket in the manual weighing screen; what it saves goes back to
+    ''' the row through buttonSave, the net weight worked out again.
+    ''' </summary>
+    <Fact>
+    Public Sub EditSavesTheChangedTicket()
+        Dim db As myDB = DatabaseTests.Abrir()
+        Try
+            Pesadas(db.tablas(16), {"T12ED1", "2003-03-07", "T8P", "1000"})
+            db.tablas(16).ejecutarOrden("UPDATE tsegundapesada SET bruto=3000, tara=2000, campo44='2000' WHERE matricula='T12ED1'")
+            Using f = Historico(db, #3/7/2003#)
+                Dialogos.Atender("PickerDatos2", Sub() f.ebedit.PerformClick(),
+                    Sub(d)
+                        Dim p = CType(d, PickerDatos2)
+                        Assert.Equal("3000", p.lger_txtPesoBruto.Text)
+                        p.txtTar.Text = "t12nota"
+                        p.lger_txtPeso1.Text = "100"
+                        GetType(garreniaTextBox).GetMethod("_labelAction_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p.bsave, {Nothing, EventArgs.Empty})
+                    End Sub)
+            End Using
+            Assert.Equal("t12nota", CStr(ScaleTests.Valor("SELECT nota1 FROM tsegundapesada WHERE matricula='T12ED1'")))
+            Assert.Equal(900.0, CDbl(ScaleTests.Valor("SELECT neto FROM tsegundapesada WHERE matricula='T12ED1'")))
+            Assert.Equal(2100.0, CDbl(ScaleTests.Valor("SELECT tara FROM tsegundapesada WHERE matricula='T12ED1'")))
+        Finally
+            Borrar(db.tablas(16))
+            db.tablas(16).ejecutarOrden("DELETE FROM tsegundapesada WHERE matricula='T12ED1'")
+        End Try
+    End Sub
 
     ''' <summary>
     ''' A layout for table 16 saved and read back: product as group, plate as subgroup, net weight

@@ -117,4 +117,27 @@ Public Class PickerTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AManualFirstAndSecondWeighingAreSaved()
+        Datos()
+        Dim escala As New ScaleTests.Escala()
+        Dim f = Principal(escala)
+        Try
+            Elegir(f.dbEdicion)
+            Pesar(f, "T12MAN1", "32000")
+            Assert.Equal(32000.0, CDbl(ScaleTests.Valor("SELECT peso FROM tprimerapesada WHERE matricula='T12MAN1'")))
+            Assert.Equal(0L, CLng(ScaleTests.Valor("SELECT COUNT(*) FROM tsegundapesada WHERE matricula='T12MAN1'")))
+            ' The manual weight is taken off the scale once saved.
+            Assert.Equal(0.0, f.basculas.getPeso())
+            Elegir(f.dbEdicion)
+            Pesar(f, "T12MAN1", "12000")
+            Assert.Equal(20000.0, CDbl(ScaleTests.Valor("SELECT neto FROM tsegundapesada WHERE matricula='T12MAN1'")))
+            Assert.Equal(32000.0, CDbl(ScaleTests.Valor("SELECT bruto FROM tsegundapesada WHERE matricula='T12MAN1'")))
+            Assert.Equal(0L, CLng(ScaleTests.Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula='T12MAN1'")))
+        Finally
+            escala.Cerrar()
+            f.Close()
+            Borrar()
+        End Try
+    End Sub
 End Class
