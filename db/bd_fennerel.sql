@@ -1,7 +1,8 @@
 -- Schema of bd_fennerel, the database that FenneRel (001) writes and ListadosFenneRel (002) reads.
 -- Idempotent: db/mariadb.sh loads it at every start.
-CREATE DATABASE IF NOT EXISTS bd_fennerel;
+CREATE DATABASE IF NOT EXISTS bd_fennerel CHARACTER SET utf8mb4;
 USE bd_fennerel;
+SET NAMES utf8mb4;
 
 -- Picker tables of 002 (dbSystem.dll table index in the comment): column 0 is the code a filter
 -- takes, column 1 the description.

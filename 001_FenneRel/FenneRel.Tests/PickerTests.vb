@@ -40,7 +40,7 @@ Public Class PickerTests
         db.tablas(13).FillBindingSource(0, "-96121")
     End Sub
 
-    Private Shared Sub Clic(c As Control)
+    Friend Shared Sub Clic(c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
@@ -112,8 +112,8 @@ Public Class PickerTests
             p.Show()
             p.lger_txtPesoBruto.Text = bruto
             Guardar(p)
-            ' A second weighing reads its ticket back through a hidden query, whose error box is answered.
-            Dialogos.Atender("MessageBoxForm", Sub() Assert.True(ScaleTests.Esperar(Function() p.bsave.Visible)))
+            ' The weighing reads its ticket back through a hidden query, whose error boxes are answered.
+            Dialogos.Atender("MessageBoxForm", Sub() Assert.True(ScaleTests.Esperar(Function() p.bsave.Visible)), todas:=True)
         End Using
     End Sub
 
