@@ -9,22 +9,6 @@ Public Class DeviceTests
 
     Friend Shared ReadOnly Carpeta As String = FenneRel.My.MyProject.Application.Info.DirectoryPath
 
-    ''' <summary>
-    ''' Pumps the window messages (where the devices' workers report) until cond holds or 8 s pass.
-    ''' </summary>
-    Friend Shared Function Esperar(cond As Func(Of Boolean), Optional cada As Action = Nothing) As Boolean
-        Dim hasta = Now.AddSeconds(8)
-        While Now < hasta
-            If cond() Then Return True
-            If cada IsNot Nothing Then cada()
-            For i = 1 To 6
-                Application.DoEvents()
-                Threading.Thread.Sleep(50)
-            Next
-        End While
-        Return cond()
-    End Function
-
     Private Shared Function Imprimio(s As StandIn, linea As String) As Boolean
         SyncLock s.Printed
             Return s.Printed.Contains(linea)
@@ -50,9 +34,9 @@ Public Class DeviceTests
                 f.ComboBox2.SelectedIndex = 3
                 f.Button1.PerformClick()
                 ' On: the on command (a hidden text, '?' in ASCII), the relay and its auto-off.
-                Assert.True(Esperar(Function() Imprimio(placa, "received ?<3><0>")))
+                Assert.True(ScaleTests.Esperar(Function() Imprimio(placa, "received ?<3><0>"), 8))
                 f.Button2.PerformClick()
-                Assert.True(Esperar(Function() placa.Printed.Exists(Function(l) l.StartsWith("received ?<3>") AndAlso l <> "received ?<3><0>")))
+                Assert.True(ScaleTests.Esperar(Function() placa.Printed.Exists(Function(l) l.StartsWith("received ?<3>") AndAlso l <> "received ?<3><0>"), 8))
             End Using
         Finally
             placa.Stop()
@@ -90,10 +74,10 @@ Public Class DeviceTests
         AddHandler r.onDataRecived, Sub(id, p, m) leidas.Add(id & "/" & p & "/" & m)
         Try
             r.ComStart()
-            Assert.True(Esperar(Function() r.ConectionStatus))
+            Assert.True(ScaleTests.Esperar(Function() r.ConectionStatus, 8))
             lector.Send("X11111111111<13>")
             lector.Send("<2>22222222222<13>")
-            Assert.True(Esperar(Function() leidas.Count > 0))
+            Assert.True(ScaleTests.Esperar(Function() leidas.Count > 0, 8))
             Assert.Equal({"4/2/22222222222"}, leidas)
         Finally
             r.ComStop()
@@ -118,13 +102,13 @@ Public Class DeviceTests
         Dim nodo As New myScaleNode(0, "Camara47113")
         Try
             nodo.ComStart()
-            Assert.True(Esperar(Function() nodo.getVisioCamImage() IsNot Nothing), "photo")
+            Assert.True(ScaleTests.Esperar(Function() nodo.getVisioCamImage() IsNot Nothing, 8), "photo")
             Assert.Equal(320, nodo.getVisioCamImage().Width)
             nodo.saveVisioCamImage("prueba", "foto47113")
             Assert.True(File.Exists(Path.Combine(fotos, "foto47113.jpg")), String.Join(",", Directory.GetFiles(fotos)))
             ' The camera keeps being read.
             Dim n = camara.Printed.Count
-            Assert.True(Esperar(Function() camara.Printed.Count > n + 3))
+            Assert.True(ScaleTests.Esperar(Function() camara.Printed.Count > n + 3, 8))
         Finally
             nodo.close()
             X.lSet.cSavePhotoVisioCamMode = 0
@@ -149,7 +133,7 @@ Public Class DeviceTests
             Dim salida = CType(main.cat.Controls(1), itemControlAcceso)
             Assert.Equal("Salida", salida.Label1.Text)
             salida.Button1.PerformClick()
-            Assert.True(Esperar(Function() Imprimio(placa, "received ?<2><0>")))
+            Assert.True(ScaleTests.Esperar(Function() Imprimio(placa, "received ?<2><0>"), 8))
             Assert.False(Imprimio(placa, "received ?<1><0>"))
         Finally
             Globales.configuracionScript.numeroBoleras = 0
@@ -175,7 +159,7 @@ Public Class CardTests
             Dim visto As String = Nothing
             Dialogos.Atender("frmTestTarjeta", Sub() main.ebutilTestTarjeta.PerformClick(),
                 Sub(t As frmTestTarjeta)
-                    DeviceTests.Esperar(Function() t.etlectura.Text = "00012345678", Sub() lector.Send("00012345678"))
+                    ScaleTests.Esperar(Function() t.etlectura.Text = "00012345678", 8, Sub() lector.Send("00012345678"))
                     visto = t.etlectura.Text
                 End Sub)
             Assert.Equal("00012345678", visto)

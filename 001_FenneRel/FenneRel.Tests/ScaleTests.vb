@@ -145,11 +145,16 @@ Public Class ScaleTests
         End Function
     End Class
 
-    Friend Shared Function Esperar(cond As Func(Of Boolean), Optional segundos As Double = 15) As Boolean
+    ''' <summary>
+    ''' Pumps the window messages (where the program's workers report) until cond holds or the
+    ''' seconds pass; cada, when given, runs at each round.
+    ''' </summary>
+    Friend Shared Function Esperar(cond As Func(Of Boolean), Optional segundos As Double = 15, Optional cada As Action = Nothing) As Boolean
         Dim hasta = Now.AddSeconds(segundos)
         While Now < hasta
             Application.DoEvents()
             If cond() Then Return True
+            If cada IsNot Nothing Then cada()
             Thread.Sleep(50)
         End While
         Return cond()
