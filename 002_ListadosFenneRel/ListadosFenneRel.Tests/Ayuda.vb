@@ -26,7 +26,7 @@ Module Ayuda
 
     Public Sub Limpiar()
         Sql("DELETE FROM tsegundapesada WHERE nota1 = 'xunit'")
-        For Each t In {"tproductos", "tclipro", "ttransportistas", "tconductores", "tmatriculas", "tdestinos"}
+        For Each t In {"tproductos", "tclipro", "ttransportistas", "tconductores", "tmatriculas", "tdestinos", "torigenes", "tremolques"}
             Sql("DELETE FROM " & t & " WHERE codigo LIKE 'X%'")
         Next
     End Sub

@@ -113,6 +113,36 @@ Public Class ListadosTests
         Assert.Equal(3, Filas(f).Rows.Count)
     End Sub
 
+    ''' <summary>
+    ''' The origin filter adds no report parameter: removing the product filter after it takes the
+    ''' product's parameter away and leaves the carrier's.
+    ''' </summary>
+    <Fact>
+    Public Sub RemoveAFilterAfterOneWithoutParameter_KeepsTheOthersParameters()
+        Sql("INSERT INTO torigenes (codigo, descripcion) VALUES ('XO1', 'origen XO1')")
+        Filtro(f, "Origen", "XO1")
+        Filtro(f, "Producto", "XP1")
+        Filtro(f, "Transportista", "XT1")
+        f.lbx.SelectedIndex = 1
+        f.btnBorrarItemFiltro.PerformClick()
+        Assert.Equal({"Origen: origen XO1", "Transportista: trans XT1"}, f.lbx.Items.Cast(Of String)())
+        f.menuProducto.PerformClick()
+        Assert.Equal("trans XT1", Parametro(f, "Transportista"))
+        Assert.DoesNotContain(f.ReportViewer1.LocalReport.Parameters, Function(p) p.Name = "Producto")
+    End Sub
+
+    ''' <summary>
+    ''' Part 001 writes a weighing's trailer as its description in matremolque.
+    ''' </summary>
+    <Fact>
+    Public Sub TrailerFilter_ListsTheWeighingsOfThatTrailer()
+        Sql("INSERT INTO tremolques (codigo, descripcion) VALUES ('XR1', 'Remolque XR1')")
+        Sql("UPDATE tsegundapesada SET matremolque = 'Remolque XR1' WHERE nota1 = 'xunit' AND matricula = 'X222BBB'")
+        Filtro(f, "Remolque", "XR1")
+        f.menuMatrIcula.PerformClick()
+        Assert.Equal({"X222BBB"}, Columna(f, "matricula"))
+    End Sub
+
     <Fact>
     Public Sub GroupedCustomerProductListing_Sums()
         Pesada(11, "X444DDD", "XP1", "XC1", 1, 500)
@@ -131,7 +161,7 @@ Public Class ListadosTests
     <Fact>
     Public Sub ParameterLabels_CarryTheirOwnTranslation()
         f.menuProducto.PerformClick()
-        Assert.Equal("tConductor", Parametro(f, "tConductor"))
+        Assert.Equal("Conductor", Parametro(f, "tConductor"))
         Assert.Equal(f.ObtenerTraduccion("tCodProd"), Parametro(f, "tCodProd"))
     End Sub
 

@@ -33,7 +33,7 @@ Public Class frmListados
     Dim lclausu As List(Of Integer) = New List(Of Integer)
     Dim lvalues As List(Of String) = New List(Of String)
     ''' <summary>
-    ''' Report-parameter name/value pairs, also kept parallel. Only the filter types that set a
+    ''' Report-parameter name/value pairs, parallel to each other. Only the filter types that set a
     ''' parameter in btnAddFilter_Click add to them.
     ''' </summary>
     Dim lparaName As List(Of String) = New List(Of String)
@@ -700,8 +700,9 @@ Public Class frmListados
 
                 Case 10 ' Remolque
 
-                    lclausu.Add(20)
-                    lvalues.Add(base.tablas(index).BindingSourceMy.Current(0))
+                    ' Part 001 writes the trailer's description into matremolque (column 19).
+                    lclausu.Add(19)
+                    lvalues.Add(base.tablas(index).BindingSourceMy.Current(1))
                     lbx.Items.Add(ObtenerTraduccion("Remolque") + ": " + txtAfiltrar.Text)
 
 
@@ -917,18 +918,20 @@ Public Class frmListados
 
 
     ''' <summary>
-    ''' Uses the selected lbx row as the index into the filter lists, which relies on all of them
-    ''' being filled in the same order.
+    ''' Uses the selected lbx row as the index into the filter lists, which are filled in the same
+    ''' order. The origin, trailer, destination and typed filters (clauses 17, 19, 40, 21, 22, 38)
+    ''' add no report parameter, so a row's parameter is counted over the rows before it that do.
     ''' </summary>
     Private Sub btnBorrarItemFiltro_Click(sender As Object, e As EventArgs) Handles btnBorrarItemFiltro.Click
         If Me.lbx.SelectedIndex >= 0 Then
-
+            Dim sinParametro As Integer() = {17, 19, 40, 21, 22, 38}
+            If Not sinParametro.Contains(Me.lclausu(Me.lbx.SelectedIndex)) Then
+                Dim ip As Integer = Me.lclausu.Take(Me.lbx.SelectedIndex).Count(Function(c) Not sinParametro.Contains(c))
+                Me.lparaName.RemoveAt(ip)
+                Me.lparaValue.RemoveAt(ip)
+            End If
             Me.lclausu.RemoveAt(Me.lbx.SelectedIndex)
             Me.lvalues.RemoveAt(Me.lbx.SelectedIndex)
-            If lparaName.Count > 0 Then
-                Me.lparaName.RemoveAt(Me.lbx.SelectedIndex)
-                Me.lparaValue.RemoveAt(Me.lbx.SelectedIndex)
-            End If
 
 
             Me.lbx.Items.RemoveAt(Me.lbx.SelectedIndex)
