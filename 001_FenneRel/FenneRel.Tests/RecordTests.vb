@@ -10,7 +10,7 @@ Public Class RecordTests
     ''' Opens table t's screen (type name tipo) from the main window, new or on the row of codigo
     ''' picked in the table picker; rellenar types into it and presses its save button.
     ''' </summary>
-    Private Shared Function Ficha(m As frmMain, t As Integer, tipo As String, codigo As String, rellenar As Action(Of Form)) As Boolean
+    Friend Shared Function Ficha(m As frmMain, t As Integer, tipo As String, codigo As String, rellenar As Action(Of Form)) As Boolean
         Dim guardado As Boolean
         Dim abrir As Action = Sub() guardado = m.abrirFicha(t, codigo Is Nothing)
         Dialogos.Atender(tipo,
@@ -31,14 +31,16 @@ Public Class RecordTests
 
     ''' <summary>
     ''' The record codigo of table t (tabla in the schema, key column clave) made with the name
-    ''' "uno" and renamed "dos" through its screen; escribir types code and name and saves.
+    ''' "uno" and renamed "dos" through its screen; escribir types code and name and saves (by
+    ''' default as Rellenar types them).
     ''' </summary>
     Private Shared Sub Probar(t As Integer, tipo As String, tabla As String, clave As String, codigo As String,
-                              escribir As Action(Of Form, String), Optional relacion As Boolean = True)
+                              Optional relacion As Boolean = True, Optional escribir As Action(Of Form, String) = Nothing)
+        If escribir Is Nothing Then escribir = Rellenar(t, codigo)
         Dim donde = " FROM " & tabla & " WHERE " & clave & "='" & codigo & "'"
         ScaleTests.Sql("DELETE" & donde)
         ScaleTests.Sql("REPLACE INTO trelaciones (codigo, descripcion, relacion) VALUES (9601, 't5f', '{filtro}9}0}X')")
-        Dim m As New frmMain With {.dbEdicion = DatabaseTests.Abrir()}
+        Dim m As New frmMain With {.dbEdicion = DatabaseTests.Abrir(), .basculas = New myScaleNodeBA()}
         Globales.dbsqlite = m.dbEdicion
         m.dbEdicion.loadAllBindings()
         Try
@@ -56,87 +58,115 @@ Public Class RecordTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' What a user types into table t's screen for the record codigo: its code and the name
+    ''' given, then the save button.
+    ''' </summary>
+    Friend Shared Function Rellenar(t As Integer, codigo As String) As Action(Of Form, String)
+        Select Case t
+            Case 0
+                Return Sub(f As FichaUsuarios, n As String)
+                           f.tcode.Text = codigo : f.tname.Text = n : f.cbNivel.SelectedIndex = 1
+                           f.GarreniaBotonOk.PerformClick()
+                       End Sub
+            Case 1
+                Return Sub(f As FichaPesada, n As String)
+                           f.GarreniaTextBox1.Text = codigo : f.GarreniaTextBox2.Text = n
+                           f.bguardar.PerformClick()
+                       End Sub
+            Case 2
+                Return Sub(f As FichaProducto, n As String)
+                           f.etcode2.Text = codigo : f.etname.Text = n : f.etprice.Text = "2"
+                           f.bguardar.PerformClick()
+                       End Sub
+            Case 4
+                Return Sub(f As FichaTransportista, n As String)
+                           f.tCodigo.Text = codigo : f.tNombre.Text = n
+                           f.bok.PerformClick()
+                       End Sub
+            Case 5
+                Return Sub(f As FichaConductor, n As String)
+                           f.GarreniaTextBoxCodigo.Text = codigo : f.GarreniaTextBoxNombre.Text = n
+                           f.GarreniaBotonOk.PerformClick()
+                       End Sub
+            Case 7
+                Return Sub(f As FichaEmpresa, n As String)
+                           f.etcode.Text = codigo : f.etname.Text = n
+                           f.bsave.PerformClick()
+                       End Sub
+            Case 9, 12
+                Return Sub(f As FichaLugar, n As String)
+                           f.etcode.Text = codigo : f.etname.Text = n
+                           f.bsave.PerformClick()
+                       End Sub
+            Case 10
+                Return Sub(f As FichaRemolque, n As String)
+                           f.etcode.Text = codigo : f.etname.Text = n : f.ettara.Text = "1500"
+                           f.bguardar.PerformClick()
+                       End Sub
+            Case 13
+                Return Sub(f As frmEditRelations, n As String)
+                           f.TextBox1.Text = codigo : f.TextBox2.Text = n
+                           PickerTests.Clic(f.pbOk)
+                       End Sub
+            Case 14
+                Return Sub(f As FichaContenedor, n As String)
+                           f.etcode.Text = codigo : f.etname.Text = n : f.ettara.Text = "300"
+                           f.ebok.PerformClick()
+                       End Sub
+            Case Else
+                Return Sub(f As FichaVehiculoControlAcceso, n As String)
+                           f.itmatricula.Text = codigo : f.itdescripcion.Text = n
+                           f.MellazaBoton1.PerformClick()
+                       End Sub
+        End Select
+    End Function
+
     <Fact>
     Public Sub AUserIsCreatedAndEdited()
-        Probar(0, "FichaUsuarios", "tusuarios", "codigo", "T5FU",
-            Sub(f As FichaUsuarios, n As String)
-                f.tcode.Text = "T5FU" : f.tname.Text = n : f.cbNivel.SelectedIndex = 1
-                f.GarreniaBotonOk.PerformClick()
-            End Sub, False)
+        Probar(0, "FichaUsuarios", "tusuarios", "codigo", "T5FU", False)
     End Sub
 
     <Fact>
     Public Sub AWeighingTypeIsCreatedEditedAndKeepsItsRelation()
-        Probar(1, "FichaPesada", "ttipopesada", "codigo", "T5FT",
-            Sub(f As FichaPesada, n As String)
-                f.GarreniaTextBox1.Text = "T5FT" : f.GarreniaTextBox2.Text = n
-                f.bguardar.PerformClick()
-            End Sub)
+        Probar(1, "FichaPesada", "ttipopesada", "codigo", "T5FT")
     End Sub
 
     <Fact>
     Public Sub AProductIsCreatedEditedAndKeepsItsRelation()
-        Probar(2, "FichaProducto", "tproductos", "codigo", "T5FP",
-            Sub(f As FichaProducto, n As String)
-                f.etcode2.Text = "T5FP" : f.etname.Text = n : f.etprice.Text = "2"
-                f.bguardar.PerformClick()
-            End Sub)
+        Probar(2, "FichaProducto", "tproductos", "codigo", "T5FP")
     End Sub
 
     <Fact>
     Public Sub ACarrierIsCreatedEditedAndKeepsItsRelation()
-        Probar(4, "FichaTransportista", "ttransportistas", "codigo", "T5FC",
-            Sub(f As FichaTransportista, n As String)
-                f.tCodigo.Text = "T5FC" : f.tNombre.Text = n
-                f.bok.PerformClick()
-            End Sub)
+        Probar(4, "FichaTransportista", "ttransportistas", "codigo", "T5FC")
     End Sub
 
     <Fact>
     Public Sub ACompanyIsCreatedEditedAndKeepsItsRelation()
-        Probar(7, "FichaEmpresa", "tempresas", "id", "-9605",
-            Sub(f As FichaEmpresa, n As String)
-                f.etcode.Text = "-9605" : f.etname.Text = n
-                f.bsave.PerformClick()
-            End Sub)
+        Probar(7, "FichaEmpresa", "tempresas", "id", "-9605")
     End Sub
 
     <Fact>
     Public Sub AnOriginAndADestinationAreCreatedEditedAndKeepTheirRelation()
         For Each t In {9, 12}
-            Probar(t, "FichaLugar", If(t = 9, "torigenes", "tdestinos"), "codigo", "T5FL",
-                Sub(f As FichaLugar, n As String)
-                    f.etcode.Text = "T5FL" : f.etname.Text = n
-                    f.bsave.PerformClick()
-                End Sub)
+            Probar(t, "FichaLugar", If(t = 9, "torigenes", "tdestinos"), "codigo", "T5FL")
         Next
     End Sub
 
     <Fact>
     Public Sub ATrailerIsCreatedAndEdited()
-        Probar(10, "FichaRemolque", "tremolques", "codigo", "T5FR",
-            Sub(f As FichaRemolque, n As String)
-                f.etcode.Text = "T5FR" : f.etname.Text = n : f.ettara.Text = "1500"
-                f.bguardar.PerformClick()
-            End Sub, False)
+        Probar(10, "FichaRemolque", "tremolques", "codigo", "T5FR", False)
     End Sub
 
     <Fact>
     Public Sub AContainerIsCreatedAndEdited()
-        Probar(14, "FichaContenedor", "tcontenedores", "codigo", "T5FN",
-            Sub(f As FichaContenedor, n As String)
-                f.etcode.Text = "T5FN" : f.etname.Text = n : f.ettara.Text = "300"
-                f.ebok.PerformClick()
-            End Sub, False)
+        Probar(14, "FichaContenedor", "tcontenedores", "codigo", "T5FN", False)
     End Sub
 
     <Fact>
     Public Sub AnAccessVehicleIsCreatedAndEdited()
-        Probar(17, "FichaVehiculoControlAcceso", "taccesos", "matricula", "T5FV",
-            Sub(f As FichaVehiculoControlAcceso, n As String)
-                f.itmatricula.Text = "T5FV" : f.itdescripcion.Text = n
-                f.MellazaBoton1.PerformClick()
-            End Sub, False)
+        Probar(17, "FichaVehiculoControlAcceso", "taccesos", "matricula", "T5FV", False)
     End Sub
 
     ''' <summary>
@@ -146,7 +176,7 @@ Public Class RecordTests
     <Fact>
     Public Sub ARelationMadeInItsScreenIsShownAgainWhenReopened()
         Dim reglas As Integer = -1
-        Probar(13, "frmEditRelations", "trelaciones", "codigo", "9602",
+        Probar(13, "frmEditRelations", "trelaciones", "codigo", "9602", False,
             Sub(f As frmEditRelations, n As String)
                 If n = "dos" Then reglas = f.lrelaciones.Items.Count
                 f.TextBox1.Text = "9602" : f.TextBox2.Text = n
@@ -156,7 +186,7 @@ Public Class RecordTests
                     PickerTests.Clic(f.badd)
                 End If
                 PickerTests.Clic(f.pbOk)
-            End Sub, False)
+            End Sub)
         Assert.Equal(1, reglas)
     End Sub
 End Class

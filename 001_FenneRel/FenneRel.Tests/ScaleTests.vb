@@ -234,7 +234,44 @@ Public Class ScaleTests
         Sql("INSERT INTO tremolques (codigo, descripcion, tara) VALUES ('!T6X', 'prueba', 0)")
         Sql("INSERT INTO tempresas (id, descripcion, contador) VALUES (-96061, 'prueba', 41)")
         Sql("INSERT INTO trelaciones (codigo, descripcion, relacion) VALUES (-96061, 'prueba', '')")
+        Matricular(placa)
+    End Sub
+
+    Private Shared Sub Matricular(placa As String)
         Sql("INSERT INTO tmatriculas (codigo, matricula, producto, clipro, transportista, conductor, empresa, remolque, contenedor, relacion) VALUES ('T6M', @p0, 'T6X', 'T6X', 'T6X', 'T6X', '-96061', '!T6X', '!T6X', '-96061')", placa)
+    End Sub
+
+    ''' <summary>
+    ''' The records a pre-registered plate names, made in their screens from the menu once the
+    ''' window runs, reach the node: the next truck with that plate weighs first with them. The
+    ''' customer has no screen and is there before the start.
+    ''' </summary>
+    <Fact>
+    Public Sub RecordsMadeFromTheMenuReachTheNextWeighing()
+        Const placa As String = "T6SCALE3"
+        Borrar(placa)
+        Sql("INSERT INTO tclipro (codigo, descripcion) VALUES ('T6X', 'prueba')")
+        Dim escala As New Escala()
+        Using f = AbrirConNodo("t6fichas", escala.Port)
+            Try
+                For Each ficha In {(2, "FichaProducto", "T6X"), (4, "FichaTransportista", "T6X"), (5, "FichaConductor", "T6X"), (7, "FichaEmpresa", "-96061"),
+                                   (10, "FichaRemolque", "!T6X"), (13, "frmEditRelations", "-96061"), (14, "FichaContenedor", "!T6X")}
+                    Assert.True(RecordTests.Ficha(f, ficha.Item1, ficha.Item2, Nothing, Sub(s) RecordTests.Rellenar(ficha.Item1, ficha.Item3)(s, "prueba")))
+                Next
+                Matricular(placa)
+                escala.frame = Trama(12000)
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.basculas.setPlate(placa)
+                Assert.True(Esperar(Function() CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)) = 1, 20))
+                Dim relacion = CStr(Valor("SELECT relacion FROM tprimerapesada WHERE matricula=@p0", placa))
+                Assert.Contains("{filtro}2}0}T6X", relacion)
+                Assert.Contains("{filtro}5}0}T6X", relacion)
+            Finally
+                escala.Cerrar()
+                f.Close()
+                Borrar(placa)
+            End Try
+        End Using
     End Sub
 
     ''' <summary>

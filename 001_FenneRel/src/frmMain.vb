@@ -114,8 +114,8 @@ Public Class frmMain
     ''' <summary>
     ''' Opens the record screen of a table: a new record, or the row picked in the table's list.
     ''' What the screen returns in lreg is saved by its code (column 0): an update when the code
-    ''' exists, else an insert. Returns False when there is no screen for the table or nothing
-    ''' was saved.
+    ''' exists, else an insert, and the scale nodes reload the table at their next cycle. Returns
+    ''' False when there is no screen for the table or nothing was saved.
     ''' </summary>
     Public Function abrirFicha(tabla As Integer, Optional nuevo As Boolean = False) As Boolean
         Dim f As Object
@@ -142,6 +142,7 @@ Public Class frmMain
         End If
         If f.ShowDialog() = DialogResult.OK Then
             guardado = dbEdicion.tablas(tabla).buttonSave(f.lreg, 0)
+            If guardado Then basculas.setIndexToRefresh(tabla)
         End If
         f.Dispose()
         Return guardado
