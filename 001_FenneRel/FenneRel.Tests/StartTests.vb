@@ -20,6 +20,20 @@ Public Class StartTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The main window as the start opens it (the style, then My.Forms.frmMain): its menu and tab
+    ''' buttons show the captions of its translation file.
+    ''' </summary>
+    <Fact>
+    Public Sub MainWindowMenuAndTabsShowTheirCaptions()
+        If Not modToast.estilo.loadFromFile() Then modToast.estilo.setMaterial(False)
+        Dim f = FenneRel.My.MyProject.Forms.frmMain
+        f.Show()
+        Assert.Equal("Histórico", f.ebhistorico.Text)
+        Assert.Equal("Pesaje", f.eptabpesada.Text)
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub KeyEntryRefusesAKeyAndTheAccessScreenEndsTheStart()
         Dim acceso = FenneRel.My.MyProject.Forms.frm_Acceso
