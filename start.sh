@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Starts one program: bash start.sh FenneRel | bash start.sh ListadosFenneRel
-# Starts MariaDB (db/mariadb.sh), builds the program and runs it under Mono with MONO_IOMAP=all,
-# on the display in $DISPLAY or, without one, on a virtual one (xvfb-run). For FenneRel it also
+# Starts MariaDB (db/mariadb.sh) and the ticket printer (db/cups.sh), builds the program and runs
+# it under Mono with MONO_IOMAP=all, on the display in $DISPLAY or, without one, on a virtual one
+# (xvfb-run). For FenneRel it also
 # starts the stand-ins of stubs/ (the scale of Basculas/Bascula1 and the devices the shipped
 # files point at), writes the node list with Bascula1, and stops the stand-ins when it ends.
 set -eu
@@ -12,6 +13,7 @@ case "${1:-}" in
   *) echo "usage: bash start.sh FenneRel|ListadosFenneRel" >&2; exit 2 ;;
 esac
 bash db/mariadb.sh
+bash db/cups.sh
 dotnet build "$dir/$1.vbproj" -nologo -v q -clp:ErrorsOnly
 export MONO_IOMAP=all
 out="$dir/bin/Debug/net48"

@@ -1,10 +1,11 @@
 #!/usr/bin/env bash
-# Builds both parts and runs all their tests (xunit under Mono and Xvfb, MariaDB started first);
-# prints "N passed, N failed" and fails when a build or a test fails.
+# Builds both parts and runs all their tests (xunit under Mono and Xvfb, MariaDB and the CUPS
+# printer started first); prints "N passed, N failed" and fails when a build or a test fails.
 set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 bash db/mariadb.sh || exit 1
+bash db/cups.sh || exit 1
 runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 status=0 passed=0 failed=0
 for proj in 001_FenneRel/FenneRel.Tests/FenneRel.Tests.vbproj 002_ListadosFenneRel/ListadosFenneRel.Tests/ListadosFenneRel.Tests.vbproj; do

@@ -71,10 +71,12 @@ Public Class ScaleTests
 
     ''' <summary>
     ''' The main window started with one type 0 node (the node list beside the program names it;
-    ''' its settings are the shipped node's, pointed at the test's scale).
+    ''' its settings are the shipped node's, pointed at the test's scale), from the program's
+    ''' folder as the start runs it (the node's ticket template path is relative to it).
     ''' </summary>
     Private Shared Function AbrirConNodo(nodo As String, port As Integer) As frmMain
         Dim dir = FenneRel.My.MyProject.Application.Info.DirectoryPath
+        Environment.CurrentDirectory = dir
         Dim ajustes = Path.Combine(dir, "Basculas", nodo)
         Directory.CreateDirectory(ajustes)
         Dim lineas = File.ReadAllLines(Path.Combine(dir, "Basculas", "Bascula1", "bascula.dll"))
@@ -277,7 +279,8 @@ Public Class ScaleTests
     ''' <summary>
     ''' A pre-registered plate on a steady weight: the first weighing goes to
     ''' table 8 and shows as a tile; off the bridge and on again heavier, picking the tile
-    ''' completes it in table 16 with the net weight and removes the first weighing.
+    ''' completes it in table 16 with the net weight, removes the first weighing and prints the
+    ''' ticket on the node's printer (the CUPS queue PDF).
     ''' </summary>
     <Fact>
     Public Sub ASteadyPlateWeighsFirstAndSecond()
@@ -297,9 +300,13 @@ Public Class ScaleTests
                 Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
                 escala.frame = ChrW(2) & "S032000" & vbCr
                 Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                Dim antes = TicketTests.Impresos()
                 f.flp1p_onClickListener(placa)
                 Assert.True(Esperar(Function() Not f.flp1p.Controls.OfType(Of itemPrimeraPesada)().Any(Function(t) t.lmatri.Text = placa), 20))
                 Assert.Equal(20000.0, CDbl(Valor("SELECT neto FROM tsegundapesada WHERE matricula=@p0", placa)))
+                Dim ticket = TicketTests.PaginaImpresa(antes)
+                Assert.Contains(placa, ticket)
+                Assert.Matches("Neto +20000", ticket)
                 Assert.Equal(32000.0, CDbl(Valor("SELECT bruto FROM tsegundapesada WHERE matricula=@p0", placa)))
                 Assert.Equal(42, CInt(Valor("SELECT ntiquet FROM tsegundapesada WHERE matricula=@p0", placa)))
                 Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)))

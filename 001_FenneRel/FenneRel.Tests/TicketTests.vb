@@ -43,6 +43,37 @@ Public Class TicketTests
         Return texto
     End Function
 
+    ''' <summary>
+    ''' The pages the printer queue PDF has written: cups-pdf puts them in $HOME/PDF.
+    ''' </summary>
+    Friend Shared Function Impresos() As String()
+        Dim carpeta = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Return If(Directory.Exists(carpeta), Directory.GetFiles(carpeta, "*.pdf"), New String() {})
+    End Function
+
+    ''' <summary>
+    ''' The text of the first page printed since antes, once the queue is empty. Mono prints the
+    ''' ticket as a picture of its page: pdftoppm renders it and tesseract reads it.
+    ''' </summary>
+    Friend Shared Function PaginaImpresa(antes As String()) As String
+        Dim nueva As String = Nothing
+        Assert.True(ScaleTests.Esperar(Function()
+                                           nueva = Impresos().Except(antes).FirstOrDefault()
+                                           Return nueva IsNot Nothing AndAlso Ejecutar("lpstat", "-o PDF") = ""
+                                       End Function, 30))
+        Dim imagen = Path.GetTempFileName()
+        Ejecutar("pdftoppm", "-r 300 -png -singlefile """ & nueva & """ """ & imagen & """")
+        Return Ejecutar("tesseract", """" & imagen & ".png"" stdout")
+    End Function
+
+    Private Shared Function Ejecutar(programa As String, argumentos As String) As String
+        Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo(programa, argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim salida = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return salida
+        End Using
+    End Function
+
     Private Shared Function Linea(tabla As String, col As String, texto As String, y As Integer) As String
         Return "0|" & tabla & "|" & col & "|" & texto & "|" & y & "|10|16|Arial|10|0|-16777216|200|20"
     End Function

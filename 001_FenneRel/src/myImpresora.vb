@@ -81,9 +81,10 @@ Public Class myImpresora
                 Dim g As New Bitmap(e.PageBounds.Width, e.PageBounds.Height)
                 ' Printer DPI over bitmap DPI keeps the screen scale of the template. For example,
                 ' a 600 dpi printer and a 96 dpi bitmap give 6.25, so template coordinates and
-                ' sizes are multiplied by 6.25.
-                Dim scaleW As Double = e.Graphics.DpiX / g.HorizontalResolution
-                Dim scaleH As Double = e.Graphics.DpiY / g.VerticalResolution
+                ' sizes are multiplied by 6.25. The bitmap's DPI is read through a Graphics on it:
+                ' Mono gives a new Bitmap a resolution of 0.
+                Dim scaleW As Double = e.Graphics.DpiX / Graphics.FromImage(g).DpiX
+                Dim scaleH As Double = e.Graphics.DpiY / Graphics.FromImage(g).DpiY
 
                 Dim codificacion As Encoding = Encoding.GetEncoding(1252)
                 Dim objReader As New StreamReader(FormatFilePath, codificacion)
