@@ -62,8 +62,12 @@ Public Class TicketTests
                                            Return nueva IsNot Nothing AndAlso Ejecutar("lpstat", "-o PDF") = ""
                                        End Function, 30))
         Dim imagen = Path.GetTempFileName()
-        Ejecutar("pdftoppm", "-r 300 -png -singlefile """ & nueva & """ """ & imagen & """")
-        Return Ejecutar("tesseract", """" & imagen & ".png"" stdout")
+        Try
+            Ejecutar("pdftoppm", "-r 300 -png -singlefile """ & nueva & """ """ & imagen & """")
+            Return Ejecutar("tesseract", """" & imagen & ".png"" stdout")
+        Finally
+            File.Delete(imagen) : File.Delete(imagen & ".png")
+        End Try
     End Function
 
     Private Shared Function Ejecutar(programa As String, argumentos As String) As String

@@ -83,8 +83,12 @@ Public Class myImpresora
                 ' a 600 dpi printer and a 96 dpi bitmap give 6.25, so template coordinates and
                 ' sizes are multiplied by 6.25. The bitmap's DPI is read through a Graphics on it:
                 ' Mono gives a new Bitmap a resolution of 0.
-                Dim scaleW As Double = e.Graphics.DpiX / Graphics.FromImage(g).DpiX
-                Dim scaleH As Double = e.Graphics.DpiY / Graphics.FromImage(g).DpiY
+                Dim scaleW As Double
+                Dim scaleH As Double
+                Using gb As Graphics = Graphics.FromImage(g)
+                    scaleW = e.Graphics.DpiX / gb.DpiX
+                    scaleH = e.Graphics.DpiY / gb.DpiY
+                End Using
 
                 Dim codificacion As Encoding = Encoding.GetEncoding(1252)
                 Dim objReader As New StreamReader(FormatFilePath, codificacion)
