@@ -112,8 +112,8 @@ Public Class PickerTests
             p.Show()
             p.lger_txtPesoBruto.Text = bruto
             Guardar(p)
-            ' The weighing reads its ticket back through a hidden query, whose error boxes are answered.
-            Dialogos.Atender("MessageBoxForm", Sub() Assert.True(ScaleTests.Esperar(Function() p.bsave.Visible)), todas:=True)
+            ' No error box opens while the weighing is saved and its ticket read back.
+            Assert.Null(Dialogos.Atender("MessageBoxForm", Sub() Assert.True(ScaleTests.Esperar(Function() p.bsave.Visible)), todas:=True))
         End Using
     End Sub
 
@@ -130,8 +130,13 @@ Public Class PickerTests
             ' The manual weight is taken off the scale once saved.
             Assert.Equal(0.0, f.basculas.getPeso())
             Elegir(f.dbEdicion)
+            Dim antes = TicketTests.Impresos()
             Pesar(f, "T12MAN1", "12000")
             Assert.Equal(20000.0, CDbl(ScaleTests.Valor("SELECT neto FROM tsegundapesada WHERE matricula='T12MAN1'")))
+            ' The ticket printed is the weighing just saved.
+            Dim ticket = TicketTests.PaginaImpresa(antes)
+            Assert.Contains("T12MAN1", ticket)
+            Assert.Matches("Neto +20000", ticket)
             Assert.Equal(32000.0, CDbl(ScaleTests.Valor("SELECT bruto FROM tsegundapesada WHERE matricula='T12MAN1'")))
             Assert.Equal(0L, CLng(ScaleTests.Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula='T12MAN1'")))
         Finally

@@ -363,8 +363,9 @@ Namespace My.Resources
             End Get
         End Property
         '''<summary>
-        '''  The manual weighing screen (PickerDatos2): the plate column of table 8, an empty text; the rest
-        '''  are hidden texts.
+        '''  The manual weighing screen (PickerDatos2): the plate column of table 8, an empty text, the query
+        '''  that reads the saved ticket back and the export file's column and kind, as the automatic
+        '''  weighing writes them (cBD); the rest are hidden texts.
         '''</summary>
         Friend ReadOnly Property param1_tablaRec As String
             Get
@@ -403,7 +404,7 @@ Namespace My.Resources
         End Property
         Friend ReadOnly Property pck_1pesada As String
             Get
-                Return a.ay.mou()
+                Return cBD.cWEXIOMODE_WListForExport
             End Get
         End Property
         Friend ReadOnly Property pck_caducidad_msg As String
@@ -463,12 +464,12 @@ Namespace My.Resources
         End Property
         Friend ReadOnly Property prt_camposqlparams As String
             Get
-                Return a.ay.mpg()
+                Return cBD.cP2
             End Get
         End Property
         Friend ReadOnly Property prt_camposqlparams1p As String
             Get
-                Return a.ay.mph()
+                Return cBD.cP1
             End Get
         End Property
         Friend ReadOnly Property prt_errTicket As String
@@ -478,7 +479,7 @@ Namespace My.Resources
         End Property
         Friend ReadOnly Property prt_rotNameImpresora As String
             Get
-                Return a.ay.mpj()
+                Return cBD.cWEXIOMODE_OutExport
             End Get
         End Property
         Friend ReadOnly Property resgen_worker_error As String
@@ -493,12 +494,12 @@ Namespace My.Resources
         End Property
         Friend ReadOnly Property rpt_paramOrdenTablaPar As String
             Get
-                Return a.ay.mpm()
+                Return cBD.cOrdenExportAuto
             End Get
         End Property
         Friend ReadOnly Property rpt_paramOrdenTablaPar2 As String
             Get
-                Return a.ay.mpn()
+                Return cBD.cOrdenExportAuto2
             End Get
         End Property
         Friend ReadOnly Property ss_NewValue As String

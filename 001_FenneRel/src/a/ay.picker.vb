@@ -289,9 +289,6 @@ Partial Friend Class ay
     Public Shared Function mot() As String
         Return If(cyr(6495), cys(6495, 0, 0))
     End Function
-    Public Shared Function mou() As String
-        Return If(cyr(6496), cys(6496, 0, 0))
-    End Function
     Public Shared Function mov() As String
         Return If(cyr(6497), cys(6497, 0, 0))
     End Function
@@ -325,29 +322,14 @@ Partial Friend Class ay
     Public Shared Function mpf() As String
         Return If(cyr(6507), cys(6507, 0, 0))
     End Function
-    Public Shared Function mpg() As String
-        Return If(cyr(6508), cys(6508, 0, 0))
-    End Function
-    Public Shared Function mph() As String
-        Return If(cyr(6509), cys(6509, 0, 0))
-    End Function
     Public Shared Function mpi() As String
         Return If(cyr(6510), cys(6510, 0, 0))
-    End Function
-    Public Shared Function mpj() As String
-        Return If(cyr(6511), cys(6511, 0, 0))
     End Function
     Public Shared Function mpk() As String
         Return If(cyr(6512), cys(6512, 0, 0))
     End Function
     Public Shared Function mpl() As String
         Return If(cyr(6513), cys(6513, 0, 0))
-    End Function
-    Public Shared Function mpm() As String
-        Return If(cyr(6514), cys(6514, 0, 0))
-    End Function
-    Public Shared Function mpn() As String
-        Return If(cyr(6515), cys(6515, 0, 0))
     End Function
     Public Shared Function mpo() As String
         Return If(cyr(6516), cys(6516, 0, 0))
