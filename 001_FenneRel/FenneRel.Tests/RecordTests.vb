@@ -164,6 +164,31 @@ Public Class RecordTests
         Probar(14, "FichaContenedor", "tcontenedores", "codigo", "T5FN", False)
     End Sub
 
+    ''' <summary>
+    ''' A stored container whose info is null (a nullable column) opens with all its other values,
+    ''' so renaming it keeps its tare and volume.
+    ''' </summary>
+    <Fact>
+    Public Sub AContainerWithANullInfoKeepsItsOtherValuesWhenEdited()
+        Dim donde = " FROM tcontenedores WHERE codigo='T5FN0'"
+        ScaleTests.Sql("REPLACE INTO tcontenedores (codigo, descripcion, info, tara, m3) VALUES ('T5FN0', 'uno', NULL, 300, '7')")
+        Dim m As New frmMain With {.dbEdicion = DatabaseTests.Abrir(), .basculas = New myScaleNodeBA()}
+        Globales.dbsqlite = m.dbEdicion
+        m.dbEdicion.loadAllBindings()
+        Try
+            Assert.True(Ficha(m, 14, "FichaContenedor", "T5FN0",
+                Sub(f As FichaContenedor)
+                    f.etname.Text = "dos"
+                    f.ebok.PerformClick()
+                End Sub))
+            Assert.Equal(300.0, CDbl(ScaleTests.Valor("SELECT tara" & donde)))
+            Assert.Equal("7", ScaleTests.Valor("SELECT m3" & donde))
+        Finally
+            ScaleTests.Sql("DELETE" & donde)
+            m.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AnAccessVehicleIsCreatedAndEdited()
         Probar(17, "FichaVehiculoControlAcceso", "taccesos", "matricula", "T5FV", False)

@@ -30,8 +30,8 @@ Public Class FichaContenedor
             ' text.
             etcode.Text = dr(Tablas.TMaterials._codigo)
             etname.Text = dr(Tablas.TMaterials._descripcion)
-            etinfo.Text = dr("Info")
-            ettara.Text = dr("Tara")
+            etinfo.Text = dr("Info").ToString()
+            ettara.Text = dr("Tara").ToString()
             etm3.Text = dr(Tablas.TMaterials._Contador)
 
         Catch ex As Exception
