@@ -28,20 +28,20 @@ Public Class FichaEmpresa
             ' With no row there is nothing to load, and every field keeps its designer value.
             If IsNothing(dr) Then Exit Sub
 
-            ' Any exception in this block ends the fill quietly, so the fields after the failing
-            ' column keep their earlier values.
+            ' A null text column loads as an empty field. Any other exception in this block ends the
+            ' fill and is shown, since the fields after the failing column keep their earlier values.
             etcode.Text = dr(Class1.campModi)
-            etname.Text = dr(Class1.campDesc)
-            ec1.Text = dr(Class1.campEmail)
-            ec2.Text = dr(Class1.campWeb)
-            ec3.Text = dr(Class1.campNif)
-            ec4.Text = dr(Class1.campEuro)
-            ec5.Text = dr(Class1.campDolar)
-            ep1.Text = dr(Class1.campLibra)
-            ep2.Text = dr(Class1.campFranco)
-            ep3.Text = dr(Class1.campLiteral)
-            ep4.Text = dr(Class1.campAlfa)
-            ep5.Text = dr(Class1.campPais)
+            etname.Text = dr(Class1.campDesc).ToString()
+            ec1.Text = dr(Class1.campEmail).ToString()
+            ec2.Text = dr(Class1.campWeb).ToString()
+            ec3.Text = dr(Class1.campNif).ToString()
+            ec4.Text = dr(Class1.campEuro).ToString()
+            ec5.Text = dr(Class1.campDolar).ToString()
+            ep1.Text = dr(Class1.campLibra).ToString()
+            ep2.Text = dr(Class1.campFranco).ToString()
+            ep3.Text = dr(Class1.campLiteral).ToString()
+            ep4.Text = dr(Class1.campAlfa).ToString()
+            ep5.Text = dr(Class1.campPais).ToString()
             swajustar.ValueBoolean = dr(Class1.campIva)
 
             laTabla.loadAllBindings(7)
@@ -50,11 +50,13 @@ Public Class FichaEmpresa
             Dim num As Integer = laTabla.tablas(0).getContadorEmpresa(Integer.Parse(dr(Class1.campModi)))
             lntkt.Text = num.ToString
 
-            etruta.Text = dr(Class1.campUrl)
+            etruta.Text = dr(Class1.campUrl).ToString()
             ' An unreadable or missing logo path leaves the preview empty on a white background
             ' instead of aborting the fill.
             Try
-                pblogo.BackgroundImage = New Bitmap(etruta.Text)
+                Using tmp As New Bitmap(etruta.Text)
+                    pblogo.BackgroundImage = New Bitmap(tmp)
+                End Using
             Catch ex As Exception
                 pblogo.BackgroundImage = Nothing
                 pblogo.BackColor = Color.White
@@ -71,8 +73,9 @@ Public Class FichaEmpresa
             Globales.dbsqlite.relationSetRelations(Globales.dbsqlite.tablas(13).BindingSourceMy.Current(Class1.campIdLookupT11), False)
             lrelations.Text = String.Empty
             lrelations.Text = Globales.dbsqlite.relationGetAllHumanRelationOnlyOneString
-            etplant.Text = dr(Class1.campIcono)
+            etplant.Text = dr(Class1.campIcono).ToString()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -180,9 +183,13 @@ Public Class FichaEmpresa
     Private Sub CargarLogo(path As String)
         ' If the file cannot be loaded, the previous preview stays.
         Try
-            Dim imag As Image = Image.FromFile(etruta.Text)
-
+            Dim imag As Image
+            Using fs As Image = Image.FromFile(etruta.Text)
+                imag = New Bitmap(fs)
+            End Using
+            Dim anterior As Image = pblogo.BackgroundImage
             pblogo.BackgroundImage = imag
+            If anterior IsNot Nothing Then anterior.Dispose()
         Catch ex As Exception
 
         End Try
