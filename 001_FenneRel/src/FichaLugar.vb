@@ -28,8 +28,8 @@ Public Class FichaLugar
             If IsNothing(dr) Then Return
 
             etcode.Text = dr(DB_PLACES.IDGROUP)
-            etname.Text = dr(DB_PLACES.NAME)
-            etinfo.Text = dr(DB_PLACES.INFO)
+            etname.Text = dr(DB_PLACES.NAME).ToString()
+            etinfo.Text = dr(DB_PLACES.INFO).ToString()
             idgroup = dr(DB_PLACES.IDS)
 
             ' If Find throws, the table falls back to its first row so the relation text still has
