@@ -10,32 +10,32 @@ Public Class FichaProducto
     End Sub
 
     Private Sub Muestra()
-        ' Any exception, such as a null column that cannot become text, stops filling at that
+        ' Any exception, such as a group id that cannot become a number, stops filling at that
         ' field and is ignored. Later fields keep their previous text, and idgroup stays unchanged
         ' if the failure comes before it.
         Try
             If IsNothing(dr) Then Exit Sub
 
-            etcode2.Text = dr("codein")
-            etname.Text = dr("name")
-            etfam.Text = dr("et15")
-            et0.Text = dr("bpairplanetid")
-            et1.Text = dr("code2")
-            et2.Text = dr("et2")
-            et3.Text = dr("et3")
-            et4.Text = dr("et4")
-            et5.Text = dr("et5")
-            et6.Text = dr("et6")
-            et7.Text = dr("et7")
-            et8.Text = dr("et8")
-            et9.Text = dr("sizedesc")
-            etcodeext.Text = dr("codeext")
-            etcodein.Text = dr("codeint")
-            etean.Text = dr("code")
+            etcode2.Text = dr("codein").ToString()
+            etname.Text = dr("name").ToString()
+            etfam.Text = dr("et15").ToString()
+            et0.Text = dr("bpairplanetid").ToString()
+            et1.Text = dr("code2").ToString()
+            et2.Text = dr("et2").ToString()
+            et3.Text = dr("et3").ToString()
+            et4.Text = dr("et4").ToString()
+            et5.Text = dr("et5").ToString()
+            et6.Text = dr("et6").ToString()
+            et7.Text = dr("et7").ToString()
+            et8.Text = dr("et8").ToString()
+            et9.Text = dr("sizedesc").ToString()
+            etcodeext.Text = dr("codeext").ToString()
+            etcodein.Text = dr("codeint").ToString()
+            etean.Text = dr("code").ToString()
 
             idgroup = CInt(dr("groupid"))
-            etprice.Text = dr("price")
-            ettax.Text = dr("tax")
+            etprice.Text = dr("price").ToString()
+            ettax.Text = dr("tax").ToString()
 
             Try
                 ' idgroup holds the group's codein, not its groupid. If the lookup throws, the
