@@ -22,8 +22,8 @@ Public Class FichaRemolque
 
 
     ''' <summary>
-    ''' Any failure, such as a missing column or a DBNull cell, is swallowed, leaving later fields
-    ''' with their designer values.
+    ''' A DBNull cell loads as an empty field; any other failure, such as a missing column, is shown
+    ''' and leaves later fields with their designer values.
     ''' </summary>
     Private Sub CargarValores()
         Try
@@ -31,12 +31,12 @@ Public Class FichaRemolque
                 Exit Sub
             End If
 
-            etcode.Text = dr.Item(My.Resources.Resources.TR_n_licsenar)  'N_LICSENAR
-            etname.Text = dr.Item(My.Resources.Resources.TR_n_Invitados) 'N_INVITADOS
-            etinfo.Text = dr.Item(My.Resources.Resources.TR_n_Remolques) 'N_REMOLQUES
-            ettara.Text = dr.Item(My.Resources.Resources.TR_n_Rueda2)  'N_RUEDA2
+            etcode.Text = dr.Item(My.Resources.Resources.TR_n_licsenar).ToString()  'N_LICSENAR
+            etname.Text = dr.Item(My.Resources.Resources.TR_n_Invitados).ToString() 'N_INVITADOS
+            etinfo.Text = dr.Item(My.Resources.Resources.TR_n_Remolques).ToString() 'N_REMOLQUES
+            ettara.Text = dr.Item(My.Resources.Resources.TR_n_Rueda2).ToString()  'N_RUEDA2
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
