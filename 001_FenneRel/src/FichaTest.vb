@@ -57,9 +57,10 @@ Public Class FichaTest
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Try
-            ' Indexes are -1 when nothing is chosen; errors are discarded.
+            ' Indexes are -1 when nothing is chosen; errors are shown to the user.
             myBoard.setOn(ComboBox1.SelectedIndex, ComboBox2.SelectedIndex)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
@@ -68,6 +69,7 @@ Public Class FichaTest
         Try
             myBoard.setOff(ComboBox1.SelectedIndex, ComboBox2.SelectedIndex)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
