@@ -125,7 +125,7 @@ Partial Class FichaUsuarios
         GarreniaBotonOk.PositionOfShadowY = 2
         GarreniaBotonOk.Size = New Size(80, 80)
         GarreniaBotonOk.TabIndex = 207
-        GarreniaBotonOk.Text = "Cancel"
+        GarreniaBotonOk.Text = "Ok"
         GarreniaBotonOk.UseVisualStyleBackColor = False
         ' 
         ' cbNivel
