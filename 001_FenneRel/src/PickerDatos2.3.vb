@@ -331,7 +331,7 @@ Partial Public Class PickerDatos2
                             ' source record.
                             cxu(chRecargo.ValueBoolean)
 
-                            cxk.relationSetRelations(cxk.tablas(13).BindingSourceMy.Current("codigo"), True)
+                            cxk.relationSetRelations(_dr("Codigo"), True)
                             'Recuperamos la última posición del filtro de el cliente
                             Dim campos(11) As Integer
                             campos(0) = 1
@@ -405,6 +405,8 @@ Partial Public Class PickerDatos2
                             Return
 
                         Catch ex As Exception
+                            _funcionalidad = 0
+                            log.addLogError("Error pintar datos", "Error al pintar los datos del cliente:" & ex.Message)
                         End Try
                     Case 2
                         txtNumero.Description = ModuloIdioma.ObtenerTraduccion("Copiar factura a esta compañía")
@@ -439,13 +441,14 @@ Partial Public Class PickerDatos2
                             cxn = _dr("dtoPP")
                             cxo = 0
                             ' These values are assigned without "" &, so a DBNull value throws and
-                            ' skips the rest. In new-record modes the error is not logged.
+                            ' skips the rest. The error is logged.
                             txtDireccion.Text = _dr("Internet")
                             txtPoblacion.Text = _dr("Pais")
                             txtProvincia.Text = _dr("WEB")
                             txtCP.Text = _dr("Tutoria")
                             txtNSS.Text = _dr("Nombre Tutor")
                         Catch ex As Exception
+                            log.addLogError("Error pintar datos", "Error al pintar los datos del cliente:" & ex.Message)
                         End Try
 
                 End Select
