@@ -60,7 +60,7 @@ Namespace Global.b
         Public Sub leerConfiguracion()
             Try
                 Dim fs As New StreamReader(My.Application.Info.DirectoryPath & a.ay.dte())
-                Dim caracteres As Char() = fs.ReadLine().ToCharArray()
+                Dim caracteres As Char() = If(fs.ReadLine(), String.Empty).ToCharArray()
                 Try
                     With configuracion
                         ' A flag is True when its character contains the marker that Num_Str
@@ -875,7 +875,11 @@ Namespace Global.b
                     Catch ex As Exception
                     End Try
                 End With
-                SmtpServer.Send(mail) : mail.Dispose() : Return True
+                Try
+                    SmtpServer.Send(mail) : Return True
+                Finally
+                    mail.Dispose() : SmtpServer.Dispose()
+                End Try
             Catch ex As Exception
             End Try
             Return False
@@ -1114,7 +1118,7 @@ Namespace Global.b
             ''' </summary>
             Public Sub Cargar(ByVal ruta As String)
                 Try
-                    Dim fs As New StreamReader(ruta)
+                    Using fs As New StreamReader(ruta)
                     tabla.Clear()
                     While Not fs.EndOfStream
                         Dim linea As String = fs.ReadLine()
@@ -1124,6 +1128,7 @@ Namespace Global.b
                         End If
                     End While
                     fs.Close()
+                    End Using
                 Catch ex As Exception
                 End Try
             End Sub
@@ -1297,6 +1302,9 @@ Namespace Global.b
                     _horaInicio = Integer.Parse(partes(0))
                     _minutoInicio = Integer.Parse(partes(1))
                     _canales.Clear()
+                    ' ToLinea ends each channel with the separator, so the one after the last
+                    ' channel is dropped before splitting.
+                    If partes(2).EndsWith("|") Then partes(2) = partes(2).Remove(partes(2).Length - 1)
                     _canales.AddRange(partes(2).Split("|"c))
                 Catch ex As Exception
                 End Try
