@@ -39,6 +39,7 @@ Public Class frmEdicionTarjetero
             ' raises SelectedIndexChanged, which loads it into the grid. With no readers the index
             ' is -1.
             cbplacas.SelectedIndex = cbplacas.Items.Count - 1
+            If cbplacas.SelectedIndex < 0 Then pgplaca.SelectedObject = Nothing
         Catch ex As Exception
         End Try
     End Sub
