@@ -51,8 +51,8 @@ Public Class frmEditRelations
     Private Sub create_his_relation()
         Try
             ' Columns 0 to 2 hold the same name, description and encoded rules that lreg returns.
-            TextBox1.Text = dr(0)
-            TextBox2.Text = dr(1)
+            TextBox1.Text = Convert.ToString(dr(0))
+            TextBox2.Text = Convert.ToString(dr(1))
             base.relationSetRelations(dr(2), False)
             lrelaciones.Items.AddRange(base.relationGetAllHumanRelation)
         Catch ex As Exception
