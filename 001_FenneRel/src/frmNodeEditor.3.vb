@@ -124,6 +124,7 @@ Partial Public Class frmNodeEditor
             objWriter.Close()
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
