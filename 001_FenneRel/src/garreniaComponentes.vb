@@ -238,14 +238,16 @@ Public Class garreniaBoton
 
                 ' The shadow goes first so the main glyph, drawn afterwards at the unshifted
                 ' point, covers it.
-                pevent.Graphics.DrawString(_iCode, _iCodeFone, New SolidBrush(_shadowC), point.X + _shadowX, point.Y + _shadowY)
-                If String.IsNullOrEmpty(_iCodeForeString) Then
-                    pevent.Graphics.DrawString(_iCodeForeString, _iCodeFone, New SolidBrush(_shadowC), point.X + _shadowX, point.Y + _shadowY)
-                End If
-                pevent.Graphics.DrawString(_iCode, _iCodeFone, New SolidBrush(Me.ForeColor), point.X, point.Y)
-                If String.IsNullOrEmpty(_iCodeForeString) Then
-                    pevent.Graphics.DrawString(_iCodeForeString, _iCodeFone, New SolidBrush(Me.ForeColor), point.X, point.Y)
-                End If
+                Using shadowBrush As New SolidBrush(_shadowC), foreBrush As New SolidBrush(Me.ForeColor)
+                    pevent.Graphics.DrawString(_iCode, _iCodeFone, shadowBrush, point.X + _shadowX, point.Y + _shadowY)
+                    If String.IsNullOrEmpty(_iCodeForeString) Then
+                        pevent.Graphics.DrawString(_iCodeForeString, _iCodeFone, shadowBrush, point.X + _shadowX, point.Y + _shadowY)
+                    End If
+                    pevent.Graphics.DrawString(_iCode, _iCodeFone, foreBrush, point.X, point.Y)
+                    If String.IsNullOrEmpty(_iCodeForeString) Then
+                        pevent.Graphics.DrawString(_iCodeForeString, _iCodeFone, foreBrush, point.X, point.Y)
+                    End If
+                End Using
 
                 If Not String.IsNullOrWhiteSpace(_iCodeForeText) Then
                     ' A coordinate of 0 means follow the icon. The computed value is written back
@@ -257,7 +259,9 @@ Public Class garreniaBoton
                     If _iCodeForePosition.Y = 0 Then
                         _iCodeForePosition.Y = point.Y
                     End If
-                    pevent.Graphics.DrawString(_iCodeForeText, _iCodeForefone, New SolidBrush(_iCodeForeColor), _iCodeForePosition.X, _iCodeForePosition.Y)
+                    Using iconForeBrush As New SolidBrush(_iCodeForeColor)
+                        pevent.Graphics.DrawString(_iCodeForeText, _iCodeForefone, iconForeBrush, _iCodeForePosition.X, _iCodeForePosition.Y)
+                    End Using
                 End If
 
             End If
@@ -272,6 +276,7 @@ Public Class garreniaBoton
     ''' parent colour keeps the flat button blending with its container while hovered.
     ''' </summary>
     Protected Overrides Sub OnMouseEnter(e As EventArgs)
+        MyBase.OnMouseEnter(e)
         Me.ForeColor = _hoverColor
         Me.BackColor = Me.Parent.BackColor
     End Sub
@@ -495,13 +500,15 @@ Public Class garreniaCombo
             Me.Height = _TextBox.Height + 8
 
 
-            pevent.Graphics.DrawString(_uIcon, _Font, New SolidBrush(Me.ForeColor), 0, 0)
-            pevent.Graphics.DrawString(_myDescr, Me.Font, New SolidBrush(Me.ForeColor), wl, 0)
-            ' The expand icon sits just right of the text box, at 203 + 16 + 150 = 369 in the
-            ' example above.
-            pevent.Graphics.DrawString(_dIcon, _Font, New SolidBrush(Me.ForeColor), _TextBox.Width + wl + _descripSpace, 0)
-            ' The underline runs under the text box and expand icon, 3 px above the bottom edge.
-            pevent.Graphics.DrawLine(New Pen(Me.ForeColor), _descripSpace, Me.Height - 3, _TextBox.Width + wl + _descripSpace + W, Me.Height - 3)
+            Using textBrush As New SolidBrush(Me.ForeColor), linePen As New Pen(Me.ForeColor)
+                pevent.Graphics.DrawString(_uIcon, _Font, textBrush, 0, 0)
+                pevent.Graphics.DrawString(_myDescr, Me.Font, textBrush, wl, 0)
+                ' The expand icon sits just right of the text box, at 203 + 16 + 150 = 369 in the
+                ' example above.
+                pevent.Graphics.DrawString(_dIcon, _Font, textBrush, _TextBox.Width + wl + _descripSpace, 0)
+                ' The underline runs under the text box and expand icon, 3 px above the bottom edge.
+                pevent.Graphics.DrawLine(linePen, _descripSpace, Me.Height - 3, _TextBox.Width + wl + _descripSpace + W, Me.Height - 3)
+            End Using
 
         Catch ex As Exception
 
@@ -521,6 +528,7 @@ Public Class garreniaCombo
             End If
             ' A new borderless form is built on every open, and the field always points to the
             ' latest one.
+            If _flotante IsNot Nothing Then _flotante.Dispose()
             _flotante = New Form
             _flotante.Width = Me.Width
             _flotante.AutoScroll = True
@@ -685,7 +693,9 @@ Public Class garreniaPanel
             If Not String.IsNullOrWhiteSpace(_titulo) Then
                 ' The title starts past the rounded corner. With Borde 2 and radius 20, x = 2 + 3
                 ' + 10 = 15 and y = 3.
-                g.DrawString(_titulo, Me.Font, New SolidBrush(_colorbortde), _borde + 3 + (cornerRadius / 2), _borde + 1)
+                Using titleBrush As New SolidBrush(_colorbortde)
+                    g.DrawString(_titulo, Me.Font, titleBrush, _borde + 3 + (cornerRadius / 2), _borde + 1)
+                End Using
                 Me._alturaTitulo = g.MeasureString(_titulo, Me.Font).Height
             End If
         End Using
@@ -702,14 +712,20 @@ Public Class garreniaPanel
         Dim innerPen = New Pen(borderColor, borderWidth)
         innerPen.Alignment = PenAlignment.Inset
         ' The region clips the control to the rounded outline, so corner pixels show the parent
-        ' through. It is rebuilt on every paint.
+        ' through. It is rebuilt on every paint, and the one it replaces is released.
+        Dim oldRegion As Region = Region
         Region = New Region(outerBorder)
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
 
         ' Borde only turns the outline on at 1 or more and offsets the title; the outline itself
         ' is always 1 px wide.
         If Not _borde < 1 Then
             g.DrawPath(innerPen, innerBorder)
         End If
+        outerPen.Dispose()
+        innerPen.Dispose()
+        outerBorder.Dispose()
+        innerBorder.Dispose()
     End Sub
 
     ''' <summary>
@@ -871,14 +887,18 @@ Public Class garreniaSwitch
             'Positivo
             If Not String.IsNullOrEmpty(_iPositive) Then
                 ' Vertically centred as (Height - measured height) / 2, so 30 and 18 give 6.
-                g.DrawString(_iPositive, _fIcon, New SolidBrush(_colorPositi), 3, (Me.Height - e.Graphics.MeasureString(a.ay.dce() & _iPositive, _fIcon).Height) / 2)
-                g.DrawString(_tPositive, Me.Font, New SolidBrush(Me.ForeColor), g.MeasureString(_iPositive, _fIcon).Width + 3, (Me.Height - e.Graphics.MeasureString(a.ay.dce() & _tPositive, Me.Font).Height) / 2)
+                Using iconBrush As New SolidBrush(_colorPositi), textBrush As New SolidBrush(Me.ForeColor)
+                    g.DrawString(_iPositive, _fIcon, iconBrush, 3, (Me.Height - e.Graphics.MeasureString(a.ay.dce() & _iPositive, _fIcon).Height) / 2)
+                    g.DrawString(_tPositive, Me.Font, textBrush, g.MeasureString(_iPositive, _fIcon).Width + 3, (Me.Height - e.Graphics.MeasureString(a.ay.dce() & _tPositive, Me.Font).Height) / 2)
+                End Using
             End If
         Else
             'Negativo
             If Not String.IsNullOrEmpty(_iNEgative) Then
-                g.DrawString(_iNEgative, _fIcon, New SolidBrush(_colorNegative), 3, (Me.Height - e.Graphics.MeasureString(a.ay.dce() & _iNEgative, _fIcon).Height) / 2)
-                g.DrawString(_tNegative, Me.Font, New SolidBrush(Me.ForeColor), g.MeasureString(_iPositive, _fIcon).Width + 3, (Me.Height - e.Graphics.MeasureString(a.ay.dce() & _tNegative, Me.Font).Height) / 2)
+                Using iconBrush As New SolidBrush(_colorNegative), textBrush As New SolidBrush(Me.ForeColor)
+                    g.DrawString(_iNEgative, _fIcon, iconBrush, 3, (Me.Height - e.Graphics.MeasureString(a.ay.dce() & _iNEgative, _fIcon).Height) / 2)
+                    g.DrawString(_tNegative, Me.Font, textBrush, g.MeasureString(_iPositive, _fIcon).Width + 3, (Me.Height - e.Graphics.MeasureString(a.ay.dce() & _tNegative, Me.Font).Height) / 2)
+                End Using
             End If
         End If
     End Sub
