@@ -270,11 +270,15 @@ Public Class garreniaTextBox
                 ' textbox width of 400 - (20 + 25 + 150 + 15) = 210.
                 _textbox.Width = Width - (_labelIconWidth + _iconKeyBoardWidth + _spacedesc + 15)
             End If
-            pevent.Graphics.DrawLine(New Pen(ForeColor), _spacedesc, Height - 3, _spacedesc + _textbox.Width, Height - 3)
+            Using _pen As New Pen(ForeColor)
+                pevent.Graphics.DrawLine(_pen, _spacedesc, Height - 3, _spacedesc + _textbox.Width, Height - 3)
+            End Using
             Height = _textbox.Height + 6
             ' The description is drawn under the textbox area. Only the part between the icon and
             ' DescSpace stays visible.
-            pevent.Graphics.DrawString(Description, Font, New SolidBrush(ForeColor), _labelDescWidth, 0)
+            Using _brush As New SolidBrush(ForeColor)
+                pevent.Graphics.DrawString(Description, Font, _brush, _labelDescWidth, 0)
+            End Using
             With _asla
                 .Font = _iconFont
                 .AutoSize = False
@@ -360,7 +364,12 @@ Public Class garreniaTextBox
     ''' </summary>
     Private Sub teclas(sconjunto As String())
         Try
+            Dim _viejas(_petipopup.Controls.Count - 1) As Control
+            _petipopup.Controls.CopyTo(_viejas, 0)
             _petipopup.Controls.Clear()
+            For Each _vieja As Control In _viejas
+                _vieja.Dispose()
+            Next
             'filas de teclas
             For index = 0 To sconjunto.Count - 1
                 For index2 = 0 To sconjunto(index).Length - 1
