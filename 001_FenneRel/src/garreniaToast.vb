@@ -42,6 +42,8 @@ Public Class garreniaToast
         Me.Text = smensaje
         Me._iconText = sicono
         Me.Show()
+        Me.Invalidate()
+        tempo.Stop()
         tempo.Interval = _tiempoAparicion
         tempo.Enabled = True
         tempo.Start()
