@@ -86,6 +86,7 @@ Public Class ioFileExport
             Next
             sw.Close()
         Catch ex As Exception
+            Return False
         End Try
         Return True
     End Function
@@ -140,7 +141,7 @@ Public Class ioFileExport
         Dim result As String = String.Empty
         Try
             If Not File.Exists(sfile) Then Return result
-            Dim sr As New StreamReader(sfile)
+            Using sr As New StreamReader(sfile)
             ' The first line of the data file is skipped and labels come from the second. Label i
             ' pairs with column i by position. With columns (1,3) and (0,2) and labels "A;B", A
             ' goes with 1/3 and B with 0/2.
@@ -152,7 +153,7 @@ Public Class ioFileExport
                 result &= gn_IoSplistCVSOrigen & Me._ioCols(i).TableIndex & gn_IoSplistCVSfield & Me._ioCols(i).ColIndex & gn_IoSplistCVSfield & lab.ElementAt(i) & gn_IoSplistCVEnd
             Next
 
-            sr.Close()
+            End Using
         Catch
         End Try
         Return result
@@ -169,7 +170,7 @@ Public Class ioFileExport
         Dim result() As String = {String.Empty, String.Empty}
         Try
             If Not File.Exists(sfile) Then Return result
-            Dim sr As New StreamReader(sfile)
+            Using sr As New StreamReader(sfile)
             sr.ReadLine()
             Dim lab As String() = sr.ReadLine().Split(";")
             For i = 0 To Me._ioCols.Count - 1
@@ -182,7 +183,7 @@ Public Class ioFileExport
                 End If
             Next
 
-            sr.Close()
+            End Using
         Catch
         End Try
         Return result
