@@ -107,16 +107,18 @@ Public Class itemBascula
 
             ' Without FontIcon, DrawString throws and the exception is caught, so nothing is drawn
             ' on this pass.
-            _graficos.DrawString(_iconcom, _iconfont, New SolidBrush(_currentColor), 0, 0)
+            Using _brocha As New SolidBrush(_currentColor)
+            _graficos.DrawString(_iconcom, _iconfont, _brocha, 0, 0)
             Dim _labelwithd As Integer = _graficos.MeasureString(_iconcom, _iconfont).Width
-            _graficos.DrawString(_iconscale, _iconfont, New SolidBrush(_currentColor), _labelwithd + 3, 0)
+            _graficos.DrawString(_iconscale, _iconfont, _brocha, _labelwithd + 3, 0)
             ' The name column starts after both icons measured together plus 20 px. Example: icons
             ' totalling 40 px put the name at x 60.
             _labelwithd = _graficos.MeasureString(_iconcom & _iconscale, _iconfont).Width + 20
 
 
-            _graficos.DrawString(_nombre, Font, New SolidBrush(_currentColor), _labelwithd, 0)
-            _graficos.DrawString(_peso, _fontpeso, New SolidBrush(_currentColor), _labelwithd, _graficos.MeasureString(ay.ebc, Font).Height)
+            _graficos.DrawString(_nombre, Font, _brocha, _labelwithd, 0)
+            _graficos.DrawString(_peso, _fontpeso, _brocha, _labelwithd, _graficos.MeasureString(ay.ebc, Font).Height)
+            End Using
             ' Height comes from fixed sample strings, not from the current name or weight. Width
             ' follows the parent, so an item without a parent stops here without resizing.
             Me.Height = _graficos.MeasureString(ay.ebc, Font).Height + _graficos.MeasureString(ay.ebd, FontPeso).Height
