@@ -72,15 +72,19 @@ Public Class itemCampo
 
             ' IconFont must be set and TableIndex in range, or this throws and the catch leaves
             ' the control unpainted.
-            g.DrawString(_tables(_tableIndex), _iconFont, New SolidBrush(ForeColor), 0, 0)
+            Dim xAlign As Integer
+            Dim measureIdHeight As Integer
+            Using textBrush As New SolidBrush(ForeColor)
+                g.DrawString(_tables(_tableIndex), _iconFont, textBrush, 0, 0)
 
-            Dim xAlign As Integer = CInt(g.MeasureString(_tables(_tableIndex), _iconFont).Width)
+                xAlign = CInt(g.MeasureString(_tables(_tableIndex), _iconFont).Width)
 
-            g.DrawString(_id, Font, New SolidBrush(ForeColor), xAlign + 3, 0)
-            'Aquí obtenemos la altura del ID medido
-            Dim measureIdHeight As Integer = CInt(g.MeasureString(_id, Font).Height)
-            ' The value line starts 3 pixels below the ID line.
-            g.DrawString(_value, Font, New SolidBrush(ForeColor), xAlign + 3, measureIdHeight + 3)
+                g.DrawString(_id, Font, textBrush, xAlign + 3, 0)
+                'Aquí obtenemos la altura del ID medido
+                measureIdHeight = CInt(g.MeasureString(_id, Font).Height)
+                ' The value line starts 3 pixels below the ID line.
+                g.DrawString(_value, Font, textBrush, xAlign + 3, measureIdHeight + 3)
+            End Using
 
             'Resize
             Dim measureIconHeight As Integer = CInt(g.MeasureString(_tables(_tableIndex), _iconFont).Height)
