@@ -52,13 +52,13 @@ Public Class itemPrimeraPesada
                 .Location = New Point(5 + licon.Width, 5 + licon.Height)
             End With
 
-            Me.Width = lfecha.Location.Y + lfecha.Width + 30
+            Me.Width = lfecha.Location.X + lfecha.Width + 30
 
             With linfo
                 .Font = modToast.estilo.getFontNormal(p_con._fcl_Size_Font_small_)
                 .Width = Me.Width - 20
                 .Location = New Point(5, 5 + licon.Height + lpeso.Height)
-                Dim l() = .Text.Split("1"c)
+                Dim l() = .Text.Split(CChar(vbLf))
                 .Height = .Height * l.Count
             End With
 
