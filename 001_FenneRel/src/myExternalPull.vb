@@ -10,12 +10,12 @@ Public Class myExternalPull
             Dim ruta As String = My.Application.Info.DirectoryPath & StringStore.PullConfigFile()
             Dim config As String = String.Empty
             If File.Exists(ruta) Then
-                Dim lector As New StreamReader(My.Application.Info.DirectoryPath & StringStore.PullConfigFile())
+                Using lector As New StreamReader(My.Application.Info.DirectoryPath & StringStore.PullConfigFile())
                 ' The first line of the settings file is the interval in milliseconds, and the
                 ' second is the drop folder.
                 Me.intervalo = Integer.Parse(lector.ReadLine)
                 Me.ruta = lector.ReadLine
-                lector.Close()
+                End Using
                 tdollar.Interval = Me.intervalo
                 ' Polling starts only when the settings file exists.
                 tdollar.Enabled = True
@@ -37,8 +37,9 @@ Public Class myExternalPull
                 nomb = nomb.Split(".")(0)
                 ' For a file named "12_ABC123.txt", the id is 12 and the plate text is "ABC123";
                 ' any text after a second underscore is dropped.
-                id = Integer.Parse(nomb.Split("_")(0))
-                nomb = nomb.Split("_")(1)
+                Dim partes = nomb.Split("_")
+                If partes.Length < 2 OrElse Not Integer.TryParse(partes(0), id) Then Continue For
+                nomb = partes(1)
                 RaiseEvent onReadedPlate(id, nomb)
                 ' The file is deleted only after the event's handlers have run.
                 My.Computer.FileSystem.DeleteFile(dato)
