@@ -348,8 +348,9 @@ Public Class myRFIDs
         ''' there with earlier fields already changed.
         ''' </summary>
         Public Sub loadRFIDFromFile(ByVal s As String)
+            Dim sr As StreamReader = Nothing
             Try
-                Dim sr As StreamReader = New StreamReader(s)
+                sr = New StreamReader(s)
                 _Id = Integer.Parse(sr.ReadLine().Split("=")(1))
                 _Name = sr.ReadLine().Split("=")(1)
                 _TickTime = Integer.Parse(sr.ReadLine().Split("=")(1))
@@ -389,6 +390,8 @@ Public Class myRFIDs
 
                 sr.Close()
             Catch ex As Exception
+            Finally
+                If sr IsNot Nothing Then sr.Close()
 
             End Try
         End Sub
@@ -585,8 +588,11 @@ Public Class myRFIDs
                             Try
                                 ' If Shutdown or Close throws, ReportProgress(0, False) is
                                 ' skipped, but the flag below is still cleared.
-                                client.Client.Shutdown(SocketShutdown.Both)
-                                client.Close()
+                                Try
+                                    client.Client.Shutdown(SocketShutdown.Both)
+                                Finally
+                                    client.Close()
+                                End Try
                                 bgwComEngine.ReportProgress(0, False)
 
                             Catch ex As Exception
@@ -622,8 +628,8 @@ Public Class myRFIDs
                     temp = Mid(trama, _TramaCharDatoInicial, _TramaCharDatoLargo)
 
                     _Dato = temp
-                    ' The event reads _Dato when it runs, not this UserState, so a newer frame can
-                    ' replace it first.
+                    ' The event reads this UserState, so a newer frame in _Dato does not replace
+                    ' it.
                     bgwComEngine.ReportProgress(1, _Dato)
                 End If
 
@@ -634,15 +640,15 @@ Public Class myRFIDs
         End Function
 
         ''' <summary>
-        ''' Progress 0 carries the connection state in UserState. Progress 1 signals new data in
-        ''' _Dato.
+        ''' Progress 0 carries the connection state in UserState. Progress 1 carries new data in
+        ''' UserState.
         ''' </summary>
         Private Sub bgwComEngine_ProgressChanged(ByVal sender As Object, ByVal e As ProgressChangedEventArgs) Handles bgwComEngine.ProgressChanged
             Select Case e.ProgressPercentage
                 Case 0
                     RaiseEvent onConectionStateChange(_Id, CBool(e.UserState))
                 Case 1
-                    RaiseEvent onDataRecived(_Id, _Poste, _Dato)
+                    RaiseEvent onDataRecived(_Id, _Poste, CStr(e.UserState))
             End Select
         End Sub
     End Class
