@@ -130,9 +130,9 @@ Public Class myTinyScale
     ''' fields keep their defaults.
     ''' </summary>
     Public Sub loadScaleFromFile(s As String)
+        Dim fileReader As System.IO.StreamReader = Nothing
         Try
 
-            Dim fileReader As System.IO.StreamReader
             fileReader = New System.IO.StreamReader(s)
             Dim stringReader As String
 
@@ -313,6 +313,8 @@ Public Class myTinyScale
             Loop
             fileReader.Close()
         Catch ex As Exception
+        Finally
+            If fileReader IsNot Nothing Then fileReader.Close()
         End Try
     End Sub
 
@@ -622,7 +624,10 @@ Public Class myTinyScale
                                     ' Shutdown and Close run even when Connect failed, because
                                     ' TnC is created before connecting. Their errors are
                                     ' ignored.
-                                    TnC.Client.Shutdown(SocketShutdown.Both)
+                                    Try
+                                        TnC.Client.Shutdown(SocketShutdown.Both)
+                                    Catch ex As Exception
+                                    End Try
                                     TnC.Close()
                                     lastConectionStatus = False
                                     bgwComEngine.ReportProgress(0)
@@ -641,8 +646,7 @@ Public Class myTinyScale
                                     ' 100 ms gap. While the queue is busy the weight is not
                                     ' polled.
                                     If lstCmd2.Count > 0 Then
-                                        fSendData_toTCS(lstCmd2.ElementAt(0).cmdId, lstCmd2.ElementAt(0).value & fChkSum(lstCmd2.ElementAt(0).value.Replace(s263, String.Empty)) & s98)
-                                        lstCmd2.RemoveAt(0)
+                                        sendQueuedCmd()
                                         Threading.Thread.Sleep(100)
                                     Else
 
@@ -682,13 +686,13 @@ Public Class myTinyScale
                             Try
                                 RS.setTimeOut(timeOut)
                                 RS.Open()
-                                lastConectionStatus = False
+                                lastConectionStatus = True
+                                bgwComEngine.ReportProgress(0)
 
 
                                 While tinyscaleStop = False
                                     If lstCmd2.Count > 0 Then
-                                        fSendData_toTCS(lstCmd2.ElementAt(0).cmdId, lstCmd2.ElementAt(0).value & fChkSum(lstCmd2.ElementAt(0).value.Replace(s263, String.Empty)) & s98)
-                                        lstCmd2.RemoveAt(0)
+                                        sendQueuedCmd()
                                         ' On serial, queued commands are spaced 250 ms apart.
                                         Threading.Thread.Sleep(250)
                                     Else
@@ -763,7 +767,7 @@ Public Class myTinyScale
                 ' Val reads leading digits and always uses a period as the decimal mark. It
                 ' stops at the first character it cannot parse, so trailing unit or status
                 ' characters in the slice are ignored. Example: " 12.50kg" gives 12.5.
-                valAux = Val(Mid(c.Replace(s208, s210), Trama.getPesoChrPos, Trama.getPesoLenght + Trama.getPesoChrPos)).ToString.Replace(s208, s210)
+                valAux = Val(Mid(c.Replace(s208, s210), Trama.getPesoChrPos, Trama.getPesoLenght)).ToString.Replace(s208, s210)
 
                 Try
                     lasteWc = Val(valAux)
@@ -1008,14 +1012,14 @@ Public Class myTinyScale
                 ' product read (cmd 6) in pulseras mode. A card is queued again on every
                 ' status poll for as long as both bits stay set.
                 If bitEstable = s6 And bitTarjeta = s6 Then
-                    lstCmd2.Add(New cCmd(3, s285))
+                    queueCmd(3, s285)
                     If modoPulseras Then
-                        lstCmd2.Add(New cCmd(6, s286))
+                        queueCmd(6, s286)
                     End If
                 Else
                     cardEntered = String.Empty
                     If bitEstable = s6 And bitTarjeta = s1 And modoPulseras Then
-                        lstCmd2.Add(New cCmd(7, s287))
+                        queueCmd(7, s287)
                     End If
                 End If
             Case 3
@@ -1047,7 +1051,7 @@ Public Class myTinyScale
             Case 7
                 Dim sprod As Integer = Convert.ToInt32(sCmd.Substring(7, 2).ToString(), 16)
                 If sprod = 5 Then
-                    lstCmd2.Add(New cCmd(6, s286))
+                    queueCmd(6, s286)
                 End If
         End Select
         Return True
@@ -1056,7 +1060,7 @@ Public Class myTinyScale
         Try
             Select Case tipoBascula
                 Case 3
-                    lstCmd2.Add(New cCmd(99, s12))
+                    queueCmd(99, s12)
                 Case 4
                     ComEngine.setWZero()
                 Case 5
@@ -1081,7 +1085,7 @@ Public Class myTinyScale
                         ' file, so that line must hold the zero command.
                         If listCmdValue.Count > 0 Then setCmd(0)
                     Else
-                        lstCmd2.Add(New cCmd(99, s12))
+                        queueCmd(99, s12)
                     End If
             End Select
 
@@ -1120,8 +1124,8 @@ Public Class myTinyScale
                     ' scale is type 0 or 1, since those have no command queue.
                     If modGlobal.Config.ModoPesaje < 2 Then Return -1
                     If tipoBascula < 2 Then Return -1
-                    lstCmd2.Add(New cCmd(4, s265))
                     lasteeW = -1
+                    queueCmd(4, s265)
                     Dim cont42 As Integer = 0
                     ' Waits at most 100 × 100 ms = 10 s. lasteeW is written directly by the
                     ' worker thread and not through ProgressChanged, so the wait ends even
@@ -1134,22 +1138,22 @@ Public Class myTinyScale
                         End If
                     End While
                     If tieneContadorMH Then
-                        lstCmd2.Add(New cCmd(5, s266))
+                        queueCmd(5, s266)
                         Threading.Thread.Sleep(500)
                     End If
                     ' A speso1p of 0 sends the plain closing command. Otherwise the difference
                     ' from speso1p is sent first.
                     If speso1p = 0 Then
-                        lstCmd2.Add(New cCmd(99, s281))
+                        queueCmd(99, s281)
                     Else
                         ' The scale is sent the absolute difference as 8 hex digits. Example:
                         ' lasteeW 1250 and speso1p 1000 give 250, sent as "000000FA".
                         Dim asb = Math.Abs(lasteeW - speso1p)
-                        lstCmd2.Add(New cCmd(99, s267 & Hex(asb).PadLeft(8, "0"c)))
-                        lstCmd2.Add(New cCmd(99, s282))
+                        queueCmd(99, s267 & Hex(asb).PadLeft(8, "0"c))
+                        queueCmd(99, s282)
                     End If
                     If tieneContadorMH Then
-                        lstCmd2.Add(New cCmd(99, s283))
+                        queueCmd(99, s283)
                         Threading.Thread.Sleep(500)
                     End If
             End Select
@@ -1185,12 +1189,12 @@ Public Class myTinyScale
                 Case Else
                     If modGlobal.Config.ModoPesaje < 2 Then Return 0
                     If tipoBascula < 2 Then Return 0
-                    lstCmd2.Add(New cCmd(4, s265))
                     lasteeW = -1
+                    queueCmd(4, s265)
                     ' Only waits when the scale keeps a counter. Otherwise the closing
                     ' commands are queued without waiting for the reply.
                     If tieneContadorMH Then
-                        lstCmd2.Add(New cCmd(5, s266))
+                        queueCmd(5, s266)
                         Dim cont42 As Integer = 0
                         While lasteeW < 0
                             Threading.Thread.Sleep(100)
@@ -1200,8 +1204,8 @@ Public Class myTinyScale
                             End If
                         End While
                     End If
-                    lstCmd2.Add(New cCmd(99, s282))
-                    If tieneContadorMH Then lstCmd2.Add(New cCmd(99, s283))
+                    queueCmd(99, s282)
+                    If tieneContadorMH Then queueCmd(99, s283)
             End Select
         Catch ex As Exception
 
@@ -1215,7 +1219,7 @@ Public Class myTinyScale
                     Return
                 Case Else
                     If tipoBascula < 2 Then Return
-                    lstCmd2.Add(New cCmd(99, s270))
+                    queueCmd(99, s270)
                     Return
             End Select
         Catch ex As Exception
@@ -1225,7 +1229,7 @@ Public Class myTinyScale
         Return tieneContadorMH
     End Function
     Public Sub CodigoNoValido()
-        lstCmd2.Add(New cCmd(99, s271))
+        queueCmd(99, s271)
     End Sub
     Public Function needCodCode() As Boolean
         Try
@@ -1255,17 +1259,17 @@ Public Class myTinyScale
                     For IT = 0 To Printer.autoCopies - 1
                         setDisplayMessage(s272, 5)
                         Threading.Thread.Sleep(1000)
-                        lstCmd2.Add(New cCmd(99, s2))
+                        queueCmd(99, s2)
                         Threading.Thread.Sleep(1500)
-                        lstCmd2.Add(New cCmd(99, s3))
+                        queueCmd(99, s3)
                         Threading.Thread.Sleep(1500)
                         For Each line In Printer.docGet()
-                            lstCmd2.Add(New cCmd(99, line))
+                            queueCmd(99, line)
                         Next
                         Threading.Thread.Sleep(2000)
-                        lstCmd2.Add(New cCmd(99, s4))
+                        queueCmd(99, s4)
                         Threading.Thread.Sleep(1500)
-                        lstCmd2.Add(New cCmd(99, s270))
+                        queueCmd(99, s270)
                     Next
                     Threading.Thread.Sleep(2000)
                     setDisplayMessage(s273, 5)
@@ -1277,8 +1281,26 @@ Public Class myTinyScale
         Return Hex(c).PadLeft(d, "0"c)
     End Function
     Public Sub setBorrarBuffer()
-        lstCmd2.Add(New cCmd(99, s2))
-        lstCmd2.Add(New cCmd(99, s3))
+        queueCmd(99, s2)
+        queueCmd(99, s3)
+    End Sub
+    Private Sub queueCmd(cmdId As Integer, value As String)
+        SyncLock lstCmd2
+            lstCmd2.Add(New cCmd(cmdId, value))
+        End SyncLock
+    End Sub
+    ''' <summary>
+    ''' Sends the oldest queued command, then takes it off the queue.
+    ''' </summary>
+    Private Sub sendQueuedCmd()
+        Dim qc As cCmd
+        SyncLock lstCmd2
+            qc = lstCmd2.ElementAt(0)
+        End SyncLock
+        fSendData_toTCS(qc.cmdId, qc.value & fChkSum(qc.value.Replace(s263, String.Empty)) & s98)
+        SyncLock lstCmd2
+            lstCmd2.RemoveAt(0)
+        End SyncLock
     End Sub
     ''' <summary>
     ''' Shows a message for sTimeSeg seconds. Types 0 and 1 have no display command and are
@@ -1296,8 +1318,8 @@ Public Class myTinyScale
                 ' 5 s gives 500, sent as "01F4". A Byte times 100 is computed as an Integer,
                 ' so 255 does not overflow.
                 Dim t As String = getHEX(sTimeSeg * 100, 4)
-                lstCmd2.Add(New cCmd(99, s275 & t))
-                lstCmd2.Add(New cCmd(99, s276 & getHEX(smessage, 7) & s277))
+                queueCmd(99, s275 & t)
+                queueCmd(99, s276 & getHEX(smessage, 7) & s277)
         End Select
     End Sub
     ''' <summary>
@@ -1409,7 +1431,7 @@ Public Class myTinyScale
     End Sub
 
     Public Sub pillarTarjeta()
-        lstCmd2.Add(New cCmd(3, s285))
+        queueCmd(3, s285)
 
     End Sub
 
