@@ -56,11 +56,14 @@ Public Class myVisioCam
 
                 request.Credentials = New System.Net.NetworkCredential(strArr(1), strArr(2))
 
-                Dim response As WebResponse = request.GetResponse()
-                Dim dataStream As Stream = response.GetResponseStream()
-                Dim srcBitmap As Bitmap = Bitmap.FromStream(dataStream)
+                Using response As WebResponse = request.GetResponse()
+                    Using dataStream As Stream = response.GetResponseStream()
+                        Using srcBitmap As Bitmap = Bitmap.FromStream(dataStream)
 
-                saveBitmap = CType(srcBitmap.Clone(), Bitmap)
+                            saveBitmap = New Bitmap(srcBitmap)
+                        End Using
+                    End Using
+                End Using
 
             Catch ex As Exception
                 ' Failed fetches retry after five seconds; successful ones loop again at once.
