@@ -14,11 +14,11 @@ Public Class mypis
         path = a.ay.das
         Try
             path = srutaArchivo
-            Dim strm As New System.IO.StreamReader(srutaArchivo)
+            Using strm As New System.IO.StreamReader(srutaArchivo)
             While strm.EndOfStream = False
                 listaPis.Add(New myPi(strm.ReadLine))
             End While
-            strm.Close()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -413,7 +413,7 @@ Public Class mypis
             If sid <> Me.myId Then
                 Exit Sub
             End If
-            Instrucciones.Add(rxHead & a.ay.hgu & separator & smessage & separator & stime.ToString & rxTail)
+            addInstruccion(rxHead & a.ay.hgu & separator & smessage & separator & stime.ToString & rxTail)
         End Sub
 
         Public Sub setPrinterStart(ByVal sid As Integer)
@@ -424,7 +424,7 @@ Public Class mypis
             If existImpresora = False Then
                 Exit Sub
             End If
-            Instrucciones.Add(rxHead & a.ay.hgv & separator & a.ay.hgw & rxTail)
+            addInstruccion(rxHead & a.ay.hgv & separator & a.ay.hgw & rxTail)
         End Sub
         Public Sub setPrinterLine(ByVal sid As Integer, ByVal smessage As String, sletra As Integer)
             If sid <> Me.myId Then
@@ -433,7 +433,7 @@ Public Class mypis
             If existImpresora = False Then
                 Exit Sub
             End If
-            Instrucciones.Add(rxHead & a.ay.hgv & separator & a.ay.hgx & separator & smessage & separator & sletra.ToString & rxTail)
+            addInstruccion(rxHead & a.ay.hgv & separator & a.ay.hgx & separator & smessage & separator & sletra.ToString & rxTail)
         End Sub
 
         Public Sub setPrinterEnd(ByVal sid As Integer)
@@ -443,14 +443,14 @@ Public Class mypis
             If existImpresora = False Then
                 Exit Sub
             End If
-            Instrucciones.Add(rxHead & a.ay.hgv & separator & a.ay.hgy & rxTail)
+            addInstruccion(rxHead & a.ay.hgv & separator & a.ay.hgy & rxTail)
         End Sub
 
         Public Sub setPesoMessage(sid As Integer, ByVal smessage As String)
             If sid <> Me.myId Then
                 Exit Sub
             End If
-            Instrucciones.Add(rxHead & a.ay.hgz & separator & smessage & rxTail)
+            addInstruccion(rxHead & a.ay.hgz & separator & smessage & rxTail)
         End Sub
 
         Public Sub setPasoMessage(sid As Integer, ByVal spaso As Integer)
@@ -476,21 +476,21 @@ Public Class mypis
                 Exit Sub
             End If
             rxStep = spaso
-            Instrucciones.Add(rxHead & a.ay.hha & separator & spaso.ToString & rxTail)
+            addInstruccion(rxHead & a.ay.hha & separator & spaso.ToString & rxTail)
         End Sub
 
         Public Sub setTarjetaValida(sid As Integer, ByVal starjeta As String, ByVal smat As String)
             If sid <> Me.myId Then
                 Exit Sub
             End If
-            Instrucciones.Add(rxHead & a.ay.hhb & separator & starjeta & separator & smat & rxTail)
+            addInstruccion(rxHead & a.ay.hhb & separator & starjeta & separator & smat & rxTail)
         End Sub
 
         Public Sub setTarjetaNoValida(sid As Integer, starjeta As String)
             If sid <> Me.myId Then
                 Exit Sub
             End If
-            Instrucciones.Add(rxHead & a.ay.hhc & separator & starjeta & rxTail)
+            addInstruccion(rxHead & a.ay.hhc & separator & starjeta & rxTail)
         End Sub
 
         Public Sub setReleStatus(sid As Integer, status As Boolean)
@@ -505,21 +505,27 @@ Public Class mypis
             If status = True Then
                 estado = a.ay.dbc
             End If
-            Instrucciones.Add(rxHead & a.ay.hhd & separator & estado & rxTail)
+            addInstruccion(rxHead & a.ay.hhd & separator & estado & rxTail)
         End Sub
 
         Public Sub setExternalSelection(sid As Integer)
             If sid <> Me.myId Then
                 Exit Sub
             End If
-            Instrucciones.Add(rxHead & a.ay.hhe & rxTail)
+            addInstruccion(rxHead & a.ay.hhe & rxTail)
         End Sub
 
         Public Sub setReset(sid As Integer)
             If sid <> Me.myId Then
                 Exit Sub
             End If
-            Instrucciones.Add(rxHead & a.ay.hhf & rxTail)
+            addInstruccion(rxHead & a.ay.hhf & rxTail)
+        End Sub
+
+        Private Sub addInstruccion(ByVal sinstr As String)
+            SyncLock Instrucciones
+                Instrucciones.Add(sinstr)
+            End SyncLock
         End Sub
 
 
@@ -541,6 +547,7 @@ Public Class mypis
                     motorPlaca.ReportProgress(0)
                     Do Until CancelWorker Or intentos >= 3
                         Try
+                            SyncLock Instrucciones
                             If Not Instrucciones.Count < 1 Then
                                 ' Only the oldest command is sent on each pass. Encoding.ASCII
                                 ' turns any non-ASCII character, such as an accented letter, into
@@ -553,6 +560,7 @@ Public Class mypis
                                 End If
                                 Instrucciones.RemoveAt(0)
                             End If
+                            End SyncLock
 
                             Dim line As String = a.ay.das
                             Try
@@ -562,6 +570,10 @@ Public Class mypis
                                 ' intentos.
                                 Do While (esperandomatricula)
                                     Dim b As Integer = ns.ReadByte
+                                    If b = -1 Then
+                                        intentos = 3
+                                        Exit Do
+                                    End If
                                     line &= Chr(b)
                                     If b = 3 Then
                                         ' A frame holding only the end byte is not passed on.
@@ -581,15 +593,17 @@ Public Class mypis
                         End Try
                         ' Above 50 pending commands the whole queue is dropped, not just the
                         ' oldest, so those commands are never sent.
+                        SyncLock Instrucciones
                         If Instrucciones.Count > 50 Then
                             Instrucciones.Clear()
                         End If
+                        End SyncLock
                         System.Threading.Thread.Sleep(Ticktime)
                     Loop
                 Catch ex As Exception
                 Finally
                     Try
-                        client.Client.Shutdown(Net.Sockets.SocketShutdown.Both)
+                        If client.Connected Then client.Client.Shutdown(Net.Sockets.SocketShutdown.Both)
                         client.Close()
                         myStatus = False
                         motorPlaca.ReportProgress(0)
@@ -660,6 +674,7 @@ Public Class mypis
 
         Private Function startWorker() As Boolean
             Try
+                CancelWorker = False
                 ' Calling RunWorkerAsync on a busy worker throws, so a board that is already
                 ' running just returns False.
                 If motorPlaca.IsBusy = True Then
