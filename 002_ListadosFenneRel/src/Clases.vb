@@ -269,14 +269,16 @@ Public Class garreniaBoton
                 End Select
                 ' The shadow copy is drawn first, offset by PositionOfShadowX/Y (2,2 by default),
                 ' so the main glyph is drawn over it.
-                pevent.Graphics.DrawString(_iconText, _iconFont, New SolidBrush(_colorShadow), _iconPosition.X + _positionOfShadowX, _iconPosition.Y + _positionOfShadowY)
+                Using shadowBrush As New SolidBrush(_colorShadow), foreBrush As New SolidBrush(ForeColor)
+                pevent.Graphics.DrawString(_iconText, _iconFont, shadowBrush, _iconPosition.X + _positionOfShadowX, _iconPosition.Y + _positionOfShadowY)
                 If String.IsNullOrEmpty(_iconDown) Then
-                    pevent.Graphics.DrawString(_iconDown, _iconFont, New SolidBrush(_colorShadow), _iconPosition.X + _positionOfShadowX, _iconPosition.Y + _positionOfShadowY)
+                    pevent.Graphics.DrawString(_iconDown, _iconFont, shadowBrush, _iconPosition.X + _positionOfShadowX, _iconPosition.Y + _positionOfShadowY)
                 End If
-                pevent.Graphics.DrawString(_iconText, _iconFont, New SolidBrush(ForeColor), _iconPosition.X, _iconPosition.Y)
+                pevent.Graphics.DrawString(_iconText, _iconFont, foreBrush, _iconPosition.X, _iconPosition.Y)
                 If String.IsNullOrEmpty(_iconDown) Then
-                    pevent.Graphics.DrawString(_iconDown, _iconFont, New SolidBrush(ForeColor), _iconPosition.X, _iconPosition.Y)
+                    pevent.Graphics.DrawString(_iconDown, _iconFont, foreBrush, _iconPosition.X, _iconPosition.Y)
                 End If
+                End Using
                 If Not String.IsNullOrWhiteSpace(_iconForeText) Then
                     ' A zero coordinate is replaced by the icon position and written back to the
                     ' field. After the first paint it stays fixed even if the icon later moves.
@@ -286,7 +288,9 @@ Public Class garreniaBoton
                     If (_iconForePosition.Y = 0) Then
                         _iconForePosition.Y = _iconPosition.Y
                     End If
-                    pevent.Graphics.DrawString(_iconForeText, _iconForeFont, New SolidBrush(_colorForeIcon), _iconForePosition.X, _iconForePosition.Y)
+                    Using foreIconBrush As New SolidBrush(_colorForeIcon)
+                        pevent.Graphics.DrawString(_iconForeText, _iconForeFont, foreIconBrush, _iconForePosition.X, _iconForePosition.Y)
+                    End Using
                 End If
             End If
         Catch ex As Exception
@@ -297,6 +301,7 @@ Public Class garreniaBoton
 
 
     Protected Overrides Sub OnMouseEnter(ByVal e As System.EventArgs)
+        MyBase.OnMouseEnter(e)
         ForeColor = _colorResalte
         BackColor = Parent.BackColor
     End Sub
@@ -468,16 +473,18 @@ Public Class garreniaCombo
             ' The panel height always follows the text box: text box height plus 8.
             Height = _textbox.Height + 8
             'Iconos *Characters
-            pevent.Graphics.DrawString(_iconChar, _iconFont, New SolidBrush(ForeColor), 0, 0)
+            Using foreBrush As New SolidBrush(ForeColor), forePen As New Pen(ForeColor)
+            pevent.Graphics.DrawString(_iconChar, _iconFont, foreBrush, 0, 0)
             ' The description sits between the left icon and DescSpace. Text longer than that
             ' space runs under the text box.
-            pevent.Graphics.DrawString(_description, Font, New SolidBrush(ForeColor), mWidthIconChar, 0)
+            pevent.Graphics.DrawString(_description, Font, foreBrush, mWidthIconChar, 0)
             ' In the example above, the expand mark lands at 213 + 12 + 150 = 375.
-            pevent.Graphics.DrawString(_iconExpant, _iconFont, New SolidBrush(ForeColor), _textbox.Width + mWidthIconChar + _descSpace, 0)
+            pevent.Graphics.DrawString(_iconExpant, _iconFont, foreBrush, _textbox.Width + mWidthIconChar + _descSpace, 0)
 
             ' The underline starts at DescSpace, under the text box, and runs to the end of the
             ' expand mark, 3 px above the bottom edge.
-            pevent.Graphics.DrawLine(New Pen(ForeColor), _descSpace, Height - 3, _textbox.Width + mWidthIconChar + _descSpace + mWidthExpand, Height - 3)
+            pevent.Graphics.DrawLine(forePen, _descSpace, Height - 3, _textbox.Width + mWidthIconChar + _descSpace + mWidthExpand, Height - 3)
+            End Using
 
         Catch ex As Exception
         End Try
@@ -490,6 +497,7 @@ Public Class garreniaCombo
             If _item.Count = 0 Then Exit Sub
             ' Each click builds a new popup form. Deactivating it only hides it, and choosing an
             ' item closes it.
+            If _formItem IsNot Nothing Then _formItem.Dispose()
             _formItem = New Form
             _formItem.Width = Width
             _formItem.AutoScroll = True
@@ -561,6 +569,7 @@ Public Class garreniaCombo
             Dim mLabel As Label = sender
             Me.Text = mLabel.Text
             _textbox.Text = mLabel.Text
+            _selectedName = mLabel.Text
             ' This writes the field directly rather than through SelectedIndex, so the event below
             ' is raised only once.
             _selectedIndex = Int32.Parse(mLabel.Tag)
@@ -583,6 +592,7 @@ Public Class garreniaPanel
     Private _titulo As String = ""
     Private _minTituloHeigth = 0
     Private _colorBorde As Color = SystemColors.InactiveBorder
+    Private _regionSize As Size
 
     Property Borde() As Integer
         Get
@@ -625,7 +635,9 @@ Public Class garreniaPanel
             If Not String.IsNullOrWhiteSpace(_titulo) Then
                 ' The title uses the border colour and is offset by the border width. With Borde 2
                 ' it starts at 15, 3.
-                g.DrawString(_titulo, Font, New SolidBrush(_colorBorde), _borde + 3 + mMarginTitulo / 2, _borde + 1)
+                Using titleBrush As New SolidBrush(_colorBorde)
+                    g.DrawString(_titulo, Font, titleBrush, _borde + 3 + mMarginTitulo / 2, _borde + 1)
+                End Using
                 ' This is updated only when a nonblank title is painted. It stays 0 until then and
                 ' keeps its last value if the title is later cleared.
                 _minTituloHeigth = g.MeasureString(_titulo, Font).Height
@@ -639,14 +651,17 @@ Public Class garreniaPanel
         Dim innerRect As RectangleF = New RectangleF(0, 0, Width - borderWidth, Height - borderWidth)
 
         ' The title margin of 20 is also used as the corner arc diameter.
-        Dim outterPath As GraphicsPath = GetFigurePath(outterRect, mMarginTitulo, borderWidth)
-        Dim innterPath As GraphicsPath = GetFigurePath(innerRect, mMarginTitulo, borderWidth)
+        Using outterPath As GraphicsPath = GetFigurePath(outterRect, mMarginTitulo, borderWidth), innterPath As GraphicsPath = GetFigurePath(innerRect, mMarginTitulo, borderWidth)
 
-        Dim pn As Pen = New Pen(Parent.BackColor, borderWidth)
-        Dim pnBorder As Pen = New Pen(_colorBorde, borderWidth)
+        Using pn As Pen = New Pen(Parent.BackColor, borderWidth), pnBorder As Pen = New Pen(_colorBorde, borderWidth)
         pnBorder.Alignment = PenAlignment.Inset
         ' Clipping the control to the rounded outline lets the parent show through at the corners.
-        Region = New Region(outterPath)
+        If Region Is Nothing OrElse _regionSize <> Me.Size Then
+            Dim oldRegion As Region = Region
+            Region = New Region(outterPath)
+            _regionSize = Me.Size
+            If oldRegion IsNot Nothing Then oldRegion.Dispose()
+        End If
 
         ' Borde only decides whether the outline is drawn. The outline itself is always 1 px wide.
         If _borde >= 1 Then
@@ -654,6 +669,8 @@ Public Class garreniaPanel
             g.DrawPath(pnBorder, innterPath)
 
         End If
+        End Using
+        End Using
 
     End Sub
 
