@@ -52,7 +52,7 @@ Public Class Stilos
     Public Overloads Function getColor() As Color
         Return currentPaleta.colorFore
     End Function
-    Public Sub getBypixel(Value As Object, bm As Bitmap, position As Integer)
+    Public Sub getBypixel(ByRef Value As Object, bm As Bitmap, position As Integer)
         Dim pixelColor As Color = bm.GetPixel(position, position)
         Value = pixelColor
     End Sub
