@@ -39,13 +39,14 @@ Public Class classLogs
                 End If
                 ' The True argument appends, so repeated calls on the same day add lines to one
                 ' file.
-                Dim FileWriter As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\Logs\Log_" & todayfile & ".txt", True)
+                Using FileWriter As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\Logs\Log_" & todayfile & ".txt", True)
                 Dim fromaterado As String = String.Empty
                 ' Now() is formatted with the current culture, so the timestamp layout depends on
                 ' the machine's regional settings.
                 FileWriter.WriteLine(" " & Now() & " : " & EventLog)
                 FileWriter.Flush()
                 FileWriter.Close()
+                End Using
             Catch ex As Exception
                 ' A failure is shown to the user instead of being thrown, so callers never see a
                 ' logging exception.
@@ -71,6 +72,9 @@ Public Class classLogs
         ' date order as a number.
         Dim fechabase As Integer = fechaani.Year.ToString("0000") + fechaani.Month.ToString("00") + fechaani.Day.ToString("00")
         Dim EnteroFichero As Integer
+        If Not System.IO.Directory.Exists(My.Application.Info.DirectoryPath + "\Logs") Then
+            Return True
+        End If
         Try
 
             For Each fichero As String In My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath + "\Logs", FileIO.SearchOption.SearchAllSubDirectories, "*.txt")
