@@ -236,9 +236,9 @@ Public Class frmPick2
 
     Private Sub arreglarTextosIdiomaGrid(ByVal ind As Integer)
         Try
-            ' This runs after frmPicker_Load sets the title, so it replaces both a custom titulo
-            ' and the "Buscar" prefix.
-            Me.etiTitulo.Text = frmListados.base.tablas(ind).descriptivo
+            ' This runs after frmPicker_Load sets the title, so it only fills the title when
+            ' none was set.
+            If Me.etiTitulo.Text = "" Then Me.etiTitulo.Text = frmListados.base.tablas(ind).descriptivo
             ' textos columnas
             For ii = 0 To base.tablas(ind).colunnas.Count - 1
                 ' colunnas is walked by position, so grid column ii must match colunnas(ii). If
