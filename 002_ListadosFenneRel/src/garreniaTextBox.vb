@@ -238,13 +238,17 @@ Public Class garreniaTextBox
                 End If
                 'En la parte de abajo Create Line for Punch
                 'Monto la kinea por abajo
-                pevent.Graphics.DrawLine(New Pen(Me.ForeColor), _descSpace, Me.Height - 3, _descSpace + _textbox.Width, Me.Height - 3)
+                Using linePen As New Pen(Me.ForeColor)
+                    pevent.Graphics.DrawLine(linePen, _descSpace, Me.Height - 3, _descSpace + _textbox.Width, Me.Height - 3)
+                End Using
                 ' Height follows the textbox plus 6 pixels, which leaves room for the underline
                 ' drawn 3 pixels above the bottom.
                 Me.Height = _textbox.Height + 6
                 ' The description starts right after the icon label, so text wider than _descSpace
                 ' minus the icon width runs under the textbox.
-                pevent.Graphics.DrawString(Me.Description, Me.Font, New SolidBrush(Me.ForeColor), lmywith, 0)
+                Using textBrush As New SolidBrush(Me.ForeColor)
+                    pevent.Graphics.DrawString(Me.Description, Me.Font, textBrush, lmywith, 0)
+                End Using
                 With _labelIcon
                     .Font = Me.IconFont
                     .AutoSize = False
@@ -331,7 +335,12 @@ Public Class garreniaTextBox
     Private Sub crearLetras(ByVal sfila As String())
         Try
             ' Clearing first lets the shift key rebuild the keys in place on the same form.
+            Dim oldKeys(_formItem.Controls.Count - 1) As Control
+            _formItem.Controls.CopyTo(oldKeys, 0)
             _formItem.Controls.Clear()
+            For Each oldKey As Control In oldKeys
+                oldKey.Dispose()
+            Next
             For i = 0 To sfila.Count - 1
                 For j = 0 To sfila(i).Length - 1
                     Dim itemL As New Button
