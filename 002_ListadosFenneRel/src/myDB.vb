@@ -23,11 +23,11 @@ Public Class myDB
     Public Sub New(sfileconfig As String, idioma As String)
         Dim line As String = String.Empty
         Try
-            Dim mystreamreader As New StreamReader(sfileconfig, System.Text.Encoding.Default)
+            Using mystreamreader As New StreamReader(sfileconfig, System.Text.Encoding.Default)
             Dim iTabla As Integer = -1
             While mystreamreader.EndOfStream = False
                 line = mystreamreader.ReadLine()
-                Select Case line.Substring(0, 1)
+                Select Case If(line.Length > 0, line.Substring(0, 1), "")
                     Case "!"
                         If line.Contains("SQL") Then
                             isACCES = False
@@ -59,6 +59,7 @@ Public Class myDB
                 End Select
             End While
             mystreamreader.Close()
+            End Using
 
 
             Dim file As String = My.Application.Info.DirectoryPath & "\idiomas\" & idioma & "\bd.xml"
@@ -92,7 +93,7 @@ Public Class myDB
     Public Function utilDateToStr(ByVal svalue As Date) As String
         Dim res As String
         If isACCES Then
-            res = "#" & Format(svalue, "MM/dd/yy") & "#"
+            res = "#" & Format(svalue, "MM/dd/yyyy") & "#"
         Else
             res = "'" & Format(svalue, "yyyy-MM-dd HH:mm:ss") & "'"
         End If
@@ -340,7 +341,7 @@ Public Class myDB
             Try
                 Dim sOrden As String = ""
                 If colunnas(clausule).tipo.Contains("str") Then
-                    sOrden = "SELECT MAX(" & colunnas(colindex).nombre & ") AS ULTIMO FROM " & Me.nombre & " WHERE " & colunnas(clausule).nombre & " LIKE '" & value & "'"
+                    sOrden = "SELECT MAX(" & colunnas(colindex).nombre & ") AS ULTIMO FROM " & Me.nombre & " WHERE " & colunnas(clausule).nombre & " LIKE '" & value.Replace("'", "''") & "'"
 
                 Else
                     sOrden = "SELECT MAX(" & colunnas(colindex).nombre & ") AS ULTIMO FROM " & Me.nombre & " WHERE " & colunnas(clausule).nombre & " = " & value
@@ -384,7 +385,11 @@ Public Class myDB
             Catch ex As Exception
 
             Finally
+                Try
+                    cerrarConexion()
+                Catch ex As Exception
 
+                End Try
             End Try
         End Sub
         Public Sub FillbyOrden(ByVal s As String)
@@ -422,7 +427,7 @@ Public Class myDB
                 For i = 0 To clauseindex.Count - 1
                     If i = 0 Then
                         If colunnas(clauseindex(i)).tipo = "str" Then
-                            s = "SELECT * FROM " & nombre & " WHERE " & colunnas(clauseindex(i)).nombre & "  LIKE '" & value.ElementAt(i) & "'"
+                            s = "SELECT * FROM " & nombre & " WHERE " & colunnas(clauseindex(i)).nombre & "  LIKE '" & value.ElementAt(i).Replace("'", "''") & "'"
                         Else
                             s = "SELECT * FROM " & nombre & " WHERE " & colunnas(clauseindex(i)).nombre & " = " & value.ElementAt(i)
                         End If
@@ -446,7 +451,7 @@ Public Class myDB
             Try
                 Dim s As String = ""
                 If colunnas(clauseindex).tipo = "str" Then
-                    s = "SELECT * FROM " & nombre & " WHERE " & colunnas(clauseindex).nombre & "  LIKE '" & value & "'"
+                    s = "SELECT * FROM " & nombre & " WHERE " & colunnas(clauseindex).nombre & "  LIKE '" & value.Replace("'", "''") & "'"
                 Else
                     s = "SELECT * FROM " & nombre & " WHERE " & colunnas(clauseindex).nombre & " = " & value
                 End If
@@ -610,7 +615,7 @@ Public Class myDB
             Try
                 Dim s As String = ""
                 If colunnas(clauseindex).tipo = "str" Then
-                    s = colunnas(clauseindex).nombre & " LIKE '%" & value & "%'"
+                    s = colunnas(clauseindex).nombre & " LIKE '%" & value.Replace("'", "''") & "%'"
                 Else
                     s = colunnas(clauseindex).nombre & " = " & value
                 End If
@@ -645,7 +650,7 @@ Public Class myDB
                 Case "dbl"
                     Return " WHERE " & colunnas(clauseindex).nombre & " = " & value
                 Case "str"
-                    Return " WHERE " & colunnas(clauseindex).nombre & " LIKE '%" & value & "%'"
+                    Return " WHERE " & colunnas(clauseindex).nombre & " LIKE '%" & value.Replace("'", "''") & "%'"
             End Select
             Return Nothing
         End Function
@@ -698,7 +703,7 @@ Public Class myDB
                         Case "dbl"
                             Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
                         Case "str"
-                            Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " LIKE '" & value2 & "' ))"
+                            Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " LIKE '" & value2.Replace("'", "''") & "' ))"
                     End Select
                 Case "dbl"
                     Select Case colunnas(clauseindex2).tipo
@@ -707,7 +712,7 @@ Public Class myDB
                         Case "dbl"
                             Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
                         Case "str"
-                            Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " LIKE '" & value2 & "' ))"
+                            Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " LIKE '" & value2.Replace("'", "''") & "' ))"
                     End Select
                 Case "str"
                     Select Case colunnas(clauseindex2).tipo
@@ -716,7 +721,7 @@ Public Class myDB
                         Case "dbl"
                             Return " WHERE ((" & colunnas(clauseindex).nombre & " Between " & valuemin & " AND " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
                         Case "str"
-                            Return " WHERE ((" & colunnas(clauseindex).nombre & " Between " & valuemin & " AND " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " LIKE '" & value2 & "' ))"
+                            Return " WHERE ((" & colunnas(clauseindex).nombre & " Between " & valuemin & " AND " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " LIKE '" & value2.Replace("'", "''") & "' ))"
                     End Select
             End Select
             Return Nothing
@@ -765,18 +770,23 @@ Public Class myDB
                 scnn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & myDB.pathBaseD
                 ACCEScnnConex = New OleDbConnection(scnn)
                 ACCEScnnConex.Open()
-                ACCEScomand = New OleDbCommand(orden, ACCEScnnConex)
-                ACCEScomand.ExecuteNonQuery()
-                ACCEScnnConex.Close()
+                Try
+                    ACCEScomand = New OleDbCommand(orden, ACCEScnnConex)
+                    ACCEScomand.ExecuteNonQuery()
+                Finally
+                    ACCEScnnConex.Close()
+                End Try
                 Return True
 
             Else
                 SQLcnnConex = New MySqlConnection(myDB.CadenaConexion)
                 SQLcnnConex.Open()
-                SQLcomand = New MySqlCommand(orden, SQLcnnConex)
-                SQLcomand.ExecuteNonQuery()
-
-                SQLcnnConex.Close()
+                Try
+                    SQLcomand = New MySqlCommand(orden, SQLcnnConex)
+                    SQLcomand.ExecuteNonQuery()
+                Finally
+                    SQLcnnConex.Close()
+                End Try
                 Return True
 
             End If
@@ -956,6 +966,7 @@ Public Class myDB
         Public Sub buttonSave(ByVal dg As DataGridView, ByVal clauseIndex As Integer)
             Dim salvar As Boolean = True
             Dim s As String = Nothing
+            Dim valores As New List(Of String)
             For i = 0 To colunnas.Count - 1
                 If dataOk(dg.Rows(i).Cells(1).Value, i) = True Then
                     dg.Rows(i).Cells(1).ErrorText = Nothing
@@ -963,14 +974,14 @@ Public Class myDB
                     dg.Rows(i).Cells(1).ErrorText = "No coincide el tipo de datos de esta celda con el tipo de datos requerido"
                     salvar = False
                 End If
-                s &= dg.Rows(i).Cells(1).Value & ";"
+                valores.Add(CStr(dg.Rows(i).Cells(1).Value & "").Replace("'", "''"))
             Next
             If salvar Then
                 Dim pos As Integer = BindingSourceMy.Find(colunnas(clauseIndex).nombre, dg.Rows(clauseIndex).Cells(1).Value)
                 If pos >= 0 Then
-                    setCommandUpdate(s.Split(";"c), clauseIndex)
+                    setCommandUpdate(valores.ToArray, clauseIndex)
                 Else
-                    setCommandInsert(s.Split(";"c))
+                    setCommandInsert(valores.ToArray)
                 End If
                 FillBindingSource()
             End If
@@ -978,7 +989,7 @@ Public Class myDB
         Public Function buttonExport() As Boolean
             Try
                 Dim sname As String = Me.descriptivo & ".csv"
-                Dim e As New System.IO.StreamWriter(sname, False, System.Text.Encoding.Default)
+                Using e As New System.IO.StreamWriter(sname, False, System.Text.Encoding.Default)
                 Dim line As String = ""
                 For Each a In colunnas
                     line &= a.descriptivo & ";"
@@ -993,6 +1004,7 @@ Public Class myDB
                     e.WriteLine(line)
                 Next
                 e.Close()
+                End Using
 
                 Return True
             Catch ex As Exception
@@ -1002,7 +1014,7 @@ Public Class myDB
         End Function
         Public Function buttonImport() As Boolean
             Try
-                Dim myfile As New StreamReader(Me.descriptivo & ".csv", System.Text.Encoding.Default)
+                Using myfile As New StreamReader(Me.descriptivo & ".csv", System.Text.Encoding.Default)
                 Dim line As String = ""
                 myfile.ReadLine()
                 While myfile.EndOfStream = False
@@ -1016,6 +1028,7 @@ Public Class myDB
 
                 End While
                 myfile.Close()
+                End Using
 
                 Return True
             Catch ex As Exception
@@ -1185,7 +1198,7 @@ Public Class myDB
         Public Function Exportar(ByVal svalue As String) As Boolean
             Try
                 If fillByOrder Then
-                    te.FillbyOrden(orden.Replace("#", svalue))
+                    te.FillbyOrden(orden.Replace("#", svalue.Replace("'", "''")))
                 Else
                     te.FillBindingSource(Me.indiceClausula, svalue)
                 End If
