@@ -49,6 +49,8 @@ Public Class myEstilo
 
                 _fontIcono(i) = New Font(_fuentePrivada.Families(1), _fontSize(i))
             Next
+            g.Dispose()
+            frm.Dispose()
 
         Catch ex As Exception
         End Try
@@ -86,7 +88,7 @@ Public Class myEstilo
     ''' </summary>
     Public Function loadFromFile() As Boolean
         Try
-            Dim writer = New System.IO.StreamReader(My.Application.Info.DirectoryPath + "\style")
+            Using writer = New System.IO.StreamReader(My.Application.Info.DirectoryPath + "\style")
             _colorinferior = Color.FromArgb(CInt(writer.ReadLine))
             _colorintermedio = Color.FromArgb(CInt(writer.ReadLine))
             _colorSuperior = Color.FromArgb(CInt(writer.ReadLine))
@@ -97,6 +99,7 @@ Public Class myEstilo
             _colorError = Color.FromArgb(CInt(writer.ReadLine))
             _colorSelecionado = Color.FromArgb(CInt(writer.ReadLine))
             writer.Close()
+            End Using
             Return True
         Catch ex As Exception
             Return False
@@ -217,7 +220,7 @@ Public Class myEstilo
             Case "super" : Return _fontTexto(5)
             Case "mega" : Return _fontTexto(6)
         End Select
-        Return _fontTexto(_fontSize(0))
+        Return _fontTexto(2)
     End Function
     Public Function getFontDigital(tam As String) As Font
 
