@@ -21,23 +21,23 @@ Public Class FichaConductor
         Try
             If IsNothing(dr) Then Return  ' Si esta  creacion entonces salimos.
 
-            ' A DBNull column makes this assignment throw. The outer Catch then leaves the rest of
-            ' the fields and the relations empty without notice.
-            GarreniaTextBoxCodigo.Text = dr(db.conductor.strCodigo)
-            GarreniaTextBoxNombre.Text = dr(db.conductor.strNombre)
-            GarreniaTextBoxNif.Text = dr(db.conductor.strNIF)
-            GarreniaTextBoxDireccion.Text = dr(db.conductor.strdireccion)
-            GarreniaTextBoxCP.Text = dr(db.conductor.cp)
-            GarreniaTextBoxPoblacion.Text = dr(db.conductor.strPoblacion)
-            GarreniaTextBoxTelf1.Text = dr(db.conductor.Telefono1)
-            GarreniaTextBoxTelf2.Text = dr(db.conductor.Telefono2)
-            GarreniaTextBoxMail.Text = dr(db.conductor.strMail)
-            GarreniaTextBoxGrupo.Text = dr(db.conductor.strGrupo)
-            GarreniaTextBoxt1.Text = dr(db.conductor.txt1)
-            GarreniaTextBoxt2.Text = dr(db.conductor.txt2)
-            GarreniaTextBoxt3.Text = dr(db.conductor.txt3)
-            GarreniaTextBoxt4.Text = dr(db.conductor.txt4)
-            GarreniaTextBoxt5.Text = dr(db.conductor.txt5)
+            ' A DBNull column loads as an empty field. Any other failure here leaves the rest of the
+            ' fields and the relations empty without notice.
+            GarreniaTextBoxCodigo.Text = dr(db.conductor.strCodigo).ToString()
+            GarreniaTextBoxNombre.Text = dr(db.conductor.strNombre).ToString()
+            GarreniaTextBoxNif.Text = dr(db.conductor.strNIF).ToString()
+            GarreniaTextBoxDireccion.Text = dr(db.conductor.strdireccion).ToString()
+            GarreniaTextBoxCP.Text = dr(db.conductor.cp).ToString()
+            GarreniaTextBoxPoblacion.Text = dr(db.conductor.strPoblacion).ToString()
+            GarreniaTextBoxTelf1.Text = dr(db.conductor.Telefono1).ToString()
+            GarreniaTextBoxTelf2.Text = dr(db.conductor.Telefono2).ToString()
+            GarreniaTextBoxMail.Text = dr(db.conductor.strMail).ToString()
+            GarreniaTextBoxGrupo.Text = dr(db.conductor.strGrupo).ToString()
+            GarreniaTextBoxt1.Text = dr(db.conductor.txt1).ToString()
+            GarreniaTextBoxt2.Text = dr(db.conductor.txt2).ToString()
+            GarreniaTextBoxt3.Text = dr(db.conductor.txt3).ToString()
+            GarreniaTextBoxt4.Text = dr(db.conductor.txt4).ToString()
+            GarreniaTextBoxt5.Text = dr(db.conductor.txt5).ToString()
 
             indice_original = dr(db.conductor.cId)
             Try

@@ -15,8 +15,8 @@ Public Class FichaPesada
         ' unchanged.
         Try
             ''ponemos los textboxes con datos
-            GarreniaTextBox1.Text = dr.Item(cst_deutors_nif)
-            GarreniaTextBox2.Text = dr.Item(cst_deutors_nom)
+            GarreniaTextBox1.Text = dr.Item(cst_deutors_nif).ToString()
+            GarreniaTextBox2.Text = dr.Item(cst_deutors_nom).ToString()
 
             idtipo = dr.Item(cst_deutors_relations)
 

@@ -40,9 +40,9 @@ Public Class FichaUsuarios
     Private Sub recargaRegistro()
 
         Try
-            Me.tcode.Text = dr("usucode")
-            Me.tname.Text = dr("usuname")
-            Me.tpassword.Text = dr("usupass")
+            Me.tcode.Text = dr("usucode").ToString()
+            Me.tname.Text = dr("usuname").ToString()
+            Me.tpassword.Text = dr("usupass").ToString()
             ' usunivel is read as an index into that list, so the two must stay in step.
             Me.cbNivel.SelectedIndex = Integer.Parse(dr("usunivel"))
             ' Any stored value containing "S" marks the user hidden.

@@ -19,10 +19,10 @@ Public Class FichaVehiculoControlAcceso
         ' rellena los campos con los datos de la ficha
         Try
             If IsNothing(dr) Then Exit Sub
-            itmatricula.Text = dr(0)
-            itdescripcion.Text = dr(1)
-            itempresa.Text = dr(2)
-            itgrupo.Text = dr(3)
+            itmatricula.Text = dr(0).ToString()
+            itdescripcion.Text = dr(1).ToString()
+            itempresa.Text = dr(2).ToString()
+            itgrupo.Text = dr(3).ToString()
             ' An exception here or above stops the filling silently, leaving the remaining fields
             ' at their defaults.
             iswpermiso.ValueInteger = Integer.Parse(dr(4))
