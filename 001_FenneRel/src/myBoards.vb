@@ -11,7 +11,7 @@ Public Class myBoards
     Public Sub New(ByVal srutaArchivo As String)
         Try
             _filepath = srutaArchivo
-            Dim arreaddoc As New System.IO.StreamReader(srutaArchivo)
+            Using arreaddoc As New System.IO.StreamReader(srutaArchivo)
             Do While arreaddoc.EndOfStream = False
                 Dim sreadedline As String = arreaddoc.ReadLine
                 ' Lines whose first character matches the marker are skipped. An empty line, or a
@@ -32,7 +32,7 @@ Public Class myBoards
 
                 End If
             Loop
-            arreaddoc.Close()
+            End Using
         Catch ex As Exception
 
         End Try
