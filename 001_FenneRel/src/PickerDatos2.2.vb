@@ -7,9 +7,9 @@ Imports System.Net.Http
 Partial Public Class PickerDatos2
     Inherits System.Windows.Forms.Form
 
-    Private cxk As myDB
-    Private cxl As String
-    Private cxm As String
+    Private baseFicha As myDB
+    Private numeroFicha As String
+    Private iconoEdicion As String
 
     Public Sub setBase(sbase As myDB)
         Try
@@ -26,7 +26,7 @@ Partial Public Class PickerDatos2
         Try
             _Matricula = smatricula
             If _esEdicion Then
-                lger_txtPesoBruto.IconAction = cxm
+                lger_txtPesoBruto.IconAction = iconoEdicion
             Else
                 ' Outside edit mode, the gross-weight field gets the search icon and a loading
                 ' mode is chosen.

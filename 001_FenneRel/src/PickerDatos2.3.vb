@@ -3,11 +3,11 @@ Imports FenneRel.FontAwesome.Sharp
 Partial Public Class PickerDatos2
     Inherits System.Windows.Forms.Form
 
-    Private cxn As Double
-    Private cxo As Double
-    Private cxp() As Integer
-    Private cxr As Boolean
-    Private cxs As Integer
+    Private descuento As Double
+    Private descuento2 As Double
+    Private tablasCargar() As Integer
+    Private numeroAlternativo As Boolean
+    Private valorFiltroCliente As Integer
 
     ''' <summary>
     ''' Fills the form according to _esEdicion and _funcionalidad. Within each mode, a failing step
@@ -15,10 +15,10 @@ Partial Public Class PickerDatos2
     ''' </summary>
     Sub cargaDatos()
         Try
-            ' Bindings for the tables in cxp must load before any table or current row below is
+            ' Bindings for the tables in tablasCargar must load before any table or current row below is
             ' read.
-            cxk.loadAllBindings(cxp)
-            cxk.setPositionFirts(cxp)
+            baseFicha.loadAllBindings(tablasCargar)
+            baseFicha.setPositionFirts(tablasCargar)
             pintarCamposLibres()
             If _esEdicion Then
                 PanelCabecera1.Text = ModuloIdioma.ObtenerTraduccion("Ficha de Cliente")
@@ -41,9 +41,9 @@ Partial Public Class PickerDatos2
                                 If fi.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                     ' lreg is replaced by the defaults of table 6, then item 1
                                     ' takes the date text typed in the dialog.
-                                    lreg = cxk.tablas(6).getDefaultValues()
-                                    cxl = fi.FechaAlta.Text
-                                    lreg(1) = cxl
+                                    lreg = baseFicha.tablas(6).getDefaultValues()
+                                    numeroFicha = fi.FechaAlta.Text
+                                    lreg(1) = numeroFicha
                                 Else
                                     fi.Close()
                                     fi.Dispose()
@@ -54,7 +54,7 @@ Partial Public Class PickerDatos2
                                 fi.Dispose()
                                 fi = Nothing
                             Else
-                                lreg = cxk.tablas(6).getCurrentValues
+                                lreg = baseFicha.tablas(6).getCurrentValues
                             End If
 
                             txtNumero.Description = ModuloIdioma.ObtenerTraduccion("Numero ")
@@ -94,12 +94,12 @@ Partial Public Class PickerDatos2
                             End Try
                             ' The same twelve tables are unfiltered first, so setPosition below
                             ' can reach rows hidden by an earlier filter.
-                            cxk.removeFilter(1, 2, 3, 4, 5, 7, 9, 10, 12, 14, 15, 13)
+                            baseFicha.removeFilter(1, 2, 3, 4, 5, 7, 9, 10, 12, 14, 15, 13)
 
                             ' Tables and values pair by position: table 1 gets lreg(9), table 2
                             ' gets lreg(10), and so on to table 13, which gets lreg(20). New
                             ' Integer(11) {} is twelve zeros, one for each table.
-                            cxk.setPosition({1, 2, 3, 4, 5, 7, 9, 10, 12, 14, 15, 13}, New Integer(11) {}, {lreg(9), lreg(10), lreg(11), lreg(12), lreg(13), lreg(14), lreg(15), lreg(16), lreg(17), lreg(18), lreg(19), lreg(20)})
+                            baseFicha.setPosition({1, 2, 3, 4, 5, 7, 9, 10, 12, 14, 15, 13}, New Integer(11) {}, {lreg(9), lreg(10), lreg(11), lreg(12), lreg(13), lreg(14), lreg(15), lreg(16), lreg(17), lreg(18), lreg(19), lreg(20)})
                             Try
                                 ' If Find throws, the filter on table 13 is dropped and the first
                                 ' row is used instead.
@@ -123,7 +123,7 @@ Partial Public Class PickerDatos2
                     Case 2
                         'Visós de la factura
                         txtNumero.Description = ModuloIdioma.ObtenerTraduccion("Nombre para facturación")
-                        txtNumero.Text = cxl
+                        txtNumero.Text = numeroFicha
                         Try
 
                             DatePickerBaja.Visible = False
@@ -132,27 +132,27 @@ Partial Public Class PickerDatos2
                             'filtar para recargar en factura el cliente
                             lreg = New List(Of String)
                             lreg.Clear()
-                            ' _dr becomes the row of table 8 whose column 1 matches cxl. Each
+                            ' _dr becomes the row of table 8 whose column 1 matches numeroFicha. Each
                             ' column is copied into lreg as a string, and the "" & prefix turns
                             ' DBNull into empty text.
-                            cxk.tablas(8).FindBindingSource(1, cxl)
-                            _dr = cxk.tablas(8).BindingSourceMy.Current
-                            For index = 0 To cxk.tablas(8).colunnas.Count - 1
+                            baseFicha.tablas(8).FindBindingSource(1, numeroFicha)
+                            _dr = baseFicha.tablas(8).BindingSourceMy.Current
+                            For index = 0 To baseFicha.tablas(8).colunnas.Count - 1
                                 lreg.Add("" & _dr(index))
                             Next
                             ' Empty or non-numeric text throws here, which skips the rest of this
                             ' case and logs the error.
-                            cxn = Double.Parse(lreg(3))
+                            descuento = Double.Parse(lreg(3))
 
                             txtDtoPP.Text = lreg(4)
                             txtDtoComercial.Text = lreg(5)
                             'Recuperamos la última posicion del filtro de el cliente
-                            cxk.setPositionFirts(cxp)
-                            cxk.relationSetRelations(_dr.Item("codigo"), True)
+                            baseFicha.setPositionFirts(tablasCargar)
+                            baseFicha.relationSetRelations(_dr.Item("codigo"), True)
                             Try
                                 ' A non-zero filter value is used directly as a row position in
                                 ' table 7. Zero means no company was filtered.
-                                If filtroEmpresa.ValorFiltroSi1 <> 0 Then cxk.tablas(7).BindingSourceMy.Position = filtroEmpresa.ValorFiltroSi1
+                                If filtroEmpresa.ValorFiltroSi1 <> 0 Then baseFicha.tablas(7).BindingSourceMy.Position = filtroEmpresa.ValorFiltroSi1
                             Catch ex As Exception
                             End Try
 
@@ -174,10 +174,10 @@ Partial Public Class PickerDatos2
                             Catch ex As Exception
                             End Try
 
-                            ' cxs changes only for a positive filter value; otherwise it keeps its
+                            ' valorFiltroCliente changes only for a positive filter value; otherwise it keeps its
                             ' previous value.
                             If filtroCliente.ValorFiltroSi1 > 0 Then
-                                cxs = filtroCliente.ValorFiltroSi1
+                                valorFiltroCliente = filtroCliente.ValorFiltroSi1
                             End If
                             txtTarifa_ValueCh(Nothing, Nothing)
 
@@ -192,19 +192,19 @@ Partial Public Class PickerDatos2
                         Try
                             FechaAlta.Visible = True
                             cxu(False)
-                            cxk.removeFilter(1, 2, 3, 4, 5, 7, 9, 10, 12, 14, 15)
+                            baseFicha.removeFilter(1, 2, 3, 4, 5, 7, 9, 10, 12, 14, 15)
                             ' Clear empties the list object lreg pointed to before the
                             ' reassignment, and any other holder of that reference sees it emptied
                             ' too.
                             lreg.Clear()
-                            lreg = cxk.tablas(16).getCurrentValues
-                            _dr = cxk.tablas(16).BindingSourceMy.Current
-                            cxl = lreg(1)
+                            lreg = baseFicha.tablas(16).getCurrentValues
+                            _dr = baseFicha.tablas(16).BindingSourceMy.Current
+                            numeroFicha = lreg(1)
                             txtNumero.Text = lreg(1)
                             ' _dr(20) and _dr(21) convert implicitly to Double, so a DBNull value
                             ' throws here.
-                            cxn = _dr(20)
-                            cxo = _dr(21)
+                            descuento = _dr(20)
+                            descuento2 = _dr(21)
                             FechaAlta.Visible = True
                             cxu(False)
                             txtRegimen.SelectedIndex = Integer.Parse(lreg(10))
@@ -254,7 +254,7 @@ Partial Public Class PickerDatos2
                             valores(11) = 0
 
                             Dim lstr(10) As String
-                            ' Row values are taken by column ordinal; column 21 also gave cxo
+                            ' Row values are taken by column ordinal; column 21 also gave descuento2
                             ' above.
                             lstr(0) = _dr(23)
                             lstr(1) = _dr(5)
@@ -268,10 +268,10 @@ Partial Public Class PickerDatos2
                             lstr(9) = _dr(48)
                             lstr(10) = _dr(21)
 
-                            cxk.setPosition(campos, valores, lstr)
+                            baseFicha.setPosition(campos, valores, lstr)
 
                             If filtroCliente.ValorFiltroSi1 > 0 Then
-                                cxs = filtroCliente.ValorFiltroSi1
+                                valorFiltroCliente = filtroCliente.ValorFiltroSi1
                             End If
                             txtTarifa_ValueCh(Nothing, Nothing)
                             ' This Return leaves before the txtCalle visibility update at the end,
@@ -294,34 +294,34 @@ Partial Public Class PickerDatos2
                             cxu(False)
                             FechaAlta.Visible = False
                             ' Fourteen tables are unfiltered; tables 6 and 11 keep their filters.
-                            cxk.removeFilter(0, 1, 2, 3, 4, 5, 7, 8, 9, 10, 12, 13, 14, 15)
+                            baseFicha.removeFilter(0, 1, 2, 3, 4, 5, 7, 8, 9, 10, 12, 13, 14, 15)
                             'fijamos la posición del la ultma empresa filtrada
                             Try
-                                If filtroEmpresa.ValorFiltroSi1 <> 0 Then cxk.tablas(7).BindingSourceMy.Position = filtroEmpresa.ValorFiltroSi1
+                                If filtroEmpresa.ValorFiltroSi1 <> 0 Then baseFicha.tablas(7).BindingSourceMy.Position = filtroEmpresa.ValorFiltroSi1
                             Catch ex As Exception
                             End Try
                             ' Unlike the edit modes, this assigns unconditionally, so a zero
-                            ' filter value also overwrites cxs.
-                            cxs = filtroCliente.ValorFiltroSi1
+                            ' filter value also overwrites valorFiltroCliente.
+                            valorFiltroCliente = filtroCliente.ValorFiltroSi1
                             txtTarifa_ValueCh(Nothing, Nothing)
 
                             txtNumero.Description = ModuloIdioma.ObtenerTraduccion("Foco a esta compañía")
-                            ' cxl still holds the value it had before this call.
-                            txtNumero.Text = cxl
+                            ' numeroFicha still holds the value it had before this call.
+                            txtNumero.Text = numeroFicha
                         Catch ex As Exception
 
                         End Try
                     Case 1
 
                         txtNumero.Description = ModuloIdioma.ObtenerTraduccion("Foco a otra compañía")
-                        txtNumero.Text = cxl
+                        txtNumero.Text = numeroFicha
                         Try
-                            cxk.removeFilter(0, 1, 2, 3, 4, 5, 7, 8, 9, 10, 12, 13, 14, 15)
-                            ' cxl is replaced here by the Codigo of the current row of table 6.
+                            baseFicha.removeFilter(0, 1, 2, 3, 4, 5, 7, 8, 9, 10, 12, 13, 14, 15)
+                            ' numeroFicha is replaced here by the Codigo of the current row of table 6.
                             ' txtNumero above still shows the old value until one of the branches
                             ' below sets it again.
-                            _dr = cxk.tablas(6).BindingSourceMy.Current
-                            cxl = _dr("Codigo")
+                            _dr = baseFicha.tablas(6).BindingSourceMy.Current
+                            numeroFicha = _dr("Codigo")
                             txtRegimen.SelectedIndex = 0
                             FechaAlta.Value = CType(_dr("FechaAlta"), Date)
                             DatePickerBaja.Value = CType(_dr("FechaBaja"), Date)
@@ -331,7 +331,7 @@ Partial Public Class PickerDatos2
                             ' source record.
                             cxu(chRecargo.ValueBoolean)
 
-                            cxk.relationSetRelations(_dr("Codigo"), True)
+                            baseFicha.relationSetRelations(_dr("Codigo"), True)
                             'Recuperamos la última posición del filtro de el cliente
                             Dim campos(11) As Integer
                             campos(0) = 1
@@ -367,12 +367,12 @@ Partial Public Class PickerDatos2
                             lstr(10) = _dr(19)
                             lstr(11) = _dr(20)
 
-                            cxk.setPosition(campos, valores, lstr)
+                            baseFicha.setPosition(campos, valores, lstr)
                             Try
-                                If filtroEmpresa.ValorFiltroSi1 <> 0 Then cxk.tablas(7).BindingSourceMy.Position = filtroEmpresa.ValorFiltroSi1
+                                If filtroEmpresa.ValorFiltroSi1 <> 0 Then baseFicha.tablas(7).BindingSourceMy.Position = filtroEmpresa.ValorFiltroSi1
                             Catch ex As Exception
                             End Try
-                            cxs = filtroCliente.ValorFiltroSi1
+                            valorFiltroCliente = filtroCliente.ValorFiltroSi1
                             txtTarifa_ValueCh(Nothing, Nothing)
 
 
@@ -382,21 +382,21 @@ Partial Public Class PickerDatos2
                             txtTarifa.Text = CStr(_dr(8))
 
                             ' Both branches reset _funcionalidad to 0. Only when column 3 equals 1
-                            ' is cxr set and cxn taken from DescuentoComercial; otherwise cxn is
+                            ' is numeroAlternativo set and descuento taken from DescuentoComercial; otherwise descuento is
                             ' 0.
                             If _dr(3) = 1 Then
                                 txtNumero.Description = ModuloIdioma.ObtenerTraduccion("Numero alternativo (CP)")
-                                txtNumero.Text = cxl
+                                txtNumero.Text = numeroFicha
                                 FechaAlta.Visible = False
                                 cbTpago.Text = _dr("DescuentoComercial")
-                                cxn = _dr("DescuentoComercial")
-                                cxr = True
+                                descuento = _dr("DescuentoComercial")
+                                numeroAlternativo = True
                                 _funcionalidad = 0
                             Else
-                                cxn = 0
+                                descuento = 0
                                 FechaAlta.Visible = False
                                 txtNumero.Description = ModuloIdioma.ObtenerTraduccion("Foco a esta compañía")
-                                txtNumero.Text = cxl
+                                txtNumero.Text = numeroFicha
                                 _funcionalidad = 0
                             End If
                             ' Both branches above end here, so txtCalle visibility is not updated
@@ -410,36 +410,36 @@ Partial Public Class PickerDatos2
                         End Try
                     Case 2
                         txtNumero.Description = ModuloIdioma.ObtenerTraduccion("Copiar factura a esta compañía")
-                        txtNumero.Text = cxl
+                        txtNumero.Text = numeroFicha
                         Try
                             cxu(False)
                             ' Table 8 is not in this list, and its current row is read below as
                             ' the source record.
-                            cxk.removeFilter(0, 1, 2, 3, 4, 5, 6, 7, 9, 10, 12, 13, 14, 15)
+                            baseFicha.removeFilter(0, 1, 2, 3, 4, 5, 6, 7, 9, 10, 12, 13, 14, 15)
 
                             txtRegimen.SelectedIndex = 0
                             FechaAlta.Visible = False
                             txtNumero.Description = ModuloIdioma.ObtenerTraduccion("Copiar factura a esta compañía")
-                            txtNumero.Text = cxl
+                            txtNumero.Text = numeroFicha
 
                             'Ahora nos traemos toda la ficha del cliente
-                            _dr = cxk.tablas(8).BindingSourceMy.Current
+                            _dr = baseFicha.tablas(8).BindingSourceMy.Current
                             ' relationNew runs before relations are set from the codigo of the
                             ' table 8 row.
-                            cxk.relationNew()
-                            cxk.relationSetRelations(_dr.Item("codigo"), True)
+                            baseFicha.relationNew()
+                            baseFicha.relationSetRelations(_dr.Item("codigo"), True)
                             'Recuperamos la última posicion del filtro de el cliente
                             Try
-                                If filtroEmpresa.ValorFiltroSi1 <> 0 Then cxk.tablas(7).BindingSourceMy.Position = filtroEmpresa.ValorFiltroSi1
+                                If filtroEmpresa.ValorFiltroSi1 <> 0 Then baseFicha.tablas(7).BindingSourceMy.Position = filtroEmpresa.ValorFiltroSi1
                             Catch ex As Exception
                             End Try
-                            cxs = filtroCliente.ValorFiltroSi1
+                            valorFiltroCliente = filtroCliente.ValorFiltroSi1
                             txtTarifa_ValueCh(Nothing, Nothing)
 
                             txtDtoPP.Text = _dr("dPP")
                             txtDtoComercial.Text = _dr("dtoComercial")
-                            cxn = _dr("dtoPP")
-                            cxo = 0
+                            descuento = _dr("dtoPP")
+                            descuento2 = 0
                             ' These values are assigned without "" &, so a DBNull value throws and
                             ' skips the rest. The error is logged.
                             txtDireccion.Text = _dr("Internet")

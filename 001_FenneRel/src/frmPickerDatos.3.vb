@@ -2,23 +2,23 @@ Partial Public Class frmPickerDatos
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Caption labels. Entry i pairs with ccb(i) and ccc(i).
+    ''' Caption labels. Entry i pairs with etiquetasValor(i) and tablasCampos(i).
     ''' </summary>
-    Private cca As New List(Of Label)
-    Private ccb As New List(Of Label)
+    Private etiquetasCampo As New List(Of Label)
+    Private etiquetasValor As New List(Of Label)
     ''' <summary>
     ''' Table indices of the enabled ticket fields, in display order.
     ''' </summary>
-    Private ccc As New List(Of Integer)
+    Private tablasCampos As New List(Of Integer)
     ''' <summary>
     ''' Table index of the field whose table is shown in the grid. It is matched against the label
     ''' Tags.
     ''' </summary>
-    Private cce As Integer
+    Private tablaGrid As Integer
     ''' <summary>
     ''' The base given by setBase, else the main window's.
     ''' </summary>
-    Private ReadOnly Property ccf As myDB
+    Private ReadOnly Property baseDatos As myDB
         Get
             Return If(cBase, ndb)
         End Get
@@ -26,7 +26,7 @@ Partial Public Class frmPickerDatos
     ''' <summary>
     ''' Code of the relation last picked in cbx_MouseClick.
     ''' </summary>
-    Private cci As Integer
+    Private relacionElegida As Integer
 
     Private Sub frmPickerDatos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' All steps share one Try, so a failure in any step silently skips the rest. The first
@@ -41,7 +41,7 @@ Partial Public Class frmPickerDatos
             btnEdicionProd.Visible = esEdicion
             cmLoadLabels()
             cmLoadTextBoxs()
-            If ccc.Count > 0 Then cce = ccc(0)
+            If tablasCampos.Count > 0 Then tablaGrid = tablasCampos(0)
             cmLoadSetLabels()
             ' Overwrites any value a caller set before showing the form.
             EsHomologada = My.Forms.frmMain.basculas.getIsMenHomo
@@ -55,17 +55,17 @@ Partial Public Class frmPickerDatos
     Private Sub cbx_MouseClick(sender As Object, e As EventArgs)
         Try
 
-            ' Works on the relations table (index 13) of dbEdicion, not on ccf.
+            ' Works on the relations table (index 13) of dbEdicion, not on baseDatos.
             Dim odp As New frmPicker
 
             odp.base = My.Forms.frmMain.dbEdicion
             odp.ltitulo.Text = MIMFenneRel.zy.pElijaRelacionAEstablecer
             odp.indexf = 13
             If odp.ShowDialog = Windows.Forms.DialogResult.OK Then
-                ' cci keeps the code of the chosen relation. That row's relations are then applied
-                ' to dbEdicion and listed in the tooltip. Cancel leaves cci and the relations
+                ' relacionElegida keeps the code of the chosen relation. That row's relations are then applied
+                ' to dbEdicion and listed in the tooltip. Cancel leaves relacionElegida and the relations
                 ' unchanged.
-                cci = CInt(My.Forms.frmMain.dbEdicion.tablas(13).BindingSourceMy.Current(cBD.tS_CODIGO))
+                relacionElegida = CInt(My.Forms.frmMain.dbEdicion.tablas(13).BindingSourceMy.Current(cBD.tS_CODIGO))
                 My.Forms.frmMain.dbEdicion.relationSetRelations(My.Forms.frmMain.dbEdicion.tablas(13).BindingSourceMy.Current(cBD.cRelationKey), False)
                 ToolTip1.SetToolTip(cbxRelaciones, My.Forms.frmMain.dbEdicion.relationGetAllHumanRelationOnlyOneString)
 
@@ -89,7 +89,7 @@ Partial Public Class frmPickerDatos
     ''' </summary>
     Private Sub cmLoadLabels()
         Try
-            With cca
+            With etiquetasCampo
                 .Clear()
                 .Add(lblCab1)
                 .Add(lblCab2)
@@ -104,7 +104,7 @@ Partial Public Class frmPickerDatos
                 .Add(lblCab11)
             End With
 
-            With ccb
+            With etiquetasValor
                 .Clear()
                 .Add(lblValCab1)
                 .Add(lblValCab2)
@@ -124,59 +124,59 @@ Partial Public Class frmPickerDatos
 
     Private Sub cmLoadTextBoxs()
         ' The order of the Add calls sets the order on screen. Example: with only abd and abf set,
-        ' ccc is {1, 2}, so slot 0 shows the weighing type and slot 1 the product. Each flag adds
+        ' tablasCampos is {1, 2}, so slot 0 shows the weighing type and slot 1 the product. Each flag adds
         ' a different table index, so no index repeats.
-        ccc.Clear()
+        tablasCampos.Clear()
         With Globales.matchRefrech
-            If .Table_RowVictoria Then ccc.Add(7)
-            If .Table_RowNumber Then ccc.Add(1)
-            If .Table_RowGoles Then ccc.Add(3)
-            If .Table_RowOposito Then ccc.Add(2)
-            If .Table_RowGolesRival Then ccc.Add(4)
-            If .Table_RowResult Then ccc.Add(5)
-            If .Table_RowGolesPos1 Then ccc.Add(9)
-            If .Table_RowGolesPos2 Then ccc.Add(12)
-            If .Table_RowGolesPos3 Then ccc.Add(15)
-            If .Table_RowGolesPos4 Then ccc.Add(10)
-            If .Table_RowComentario Then ccc.Add(14)
+            If .Table_RowVictoria Then tablasCampos.Add(7)
+            If .Table_RowNumber Then tablasCampos.Add(1)
+            If .Table_RowGoles Then tablasCampos.Add(3)
+            If .Table_RowOposito Then tablasCampos.Add(2)
+            If .Table_RowGolesRival Then tablasCampos.Add(4)
+            If .Table_RowResult Then tablasCampos.Add(5)
+            If .Table_RowGolesPos1 Then tablasCampos.Add(9)
+            If .Table_RowGolesPos2 Then tablasCampos.Add(12)
+            If .Table_RowGolesPos3 Then tablasCampos.Add(15)
+            If .Table_RowGolesPos4 Then tablasCampos.Add(10)
+            If .Table_RowComentario Then tablasCampos.Add(14)
         End With
 
-        ' Slot i of cca and ccb shows the field at ccc(i). The Tag carries the table index so
-        ' other methods can find the slot for cce. There are eleven flags and eleven label slots,
-        ' which keeps i in range. Slots past ccc.Count are not touched here and keep their earlier
+        ' Slot i of etiquetasCampo and etiquetasValor shows the field at tablasCampos(i). The Tag carries the table index so
+        ' other methods can find the slot for tablaGrid. There are eleven flags and eleven label slots,
+        ' which keeps i in range. Slots past tablasCampos.Count are not touched here and keep their earlier
         ' visibility.
-        For i As Integer = 0 To ccc.Count - 1
-            cca(i).Visible = True
-            cca(i).Tag = ccc(i)
-            Select Case ccc(i)
+        For i As Integer = 0 To tablasCampos.Count - 1
+            etiquetasCampo(i).Visible = True
+            etiquetasCampo(i).Tag = tablasCampos(i)
+            Select Case tablasCampos(i)
                 Case 7
-                    cca(i).Text = MIMFenneRel.zy.pEmpresa & " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pEmpresa & " : "
                 Case 1
-                    cca(i).Text = MIMFenneRel.zy.pTipoPesada & " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pTipoPesada & " : "
                 Case 3
-                    cca(i).Text = MIMFenneRel.zy.pProveedoresClientes & " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pProveedoresClientes & " : "
                 Case 2
-                    cca(i).Text = MIMFenneRel.zy.pProducto + " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pProducto + " : "
                 Case 4
-                    cca(i).Text = MIMFenneRel.zy.pTransportista & " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pTransportista & " : "
                 Case 5
-                    cca(i).Text = MIMFenneRel.zy.pConductor & " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pConductor & " : "
                 Case 9
-                    cca(i).Text = MIMFenneRel.zy.pOrigen & " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pOrigen & " : "
                 Case 12
-                    cca(i).Text = MIMFenneRel.zy.pDestino & " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pDestino & " : "
                 Case 15
-                    cca(i).Text = MIMFenneRel.zy.pLibres & " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pLibres & " : "
                 Case 10
-                    cca(i).Text = MIMFenneRel.zy.pRemolque & " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pRemolque & " : "
                 Case 14
-                    cca(i).Text = MIMFenneRel.zy.pContenedor & " : "
+                    etiquetasCampo(i).Text = MIMFenneRel.zy.pContenedor & " : "
             End Select
 
-            ccb(i).Visible = True
-            ccb(i).Tag = ccc(i)
+            etiquetasValor(i).Visible = True
+            etiquetasValor(i).Tag = tablasCampos(i)
             ' Shows the first two columns of the table's current row, joined by a dash.
-            ccb(i).Text = ccf.tablas(ccc(i)).getCurrentValue(0) + MIMFenneRel.Literales.guion + ccf.tablas(ccc(i)).getCurrentValue(1)
+            etiquetasValor(i).Text = baseDatos.tablas(tablasCampos(i)).getCurrentValue(0) + MIMFenneRel.Literales.guion + baseDatos.tablas(tablasCampos(i)).getCurrentValue(1)
         Next
 
     End Sub
@@ -187,17 +187,17 @@ Partial Public Class frmPickerDatos
 
 
             ' Only visible slots are compared, so slots with no field cannot match. The slot whose
-            ' Tag equals cce is highlighted in the grid colour and the grid is reloaded for it. If
+            ' Tag equals tablaGrid is highlighted in the grid colour and the grid is reloaded for it. If
             ' no slot matches, the grid keeps its previous source.
-            For i = 0 To cca.Count - 1
-                If cca(i).Visible Then
-                    If cca(i).Tag = cce Then
-                        cca(i).BackColor = dgDatosEsp.BackgroundColor
-                        ccb(i).BackColor = dgDatosEsp.BackgroundColor
+            For i = 0 To etiquetasCampo.Count - 1
+                If etiquetasCampo(i).Visible Then
+                    If etiquetasCampo(i).Tag = tablaGrid Then
+                        etiquetasCampo(i).BackColor = dgDatosEsp.BackgroundColor
+                        etiquetasValor(i).BackColor = dgDatosEsp.BackgroundColor
                         cmLoadGrid()
                     Else
-                        cca(i).BackColor = Me.BackColor
-                        ccb(i).BackColor = Me.BackColor
+                        etiquetasCampo(i).BackColor = Me.BackColor
+                        etiquetasValor(i).BackColor = Me.BackColor
                     End If
                 End If
             Next
@@ -214,8 +214,8 @@ Partial Public Class frmPickerDatos
             ' Clearing DataSource first makes the grid rebuild its columns for the new table
             ' before the headers are renamed by position.
             dgDatosEsp.DataSource = Nothing
-            dgDatosEsp.DataSource = ccf.tablas(cce).bindingsourceMy
-            cmSetGridHeaders(cce)
+            dgDatosEsp.DataSource = baseDatos.tablas(tablaGrid).bindingsourceMy
+            cmSetGridHeaders(tablaGrid)
             ' Items are added in column order, so SelectedIndex is also the grid column index that
             ' the filter receives.
             cbxCamposABuscar.Items.Clear()
@@ -223,8 +223,8 @@ Partial Public Class frmPickerDatos
                 cbxCamposABuscar.Items.Add(dgDatosEsp.Columns(i).HeaderText)
             Next
             ' The table supplies its own default search column.
-            cbxCamposABuscar.SelectedIndex = ccf.tablas(cce).indiceDefecto
-            ccf.tablas(cce).ArreglarElGrid(dgDatosEsp, True)
+            cbxCamposABuscar.SelectedIndex = baseDatos.tablas(tablaGrid).indiceDefecto
+            baseDatos.tablas(tablaGrid).ArreglarElGrid(dgDatosEsp, True)
         Catch ex As Exception
         End Try
     End Sub
@@ -431,12 +431,12 @@ Partial Public Class frmPickerDatos
         Try
 
             ' Stores the grid's current row as the table's selection and refreshes the matching
-            ' value label. Exit For is enough because each table index appears only once in ccc.
-            For i = 0 To ccc.Count - 1
-                If cca(i).Tag = cce Then
-                    ccf.tablas(ccc(i)).drw = ccf.tablas(ccc(i)).bindingsourceMy.Current
+            ' value label. Exit For is enough because each table index appears only once in tablasCampos.
+            For i = 0 To tablasCampos.Count - 1
+                If etiquetasCampo(i).Tag = tablaGrid Then
+                    baseDatos.tablas(tablasCampos(i)).drw = baseDatos.tablas(tablasCampos(i)).bindingsourceMy.Current
 
-                    ccb(i).Text = ccf.tablas(ccc(i)).bindingsourceMy.Current(0) & MIMFenneRel.Literales.guion & ccf.tablas(ccc(i)).bindingsourceMy.Current(1)
+                    etiquetasValor(i).Text = baseDatos.tablas(tablasCampos(i)).bindingsourceMy.Current(0) & MIMFenneRel.Literales.guion & baseDatos.tablas(tablasCampos(i)).bindingsourceMy.Current(1)
                     Exit For
                 End If
             Next
@@ -530,9 +530,9 @@ Partial Public Class frmPickerDatos
             ' Empty text clears the filter. Otherwise the column chosen in cbxCamposABuscar is
             ' filtered by the typed text on every change.
             If String.IsNullOrEmpty(txtFilter.Text) Then
-                ccf.tablas(cce).FilterBindingSourceRemove()
+                baseDatos.tablas(tablaGrid).FilterBindingSourceRemove()
             Else
-                ccf.tablas(cce).FilterBindingSourceAdd(cbxCamposABuscar.SelectedIndex, txtFilter.Text)
+                baseDatos.tablas(tablaGrid).FilterBindingSourceAdd(cbxCamposABuscar.SelectedIndex, txtFilter.Text)
             End If
         Catch ex As Exception
         End Try

@@ -94,7 +94,7 @@ Partial Public Class frmPickerDatos
     ''' A clicked value label: its field becomes the one chosen in the grid.
     ''' </summary>
     Private Sub showInfoSeccion()
-        cce = cSeccion
+        tablaGrid = cSeccion
         cmLoadSetLabels()
     End Sub
 End Class

@@ -1,7 +1,7 @@
 Partial Public Class frmSettings
     Inherits System.Windows.Forms.Form
 
-    Private cum As New Globales.ColorConfig
+    Private coloresTema As New Globales.ColorConfig
 
     ''' <summary>
     ''' Copies the form's values into the shared settings objects first, so the save calls that
@@ -412,16 +412,16 @@ Partial Public Class frmSettings
     End Sub
 
     ''' <summary>
-    ''' The theme index is passed to agk together with cum, and the button colours are read from cum
-    ''' only after that call.
+    ''' The theme index is passed to loadTema together with coloresTema, and the button colours are
+    ''' read from coloresTema only after that call.
     ''' </summary>
     Private Sub cbThemeManager_SelectedIndexChanged(sender As Object, e As EventArgs)
-        Globales.loadTema(cbstyle.SelectedIndex, Me.cum)
-        icColorProfundo.ColorGeneral = cum.ColorMarco
-        icColorSuperficie.ColorGeneral = cum.ColorSecundario
-        icColorTnormal.ColorGeneral = cum.ColorTexto
-        icColorTresalte.ColorGeneral = cum.ColorTextoResaltado
-        icColorResalte.ColorGeneral = cum.ColorSeleccionado
+        Globales.loadTema(cbstyle.SelectedIndex, Me.coloresTema)
+        icColorProfundo.ColorGeneral = coloresTema.ColorMarco
+        icColorSuperficie.ColorGeneral = coloresTema.ColorSecundario
+        icColorTnormal.ColorGeneral = coloresTema.ColorTexto
+        icColorTresalte.ColorGeneral = coloresTema.ColorTextoResaltado
+        icColorResalte.ColorGeneral = coloresTema.ColorSeleccionado
     End Sub
 
     ''' <summary>

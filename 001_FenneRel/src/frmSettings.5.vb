@@ -2,18 +2,18 @@ Partial Public Class frmSettings
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' These five lists are kept in step: entry i of each belongs to custom field i. cux fills them
-    ''' in order 0 to 9, and cuy depends on that order.
+    ''' These five lists are kept in step: entry i of each belongs to custom field i. cargarCamposLibres fills them
+    ''' in order 0 to 9, and aplicarCamposLibres depends on that order.
     ''' </summary>
-    Private cun As New List(Of garreniaSwitch)
-    Private cuo As New List(Of garreniaSwitch)
-    Private cup As New List(Of garreniaTextBox)
-    Private cuq As New List(Of garreniaTextBox)
-    Private cur As New List(Of garreniaTextBox)
+    Private swVisibles As New List(Of garreniaSwitch)
+    Private swObligatorios As New List(Of garreniaSwitch)
+    Private tNombres As New List(Of garreniaTextBox)
+    Private tTablas As New List(Of garreniaTextBox)
+    Private tCeldas As New List(Of garreniaTextBox)
 
     ''' <summary>
     ''' Only an OK result changes anything, so Cancel keeps the previous colour. The swatch is read
-    ''' back from cum, so it always shows the value that will be saved.
+    ''' back from coloresTema, so it always shows the value that will be saved.
     ''' </summary>
     Private Sub t0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
@@ -22,8 +22,8 @@ Partial Public Class frmSettings
                 .AnyColor = True
                 .FullOpen = True
                 If .ShowDialog() = DialogResult.OK Then
-                    cum.ColorMarco = .Color
-                    icColorProfundo.ColorGeneral = cum.ColorMarco
+                    coloresTema.ColorMarco = .Color
+                    icColorProfundo.ColorGeneral = coloresTema.ColorMarco
                 End If
             End With
         Catch ex As Exception
@@ -38,8 +38,8 @@ Partial Public Class frmSettings
                 .AnyColor = True
                 .FullOpen = True
                 If .ShowDialog() = DialogResult.OK Then
-                    cum.ColorSecundario = .Color
-                    icColorSuperficie.ColorGeneral = cum.ColorSecundario
+                    coloresTema.ColorSecundario = .Color
+                    icColorSuperficie.ColorGeneral = coloresTema.ColorSecundario
                 End If
             End With
         Catch ex As Exception
@@ -54,8 +54,8 @@ Partial Public Class frmSettings
                 .AnyColor = True
                 .FullOpen = True
                 If .ShowDialog() = DialogResult.OK Then
-                    cum.ColorSeleccionado = .Color
-                    icColorResalte.ColorGeneral = cum.ColorSeleccionado
+                    coloresTema.ColorSeleccionado = .Color
+                    icColorResalte.ColorGeneral = coloresTema.ColorSeleccionado
                 End If
             End With
         Catch ex As Exception
@@ -70,8 +70,8 @@ Partial Public Class frmSettings
                 .AnyColor = True
                 .FullOpen = True
                 If .ShowDialog() = DialogResult.OK Then
-                    cum.ColorTexto = .Color
-                    icColorTnormal.ColorGeneral = cum.ColorTexto
+                    coloresTema.ColorTexto = .Color
+                    icColorTnormal.ColorGeneral = coloresTema.ColorTexto
                 End If
             End With
         Catch ex As Exception
@@ -86,8 +86,8 @@ Partial Public Class frmSettings
                 .AnyColor = True
                 .FullOpen = True
                 If .ShowDialog() = DialogResult.OK Then
-                    cum.ColorTextoResaltado = .Color
-                    icColorTresalte.ColorGeneral = cum.ColorTextoResaltado
+                    coloresTema.ColorTextoResaltado = .Color
+                    icColorTresalte.ColorGeneral = coloresTema.ColorTextoResaltado
                 End If
             End With
         Catch ex As Exception
@@ -100,7 +100,7 @@ Partial Public Class frmSettings
     ''' was.
     ''' </summary>
     Private Sub GuardarColores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Globales.ColorDefecto = cum
+        Globales.ColorDefecto = coloresTema
     End Sub
 
     Private Sub swMostrarAccionesAutomaticas_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -183,10 +183,10 @@ Partial Public Class frmSettings
 
     Private Sub bQuitarReporteSQL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            ' Positions in _lsReportesSQL must match positions in alh. With no selection the index
+            ' Positions in _lsReportesSQL must match positions in Boleras. With no selection the index
             ' is -1, RemoveAt throws, and nothing is removed.
             Globales.cuadrillas.Boleras.RemoveAt(_lsReportesSQL.SelectedIndex)
-            cut()
+            listarReportesSQL()
         Catch ex As Exception
 
         End Try
@@ -200,7 +200,7 @@ Partial Public Class frmSettings
         ' This stores the combo index, not the report name, so saved entries depend on the order
         ' of the combo items.
         Globales.cuadrillas.Boleras.Add(_cmbReportesSQL.SelectedIndex)
-        cut()
+        listarReportesSQL()
     End Sub
 
 
@@ -208,7 +208,7 @@ Partial Public Class frmSettings
     ''' Separate Try blocks let a failure with the switch icons still leave the buttons and the
     ''' report combo set up.
     ''' </summary>
-    Private Sub cuw()
+    Private Sub prepararControles()
         b.modToast.estilo.pintaYColorea(Me)
 
         Try
@@ -253,7 +253,7 @@ Partial Public Class frmSettings
 
     ''' <summary>
     ''' This saves Camposlibres as it is now. Text typed into the controls only gets there through
-    ''' cuy.
+    ''' aplicarCamposLibres.
     ''' </summary>
     Private Sub GuardarCamposLibres_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         b.modToast.campoLibre.saveToXML()
@@ -263,9 +263,9 @@ Partial Public Class frmSettings
     ''' Call this once. A second call appends ten more controls, although indices 0 to 9 still refer
     ''' to the first set.
     ''' </summary>
-    Private Sub cux()
+    Private Sub cargarCamposLibres()
         Try
-            cun.AddRange({SWcampoLibreVisible0,
+            swVisibles.AddRange({SWcampoLibreVisible0,
                           SWcampoLibreVisible1,
                           SWcampoLibreVisible2,
                           SWcampoLibreVisible3,
@@ -275,7 +275,7 @@ Partial Public Class frmSettings
                           SWcampoLibreVisible7,
                           SWcampoLibreVisible8,
                           SWcampoLibreVisible9})
-            cuo.AddRange({SWcampoLibreObligatorio0,
+            swObligatorios.AddRange({SWcampoLibreObligatorio0,
                           SWcampoLibreObligatorio1,
                           SWcampoLibreObligatorio2,
                           SWcampoLibreObligatorio3,
@@ -285,7 +285,7 @@ Partial Public Class frmSettings
                           SWcampoLibreObligatorio7,
                           SWcampoLibreObligatorio8,
                           SWcampoLibreObligatorio9})
-            cup.AddRange({tcampolibre0,
+            tNombres.AddRange({tcampolibre0,
                           tcampolibre1,
                           tcampolibre2,
                           tcampolibre3,
@@ -295,7 +295,7 @@ Partial Public Class frmSettings
                           tcampolibre7,
                           tcampolibre8,
                           tcampolibre9})
-            cuq.AddRange({tcampolibretabla0,
+            tTablas.AddRange({tcampolibretabla0,
                           tcampolibretabla1,
                           tcampolibretabla2,
                           tcampolibretabla3,
@@ -305,7 +305,7 @@ Partial Public Class frmSettings
                           tcampolibretabla7,
                           tcampolibretabla8,
                           tcampolibretabla9})
-            cur.AddRange({tcampolibrecelda0,
+            tCeldas.AddRange({tcampolibrecelda0,
                           tcampolibrecelda1,
                           tcampolibrecelda2,
                           tcampolibrecelda3,
@@ -319,15 +319,15 @@ Partial Public Class frmSettings
             ' There are ten controls per list. More than ten fields throws at index 10 and the
             ' rest are skipped. With fewer fields, the spare controls keep their designer values.
             For i As Integer = 0 To b.modToast.campoLibre.Camposlibres.Count - 1
-                cuo(i).ValueBoolean = b.modToast.campoLibre.Camposlibres.ElementAt(i).Required
-                cun(i).ValueBoolean = b.modToast.campoLibre.Camposlibres(i).Visible
+                swObligatorios(i).ValueBoolean = b.modToast.campoLibre.Camposlibres.ElementAt(i).Required
+                swVisibles(i).ValueBoolean = b.modToast.campoLibre.Camposlibres(i).Visible
 
-                cup(i).Text = b.modToast.campoLibre.Camposlibres(i).Name
+                tNombres(i).Text = b.modToast.campoLibre.Camposlibres(i).Name
                 ' The index is appended, so field 3 gets a.ay.epn followed by "3".
-                cup(i).Description = a.ay.epn & CStr(i)
+                tNombres(i).Description = a.ay.epn & CStr(i)
 
-                cuq(i).Text = b.modToast.campoLibre.Camposlibres(i).LinkTable
-                cur(i).Text = b.modToast.campoLibre.Camposlibres(i).LinkCol
+                tTablas(i).Text = b.modToast.campoLibre.Camposlibres(i).LinkTable
+                tCeldas(i).Text = b.modToast.campoLibre.Camposlibres(i).LinkCol
             Next
         Catch ex As Exception
 
@@ -340,26 +340,26 @@ Partial Public Class frmSettings
     ''' throws inside the loop: fields before it are already changed in memory, but saveToXML is not
     ''' reached.
     ''' </summary>
-    Private Sub cuy()
+    Private Sub aplicarCamposLibres()
         Try
             For i As Integer = 0 To b.modToast.campoLibre.Camposlibres.Count - 1
-                b.modToast.campoLibre.Camposlibres(i).Required = cuo(i).ValueBoolean
-                b.modToast.campoLibre.Camposlibres(i).Visible = cun(i).ValueBoolean
+                b.modToast.campoLibre.Camposlibres(i).Required = swObligatorios(i).ValueBoolean
+                b.modToast.campoLibre.Camposlibres(i).Visible = swVisibles(i).ValueBoolean
 
-                b.modToast.campoLibre.Camposlibres(i).Name = cup(i).Text
-                cup(i).Description = a.ay.epn & CStr(i)
+                b.modToast.campoLibre.Camposlibres(i).Name = tNombres(i).Text
+                tNombres(i).Description = a.ay.epn & CStr(i)
 
                 ' An empty box is filled with a.ay.gzq before parsing, so it is not parsed as an
                 ' empty string.
-                If String.IsNullOrEmpty(cuq(i).Text) Then
-                    cuq(i).Text = a.ay.gzq
+                If String.IsNullOrEmpty(tTablas(i).Text) Then
+                    tTablas(i).Text = a.ay.gzq
                 End If
-                b.modToast.campoLibre.Camposlibres(i).LinkTable = Integer.Parse(cuq(i).Text)
+                b.modToast.campoLibre.Camposlibres(i).LinkTable = Integer.Parse(tTablas(i).Text)
 
-                If String.IsNullOrEmpty(cur(i).Text) Then
-                    cur(i).Text = a.ay.gzq
+                If String.IsNullOrEmpty(tCeldas(i).Text) Then
+                    tCeldas(i).Text = a.ay.gzq
                 End If
-                b.modToast.campoLibre.Camposlibres(i).LinkCol = Integer.Parse(cur(i).Text)
+                b.modToast.campoLibre.Camposlibres(i).LinkCol = Integer.Parse(tCeldas(i).Text)
             Next
             b.modToast.campoLibre.saveToXML()
         Catch ex As Exception

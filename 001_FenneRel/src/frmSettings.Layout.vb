@@ -482,8 +482,8 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub frmSettings_Load(sender As Object, e As EventArgs)
         cargarValores()
-        cuw()
-        cux()
+        prepararControles()
+        cargarCamposLibres()
         cargarOpcionGeneral()
     End Sub
 
@@ -528,13 +528,13 @@ Partial Public Class frmSettings
     ''' What the settings file of Globales does not hold: the free fields.
     ''' </summary>
     Private Sub salvarConfig()
-        cuy()
+        aplicarCamposLibres()
     End Sub
 
     ''' <summary>
     ''' Lists the SQL reports chosen (their indexes in the report combo).
     ''' </summary>
-    Private Sub cut()
+    Private Sub listarReportesSQL()
         lsReportesSQL.Items.Clear()
         For Each i As Integer In Globales.cuadrillas.Boleras
             lsReportesSQL.Items.Add(i)
