@@ -6,13 +6,13 @@ Partial Public Class frmNodeEditor
     ''' shown in cmbList_Maquinaria, and elements 2 to 26 are field values that btnFiltrar_Click
     ''' copies by position.
     ''' </summary>
-    Private cic As List(Of String())
+    Private presetsMaquinaria As List(Of String())
     ''' <summary>
     ''' Saves the selected node's settings to a file in the program folder, named after the cmbNodos
     ''' entry. Returns True on success. On any exception it shows the message and returns False, and
     ''' that includes having no node selected, since Items(-1) throws.
     ''' </summary>
-    Private Function cim() As Boolean
+    Private Function guardarNodo() As Boolean
 
         Try
             Dim rutaArchivo As String = My.Application.Info.DirectoryPath & a.ay.gce & cmbNodos.Items(cmbNodos.SelectedIndex) & a.ay.dic
@@ -318,12 +318,12 @@ Partial Public Class frmNodeEditor
         End With
     End Sub
     ''' <summary>
-    ''' These messages reuse the same frmToast default instance that cim already showed, so the
+    ''' These messages reuse the same frmToast default instance that guardarNodo already showed, so the
     ''' title and text set here replace the ones set there.
     ''' </summary>
     Private Sub btGrabar_Click(sender As Object, e As EventArgs)
         Try
-            If cim() Then
+            If guardarNodo() Then
                 Dim frm As frmToast = My.Forms.frmToast
                 frm.Titulo = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.fbe)
                 frm.Mensaje = clsPrincipal.Idioma.ObtenerTraduccion(a.ay.ffe)
@@ -341,13 +341,13 @@ Partial Public Class frmNodeEditor
         End Try
     End Sub
     ''' <summary>
-    ''' Refills cic with the five presets and lists in cmbList_Maquinaria only the rows whose
+    ''' Refills presetsMaquinaria with the five presets and lists in cmbList_Maquinaria only the rows whose
     ''' element 0 equals the current type index. Every row must keep 27 entries in the order
     ''' btnFiltrar_Click reads.
     ''' </summary>
     Private Sub cmbFiltrarPorTipo()
         Try
-            Dim lista = cic
+            Dim lista = presetsMaquinaria
             ' The list is cleared first so repeated type changes do not add the rows again.
             lista.Clear()
             lista.Add(New String() {a.ay.dbb, a.ay.gem, a.ay.gen, a.ay.geo, a.ay.gep, a.ay.ddh, a.ay.dbb, a.ay.dbc, a.ay.dbc, a.ay.dbb, a.ay.geq, a.ay.ddh, a.ay.ger, a.ay.ddh, a.ay.dbc, a.ay.ddj, a.ay.ddo, a.ay.ges, a.ay.geu, a.ay.gev, a.ay.gew, a.ay.dbb, a.ay.gex, a.ay.gey, a.ay.dbb, a.ay.das, a.ay.das})
@@ -359,7 +359,7 @@ Partial Public Class frmNodeEditor
 
             Dim combo = cmbList_Maquinaria.Items
             combo.Clear()
-            For Each cVal In cic
+            For Each cVal In presetsMaquinaria
                 Dim cPos As Integer = Integer.Parse(cVal.ElementAt(0))
                 If cPos = cmbTipo.SelectedIndex Then cmbList_Maquinaria.Items.Add(cVal.ElementAt(1))
             Next
@@ -387,12 +387,12 @@ Partial Public Class frmNodeEditor
         Dim cont As Integer = 0
         ' Rows are matched on the display name in element 1. With duplicate names, the first
         ' matching row wins.
-        For cont = 0 To cic.Count - 1
-            If cic.ElementAt(cont).ElementAt(1) = cmbList_Maquinaria.Text Then
+        For cont = 0 To presetsMaquinaria.Count - 1
+            If presetsMaquinaria.ElementAt(cont).ElementAt(1) = cmbList_Maquinaria.Text Then
                 Exit For
             End If
         Next
-        Dim nodoFounded = cic.ElementAt(cont)
+        Dim nodoFounded = presetsMaquinaria.ElementAt(cont)
 
         txtMdle_Nombre_B.Text = nodoFounded(2)
         txtMdle_Ip_B.Text = nodoFounded(3)
