@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 
 ''' <summary>
-''' Manual weighing and ticket edit: the plainest layout of the controls PickerDatos2.4.vb uses
+''' Manual weighing and ticket edit: the plainest layout of the controls PickerDatos2.Weighing.vb uses
 ''' (plate, gross, tare and net, the three extra tares, notes, free fields, the save box), with
 ''' the handlers that have no Handles clauses wired here; and the two steps nothing held, loading
 ''' the boxes and saving them.

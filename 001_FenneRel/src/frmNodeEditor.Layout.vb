@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The weighbridge node editor: the plainest layout of the controls in frmNodeEditor.vb, the node
 ''' list on the left and the node's fields on the tab pages. The relay and printer pickers of
-''' frmNodeEditor.5.vb have no Handles clauses: they are wired here.
+''' frmNodeEditor.Selection.vb have no Handles clauses: they are wired here.
 ''' </summary>
 Partial Public Class frmNodeEditor
     Inherits System.Windows.Forms.Form
@@ -180,7 +180,7 @@ Partial Public Class frmNodeEditor
         Me.ClientSize = New Size(1000, 700)
         Me.Controls.Add(Me.tab)
         Me.Controls.Add(Me.pNodos)
-        ' Handlers of frmNodeEditor.5.vb
+        ' Handlers of frmNodeEditor.Selection.vb
         AddHandler Me.Load, AddressOf frmNodeEditor_Load
         AddHandler Me.Load, AddressOf refr_Tmr
         AddHandler Me.cbBoard.SelectedIndexChanged, AddressOf sel_board

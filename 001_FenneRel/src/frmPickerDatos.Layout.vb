@@ -1,5 +1,5 @@
 ''' <summary>
-''' The weighing data selection: the plainest layout of the controls frmPickerDatos.3.vb uses, the
+''' The weighing data selection: the plainest layout of the controls frmPickerDatos.Fields.vb uses, the
 ''' eleven field slots (caption and chosen value) on the left, the grid of the chosen field's table
 ''' with its search on the right, the accept and cancel buttons below. Its handlers have no Handles
 ''' clauses: they are wired here.

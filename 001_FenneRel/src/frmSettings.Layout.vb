@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The weighbridge settings window: the plainest layout of the controls in frmSettings.vb and of
-''' the ones the code of frmSettings.4.vb and frmSettings.5.vb uses besides, one tab page a group
+''' the ones the code of frmSettings.Options.vb and frmSettings.ColorsAndFields.vb uses besides, one tab page a group
 ''' in a flowing list, the accept and cancel buttons below. The handlers of .4 and .5 have no
 ''' Handles clauses: they are wired here.
 ''' </summary>
@@ -415,7 +415,7 @@ Partial Public Class frmSettings
         Me.ClientSize = New Size(1000, 700)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.IlerPanel1)
-        ' Handlers of frmSettings.4.vb and frmSettings.5.vb
+        ' Handlers of frmSettings.Options.vb and frmSettings.ColorsAndFields.vb
         AddHandler Me.Load, AddressOf frmSettings_Load
         AddHandler Me.IlerBoton1.Click, AddressOf butAceptar_Click
         AddHandler Me.bCancel.Click, AddressOf butCancelar_Click
