@@ -49,16 +49,16 @@ Public Class FoundationTests
     <Fact>
     Public Sub SettingsSavedAreReadBackAtTheNextStart()
         ' Only the sections that do not join their fields with a hidden separator come back.
-        Globales.configuracion.Table_RowGoles = False
+        Globales.configuracion.Table_RowCliPro = False
         Globales.ordenColumnas.Columna3 = 7
         Globales.grabarConfiguracion()
-        Globales.configuracion.Table_RowGoles = True
+        Globales.configuracion.Table_RowCliPro = True
         Globales.ordenColumnas.Columna3 = 0
         Globales.leerConfiguracion()
-        Assert.False(Globales.configuracion.Table_RowGoles)
-        Assert.True(Globales.configuracion.Table_RowGolesRival)
+        Assert.False(Globales.configuracion.Table_RowCliPro)
+        Assert.True(Globales.configuracion.Table_RowTransportista)
         Assert.Equal(7, Globales.ordenColumnas.Columna3)
-        Globales.configuracion.Table_RowGoles = True
+        Globales.configuracion.Table_RowCliPro = True
         Globales.ordenColumnas.Columna3 = 0
         File.Delete(FenneRel.My.MyProject.Application.Info.DirectoryPath & ay.dte())
     End Sub

@@ -56,7 +56,7 @@ Public Class PickerTests
         Datos()
         Dim db As myDB = DatabaseTests.Abrir()
         Dim antes = Globales.matchRefrech
-        Globales.matchRefrech = New Globales.MatchsColors With {.Table_RowGoles = True, .Table_RowOposito = True}
+        Globales.matchRefrech = New Globales.MatchsColors With {.Table_RowCliPro = True, .Table_RowProducto = True}
         Try
             db.tablas(3).FillBindingSource(0, "T12_")
             db.tablas(2).FillBindingSource(0, "T12_")

@@ -128,17 +128,17 @@ Partial Public Class frmPickerDatos
         ' a different table index, so no index repeats.
         tablasCampos.Clear()
         With Globales.matchRefrech
-            If .Table_RowVictoria Then tablasCampos.Add(7)
-            If .Table_RowNumber Then tablasCampos.Add(1)
-            If .Table_RowGoles Then tablasCampos.Add(3)
-            If .Table_RowOposito Then tablasCampos.Add(2)
-            If .Table_RowGolesRival Then tablasCampos.Add(4)
-            If .Table_RowResult Then tablasCampos.Add(5)
-            If .Table_RowGolesPos1 Then tablasCampos.Add(9)
-            If .Table_RowGolesPos2 Then tablasCampos.Add(12)
-            If .Table_RowGolesPos3 Then tablasCampos.Add(15)
-            If .Table_RowGolesPos4 Then tablasCampos.Add(10)
-            If .Table_RowComentario Then tablasCampos.Add(14)
+            If .Table_RowEmpresa Then tablasCampos.Add(7)
+            If .Table_RowTipoPesada Then tablasCampos.Add(1)
+            If .Table_RowCliPro Then tablasCampos.Add(3)
+            If .Table_RowProducto Then tablasCampos.Add(2)
+            If .Table_RowTransportista Then tablasCampos.Add(4)
+            If .Table_RowConductor Then tablasCampos.Add(5)
+            If .Table_RowOrigen Then tablasCampos.Add(9)
+            If .Table_RowDestino Then tablasCampos.Add(12)
+            If .Table_RowTextoLibre Then tablasCampos.Add(15)
+            If .Table_RowRemolque Then tablasCampos.Add(10)
+            If .Table_RowContenedor Then tablasCampos.Add(14)
         End With
 
         ' Slot i of etiquetasCampo and etiquetasValor shows the field at tablasCampos(i). The Tag carries the table index so

@@ -515,7 +515,7 @@ Partial Public Class frmSettings
         End With
         With Globales.ColorDefecto
             tstylegrid.Text = CStr(.AltoFilasDatagridView) : tstylescale.Text = CStr(.GrosorBorde) : tstyleTextSizeNormal.Text = CStr(.TamanoFuenteGeneral)
-            tstyleTextSizeSmall.Text = CStr(.TamanoFuenteCambio) : tstyleTextSizeBig.Text = CStr(.TamanoFuenteVictorias)
+            tstyleTextSizeSmall.Text = CStr(.TamanoFuenteCambio) : tstyleTextSizeBig.Text = CStr(.TamanoFuenteGrande)
         End With
         With Globales.cuadrillas
             swImpresion1.ValueBoolean = .UsarCuadrillas : txtImpresion1.Text = CStr(.NumeroBoleras) : txtImpresion2.Text = CStr(.Minimo)

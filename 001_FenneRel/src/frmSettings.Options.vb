@@ -131,7 +131,7 @@ Partial Public Class frmSettings
         Globales.ColorDefecto.GrosorBorde = Integer.Parse(tstylescale.Text)
         Globales.ColorDefecto.TamanoFuenteGeneral = Integer.Parse(tstyleTextSizeNormal.Text)
         Globales.ColorDefecto.TamanoFuenteCambio = Integer.Parse(tstyleTextSizeSmall.Text)
-        Globales.ColorDefecto.TamanoFuenteVictorias = Integer.Parse(tstyleTextSizeBig.Text)
+        Globales.ColorDefecto.TamanoFuenteGrande = Integer.Parse(tstyleTextSizeBig.Text)
         With Globales.cuadrillas
             .UsarCuadrillas = swImpresion1.ValueBoolean
             .NumeroBoleras = Integer.Parse(txtImpresion1.Text)
@@ -145,37 +145,37 @@ Partial Public Class frmSettings
     ''' pressed.
     ''' </summary>
     Private Sub Opcion1_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowVictoria = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowEmpresa = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion2_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowNumber = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowTipoPesada = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion3_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowGoles = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowCliPro = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion4_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowOposito = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowProducto = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion5_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowGolesRival = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowTransportista = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion6_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowResult = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowConductor = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion7_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowGolesPos1 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowOrigen = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion8_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowGolesPos2 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowDestino = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion9_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowGolesPos3 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowTextoLibre = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion10_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowGolesPos4 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowRemolque = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub Opcion11_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.configuracion.Table_RowComentario = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.configuracion.Table_RowContenedor = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
 
     ''' <summary>
@@ -431,36 +431,36 @@ Partial Public Class frmSettings
         Globales.matchRefrech.Table_RowSerie = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada2_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowVictoria = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowEmpresa = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada3_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowNumber = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowTipoPesada = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada4_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowGoles = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowCliPro = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada5_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowOposito = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowProducto = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada6_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowGolesRival = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowTransportista = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada7_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowResult = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowConductor = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada8_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowGolesPos1 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowOrigen = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada9_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowGolesPos2 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowDestino = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada10_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowGolesPos3 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowTextoLibre = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada11_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowGolesPos4 = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowRemolque = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
     Private Sub OpcionAvanzada12_CheckedChanged(sender As Object, e As EventArgs)
-        Globales.matchRefrech.Table_RowComentario = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
+        Globales.matchRefrech.Table_RowContenedor = CBool(CallByName(sender, a.ay.gzi(), CallType.Get))
     End Sub
 End Class

@@ -33,7 +33,7 @@ Namespace Global.b
         Public rutas() As ioFileExport = {New ioFileExport(0), New ioFileExport(1), New ioFileExport(2), New ioFileExport(3)}
         Public fontGeneral As Font = My.Forms.frmMain.Font
         Public fontCambio As Font = My.Forms.frmMain.Font
-        Public fontVictorias As Font = My.Forms.frmMain.Font
+        Public fontGrande As Font = My.Forms.frmMain.Font
         Public ColorDefecto As New ColorConfig()
         ''' <summary>
         ''' The order of this array is the order its entries are offered in. Appending keeps the
@@ -66,17 +66,17 @@ Namespace Global.b
                         ' A flag is True when its character contains the marker that Num_Str
                         ' writes for True. On a short line the flags already read keep their new
                         ' values, and the rest keep their defaults.
-                        .Table_RowVictoria = caracteres(0).ToString().Contains(a.ay.dbc())
-                        .Table_RowNumber = caracteres(1).ToString().Contains(a.ay.dbc())
-                        .Table_RowGoles = caracteres(2).ToString().Contains(a.ay.dbc())
-                        .Table_RowOposito = caracteres(3).ToString().Contains(a.ay.dbc())
-                        .Table_RowGolesRival = caracteres(4).ToString().Contains(a.ay.dbc())
-                        .Table_RowResult = caracteres(5).ToString().Contains(a.ay.dbc())
-                        .Table_RowGolesPos1 = caracteres(6).ToString().Contains(a.ay.dbc())
-                        .Table_RowGolesPos2 = caracteres(7).ToString().Contains(a.ay.dbc())
-                        .Table_RowGolesPos3 = caracteres(8).ToString().Contains(a.ay.dbc())
-                        .Table_RowGolesPos4 = caracteres(9).ToString().Contains(a.ay.dbc())
-                        .Table_RowComentario = caracteres(10).ToString().Contains(a.ay.dbc())
+                        .Table_RowEmpresa = caracteres(0).ToString().Contains(a.ay.dbc())
+                        .Table_RowTipoPesada = caracteres(1).ToString().Contains(a.ay.dbc())
+                        .Table_RowCliPro = caracteres(2).ToString().Contains(a.ay.dbc())
+                        .Table_RowProducto = caracteres(3).ToString().Contains(a.ay.dbc())
+                        .Table_RowTransportista = caracteres(4).ToString().Contains(a.ay.dbc())
+                        .Table_RowConductor = caracteres(5).ToString().Contains(a.ay.dbc())
+                        .Table_RowOrigen = caracteres(6).ToString().Contains(a.ay.dbc())
+                        .Table_RowDestino = caracteres(7).ToString().Contains(a.ay.dbc())
+                        .Table_RowTextoLibre = caracteres(8).ToString().Contains(a.ay.dbc())
+                        .Table_RowRemolque = caracteres(9).ToString().Contains(a.ay.dbc())
+                        .Table_RowContenedor = caracteres(10).ToString().Contains(a.ay.dbc())
                         .Table_RowSerie = caracteres(11).ToString().Contains(a.ay.dbc())
                     End With
                 Catch ex As Exception
@@ -227,13 +227,13 @@ Namespace Global.b
                         .GrosorBorde = Integer.Parse(colores(6))
                         .TamanoFuenteGeneral = Integer.Parse(colores(7))
                         .TamanoFuenteCambio = Integer.Parse(colores(8))
-                        .TamanoFuenteVictorias = Integer.Parse(colores(9))
+                        .TamanoFuenteGrande = Integer.Parse(colores(9))
                         ' The three fonts share one family, taken from fontGeneral after it is
                         ' rebuilt. A size of 0 or less makes New Font throw, leaving this font and
                         ' the ones after it unchanged.
                         fontGeneral = New Font(fontGeneral.FontFamily, .TamanoFuenteGeneral)
                         fontCambio = New Font(fontGeneral.FontFamily, .TamanoFuenteCambio)
-                        fontVictorias = New Font(fontGeneral.FontFamily, .TamanoFuenteVictorias)
+                        fontGrande = New Font(fontGeneral.FontFamily, .TamanoFuenteGrande)
                     End With
                 Catch ex As Exception
                 End Try
@@ -242,17 +242,17 @@ Namespace Global.b
                     With matchRefrech
                         ' This order differs from the first line's flag order. It must stay equal
                         ' to the order at the matching lines in grabarConfiguracion.
-                        .Table_RowGoles = sw(0).ToString().Contains(a.ay.dbc())
-                        .Table_RowResult = sw(1).ToString().Contains(a.ay.dbc())
-                        .Table_RowComentario = sw(2).ToString().Contains(a.ay.dbc())
-                        .Table_RowGolesPos2 = sw(3).ToString().Contains(a.ay.dbc())
-                        .Table_RowVictoria = sw(4).ToString().Contains(a.ay.dbc())
-                        .Table_RowGolesPos3 = sw(5).ToString().Contains(a.ay.dbc())
-                        .Table_RowGolesPos1 = sw(6).ToString().Contains(a.ay.dbc())
-                        .Table_RowOposito = sw(7).ToString().Contains(a.ay.dbc())
-                        .Table_RowGolesPos4 = sw(8).ToString().Contains(a.ay.dbc())
-                        .Table_RowNumber = sw(9).ToString().Contains(a.ay.dbc())
-                        .Table_RowGolesRival = sw(10).ToString().Contains(a.ay.dbc())
+                        .Table_RowCliPro = sw(0).ToString().Contains(a.ay.dbc())
+                        .Table_RowConductor = sw(1).ToString().Contains(a.ay.dbc())
+                        .Table_RowContenedor = sw(2).ToString().Contains(a.ay.dbc())
+                        .Table_RowDestino = sw(3).ToString().Contains(a.ay.dbc())
+                        .Table_RowEmpresa = sw(4).ToString().Contains(a.ay.dbc())
+                        .Table_RowTextoLibre = sw(5).ToString().Contains(a.ay.dbc())
+                        .Table_RowOrigen = sw(6).ToString().Contains(a.ay.dbc())
+                        .Table_RowProducto = sw(7).ToString().Contains(a.ay.dbc())
+                        .Table_RowRemolque = sw(8).ToString().Contains(a.ay.dbc())
+                        .Table_RowTipoPesada = sw(9).ToString().Contains(a.ay.dbc())
+                        .Table_RowTransportista = sw(10).ToString().Contains(a.ay.dbc())
                         .Table_RowSerie = sw(11).ToString().Contains(a.ay.dbc())
                     End With
                 Catch ex As Exception
@@ -447,17 +447,17 @@ Namespace Global.b
                 Dim fs As New StreamWriter(My.Application.Info.DirectoryPath & a.ay.dte())
                 Dim str As String = String.Empty
                 With configuracion
-                    If .Table_RowVictoria Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                    If .Table_RowNumber Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                    If .Table_RowGoles Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                    If .Table_RowOposito Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                    If .Table_RowGolesRival Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                    If .Table_RowResult Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                    If .Table_RowGolesPos1 Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                    If .Table_RowGolesPos2 Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                    If .Table_RowGolesPos3 Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                    If .Table_RowGolesPos4 Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                    If .Table_RowComentario Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowEmpresa Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowTipoPesada Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowCliPro Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowProducto Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowTransportista Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowConductor Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowOrigen Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowDestino Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowTextoLibre Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowRemolque Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                    If .Table_RowContenedor Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
                     If .Table_RowSerie Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
                 End With
                 fs.WriteLine(str)
@@ -545,7 +545,7 @@ Namespace Global.b
                         colores = colores & .GrosorBorde & a.ay.dee()
                         colores = colores & .TamanoFuenteGeneral & a.ay.dee()
                         colores = colores & .TamanoFuenteCambio & a.ay.dee()
-                        colores &= CStr(.TamanoFuenteVictorias)
+                        colores &= CStr(.TamanoFuenteGrande)
                         fs.WriteLine(colores)
                     End With
                 Catch ex As Exception
@@ -553,17 +553,17 @@ Namespace Global.b
                 Try
                     str = String.Empty
                     With matchRefrech
-                        If .Table_RowGoles Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                        If .Table_RowResult Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                        If .Table_RowComentario Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                        If .Table_RowGolesPos2 Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                        If .Table_RowVictoria Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                        If .Table_RowGolesPos3 Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                        If .Table_RowGolesPos1 Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                        If .Table_RowOposito Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                        If .Table_RowGolesPos4 Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                        If .Table_RowNumber Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
-                        If .Table_RowGolesRival Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowCliPro Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowConductor Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowContenedor Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowDestino Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowEmpresa Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowTextoLibre Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowOrigen Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowProducto Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowRemolque Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowTipoPesada Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
+                        If .Table_RowTransportista Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
                         If .Table_RowSerie Then str = str & a.ay.dbc() Else str = str & a.ay.dbb()
                     End With
                     fs.WriteLine(str)
@@ -895,37 +895,37 @@ Namespace Global.b
 #Region "Cargas templates"
         Public Class MatchsColors
             Public Table_RowSerie As Boolean = False
-            Public Table_RowVictoria As Boolean = False
-            Public Table_RowNumber As Boolean = False
-            Public Table_RowGoles As Boolean = False
-            Public Table_RowOposito As Boolean = False
-            Public Table_RowGolesRival As Boolean = False
-            Public Table_RowResult As Boolean = False
-            Public Table_RowGolesPos1 As Boolean = False
-            Public Table_RowGolesPos2 As Boolean = False
-            Public Table_RowGolesPos3 As Boolean = False
-            Public Table_RowGolesPos4 As Boolean = False
-            Public Table_RowComentario As Boolean = False
+            Public Table_RowEmpresa As Boolean = False
+            Public Table_RowTipoPesada As Boolean = False
+            Public Table_RowCliPro As Boolean = False
+            Public Table_RowProducto As Boolean = False
+            Public Table_RowTransportista As Boolean = False
+            Public Table_RowConductor As Boolean = False
+            Public Table_RowOrigen As Boolean = False
+            Public Table_RowDestino As Boolean = False
+            Public Table_RowTextoLibre As Boolean = False
+            Public Table_RowRemolque As Boolean = False
+            Public Table_RowContenedor As Boolean = False
 
             ''' <summary>
             ''' Maps each enabled flag to its export column index, in the order checked here rather
-            ''' than numeric order. With Victoria, Goles and Result on, the list is {7, 3, 5}.
+            ''' than numeric order. With Empresa, CliPro and Conductor on, the list is {7, 3, 5}.
             ''' Table_RowSerie has no index and never appears.
             ''' </summary>
             Public Function getListaExport() As List(Of Integer)
                 Dim _lista As New List(Of Integer)
                 _lista.Clear()
-                If Table_RowVictoria Then _lista.Add(7)
-                If Table_RowNumber Then _lista.Add(1)
-                If Table_RowGoles Then _lista.Add(3)
-                If Table_RowOposito Then _lista.Add(2)
-                If Table_RowGolesRival Then _lista.Add(4)
-                If Table_RowResult Then _lista.Add(5)
-                If Table_RowGolesPos1 Then _lista.Add(9)
-                If Table_RowGolesPos2 Then _lista.Add(12)
-                If Table_RowGolesPos3 Then _lista.Add(15)
-                If Table_RowGolesPos4 Then _lista.Add(10)
-                If Table_RowComentario Then _lista.Add(14)
+                If Table_RowEmpresa Then _lista.Add(7)
+                If Table_RowTipoPesada Then _lista.Add(1)
+                If Table_RowCliPro Then _lista.Add(3)
+                If Table_RowProducto Then _lista.Add(2)
+                If Table_RowTransportista Then _lista.Add(4)
+                If Table_RowConductor Then _lista.Add(5)
+                If Table_RowOrigen Then _lista.Add(9)
+                If Table_RowDestino Then _lista.Add(12)
+                If Table_RowTextoLibre Then _lista.Add(15)
+                If Table_RowRemolque Then _lista.Add(10)
+                If Table_RowContenedor Then _lista.Add(14)
                 Return _lista
             End Function
         End Class
@@ -934,17 +934,17 @@ Namespace Global.b
         ''' Clase que se usa para recuperar con que campos se van a mostrar en los exportables.
         ''' </summary>
         Public Class Master
-            Public Table_RowVictoria As Boolean = True
-            Public Table_RowNumber As Boolean = True
-            Public Table_RowGoles As Boolean = True
-            Public Table_RowOposito As Boolean = True
-            Public Table_RowGolesRival As Boolean = True
-            Public Table_RowResult As Boolean = True
-            Public Table_RowGolesPos1 As Boolean = True
-            Public Table_RowGolesPos2 As Boolean = True
-            Public Table_RowGolesPos3 As Boolean = True
-            Public Table_RowGolesPos4 As Boolean = True
-            Public Table_RowComentario As Boolean = True
+            Public Table_RowEmpresa As Boolean = True
+            Public Table_RowTipoPesada As Boolean = True
+            Public Table_RowCliPro As Boolean = True
+            Public Table_RowProducto As Boolean = True
+            Public Table_RowTransportista As Boolean = True
+            Public Table_RowConductor As Boolean = True
+            Public Table_RowOrigen As Boolean = True
+            Public Table_RowDestino As Boolean = True
+            Public Table_RowTextoLibre As Boolean = True
+            Public Table_RowRemolque As Boolean = True
+            Public Table_RowContenedor As Boolean = True
             Public maximoTriples As Integer = -1
             Public Table_RowSerie As Boolean = False
             Public Propertie_KeyPadShowOnEnter_ As Boolean = False
@@ -958,17 +958,17 @@ Namespace Global.b
             Public Function getListaExport() As List(Of Integer)
                 Dim _lista As New List(Of Integer)
                 _lista.Clear()
-                If Table_RowVictoria Then _lista.Add(7)
-                If Table_RowNumber Then _lista.Add(1)
-                If Table_RowGoles Then _lista.Add(3)
-                If Table_RowOposito Then _lista.Add(2)
-                If Table_RowGolesRival Then _lista.Add(4)
-                If Table_RowResult Then _lista.Add(5)
-                If Table_RowGolesPos1 Then _lista.Add(9)
-                If Table_RowGolesPos2 Then _lista.Add(12)
-                If Table_RowGolesPos3 Then _lista.Add(15)
-                If Table_RowGolesPos4 Then _lista.Add(10)
-                If Table_RowComentario Then _lista.Add(14)
+                If Table_RowEmpresa Then _lista.Add(7)
+                If Table_RowTipoPesada Then _lista.Add(1)
+                If Table_RowCliPro Then _lista.Add(3)
+                If Table_RowProducto Then _lista.Add(2)
+                If Table_RowTransportista Then _lista.Add(4)
+                If Table_RowConductor Then _lista.Add(5)
+                If Table_RowOrigen Then _lista.Add(9)
+                If Table_RowDestino Then _lista.Add(12)
+                If Table_RowTextoLibre Then _lista.Add(15)
+                If Table_RowRemolque Then _lista.Add(10)
+                If Table_RowContenedor Then _lista.Add(14)
                 Return _lista
             End Function
         End Class
@@ -1093,7 +1093,7 @@ Namespace Global.b
             Public GrosorBorde As Integer = 2
             Public TamanoFuenteCambio As Integer = 12
             Public TamanoFuenteGeneral As Integer = 10
-            Public TamanoFuenteVictorias As Integer = 26
+            Public TamanoFuenteGrande As Integer = 26
         End Class
 
         Public Class TablaTraducciones
