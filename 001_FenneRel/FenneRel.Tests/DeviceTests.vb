@@ -121,7 +121,7 @@ Public Class DeviceTests
     <Fact>
     Public Sub AccessTileOpensItsOwnCamerasRelay()
         Dim placa As New StandIn("relay", 47100)
-        Globales.configuracionScript.numeroBoleras = 5
+        Globales.configuracionScript.modoNodo = 5
         File.WriteAllText(Carpeta & ay.dnh(), "Bascula1" & vbCrLf)
         Dim main = FenneRel.My.MyProject.Forms.frmMain
         Try
@@ -136,7 +136,7 @@ Public Class DeviceTests
             Assert.True(ScaleTests.Esperar(Function() Imprimio(placa, "received ?<2><0>"), 8))
             Assert.False(Imprimio(placa, "received ?<1><0>"))
         Finally
-            Globales.configuracionScript.numeroBoleras = 0
+            Globales.configuracionScript.modoNodo = 0
             main.Close()
             placa.Stop()
         End Try

@@ -494,7 +494,7 @@ Partial Public Class frmSettings
     Private Sub cargarValores()
         On Error Resume Next
         With Globales.configuracionScript
-            tgen1.Text = .formatoNumero : tgen2.Text = .textoCabecera : tgen3.Text = CStr(.anchoColumna) : tgen4.Text = .textoPie
+            tgen1.Text = .puertoChat : tgen2.Text = .direccionChat : tgen3.Text = CStr(.anchoColumna) : tgen4.Text = .textoPie
             tgen5.Text = CStr(.altoFila) : tgen6.Text = CStr(.margen) : tgen7.Text = CStr(.VelocidadCuentaAtras) : tgen8.Text = CStr(.DistanciaEntreCuentas)
             txtOpcion9.Text = .rutaLogo : txtOpcion10.Text = CStr(.ListaScriptPosColumnaBoleraFixture)
             NumericOpcion1.ValueInteger = .ListaScriptDesplazamiento

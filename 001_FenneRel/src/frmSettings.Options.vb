@@ -75,8 +75,8 @@ Partial Public Class frmSettings
         With Globales.configuracionScript
             ' Parsing and turning the number back into text normalises it, so " 007" is stored as
             ' "7"; text that is not an integer leaves the old value.
-            .formatoNumero = CStr(Integer.Parse(tgen1.Text))
-            .textoCabecera = tgen2.Text
+            .puertoChat = CStr(Integer.Parse(tgen1.Text))
+            .direccionChat = tgen2.Text
             .anchoColumna = Integer.Parse(tgen3.Text)
             .textoPie = tgen4.Text
             .altoFila = Integer.Parse(tgen5.Text)

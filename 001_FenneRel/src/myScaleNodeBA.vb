@@ -78,13 +78,13 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
             If IO.Directory.Exists(Globales.configuracionScript.textoPie & ay.dni) = False Then
                 IO.Directory.CreateDirectory(Globales.configuracionScript.textoPie & ay.dni)
             End If
-            If Globales.configuracionScript.numeroBoleras > 1 Then Globales.boards.ComStart()
-            If Globales.configuracionScript.numeroBoleras > 4 Then
+            If Globales.configuracionScript.modoNodo > 1 Then Globales.boards.ComStart()
+            If Globales.configuracionScript.modoNodo > 4 Then
                 baseAccesos = New myDB(ay.dia)
                 baseAccesos.tablas(17).FillBindingSource()
                 setAccessCamsTable(My.Application.Info.DirectoryPath & ay.dnj)
             End If
-            If Globales.configuracionScript.numeroBoleras >= 4 Then Me.startIOReadFile()
+            If Globales.configuracionScript.modoNodo >= 4 Then Me.startIOReadFile()
         Catch ex As Exception
             Globales.log.addLogError(ay.dnk, ay.dnl)
         End Try
@@ -300,7 +300,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     Public Function Reprinttkt(ByVal dr As DataRowView, ByVal ismanual As Boolean, ByVal ignoreconfig As Boolean) As Boolean
         Try
             Dim nbascula As Integer = Integer.Parse(dr(ay.dny))
-            If Globales.configuracionScript.numeroBoleras = 1 Then ' si soy slave, la impresion la realiza la bascula en la que se ha pesado y mando un mensaje para que imprima
+            If Globales.configuracionScript.modoNodo = 1 Then ' si soy slave, la impresion la realiza la bascula en la que se ha pesado y mando un mensaje para que imprima
                 If Me.basculas.ElementAt(nbascula).getPrinterIsENI(ismanual) Then
                     Me.chatCliente.smsAdd(ay.dnz & nbascula & ay.dam & Integer.Parse(dr(ay.dki)))
                     Return True
@@ -344,7 +344,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Function
     Public Sub docManualPrint(ByVal sbase As myDB)
         Try
-            If (Globales.configuracionScript.numeroBoleras = 1) Then
+            If (Globales.configuracionScript.modoNodo = 1) Then
                 If Me.basculas.ElementAt(Me.seleccionada).getPrinterIsENI(True) Then
                     Me.chatCliente.smsAdd(ay.doa & Me.seleccionada & ay.dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavedNtlt & ay.dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavePlate)
                     Exit Sub
@@ -356,7 +356,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
     Public Sub docManualPrint1p(ByVal sbase As myDB, ByVal smatricula As String)
         Try
-            If (Globales.configuracionScript.numeroBoleras = 1) Then
+            If (Globales.configuracionScript.modoNodo = 1) Then
                 If Me.basculas.ElementAt(Me.seleccionada).getPrinterIsENI(True) Then
                     Me.chatCliente.smsAdd(ay.dob & Me.seleccionada & ay.dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavedNtlt & ay.dam & Me.basculas.ElementAt(Me.seleccionada).getLastSavePlate)
                     Exit Sub
@@ -373,16 +373,16 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
 
     Public Sub chatStart()
         Try
-            If (Globales.configuracionScript.numeroBoleras > 1) Then ' maasster and standByone
+            If (Globales.configuracionScript.modoNodo > 1) Then ' maasster and standByone
                 If Globales.configuracionScript.DistanciaY <> 0 Then ' ni tipo terminal,ni sin chat 
-                    Me.servidorChat = New myServer(Globales.configuracionScript.formatoNumero)
+                    Me.servidorChat = New myServer(Globales.configuracionScript.puertoChat)
                     Me.servidorChat.Escuchar()
                     Globales.log.addLogMessage(ay.doc, ay.dod)
                 End If
             End If
-            If (Globales.configuracionScript.numeroBoleras > 0) Then 'slave
+            If (Globales.configuracionScript.modoNodo > 0) Then 'slave
                 If Globales.configuracionScript.DistanciaY <> 0 Then 'ni tipo terminal,ni sin chat 
-                    Me.chatCliente = New myChatCliente(0, usuarioChat, Globales.configuracionScript.textoCabecera, CInt(Globales.configuracionScript.formatoNumero))
+                    Me.chatCliente = New myChatCliente(0, usuarioChat, Globales.configuracionScript.direccionChat, CInt(Globales.configuracionScript.puertoChat))
                     Globales.log.addLogMessage(ay.doc, ay.doe)
                 End If
             End If
@@ -391,7 +391,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
     Private Sub rebeConexionChat(suser As String, sconectado As Boolean) Handles chatCliente.onConectionStatusChanged
         Try
-            If Globales.configuracionScript.numeroBoleras = 1 And sconectado = False Then 'solo en modo slave
+            If Globales.configuracionScript.modoNodo = 1 And sconectado = False Then 'solo en modo slave
                 RaiseEvent OnChatLostConectionOnSlave()
             End If
         Catch ex As Exception
@@ -405,35 +405,35 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                 Case ay.dof
                     RaiseEvent OnChatSmsRecived(dat(2), ami, suser)
                 Case ay.dog 'recojemos el peso desde los clientes
-                    If Globales.configuracionScript.numeroBoleras = 1 Then Me.basculas.ElementAt(Integer.Parse(dat(2))).setPeso(Double.Parse(dat(3)), False)
+                    If Globales.configuracionScript.modoNodo = 1 Then Me.basculas.ElementAt(Integer.Parse(dat(2))).setPeso(Double.Parse(dat(3)), False)
                 Case ay.doh 'recojemos el peso desde los clientes, es el peso final despues de que se pare
                     Dim peso As Double = Double.Parse(dat(3))
                     Me.basculas.ElementAt(Integer.Parse(dat(2))).setPeso(peso, Not (peso = 0))
                 Case ay.doi
                     RaiseEvent OnChatRequestReload()
                 Case ay.doj 'dia tabla
-                    If Globales.configuracionScript.numeroBoleras > 1 Then printFromSlave(CInt(dat(2)), CInt(dat(3)), dat(4), False)
+                    If Globales.configuracionScript.modoNodo > 1 Then printFromSlave(CInt(dat(2)), CInt(dat(3)), dat(4), False)
                 Case ay.dok 'Master Update Device (desconectamos el usuario)
-                    If Globales.configuracionScript.numeroBoleras = 1 Then RaiseEvent OnChatLostConectionOnSlave()
+                    If Globales.configuracionScript.modoNodo = 1 Then RaiseEvent OnChatLostConectionOnSlave()
                 Case ay.dol 'reimprimir
                     Me.basculas.ElementAt(Integer.Parse(dat(2))).printFromSlave(Integer.Parse(dat(3)), False, False)
                 Case ay.dom 'pesar desde un slave
-                    If Globales.configuracionScript.numeroBoleras > 1 Then
+                    If Globales.configuracionScript.modoNodo > 1 Then
                         Dim resultado As Integer = Me.basculas.ElementAt(Integer.Parse(dat(2))).pesarFromCHAT()
                         Me.chatCliente.smsAdd(ay.dor & dat(2) & ay.dam & resultado.ToString() & ay.dam)
                     End If
                 Case ay.don 'cambiamos el indicador de sitema homologado en bascula master/standaPone
-                    If Globales.configuracionScript.numeroBoleras = 1 Then
+                    If Globales.configuracionScript.modoNodo = 1 Then
                         Dim num As Integer = Integer.Parse(dat(3))
                         Me.basculas.ElementAt(CInt(dat(2))).setNumMemHomo(num)
                         RaiseEvent OnMenHomOnSlaveHasChanged(num)
                     End If
                 Case ay.doo 'petcion de versiu
-                    If Globales.configuracionScript.numeroBoleras >= 3 Then
+                    If Globales.configuracionScript.modoNodo >= 3 Then
                         Me.chatCliente.smsAdd(ay.dos)
                     End If
                 Case ay.dop 'StartCam
-                    If Globales.configuracionScript.numeroBoleras = 1 Then
+                    If Globales.configuracionScript.modoNodo = 1 Then
                         For i As Integer = 0 To Me.basculas.Count - 1
                             Me.basculas.ElementAt(i).StartVisioCamFromChat()
                         Next
@@ -467,7 +467,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     Public Sub chatRequestVisioCam()
         Try
             If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
-                If Globales.configuracionScript.numeroBoleras = 1 Then ' soy slave 
+                If Globales.configuracionScript.modoNodo = 1 Then ' soy slave 
                     'enviamso request visiocam al master
                     Me.chatCliente.smsAdd(ay.dou & 0 & ay.dov)
                 End If
@@ -514,7 +514,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
         Try
             If Me.basculas.ElementAt(Me.seleccionada).isMenHomo = True Then
                 If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
-                    If (Globales.configuracionScript.numeroBoleras = 1) Then 'solo cuano somos slave 
+                    If (Globales.configuracionScript.modoNodo = 1) Then 'solo cuano somos slave 
                         Me.chatCliente.smsAdd(ay.dpa & Me.seleccionada & ay.dam)
                     End If
                 End If
@@ -533,7 +533,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
     End Sub
     Private Sub rebeNewWeight(ByVal sindex As Integer, ByVal speso As Double)
         Try
-            If Globales.configuracionScript.numeroBoleras > 1 Then
+            If Globales.configuracionScript.modoNodo > 1 Then
                 If Globales.configuracionScript.DistanciaY <> 0 Then 'si es terminal no
                     chatSetPeso(sindex)
                 End If
@@ -564,7 +564,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
 
     Public Sub lectorMatriculasStart()
         Try
-            If Globales.configuracionScript.numeroBoleras >= 4 Then
+            If Globales.configuracionScript.modoNodo >= 4 Then
                 pararLecturaCam = False
                 Me.bgwAnal.WorkerReportsProgress = True
                 Me.bgwAnal.WorkerSupportsCancellation = True
@@ -624,7 +624,7 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
                         Catch ex As Exception
                         End Try
                     Next
-                    If Globales.configuracionScript.numeroBoleras > 4 Then
+                    If Globales.configuracionScript.modoNodo > 4 Then
                         If Globales.usarLuces.activar Then
                             For Each item In Me.camarasAcceso
                                 If item.allowActivation Then

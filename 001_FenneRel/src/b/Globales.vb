@@ -109,14 +109,14 @@ Namespace Global.b
                     Dim valores As String() = fs.ReadLine().Split(";"c)
                     With configuracionScript
                         ' Indexes 0 to 44 must match the order in which grabarConfiguracion joins
-                        ' the fields. A ';' inside a text or path field, such as textoCabecera or
+                        ' the fields. A ';' inside a text or path field, such as direccionChat or
                         ' rutaLogo, splits it and shifts every later index.
                         .DistanciaX = Integer.Parse(valores(0))
                         .DistanciaY = Integer.Parse(valores(1))
                         ' Passing through Integer.Parse makes "007" come back as "7". A value that
                         ' is not a number throws, and the rest of this line keeps its defaults.
-                        .formatoNumero = CStr(Integer.Parse(valores(2)))
-                        .textoCabecera = valores(3)
+                        .puertoChat = CStr(Integer.Parse(valores(2)))
+                        .direccionChat = valores(3)
                         .anchoColumna = CInt(valores(4))
                         .textoPie = valores(5)
                         .altoFila = Integer.Parse(valores(6))
@@ -302,9 +302,9 @@ Namespace Global.b
                 While versionSistema < versionActual
                     Select Case versionSistema
                         Case 99
-                            ' Runs only when numeroBoleras is above 1. With 0 or 1 these
+                            ' Runs only when modoNodo is above 1. With 0 or 1 these
                             ' statements are skipped for good, because the counter still advances.
-                            If configuracionScript.numeroBoleras > 1 Then
+                            If configuracionScript.modoNodo > 1 Then
                                 cambios = True
                                 Try
                                     ' Each statement has its own Try, so a statement that fails
@@ -339,7 +339,7 @@ Namespace Global.b
                             Catch ex As Exception
                             End Try
                         Case 200
-                            If configuracionScript.numeroBoleras > 1 Then
+                            If configuracionScript.modoNodo > 1 Then
                                 cambios = True
                                 Try : dbsqlite.tablas(0).ejecutarOrden(a.ay.dtp()) : Catch ex As Exception : End Try
                                 Try : dbsqlite.tablas(0).ejecutarOrden(a.ay.dtq()) : Catch ex As Exception : End Try
@@ -356,7 +356,7 @@ Namespace Global.b
                                 End Try
                             End If
                         Case 300
-                            If configuracionScript.numeroBoleras > 1 Then
+                            If configuracionScript.modoNodo > 1 Then
                                 cambios = True
                                 Try : dbsqlite.tablas(0).ejecutarOrden(a.ay.dtw()) : Catch ex As Exception : End Try
                                 Try : dbsqlite.tablas(0).ejecutarOrden(a.ay.dtx()) : Catch ex As Exception : End Try
@@ -364,20 +364,20 @@ Namespace Global.b
                                 Try : dbsqlite.tablas(0).ejecutarOrden(a.ay.dtz()) : Catch ex As Exception : End Try
                             End If
                         Case 400
-                            If configuracionScript.numeroBoleras > 1 Then
+                            If configuracionScript.modoNodo > 1 Then
                                 cambios = True
                                 Try : dbsqlite.tablas(0).ejecutarOrden(a.ay.dua()) : Catch ex As Exception : End Try
                             End If
                         Case 450
                             ' Unlike the other guarded steps, this one sets cambios before the
-                            ' numeroBoleras check, so it reports a change even when the statement
+                            ' modoNodo check, so it reports a change even when the statement
                             ' is skipped.
                             cambios = True
-                            If configuracionScript.numeroBoleras > 1 Then
+                            If configuracionScript.modoNodo > 1 Then
                                 Try : dbsqlite.tablas(0).ejecutarOrden(a.ay.dub()) : Catch ex As Exception : End Try
                             End If
                         Case 500
-                            If configuracionScript.numeroBoleras > 1 Then
+                            If configuracionScript.modoNodo > 1 Then
                                 cambios = True
                                 Try : dbsqlite.tablas(0).ejecutarOrden(a.ay.duc()) : Catch ex As Exception : End Try
                                 Try : dbsqlite.tablas(0).ejecutarOrden(a.ay.dud()) : Catch ex As Exception : End Try
@@ -427,7 +427,7 @@ Namespace Global.b
                             End Try
                             cambios = True
                     End Select
-                    ' The counter advances even when a step's numeroBoleras guard skipped it or
+                    ' The counter advances even when a step's modoNodo guard skipped it or
                     ' its statements failed. After the next save writes versionActual, such a step
                     ' is never retried.
                     versionSistema += 1
@@ -484,8 +484,8 @@ Namespace Global.b
                 With configuracionScript
                     ' The field order here defines the indexes read by leerConfiguracion. Append
                     ' new fields at the end so older files still line up.
-                    str = str & .DistanciaX.ToString() & a.ay.dee() & .DistanciaY.ToString() & a.ay.dee() & .formatoNumero & a.ay.dee() &
-                        .textoCabecera & a.ay.dee() & .anchoColumna & a.ay.dee() & .textoPie & a.ay.dee() & .altoFila & a.ay.dee() &
+                    str = str & .DistanciaX.ToString() & a.ay.dee() & .DistanciaY.ToString() & a.ay.dee() & .puertoChat & a.ay.dee() &
+                        .direccionChat & a.ay.dee() & .anchoColumna & a.ay.dee() & .textoPie & a.ay.dee() & .altoFila & a.ay.dee() &
                         .margen & a.ay.dee() & .itemNLuzTablaBoleras.ToString() & a.ay.dee() & .itemNLuzTablaOste.ToString() & a.ay.dee() &
                         .itemNLuzTablaPiramide.ToString() & a.ay.dee() & .itemNLuzHistoriaBoleras.ToString() & a.ay.dee() &
                         .VelocidadCuentaAtras.ToString() & a.ay.dee() & .DistanciaEntreCuentas.ToString() & a.ay.dee() &
@@ -1014,11 +1014,11 @@ Namespace Global.b
         End Class
 
         Public Class ScriptConfig
-            Public numeroBoleras As Integer = 0
+            Public modoNodo As Integer = 0
             Public DistanciaX As Integer = 0
             Public DistanciaY As Integer = 0
-            Public formatoNumero As String = a.ay.hhr()
-            Public textoCabecera As String = a.ay.das()
+            Public puertoChat As String = a.ay.hhr()
+            Public direccionChat As String = a.ay.das()
             Public anchoColumna As Integer = 250
             Public itemNLuzTablaBoleras As Integer = 0
             Public textoPie As String = a.ay.hhs()
