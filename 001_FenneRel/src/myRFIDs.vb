@@ -388,7 +388,6 @@ Public Class myRFIDs
 
                 _Poste = CInt(sr.ReadLine().Split("=")(1))
 
-                sr.Close()
             Catch ex As Exception
             Finally
                 If sr IsNot Nothing Then sr.Close()

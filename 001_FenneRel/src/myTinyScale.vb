@@ -311,7 +311,6 @@ Public Class myTinyScale
                     listCmdValue.Add(If(ConvertTEXT_To_chr(cmd(2)), String.Empty))
                 End If
             Loop
-            fileReader.Close()
         Catch ex As Exception
         Finally
             If fileReader IsNot Nothing Then fileReader.Close()

@@ -45,7 +45,6 @@ Public Class classLogs
                 ' the machine's regional settings.
                 FileWriter.WriteLine(" " & Now() & " : " & EventLog)
                 FileWriter.Flush()
-                FileWriter.Close()
                 End Using
             Catch ex As Exception
                 ' A failure is shown to the user instead of being thrown, so callers never see a

@@ -58,7 +58,6 @@ Public Class myDB
 
                 End Select
             End While
-            mystreamreader.Close()
             End Using
 
 
@@ -1003,7 +1002,6 @@ Public Class myDB
                     Next
                     e.WriteLine(line)
                 Next
-                e.Close()
                 End Using
 
                 Return True
@@ -1027,7 +1025,6 @@ Public Class myDB
                     End If
 
                 End While
-                myfile.Close()
                 End Using
 
                 Return True

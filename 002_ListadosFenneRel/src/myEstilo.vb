@@ -98,7 +98,6 @@ Public Class myEstilo
             _colorTextoSeleccionado = Color.FromArgb(CInt(writer.ReadLine))
             _colorError = Color.FromArgb(CInt(writer.ReadLine))
             _colorSelecionado = Color.FromArgb(CInt(writer.ReadLine))
-            writer.Close()
             End Using
             Return True
         Catch ex As Exception

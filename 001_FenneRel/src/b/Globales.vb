@@ -1127,7 +1127,6 @@ Namespace Global.b
                             tabla.Add(partes(0) & a.ay.dcl() & partes(1) & a.ay.dcl() & partes(2), partes(3))
                         End If
                     End While
-                    fs.Close()
                     End Using
                 Catch ex As Exception
                 End Try
