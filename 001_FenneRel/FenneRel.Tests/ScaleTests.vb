@@ -314,6 +314,15 @@ Public Class ScaleTests
                 Dim ntk = f.basculas.crearRegistroTaraPreprogramada(placa, f.basculas.getElementAt(0).base, "", {"", "", "", "", ""}, {0.0, 0.0, 0.0}, "n1", "n2", 5000)
                 Assert.Equal(43, ntk)
                 Assert.Equal(27000.0, CDbl(Valor("SELECT neto FROM tsegundapesada WHERE ntiquet=43 AND matricula=@p0", placa)))
+                ' Registered with a preprogrammed tare, the plate is weighed against it in one pass.
+                Sql("UPDATE tmatriculas SET taraprogramada=1, tara=5000 WHERE codigo='T6M'")
+                f.basculas.setIndexToRefresh(6)
+                escala.frame = Trama(0)
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
+                escala.frame = Trama(30000)
+                Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                f.basculas.setPlate(placa)
+                Assert.True(Esperar(Function() CLng(Valor("SELECT COUNT(*) FROM tsegundapesada WHERE neto=25000 AND matricula=@p0", placa)) = 1, 20))
             Finally
                 escala.Cerrar()
                 f.Close()
@@ -363,6 +372,25 @@ Public Class ScaleTests
                 Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)))
                 Assert.True(Esperar(Function() CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)) = 1, 20))
                 Assert.Equal(CDbl(peso), CDbl(Valor("SELECT peso FROM tprimerapesada WHERE matricula=@p0", placa)))
+                ' With no weighing allowed over a pending first one, the plate with that entry is
+                ' refused, even after another plate was read.
+                X.lSet.cPermitirMatriculaConEntrada = 0
+                Try
+                    escala.frame = Trama(0)
+                    Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
+                    escala.frame = Trama(12000)
+                    Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                    f.basculas.setPlate("T6NOREG")
+                    escala.frame = Trama(0)
+                    Assert.True(Esperar(Function() f.basculas.getPaso() = 0))
+                    escala.frame = Trama(12000)
+                    Assert.True(Esperar(Function() f.basculas.getPaso() = 2))
+                    f.basculas.setPlate(placa)
+                    Assert.False(Esperar(Function() f.basculas.getPaso() <> 2, 5))
+                    Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula=@p0", placa)))
+                Finally
+                    X.lSet.cPermitirMatriculaConEntrada = 1
+                End Try
             Finally
                 escala.Cerrar()
                 f.Close()

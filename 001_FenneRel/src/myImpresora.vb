@@ -546,7 +546,7 @@ Public Class myImpresora
     ''' When ignoreConfigAndShow is True, the printer dialog and the preview are always shown. When
     ''' it is False, the manualSelection, manualCopies and manualShow settings decide.
     ''' </summary>
-    Public Sub printManual(ByRef sbd As myDB, ByVal properties As myTinyScale.cPrinter, ByVal ignoreConfigAndShow As Boolean, ByVal sgrupo As Integer, ByVal sposte As Boolean)
+    Public Sub printManual(ByRef sbd As myDB, ByVal properties As myTinyScale.cPrinter, ByVal ignoreConfigAndShow As Boolean, ByVal sgrupo As Integer, ByVal sposte As Integer)
         Try
 
             MatrixFile = Nothing
@@ -558,7 +558,7 @@ Public Class myImpresora
                 createPdocAuto(properties, True)
             Else
                 If properties.manualName = Trans("MIPRINTERAUTO15") Then
-                    setPrinterMessagePdoc(properties, sgrupo, CInt(sposte))
+                    setPrinterMessagePdoc(properties, sgrupo, sposte)
                     ' The queue path returns early, so the alternative printer is not used here.
                     Return
                 End If
@@ -848,7 +848,7 @@ Public Class myImpresora
                 Dim ll As New PrintDialog
                 Dim sd As DialogResult = ll.ShowDialog()
                 If sd = DialogResult.OK Then
-                    pdoc.PrinterSettings = ops
+                    pdoc.PrinterSettings = ll.PrinterSettings
                 End If
             End If
             If properties.manualShow = True Then

@@ -405,7 +405,7 @@ Public Class myScaleNode
                 Case 5
                     xautoInfo = cBD.cCREANDO_REGISTRO_TARA_PREPROGRAMDA
                     Globales.pis.setPasoMessage(xid, autoStep)
-                    Dim ntktlast As Integer = crearRegistroTaraPreprogramada(lastSavePlate, base, lastCard, New String() {cBD.cEST, cBD.cEST, cBD.cEST, cBD.cEST, cBD.cEST}, New Double() {0, 0, 0}, True, cBD.cEST, base.tablas(6).BindingSourceMy.Current(cBD.cTara))
+                    Dim ntktlast As Integer = crearRegistroTaraPreprogramada(lastSavePlate, base, lastCard, New String() {cBD.cEST, cBD.cEST, cBD.cEST, cBD.cEST, cBD.cEST}, New Double() {0, 0, 0}, True, cBD.cEST, cBD.cEST, base.tablas(6).BindingSourceMy.Current(cBD.cTara))
                     ' A ticket number of 0 or less means the insert failed. The cycle then
                     ' restarts at -1 without printing.
                     If ntktlast > 0 Then
@@ -1194,7 +1194,7 @@ Public Class myScaleNode
             If autoStep = 2 Then
                 Dim permitido As Boolean = X.lSet.cPermitirMatriculaNueva <> 0
                 Try
-                    If base.tablas(8).BindingSourceMy.Find(cBD.cMatricula, lastSavePlate) >= 0 Then permitido = X.lSet.cPermitirMatriculaConEntrada <> 0
+                    If base.tablas(8).BindingSourceMy.Find(cBD.cMatricula, smat) >= 0 Then permitido = X.lSet.cPermitirMatriculaConEntrada <> 0
                 Catch ex As Exception
 
                 End Try
@@ -1455,9 +1455,9 @@ Public Class myScaleNode
     Public Sub printManual(ByVal sbase As myDB, ByVal ignoreConfig As Boolean)
         Try
             If xcurrentPoste = 0 Then
-                printer.printManual(sbase, bascula.Printer, ignoreConfig, xid, xcurrentPoste <> 0)
+                printer.printManual(sbase, bascula.Printer, ignoreConfig, xid, xcurrentPoste)
             Else
-                printer.printManual(sbase, bascula.Printer2, ignoreConfig, xid, xcurrentPoste <> 0)
+                printer.printManual(sbase, bascula.Printer2, ignoreConfig, xid, xcurrentPoste)
             End If
             Globales.log.addLogMessage(cBD.cSistemaBascula & xname, cBD.cIMPRIMIENDO2PARADOMANUAL)
         Catch ex As Exception
