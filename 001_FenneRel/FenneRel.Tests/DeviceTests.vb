@@ -37,6 +37,10 @@ Public Class DeviceTests
                 Assert.True(ScaleTests.Esperar(Function() Imprimio(placa, "received ?<3><0>"), 8))
                 f.Button2.PerformClick()
                 Assert.True(ScaleTests.Esperar(Function() placa.Printed.Exists(Function(l) l.StartsWith("received ?<3>") AndAlso l <> "received ?<3><0>"), 8))
+                ' All relays on: the on command and 255, sent as that byte.
+                f.ComboBox2.SelectedIndex = 0
+                f.Button1.PerformClick()
+                Assert.True(ScaleTests.Esperar(Function() Imprimio(placa, "received ?<255>"), 8))
             End Using
         Finally
             placa.Stop()
@@ -59,6 +63,17 @@ Public Class DeviceTests
         Dim g = Path.GetTempFileName()
         File.WriteAllLines(g, {"1;Barrera;0;0", "3;Puerta;127.0.0.1;47118;300;100"})
         Assert.Empty(New myBoards(g).Boards)
+        ' A board nobody listens for is reported offline at every tick it retries.
+        File.WriteAllLines(g, {"5;Cerrada;127.0.0.1;47117;300;100"})
+        Dim cerrada = New myBoards(g).Boards(0)
+        Dim avisos As Integer = 0
+        AddHandler cerrada.onChangeStatus, Sub(id, online) avisos += 1
+        cerrada.setComStart()
+        Try
+            Assert.True(ScaleTests.Esperar(Function() avisos >= 2, 5))
+        Finally
+            cerrada.setComEnd()
+        End Try
     End Sub
 
     <Fact>

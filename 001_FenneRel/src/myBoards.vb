@@ -299,7 +299,9 @@ Public Class myBoards
                     Do While cerrandoMotorPlaca = False And contador < 3
                         Try
                             If _mymessagelist.Count >= 1 Then
-                                netstream.Write(ASCIIEncoding.ASCII.GetBytes(_mymessagelist(0)), 0, ASCIIEncoding.ASCII.GetBytes(_mymessagelist(0)).Length)
+                                ' Code page 1252, the one Chr uses for the relay and auto-off
+                                ' characters, so values above 127 go out as their own byte.
+                                netstream.Write(Encoding.GetEncoding(1252).GetBytes(_mymessagelist(0)), 0, Encoding.GetEncoding(1252).GetBytes(_mymessagelist(0)).Length)
                                 ' The command is removed only after Write returns, so a failed
                                 ' write leaves it at the head and it is tried again on the next
                                 ' tick.
@@ -317,7 +319,12 @@ Public Class myBoards
                 Catch ex As Exception
                 Finally
                     Try
-                        eth.Client.Shutdown(SocketShutdown.Both)
+                        ' A board that refused or dropped the connection has no connected socket
+                        ' to shut down; it is still closed and the pause below still runs.
+                        Try
+                            eth.Client.Shutdown(SocketShutdown.Both)
+                        Catch ex As Exception
+                        End Try
                         eth.Close()
                         _onlinestatus = False
                         motorPlaca.ReportProgress(0)

@@ -114,7 +114,10 @@ Public Class myChatCliente
                 Catch ex3 As Exception
                 Finally
                     Try
-                        client.Client.Shutdown(SocketShutdown.Both)
+                        Try
+                            client.Client.Shutdown(SocketShutdown.Both)
+                        Catch ex As Exception
+                        End Try
                         client.Close()
                     Catch ex As Exception
                     End Try
