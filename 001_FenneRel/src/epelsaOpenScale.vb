@@ -9,7 +9,9 @@ Public Class epelsaOpenScale
   Private _timeMsTaskLoop As Integer = 500
   Private _timeMsReadInterval As Integer = 500
   Private _connectionned As Boolean = False
-  Private _ComsQueue As New List(Of Commando)
+  ' Callers queue from their own threads while the worker removes the head: every change takes
+  ' the collection's lock.
+  Private _ComsQueue As New SynchronizedCollection(Of Commando)
   ''' <summary>
   ''' Shared by all instances and by the response parsers. Loading a file in any instance changes
   ''' the decimals used everywhere.
@@ -241,7 +243,10 @@ Public Class epelsaOpenScale
         Finally
           ' Cleanup
           Try
-            tcpClient.Client.Shutdown(SocketShutdown.Both)
+            Try
+              tcpClient.Client.Shutdown(SocketShutdown.Both)
+            Catch ex As Exception
+            End Try
             tcpClient.Close()
           Catch ex As Exception
           End Try

@@ -99,7 +99,9 @@ Public Class myServer
                         If Bytes > 0 Then
                             ' ASCII decoding turns bytes above 127 into '?'.
                             Cliente.Datos = System.Text.ASCIIEncoding.ASCII.GetString(Datos, 0, Bytes)
-                            TablaHash(PuertoServidor) = Cliente
+                            SyncLock Me
+                                TablaHash(PuertoServidor) = Cliente
+                            End SyncLock
                             ' The message is also sent back to the client that sent it.
                             EnviarDatos(Cliente.Datos)
                         Else
@@ -156,7 +158,7 @@ Public Class myServer
         Try
             'Recorremos todos los elementos de la tabla
 
-            For Each Cliente As TcpClient In TablaHash.Values
+            For Each Cliente As TcpClient In New ArrayList(TablaHash.Values)
                 Cerrar(Cliente.Client.RemoteEndPoint)
             Next
 
@@ -183,7 +185,8 @@ Public Class myServer
         Try
             'Recorremos todos los elementos de la tabla
             'y enviamos los datos a todos los clientes
-            For Each Cliente As TcpClient In TablaHash.Values
+            ' A copy is walked: the clients' threads change the table meanwhile.
+            For Each Cliente As TcpClient In New ArrayList(TablaHash.Values)
                 ' IPEndPoint compares by address and port, so RemoteEndPoint finds the entry
                 ' stored when the client was accepted.
                 EnviarDatos(Cliente.Client.RemoteEndPoint, Datos)

@@ -40,12 +40,14 @@ Public Class mySuperLog
                     filename = My.Application.Info.DirectoryPath & myFileDirProperties.RutaLogSuperLog & Format(Now, myConsts.ConstFormatoMySQL) & myConsts.ConstLogExtension
                     sw = New System.IO.StreamWriter(filename, True)
 
-                    For Each cadena As String In CadenaDeLog
-                        sw.WriteLine(cadena)
-                    Next
-                    ' The buffer is cleared only after every line was written, so each line goes
-                    ' to the file once.
-                    CadenaDeLog.Clear()
+                    ' Other threads add lines meanwhile: the lock keeps them from changing the
+                    ' buffer until it is written and cleared, so each line goes to the file once.
+                    SyncLock CadenaDeLog
+                        For Each cadena As String In CadenaDeLog
+                            sw.WriteLine(cadena)
+                        Next
+                        CadenaDeLog.Clear()
+                    End SyncLock
 
                 End If
 
@@ -64,10 +66,14 @@ Public Class mySuperLog
     Public Sub addLogMessage(sclass As String, smessage As String)
         ' With logging disabled, messages are dropped, not kept for later.
         If Not myAppConfig.bLogEnable = 1 Then Exit Sub
-        CadenaDeLog.Add(Format(Now, myConsts.ConstFormatoFechaLog) & myConsts.ConstSederaTotLog & sclass & myConsts.ConstSederaTotLogMensaje & smessage)
+        SyncLock CadenaDeLog
+            CadenaDeLog.Add(Format(Now, myConsts.ConstFormatoFechaLog) & myConsts.ConstSederaTotLog & sclass & myConsts.ConstSederaTotLogMensaje & smessage)
+        End SyncLock
     End Sub
     Public Sub addLogError(sclass As String, smessage As String)
         If Not myAppConfig.bLogEnable = 1 Then Exit Sub
-        CadenaDeLog.Add(Format(Now, myConsts.ConstFormatoFechaLog) & myConsts.ConstSederaTotLog & sclass & myConsts.ConstSederaTotLogError & smessage)
+        SyncLock CadenaDeLog
+            CadenaDeLog.Add(Format(Now, myConsts.ConstFormatoFechaLog) & myConsts.ConstSederaTotLog & sclass & myConsts.ConstSederaTotLogError & smessage)
+        End SyncLock
     End Sub
 End Class

@@ -13,7 +13,9 @@ Public Class vipout
     ''' <summary>
     ''' Callers append from their own thread; the worker takes and removes only from the head.
     ''' </summary>
-    Private ComandosToSend As New List(Of comandoG)
+    ' Callers queue from their own threads while the worker removes the head: every change takes
+    ' the collection's lock.
+    Private ComandosToSend As New SynchronizedCollection(Of comandoG)
     Private sComPortName As String = ""
     Private iComBautrate As Integer = 9600
     Private iComParity As Integer = 0
@@ -533,9 +535,8 @@ Public Class vipout
 #Region "analizar comandos"
 
     ''' <summary>
-    ''' Interprets a reply by function number. ToErase is set only when no exception escapes the
-    ''' Select. The 111 parse has its own Try, so a malformed display reply is still removed from
-    ''' the queue.
+    ''' Interprets a reply by function number and marks the command for removal. A reply that does
+    ''' not parse is removed as well, so it is not sent again; only then is False returned.
     ''' </summary>
     Private Function analizeCommandReceive(cmd As comandoG) As Boolean
         Try
@@ -643,7 +644,7 @@ Public Class vipout
             cmd.ToErase = True
             Return True
         Catch ex As Exception
-
+            cmd.ToErase = True
         End Try
         Return False
     End Function
