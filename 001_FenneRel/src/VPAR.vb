@@ -48,10 +48,10 @@ Public Module VPAR
 
 
     ''' <summary>
-    ''' The image address is passed as a 32-bit Integer, so the buffer must stay at a fixed address
-    ''' until the call returns.
+    ''' The image address is passed as a pointer, so the buffer must stay at a fixed address until
+    ''' the call returns.
     ''' </summary>
-    Public Declare Function vparRead Lib "vpmr.dll" Alias "vpmrRead" (ByVal lWidth As Integer, ByVal lHeight As Integer, ByVal pbImageData As Integer) As Integer
+    Public Declare Function vparRead Lib "vpmr.dll" Alias "vpmrRead" (ByVal lWidth As Integer, ByVal lHeight As Integer, ByVal pbImageData As IntPtr) As Integer
     ''' <summary>
     ''' File paths are marshalled as ANSI strings, like every String in these Declare statements.
     ''' </summary>
@@ -61,8 +61,8 @@ Public Module VPAR
     ''' <summary>
     ''' bVerticalFlip is an Integer flag for the native side, not a .NET Boolean.
     ''' </summary>
-    Public Declare Function vparReadRGB24 Lib "vpmr.dll" Alias "vpmrReadRGB24" (ByVal lWidth As Integer, ByVal lHeight As Integer, ByVal pbImageData As Integer, ByVal bVerticalFlip As Integer) As Integer
-    Public Declare Function vparReadRGB32 Lib "vpmr.dll" Alias "vpmrReadRGB32" (ByVal lWidth As Integer, ByVal lHeight As Integer, ByVal pbImageData As Integer, ByVal bVerticalFlip As Integer) As Integer
+    Public Declare Function vparReadRGB24 Lib "vpmr.dll" Alias "vpmrReadRGB24" (ByVal lWidth As Integer, ByVal lHeight As Integer, ByVal pbImageData As IntPtr, ByVal bVerticalFlip As Integer) As Integer
+    Public Declare Function vparReadRGB32 Lib "vpmr.dll" Alias "vpmrReadRGB32" (ByVal lWidth As Integer, ByVal lHeight As Integer, ByVal pbImageData As IntPtr, ByVal bVerticalFlip As Integer) As Integer
 
     Public Declare Function vparReadHASP Lib "vpmr.dll" Alias "vpmrReadHASP" (ByVal pData As Integer, ByVal lSize As Integer) As Integer
     Public Declare Function vparWriteHASP Lib "vpmr.dll" Alias "vpmrWriteHASP" (ByVal pData As Integer, ByVal lSize As Integer) As Integer

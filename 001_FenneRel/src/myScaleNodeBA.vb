@@ -799,20 +799,21 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
             mybmpData = sfoto.LockBits(myImageSize, Imaging.ImageLockMode.ReadWrite, sfoto.PixelFormat)
             myBitmapTop = mybmpData.Scan0
 
-            sfoto.UnlockBits(mybmpData)
-
+            ' The bits stay locked, at a fixed address, until the reader is done with them.
             Select Case sfoto.PixelFormat
                 Case PixelFormat.Format24bppRgb
                     myVparByteFormat = 0
-                    ret = VPAR.vparReadRGB24(sfoto.Width, sfoto.Height, CInt(myBitmapTop), myVparByteFormat)
+                    ret = VPAR.vparReadRGB24(sfoto.Width, sfoto.Height, myBitmapTop, myVparByteFormat)
                 Case PixelFormat.Format32bppArgb, PixelFormat.Format32bppPArgb, PixelFormat.Format32bppRgb
                     myVparByteFormat = 0
-                    ret = VPAR.vparReadRGB32(sfoto.Width, sfoto.Height, CInt(myBitmapTop), myVparByteFormat)
+                    ret = VPAR.vparReadRGB32(sfoto.Width, sfoto.Height, myBitmapTop, myVparByteFormat)
                 Case PixelFormat.Format8bppIndexed
-                    ret = VPAR.vparRead(sfoto.Width, sfoto.Height, CInt(myBitmapTop))
+                    ret = VPAR.vparRead(sfoto.Width, sfoto.Height, myBitmapTop)
             End Select
         Catch ex As Exception
             ret = -1
+        Finally
+            If mybmpData IsNot Nothing Then sfoto.UnlockBits(mybmpData)
         End Try
         Return ret
     End Function
