@@ -306,7 +306,7 @@ Public Class frmUtilImportacion
                                                                 "codarticulo = """ & escaparSql(f(COL_COD_ARTICULO).ToString()) & """ where codTipoDOc = ""PRE"" and CodFamilia = """ & escaparSql(f(COL_COD_FAM).ToString()) & """"
                                         Else
                                             sql = " UPDATE Documentos_Lin set codfamilia =  """ & escaparSql(f(COL_COD_FAM).ToString()) & """," &
-                                                                "codarticulo = """ & escaparSql(f(COL_COD_ARTICULO).ToString()) & """ where codTipoDOc = ""PRE"" and CodArticulo = SELECT (codarticulo from documentos_hdr where num_documento = """ & escaparSql(f(COL_COD_SUBFAM).ToString()) & """ "
+                                                                "codarticulo = """ & escaparSql(f(COL_COD_ARTICULO).ToString()) & """ where codTipoDOc = ""PRE"" and CodArticulo = (SELECT codarticulo from documentos_hdr where num_documento = """ & escaparSql(f(COL_COD_SUBFAM).ToString()) & """)"
                                         End If
 
                                         bd6.tablas(6).ejecutarOrden(sql)
