@@ -224,6 +224,8 @@ Public Class HistoryTests
                 Assert.Contains("T8P;T8A2;500;", lineas)
                 Assert.Equal(1, lineas.Count(Function(l) l = " ; ;40;"))
             End Sub)
+        ' A value with no substitution is written in its cell's format.
+        Assert.Equal("000500", New myCustomReports.myCelda With {.Colindex = 26, .Formato = "000000"}.getValueAsString(500.0))
     End Sub
 
     <Fact>

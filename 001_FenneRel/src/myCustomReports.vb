@@ -842,7 +842,8 @@ Public Class myCustomReports
 
         ''' <summary>
         ''' Turns a raw column value into output text. The value goes through the substitution table
-        ''' for this cell's column, is cut or padded to Digitos, and then gets prefix and suffix.
+        ''' for this cell's column (or, with no match, through Formato), is cut or padded to Digitos,
+        ''' and then gets prefix and suffix.
         ''' Digitos 0 leaves the length alone. A longer text is cut to its first Digitos characters.
         ''' A shorter one is padded with CharRelleno on the left when alignment is 2, otherwise on
         ''' the right. Example: with Digitos 5 and pad '0', "42" gives "00042" right-aligned and
@@ -852,11 +853,11 @@ Public Class myCustomReports
         Public Function getValueAsString(svalue As Object) As String
             Try
                 Dim value As String = Lit.ss & svalue
-                If mformato.Length > 0 Then
+                value = mcSustituciones.getText(m_colindex, CStr(svalue))
+                ' A stored value with no substitution is shown in the cell's format.
+                If mformato.Length > 0 AndAlso value = CStr(svalue) Then
                     value = Format(svalue, mformato)
                 End If
-
-                value = mcSustituciones.getText(m_colindex, CStr(svalue))
 
 
                 If m_digitos = 0 Then
