@@ -37,12 +37,14 @@ Public Class FoundationTests
             Dim boton As New garreniaBoton() With {.Name = "boton1"}
             Dim etiqueta As New Label() With {.Name = "etiqueta1"}
             Dim otra As New Label() With {.Name = "otra", .Text = "igual"}
-            f.Controls.AddRange({boton, etiqueta, otra})
+            Dim otroBoton As New garreniaBoton() With {.Name = "boton2", .Text = "Salir"}
+            f.Controls.AddRange({boton, etiqueta, otra, otroBoton})
             modToast.estilo.CargarTraducciones("pruebaTraduccion.xml")
             modToast.estilo.AplicarTraducciones(f)
             Assert.Equal("Aceptar", boton.Text)
             Assert.Equal("Peso", etiqueta.Text)
             Assert.Equal("igual", otra.Text)
+            Assert.Equal("Salir", otroBoton.Text)
         End Using
     End Sub
 

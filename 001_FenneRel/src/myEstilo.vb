@@ -716,9 +716,7 @@ Public Class myEstilo
     End Sub
 
     ''' <summary>
-    ''' Only the first block checks that the key exists. The type branches below assign
-    ''' ObtenerTraduccion unconditionally, so a control of those types with no entry receives
-    ''' Nothing.
+    ''' A control with no entry keeps the text it has.
     ''' </summary>
     Public Sub TraducirControl(c As Control)
         ' Si el nombre del control está en el diccionario de traducción
@@ -734,41 +732,41 @@ Public Class myEstilo
             Dim ctrl As GarreniaSwitch = CType(c, GarreniaSwitch)
             ' Switches use two keys, the control name plus the positive or negative suffix,
             ' matching the entries written by ProcesarControl_.
-            ctrl.TextPositive = ObtenerTraduccion(ctrl.Name & p_con._fcl_Const_Namer_Positive_)
-            ctrl.TextNegative = ObtenerTraduccion(ctrl.Name & p_con._fcl_Const_Namer_Negative_)
+            ctrl.TextPositive = ObtenerTraduccion(ctrl.Name & p_con._fcl_Const_Namer_Positive_, ctrl.TextPositive)
+            ctrl.TextNegative = ObtenerTraduccion(ctrl.Name & p_con._fcl_Const_Namer_Negative_, ctrl.TextNegative)
 
         ElseIf TypeOf c Is GarreniaBoton Then
             Dim ctrl As GarreniaBoton = CType(c, GarreniaBoton)
-            ctrl.Text = ObtenerTraduccion(ctrl.Name)
+            ctrl.Text = ObtenerTraduccion(ctrl.Name, ctrl.Text)
 
         ElseIf TypeOf c Is GarreniaTextBox Then
             Dim ctrl As GarreniaTextBox = CType(c, GarreniaTextBox)
-            ctrl.Description = ObtenerTraduccion(ctrl.Name)
+            ctrl.Description = ObtenerTraduccion(ctrl.Name, ctrl.Description)
 
         ElseIf TypeOf c Is GarreniaCombo Then
             Dim ctrl As GarreniaCombo = CType(c, GarreniaCombo)
-            ctrl.Description = ObtenerTraduccion(ctrl.Name)
+            ctrl.Description = ObtenerTraduccion(ctrl.Name, ctrl.Description)
 
         ElseIf TypeOf c Is garreniaSwitch Then
             Dim ctrl As garreniaSwitch = CType(c, garreniaSwitch)
-            ctrl.TextPositive = ObtenerTraduccion(ctrl.Name & p_con._fcl_Const_Namer_Positive_)
-            ctrl.TextNegative = ObtenerTraduccion(ctrl.Name & p_con._fcl_Const_Namer_Negative_)
+            ctrl.TextPositive = ObtenerTraduccion(ctrl.Name & p_con._fcl_Const_Namer_Positive_, ctrl.TextPositive)
+            ctrl.TextNegative = ObtenerTraduccion(ctrl.Name & p_con._fcl_Const_Namer_Negative_, ctrl.TextNegative)
 
         ElseIf TypeOf c Is garreniaTextBox Then
             Dim ctrl As garreniaTextBox = CType(c, garreniaTextBox)
-            ctrl.Description = ObtenerTraduccion(ctrl.Name)
+            ctrl.Description = ObtenerTraduccion(ctrl.Name, ctrl.Description)
 
         ElseIf TypeOf c Is garreniaBoton Then
             Dim ctrl As garreniaBoton = CType(c, garreniaBoton)
-            ctrl.Text = ObtenerTraduccion(ctrl.Name)
+            ctrl.Text = ObtenerTraduccion(ctrl.Name, ctrl.Text)
 
         ElseIf TypeOf c Is garreniaPanel Then
             Dim ctrl As garreniaPanel = CType(c, garreniaPanel)
-            ctrl.Titulo = ObtenerTraduccion(ctrl.Name)
+            ctrl.Titulo = ObtenerTraduccion(ctrl.Name, ctrl.Titulo)
 
         ElseIf TypeOf c Is CheckBox Then
             Dim ctrl As CheckBox = CType(c, CheckBox)
-            ctrl.Text = ObtenerTraduccion(ctrl.Name)
+            ctrl.Text = ObtenerTraduccion(ctrl.Name, ctrl.Text)
         End If
 
         ' Procesar controles hijos recursivamente
@@ -778,13 +776,13 @@ Public Class myEstilo
 
     End Sub
     ''' <summary>
-    ''' Returns Nothing, not an empty string, for a missing key.
+    ''' Returns porDefecto (Nothing, not an empty string, unless given) for a missing key.
     ''' </summary>
-    Public Function ObtenerTraduccion(clave As String) As String
+    Public Function ObtenerTraduccion(clave As String, Optional porDefecto As String = Nothing) As String
         If dic_tradOriginal.ContainsKey(clave) Then
             Return dic_tradOriginal(clave)
         End If
-        Return Nothing
+        Return porDefecto
     End Function
 
     ''' <summary>
