@@ -26,14 +26,14 @@ Public Class frmShowImage
                 .Title = "Guardar PDF"
                 .InitialDirectory = a.ay.kbo
                 If .ShowDialog() = DialogResult.OK Then
-                    ' If no picture was assigned, Image is Nothing and the Catch below swallows
-                    ' the error.
+                    ' If no picture was assigned, Image is Nothing and the Catch below shows the
+                    ' error.
                     Me.PictureBox1.Image.Save(.FileName & cBD.cExtensionJPG)
                 End If
                 .Dispose()
             End With
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

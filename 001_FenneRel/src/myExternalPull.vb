@@ -45,7 +45,7 @@ Public Class myExternalPull
                 My.Computer.FileSystem.DeleteFile(dato)
             Next
         Catch ex As Exception
-
+            Globales.log.addLogError(cBD.cSistema, ex.Message)
         End Try
 
     End Sub
