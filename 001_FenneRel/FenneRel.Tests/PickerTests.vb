@@ -123,6 +123,25 @@ Public Class PickerTests
         Dim escala As New ScaleTests.Escala()
         Dim f = Principal(escala)
         Try
+            ' A certified weighing that the scale never confirms is given up: nothing is saved.
+            Elegir(f.dbEdicion)
+            X.lSet.cTareInputMode = 1
+            Try
+                Using p As PickerDatos2 = mdforms.PickerDatos
+                    p.setBase(f.dbEdicion)
+                    p.setMatricula("T12MAN1")
+                    p.Show()
+                    p.EsHomologada = True
+                    p.txtPesoMax.Text = "0"
+                    p.lger_txtPesoBruto.Text = "32000"
+                    Guardar(p)
+                    Assert.False(p.bsave.Visible)
+                    Assert.True(ScaleTests.Esperar(Function() p.bsave.Visible, 25))
+                End Using
+            Finally
+                X.lSet.cTareInputMode = 0
+            End Try
+            Assert.Equal(0L, CLng(ScaleTests.Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula='T12MAN1'")))
             Elegir(f.dbEdicion)
             Pesar(f, "T12MAN1", "32000")
             Assert.Equal(32000.0, CDbl(ScaleTests.Valor("SELECT peso FROM tprimerapesada WHERE matricula='T12MAN1'")))

@@ -341,9 +341,11 @@ Partial Public Class PickerDatos2
                         System.Threading.Thread.Sleep(250)
 
                         ' Polls every 250 ms. Each of the first 51 polls reports 99 with its
-                        ' count, which ProgressChanged shows in the title bar.
+                        ' count, which ProgressChanged shows in the title bar; the next one
+                        ' reports the failure and ends the wait.
                         If n1 > 50 Then
                             worker.ReportProgress(ntypeTicket, False)
+                            Return
 
                         Else
                             n1 += 1
