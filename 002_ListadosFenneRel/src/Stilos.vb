@@ -111,8 +111,8 @@ Public Class Stilos
     End Sub
     Public Sub pintaTexto()
         Me.currentPaleta.colorLight = Me.getColor("light")
-        Me.currentPaleta.colorLight = Me.getColor("fore")
-        Me.currentPaleta.colorLight = Me.getColor("extraSpy")
+        Me.currentPaleta.colorFore = Me.getColor("fore")
+        Me.currentPaleta.colorPanel5 = Me.getColor("extraSpy")
 
 
     End Sub
