@@ -11,10 +11,9 @@ Public Class vipout
     ''' </summary>
     Private bRun As Boolean = False
     ''' <summary>
-    ''' Callers append from their own thread; the worker takes and removes only from the head.
+    ''' Callers append from their own thread while the worker takes and removes only from the head,
+    ''' so every change takes the collection's lock.
     ''' </summary>
-    ' Callers queue from their own threads while the worker removes the head: every change takes
-    ' the collection's lock.
     Private ComandosToSend As New SynchronizedCollection(Of comandoG)
     Private sComPortName As String = ""
     Private iComBautrate As Integer = 9600
