@@ -45,10 +45,14 @@ Public Class PickerTests
     End Sub
 
     ''' <summary>
-    ''' The save box's action icon.
+    ''' A box's action icon.
     ''' </summary>
+    Private Shared Sub Accion(t As garreniaTextBox)
+        GetType(garreniaTextBox).GetMethod("_labelAction_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {Nothing, EventArgs.Empty})
+    End Sub
+
     Private Shared Sub Guardar(p As PickerDatos2)
-        GetType(garreniaTextBox).GetMethod("_labelAction_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(p.bsave, {Nothing, EventArgs.Empty})
+        Accion(p.bsave)
     End Sub
 
     <Fact>
@@ -105,12 +109,16 @@ Public Class PickerTests
         Return f
     End Function
 
-    Private Shared Sub Pesar(f As frmMain, placa As String, bruto As String)
+    Private Shared Sub Pesar(f As frmMain, placa As String, bruto As String, ParamArray extras As String())
         Using p As PickerDatos2 = mdforms.PickerDatos
             p.setBase(f.dbEdicion)
             p.setMatricula(placa)
             p.Show()
             p.lger_txtPesoBruto.Text = bruto
+            Dim cajas = {p.lger_txtPeso1, p.lger_txtPeso2, p.lger_txtPeso3}
+            For i = 0 To extras.Length - 1
+                cajas(i).Text = extras(i)
+            Next
             Guardar(p)
             ' No error box opens while the weighing is saved and its ticket read back.
             Assert.Null(Dialogos.Atender("MessageBoxForm", Sub() Assert.True(ScaleTests.Esperar(Function() p.bsave.Visible)), todas:=True))
@@ -132,7 +140,8 @@ Public Class PickerTests
                     p.setMatricula("T12MAN1")
                     p.Show()
                     p.EsHomologada = True
-                    p.txtPesoMax.Text = "0"
+                    ' The tare's box cancelled while empty, and no weight limit typed.
+                    Dialogos.Atender("frmInputBox", Sub() Accion(p.txtTara), Sub(d) CType(d, frmInputBox).GarreniaBotonCancel.PerformClick())
                     p.lger_txtPesoBruto.Text = "32000"
                     Guardar(p)
                     Assert.False(p.bsave.Visible)
@@ -159,6 +168,28 @@ Public Class PickerTests
             Assert.Equal(32000.0, CDbl(ScaleTests.Valor("SELECT bruto FROM tsegundapesada WHERE matricula='T12MAN1'")))
             Assert.Equal(0L, CLng(ScaleTests.Valor("SELECT COUNT(*) FROM tprimerapesada WHERE matricula='T12MAN1'")))
         Finally
+            escala.Cerrar()
+            f.Close()
+            Borrar()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Two readings (tare input mode 2): a first weighing keeps its extra weights in their order.
+    ''' </summary>
+    <Fact>
+    Public Sub AFirstWeighingFromTwoReadingsKeepsItsExtraWeightsInOrder()
+        Datos()
+        Dim escala As New ScaleTests.Escala()
+        Dim f = Principal(escala)
+        X.lSet.cTareInputMode = 2
+        Try
+            Elegir(f.dbEdicion)
+            Pesar(f, "T12DOS", "32000", "100", "200")
+            Assert.Equal(100.0, CDbl(ScaleTests.Valor("SELECT tara1 FROM tprimerapesada WHERE matricula='T12DOS'")))
+            Assert.Equal(200.0, CDbl(ScaleTests.Valor("SELECT tara2 FROM tprimerapesada WHERE matricula='T12DOS'")))
+        Finally
+            X.lSet.cTareInputMode = 0
             escala.Cerrar()
             f.Close()
             Borrar()

@@ -54,11 +54,11 @@ Partial Public Class PickerDatos2
             Next
             Try
                 If _funcionalidad = 1 Then
-                    ' The limit applies only for functionality 1, and a limit of 0 means no limit.
-                    ' A parse failure in this Try ends the click silently without saving.
-                    Dim pesoMax As Integer = Integer.Parse(txtPesoMax.Text)
+                    ' The limit applies only for functionality 1, and a limit of 0 or empty means
+                    ' no limit.
+                    Dim pesoMax As Integer = calc(txtPesoMax.Text)
                     If pesoMax <> 0 Then
-                        If Integer.Parse(lger_txtPesoNeto.Text) > pesoMax Then
+                        If calc(lger_txtPesoNeto.Text) > pesoMax Then
                             mostrarMensaje(bpData.rPesosMultiDB.ObtenerTraduccion(My.Resources.pck_pesoMax_tit), bpData.rPesosMultiDB.ObtenerTraduccion(My.Resources.pck_pesoMax_msg), My.Resources.rpt_txtCheckZero)
                             Exit Sub
                         End If
@@ -275,20 +275,17 @@ Partial Public Class PickerDatos2
                         Catch ex As Exception
                         End Try
                         Try
-                            db.tablas(8).FillBindingSource()
-                            db.tablas(8).BindingSourceMy.Position = db.tablas(8).BindingSourceMy.Find(My.Resources.param1_tablaRec, _Matricula)
-                            Dim rowView As DataRowView = CType(db.tablas(8).BindingSourceMy.Current, DataRowView)
-                            Dim sHouse As String = rowView.Item(My.Resources.prt_camposqlparams1p & (modPrincipal.bpData.numParams8Table).ToString())
-                            frmMain.Basculas.CreateOutFile(1, _Matricula, sHouse, My.Resources.pck_1pesada, db)
+                            ' As in case 0: the second weighing's file, from the record just read back.
+                            Dim rowView As DataRowView = CType(db.tablas(16).BindingSourceMy.Current, DataRowView)
+                            Dim sHouse As String = rowView.Item(My.Resources.prt_camposqlparams & (modPrincipal.bpData.numParams8Table + 1).ToString())
+                            frmMain.Basculas.CreateOutFile(2, _Matricula, sHouse, My.Resources.prt_rotNameImpresora, db)
                         Catch ex As Exception
                         End Try
 
                         frmMain.Basculas.docManualPrint(db)
                     Else
                         Dim lcamposLibresPrim As String() = {txtCamLibre1.Text, txtCamLibre2.Text, txtCamLibre3.Text, txtCamLibre4.Text, txtCamLibre5.Text}
-
-                        ' Peso2 comes first here, while case 2 puts Peso1 first.
-                        Dim lPeso As Double() = {Double.Parse(lger_txtPeso2.Text), Double.Parse(lger_txtPeso1.Text), Double.Parse(lger_txtPeso3.Text)}
+                        Dim lPeso As Double() = {Double.Parse(lger_txtPeso1.Text), Double.Parse(lger_txtPeso2.Text), Double.Parse(lger_txtPeso3.Text)}
 
                         frmMain.Basculas.crearRegistroPrimeraPesada(_Matricula, db, txtTar.Text, txtEntPla.Text, My.Resources.rpt_txtCheckZero, lcamposLibresPrim, lPeso, False)
                         Try
@@ -413,7 +410,7 @@ Partial Public Class PickerDatos2
         getDatosInputBox(txtTara, bpData.rPesosMultiDB.ObtenerTraduccion(My.Resources.pes_1_gross), udoc)
         ' Any nonzero tare marks the weighing as a second weighing. setPeso then keeps the typed
         ' tare instead of the lighter scale reading.
-        esSegunda = Integer.Parse(txtTara.Text) <> 0
+        esSegunda = calc(txtTara.Text) <> 0
     End Sub
 
     Private Sub getDatosInputBox(c As garreniaTextBox, d As String, Optional e As String = " ")

@@ -337,9 +337,9 @@ Public Class frmHistorico
 
         base.tablas(indexf).ArreglarElGrid(dg, True)
 
-        ' This runs after the indexf check at 992 and replaces it. The edit button's visibility
-        ' depends only on column 3 of the current row of table 0 being at least 2.
-        ebedit.Visible = (Integer.Parse(CStr(base.tablas(0).BindingSourceMy.Current(3))) >= 2)
+        ' The edit button, which saves into table 16, also needs column 3 of the current row of
+        ' table 0 to be at least 2.
+        ebedit.Visible = (indexf = 16) AndAlso (Integer.Parse(CStr(base.tablas(0).BindingSourceMy.Current(3))) >= 2)
     End Sub
 
     Private Sub btexXmlUsuVentas_Click(sender As Object, e As EventArgs) Handles ebsend.Click
