@@ -244,4 +244,25 @@ Public Class HistoryTests
             File.Delete(fichero)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub APdfGroupedWithoutASubgroupListsTheGroupsRows()
+        Dim filas As New DataTable()
+        filas.Columns.Add("producto")
+        filas.Columns.Add("neto", GetType(Double))
+        filas.Rows.Add("T8P", 5)
+        filas.Rows.Add("T8P", 7)
+        Dim r As New myCustomReports(16) With {.Titulo = "T8grupo", .Ruta = Path.GetTempPath(), .Prefijo = "t8grupo", .Formato = "", .Bs = New BindingSource(filas, Nothing)}
+        r.Celdas.Add(New myCustomReports.myCelda With {.Colindex = 0, .Descriptivo = "Producto", .Agrupar = True})
+        r.Celdas.Add(New myCustomReports.myCelda With {.Colindex = 1, .Descriptivo = "Neto", .Sumar = True, .Formato = "0"})
+        Dim fichero As String = r.generatePDF(False)
+        Try
+            Dim texto = System.Text.Encoding.GetEncoding(1252).GetString(New PdfReader(fichero).GetPageContent(1))
+            For Each valor In {"(5)", "(7)", "(12)"}
+                Assert.Contains(valor, texto)
+            Next
+        Finally
+            File.Delete(fichero)
+        End Try
+    End Sub
 End Class

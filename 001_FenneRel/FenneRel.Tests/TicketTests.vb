@@ -110,34 +110,53 @@ Public Class TicketTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The designer shown, new labels in a 10-point font: a size that reads back as it is.
+    ''' </summary>
+    Private Shared Function Disenador(db As myDB) As frmEditTkt
+        Dim f As frmEditTkt = FenneRel.My.MyProject.Forms.frmEditTkt
+        Globales.dbsqlite = db
+        f.Show()
+        f.lfont.Font = New Font(f.lfont.Font.FontFamily, 10)
+        Return f
+    End Function
+
+    Private Shared Sub Escribir(f As frmEditTkt, texto As String)
+        Dialogos.Atender("Form", Sub() f.ToolStripMenuItem1.PerformClick(),
+            Sub(caja)
+                caja.Controls.OfType(Of TextBox).First().Text = texto
+                caja.AcceptButton.PerformClick()
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the page (its message box answered) and returns the lines written.
+    ''' </summary>
+    Private Shared Function Guardar(f As frmEditTkt, ruta As String) As String()
+        Dialogos.Atender("MessageBoxForm", Sub() GetType(frmEditTkt).GetMethod("saveTktdefFile", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {ruta}))
+        Return File.ReadAllLines(ruta, enc)
+    End Function
+
+    Private Shared Sub Leer(f As frmEditTkt, ruta As String)
+        GetType(frmEditTkt).GetMethod("ReadTktdefFile", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {ruta, f.PanelGeneral})
+    End Sub
+
     <Fact>
     Public Sub ATemplateSavedByTheDesignerAndReadBackPrintsItsFieldsAndTypedText()
         Dim db As myDB = DatabaseTests.Abrir()
         Dim ruta As String = Path.GetTempFileName()
         Dim ruta2 As String = Path.GetTempFileName()
-        Dim f As frmEditTkt = FenneRel.My.MyProject.Forms.frmEditTkt
-        Dim tipo As Type = GetType(frmEditTkt)
-        Dim guardar As MethodInfo = tipo.GetMethod("saveTktdefFile", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Dim leer As MethodInfo = tipo.GetMethod("ReadTktdefFile", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim f As frmEditTkt = Disenador(db)
         Try
-            Globales.dbsqlite = db
-            f.Show()
-            f.lfont.Font = New Font(f.lfont.Font.FontFamily, 10)
             f.MenuAdd.Items.OfType(Of ToolStripMenuItem).SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripItem)).First(Function(i) CStr(i.Tag) = "16|1").PerformClick()
-            Dialogos.Atender("Form", Sub() f.ToolStripMenuItem1.PerformClick(),
-                Sub(caja)
-                    caja.Controls.OfType(Of TextBox).First().Text = "TEXTO T7"
-                    caja.AcceptButton.PerformClick()
-                End Sub)
-            Dialogos.Atender("MessageBoxForm", Sub() guardar.Invoke(f, {ruta}))
-            Dim lineas As String() = File.ReadAllLines(ruta, enc)
+            Escribir(f, "TEXTO T7")
+            Dim lineas As String() = Guardar(f, ruta)
             Assert.Equal("3|" & f.PanelGeneral.Width & "|" & f.PanelGeneral.Height, lineas(0))
             Assert.StartsWith("0|16|1|%%", lineas(1))
             Assert.StartsWith("0|-1|001|TEXTO T7|", lineas(2))
 
-            leer.Invoke(f, {ruta, f.PanelGeneral})
-            Dialogos.Atender("MessageBoxForm", Sub() guardar.Invoke(f, {ruta2}))
-            Assert.Equal(lineas, File.ReadAllLines(ruta2, enc))
+            Leer(f, ruta)
+            Assert.Equal(lineas, Guardar(f, ruta2))
 
             Pesada(db, "T7TKD1", "15000", "5000")
             Globales.ImpresoraAlternativa.archivo = ruta2
@@ -149,6 +168,63 @@ Public Class TicketTests
             f.Close()
             db.tablas(16).setCommandDelete("T7TKD1", 1)
             File.Delete(ruta) : File.Delete(ruta2)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A label added inside a group panel is saved at page coordinates, before its group; a colour
+    ''' and an alignment read from a template stay through a reload and a save.
+    ''' </summary>
+    <Fact>
+    Public Sub ALabelInAGroupIsSavedOnThePageAndAReloadKeepsColourAndAlignment()
+        Dim ruta As String = Path.GetTempFileName()
+        Dim ruta2 As String = Path.GetTempFileName()
+        Dim f As frmEditTkt = Disenador(DatabaseTests.Abrir())
+        Try
+            f.AddGroupToolStripMenuItem.PerformClick()
+            Dim grupo As Panel = f.PanelGeneral.Controls.OfType(Of Panel).Last()
+            grupo.Location = New Point(100, 50)
+            ' As a click on the group does.
+            frmEditTkt.selectedPanel = grupo
+            Escribir(f, "DENTRO T7")
+            grupo.Controls.OfType(Of Label).Single().Location = New Point(10, 20)
+            Dim lineas As String() = Guardar(f, ruta)
+            Assert.StartsWith("0|-1|001|DENTRO T7|70|110|", lineas(1))
+            Assert.StartsWith("1|50|100|", lineas(2))
+
+            Dim campos As String() = lineas(1).Split("|"c)
+            campos(6) = CStr(CInt(ContentAlignment.MiddleRight)) : campos(10) = CStr(Color.Red.ToArgb())
+            lineas(1) = String.Join("|", campos)
+            File.WriteAllLines(ruta, lineas, enc)
+            Leer(f, ruta)
+            Assert.Equal(lineas, Guardar(f, ruta2))
+        Finally
+            f.Close()
+            File.Delete(ruta) : File.Delete(ruta2)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Automatic printing on two listed printers, with the alternative printer always on: the
+    ''' alternative prints one copy.
+    ''' </summary>
+    <Fact>
+    Public Sub AutomaticPrintingOnTwoPrintersPrintsTheAlternativeOnce()
+        Dim db As myDB = DatabaseTests.Abrir()
+        Dim plantilla As String = Path.GetTempFileName()
+        Dim antes = Impresos()
+        Dim alternativa = Globales.ImpresoraAlternativa
+        Try
+            File.WriteAllLines(plantilla, {"3|400|300", Linea("16", "1", "%%matricula", 10)}, enc)
+            Pesada(db, "T7ALT1", "15000", "5000")
+            Globales.ImpresoraAlternativa = New Globales.ImpresoraConfig() With {.archivo = plantilla, .nombre = "PDF", .siempre = True}
+            Call New myImpresora().printAuto(db, New myTinyScale.cPrinter With {.autoName = "PDF,PDF", .autoCopies = 0, .autoFormat = plantilla}, 0, 0)
+            Assert.True(ScaleTests.Esperar(Function() Impresos().Except(antes).Any() AndAlso Ejecutar("lpstat", "-o PDF") = "", 30))
+            Assert.Single(Impresos().Except(antes))
+        Finally
+            Globales.ImpresoraAlternativa = alternativa
+            db.tablas(16).setCommandDelete("T7ALT1", 1)
+            File.Delete(plantilla)
         End Try
     End Sub
 

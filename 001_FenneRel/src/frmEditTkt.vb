@@ -258,8 +258,10 @@ Public Class frmEditTkt
     Dim cadena As String = ENITypes.tiquetimpresora.etiqueta & "|"
     cadena &= sender.Tag & "|"
     cadena &= sender.Text & "|"
-    cadena &= sender.Location.Y & "|"
-    cadena &= sender.Location.X & "|"
+    ' A label inside a group panel is placed from the panel's corner on the page.
+    Dim origen As Point = If(sender.Parent Is Me.PanelGeneral, Point.Empty, sender.Parent.Location)
+    cadena &= sender.Location.Y + origen.Y & "|"
+    cadena &= sender.Location.X + origen.X & "|"
     ' The enum converts to its numeric string before parsing, so MiddleLeft is written as 16.
     cadena &= Integer.Parse(sender.TextAlign) & "|"
     cadena &= sender.Font.Name & "|"
@@ -300,10 +302,16 @@ Public Class frmEditTkt
         Next
       Else
         writer.WriteLine(ENITypes.tiquetimpresora.tquet & "|" & Me.PanelGeneral.Width & "|" & Me.PanelGeneral.Height)
-        ' Elements are written in Controls (z-order) order.
+        ' Elements are written in Controls (z-order) order. The labels inside a group panel go
+        ' just before it, at page coordinates, so a reload puts them on the page over it.
         For Each cadena As Control In Me.PanelGeneral.Controls
           If TypeOf cadena Is Label Then writer.WriteLine(getSavelineLabel(cadena))
-          If TypeOf cadena Is Panel Then writer.WriteLine(getSavelinePanel(cadena))
+          If TypeOf cadena Is Panel Then
+            For Each l As Label In cadena.Controls.OfType(Of Label)()
+              writer.WriteLine(getSavelineLabel(l))
+            Next
+            writer.WriteLine(getSavelinePanel(cadena))
+          End If
         Next
       End If
       writer.Close()
@@ -444,6 +452,7 @@ Public Class frmEditTkt
         .Filter = LANG.dtkdx
         If .ShowDialog = DialogResult.OK Then
           formatname = IO.Path.GetFileNameWithoutExtension(.FileName)
+          Eni_Flag = False
           ReadTktdefFile(.FileName, Me.PanelGeneral)
           Me.etiTitulo.Text = "Editor de tickets"
           Me.etiTitulo.Text = Me.etiTitulo.Text & LANG.tikeditando & formatname & LANG.tkd
@@ -860,13 +869,13 @@ Public Class frmEditTkt
       End Set
     End Property
 
-    Private _Alineacion As HorizontalAlignment = ContentAlignment.MiddleLeft
+    Private _Alineacion As ContentAlignment = ContentAlignment.MiddleLeft
     <Category("Appearance"), Description("Establece el alineamiento del texto del control")>
-    Public Property TextAligment() As HorizontalAlignment
+    Public Property TextAligment() As ContentAlignment
       Get
         Return _Alineacion
       End Get
-      Set(ByVal value As HorizontalAlignment)
+      Set(ByVal value As ContentAlignment)
         _Alineacion = value
       End Set
     End Property
@@ -911,6 +920,8 @@ Public Class frmEditTkt
         End If
         _Fuente = etiqueta.Font
         _Valor = etiqueta.Tag
+        _Color = etiqueta.ForeColor
+        _Alineacion = etiqueta.TextAlign
         refresh()
 
 

@@ -1012,7 +1012,8 @@ Public Class myCustomReports
                 Private mListaDrv As List(Of DataRowView)
                 Public Sub New(sdr As DataRowView)
                     mListaDrv = New List(Of DataRowView)
-                    subgrup = Format(sdr(cellasubgrup.Colindex), cellasubgrup.Formato)
+                    ' Without a subgroup cell the group's rows share one subgroup.
+                    subgrup = If(cellasubgrup Is Nothing, Lit.ss_NS_ss, Format(sdr(cellasubgrup.Colindex), cellasubgrup.Formato))
                     mListaDrv.Add(sdr)
                 End Sub
                 Public Sub New(sbs As BindingSource)
@@ -1040,7 +1041,7 @@ Public Class myCustomReports
                 End Property
                 Public Function setNewDataRow(sdr As DataRowView) As Boolean
                     Try
-                        If subgrup = Format(sdr(cellasubgrup.Colindex), cellasubgrup.Formato) Then
+                        If cellasubgrup Is Nothing OrElse subgrup = Format(sdr(cellasubgrup.Colindex), cellasubgrup.Formato) Then
                             mListaDrv.Add(sdr)
                             Return True
                         End If

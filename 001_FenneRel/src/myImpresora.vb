@@ -498,12 +498,12 @@ Public Class myImpresora
                     End If
                 End If
 
-                'Alternativo opcional
-                If ImpresoraAlternativa.siempre Then
-                    printAlternative(AsaigXPage)
-                End If
-
             Next
+
+            'Alternativo opcional: once, whatever the number of printers listed
+            If ImpresoraAlternativa.siempre Then
+                printAlternative(AsaigXPage)
+            End If
         Catch ex As Exception
             Globales.log.addLogError(Trans("MIPRINTER"), Trans("MIPRINTERAUTO") & ex.Message)
         End Try
@@ -833,6 +833,7 @@ Public Class myImpresora
             MatrixFile = Nothing
             AsaigXPage = sbd
             Dim tarjeta As DataRowView = DirectCast(AsaigXPage.tablas(16).BindingSourceMy.Current, DataRowView)
+            setPositionDefault()
 
             FormatFilePath = properties.manualFormat
 
@@ -999,9 +1000,10 @@ Public Class myImpresora
 
                                 Dim qrcImage2 As System.Drawing.Image = bmp
                                 Dim imagen As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(CType((New ImageConverter).ConvertTo(qrcImage2, GetType(Byte())), Byte()))
-                                ' The image is placed by its bottom edge. For example, sizeDoc
-                                ' 800, Y 50 and height 100 give 800 - 50 - 100 - 10 = 640.
-                                imagen.SetAbsolutePosition(CSng(sdata(1)), CSng(sizeDoc - CDbl(sdata(2)) - imagen.Height - 10))
+                                ' Field 2 is X and field 1 is Y, as in PrintPage. The image is
+                                ' placed by its bottom edge. For example, sizeDoc 800, Y 50 and
+                                ' height 100 give 800 - 50 - 100 - 10 = 640.
+                                imagen.SetAbsolutePosition(CSng(sdata(2)), CSng(sizeDoc - CDbl(sdata(1)) - imagen.Height - 10))
                                 document.Add(imagen)
                             Else
                                 ' Non-logo image lines become outlined boxes, with field 2 as X
