@@ -57,6 +57,10 @@ Public Class UtilTests
     Public Sub TwoTerminalsExchangeAChatMessageThroughTheServer()
         SinContexto()
         Dim puerto = PuertoLibre()
+        ' A server ended before, as a node's close does, leaves its port to the next one.
+        Dim anterior As New myServer(CStr(puerto))
+        anterior.Escuchar()
+        anterior.ComEnd()
         Dim servidor As New myServer(CStr(puerto))
         servidor.Escuchar()
         Dim deA As New Concurrent.ConcurrentQueue(Of String), deB As New Concurrent.ConcurrentQueue(Of String)
@@ -170,9 +174,12 @@ Public Class UtilTests
                         Next
                         Dim trabajo = CType(GetType(frmUtilImportacion).GetField("_exportador",
                             Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(imp), ComponentModel.BackgroundWorker)
+                        Dim aceptar = Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(imp.pbOk, {EventArgs.Empty})
                         mensajeFinal = Dialogos.Atender("MessageBoxForm",
                             Sub()
-                                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(imp.pbOk, {EventArgs.Empty})
+                                aceptar()
+                                ' A second click while the import runs does nothing.
+                                aceptar()
                                 Esperar(Function() Not trabajo.IsBusy, 60)
                             End Sub)
                     End Sub)

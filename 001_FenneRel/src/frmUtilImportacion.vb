@@ -526,9 +526,11 @@ Public Class frmUtilImportacion
     End Sub
 
     ''' <summary>
-    ''' Locks the list and exit button for the run. RunWorkerCompleted does not re-enable them.
+    ''' Locks the list and exit button for the run. RunWorkerCompleted does not re-enable them. A
+    ''' click while the import runs does nothing.
     ''' </summary>
     Private Sub pbOk_Click(sender As Object, e As EventArgs) Handles pbOk.Click
+        If exportador.IsBusy Then Exit Sub
         listTablas.Enabled = False
         pbExit.Enabled = False
 

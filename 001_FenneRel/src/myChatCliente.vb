@@ -38,7 +38,7 @@ Public Class myChatCliente
     ''' attempt reports False and does raise one.
     ''' </summary>
     Dim _lastConectionStatus As Object = True
-    Dim _smsTosend As New List(Of String)
+    Dim _smsTosend As New SynchronizedCollection(Of String)
     ''' <summary>
     ''' Crear el cliente de chat
     ''' </summary>
@@ -109,6 +109,10 @@ Public Class myChatCliente
                                 System.Threading.Thread.Sleep(10)
                             End While
                         Catch ex2 As Exception
+                            ' Only the read timeout (TimedOut, or WouldBlock under Mono) keeps the
+                            ' connection. Any other error means it broke: connect again.
+                            Dim se = TryCast(ex2.InnerException, SocketException)
+                            conectado = se IsNot Nothing AndAlso (se.SocketErrorCode = SocketError.TimedOut OrElse se.SocketErrorCode = SocketError.WouldBlock)
                         End Try
                     End While
                 Catch ex3 As Exception

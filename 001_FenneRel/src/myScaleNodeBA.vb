@@ -722,9 +722,12 @@ Public Class myScaleNodeBA 'estan los metodos que son ejecutados por clases auto
             rq = CType(System.Net.WebRequest.Create(sdt.ElementAt(0)), System.Net.HttpWebRequest)
             rq.Credentials = New System.Net.NetworkCredential(sdt.ElementAt(1), sdt.ElementAt(2))
 
-            Dim rp As System.Net.WebResponse
-            rp = rq.GetResponse()
-            Dim flujo As IO.Stream = rp.GetResponseStream
+            ' The photo is copied out so the response is closed and its connection freed; the
+            ' bitmap keeps reading from the copy.
+            Dim flujo As New IO.MemoryStream
+            Using rp As System.Net.WebResponse = rq.GetResponse()
+                rp.GetResponseStream.CopyTo(flujo)
+            End Using
             bmp = CType(Image.FromStream(flujo), Bitmap)
             If Me.analizarFoto(bmp) < 0 Then ' error al leer
                 Return 0

@@ -30,11 +30,12 @@ Public Class myServer
         End Set
     End Property
     ''' <summary>
-    ''' This only sets the flag, so a thread blocked in AcceptSocket or Receive keeps waiting until
-    ''' a connection or data arrives.
+    ''' Stops the listener, so the port is free for the next Escuchar and the listening thread
+    ''' ends. A client thread blocked in Receive keeps waiting until data arrives.
     ''' </summary>
     Public Sub ComEnd()
         Fin = True  'Cuando pasa a verdadero el ciclo se termina y se sale
+        If Servidor IsNot Nothing Then Servidor.Stop()
     End Sub
     Public Sub Escuchar()
         Try
@@ -48,6 +49,8 @@ Public Class myServer
             'Se empieza a escuchar
             ThreadServidor.Start()
         Catch ex As Exception
+            ' A port in use or not valid: the server does not listen.
+            Globales.log.addLogError(NameOf(myServer), ex.Message)
         End Try
     End Sub
     Private Sub Escuchando()

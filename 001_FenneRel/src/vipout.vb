@@ -88,6 +88,7 @@ Public Class vipout
         End Get
         Set(value As Integer)
             iComDatabits = value
+            ComProt.DataBits = iComDatabits
         End Set
     End Property
 
