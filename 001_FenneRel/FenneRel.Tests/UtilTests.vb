@@ -174,12 +174,11 @@ Public Class UtilTests
                         Next
                         Dim trabajo = CType(GetType(frmUtilImportacion).GetField("_exportador",
                             Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(imp), ComponentModel.BackgroundWorker)
-                        Dim aceptar = Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(imp.pbOk, {EventArgs.Empty})
                         mensajeFinal = Dialogos.Atender("MessageBoxForm",
                             Sub()
-                                aceptar()
+                                PickerTests.Clic(imp.pbOk)
                                 ' A second click while the import runs does nothing.
-                                aceptar()
+                                PickerTests.Clic(imp.pbOk)
                                 Esperar(Function() Not trabajo.IsBusy, 60)
                             End Sub)
                     End Sub)
