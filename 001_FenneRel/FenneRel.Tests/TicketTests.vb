@@ -205,6 +205,62 @@ Public Class TicketTests
     End Sub
 
     ''' <summary>
+    ''' With labels on the page, the group list holds the group; a click on the group and the
+    ''' delete button remove it, and new text then goes on the page. A template that fails to read
+    ''' is closed.
+    ''' </summary>
+    <Fact>
+    Public Sub AGroupIsListedAndDeletedAndABrokenTemplateIsClosed()
+        Dim ruta As String = Path.GetTempFileName()
+        Dim f As frmEditTkt = Disenador(DatabaseTests.Abrir())
+        Try
+            Escribir(f, "TEXTO T7")
+            f.AddGroupToolStripMenuItem.PerformClick()
+            Dim grupo As Panel = f.PanelGeneral.Controls.OfType(Of Panel).Last()
+            f.refrescarCbPanels()
+            Assert.Equal({ENITypes.dibujo.Info & CStr(grupo.Tag)}, f.cbpanels.Items.Cast(Of String))
+
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grupo, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            PickerTests.Clic(f.Button5)
+            Assert.DoesNotContain(grupo, f.PanelGeneral.Controls.Cast(Of Control))
+            Escribir(f, "FUERA T7")
+            Assert.Contains("FUERA T7", f.PanelGeneral.Controls.OfType(Of Label).Select(Function(l) l.Text))
+
+            File.WriteAllLines(ruta, {"3|400|300", "0|-1|001|ROTA|y|x|16|Arial|10|0|-16777216|200|20"}, enc)
+            Dialogos.Atender("MessageBoxForm", Sub() Leer(f, ruta))
+            Assert.Null(DirectCast(f.PanelGeneral.Tag, StreamReader).BaseStream)
+        Finally
+            f.Close()
+            File.Delete(ruta)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A one-page automatic print to the document keyword builds the document from the one-page
+    ''' template.
+    ''' </summary>
+    <Fact>
+    Public Sub AOnePageAutomaticDocumentComesFromTheOnePageTemplate()
+        Dim unaPagina As String = Path.GetTempFileName()
+        Dim normal As String = Path.GetTempFileName()
+        ' A document line of typed text in the given size.
+        Dim texto = Function(tam As Integer, t As String) myImpresora.Trans("FORMATSIMPRESORLINEA") & "|" & tam & "|" & t & "|-1|0||0|"
+        Try
+            File.WriteAllLines(unaPagina, {"3|400|300", texto(0, "UNA PAGINA"), texto(1, "GRANDE")}, enc)
+            File.WriteAllLines(normal, {"3|400|300", texto(0, "NORMAL")}, enc)
+            Dim impresora As New myTinyScale.cPrinter With {.autoName = myImpresora.Trans("MIPRINTERAUTO14"), .autoCopies = 1, .autoFormat = normal, .P1autoprintformat = unaPagina}
+            Call New myImpresora().printAuto1p(DatabaseTests.Abrir(), impresora, "T7UNA1", 0, 0)
+            Dim esperado As New myTinyScale.cPrinter()
+            esperado.docNew()
+            esperado.docAddLine("UNA PAGINA", 0)
+            esperado.docAddLine("GRANDE", 1)
+            Assert.Equal(esperado.docGet(), impresora.docGet())
+        Finally
+            File.Delete(unaPagina) : File.Delete(normal)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Automatic printing on two listed printers, with the alternative printer always on: the
     ''' alternative prints one copy.
     ''' </summary>

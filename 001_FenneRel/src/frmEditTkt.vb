@@ -348,7 +348,7 @@ Public Class frmEditTkt
       selectedPanel = Me.PanelGeneral
       pa.Controls.Clear()
       Dim icc As System.Text.Encoding = System.Text.Encoding.GetEncoding(1252)
-      Dim reader As New IO.StreamReader(file, icc)
+      Using reader As New IO.StreamReader(file, icc)
       Dim linea() As String = reader.ReadLine.Split("|")
       pa.Width = linea(1)
       pa.Height = linea(2)
@@ -431,7 +431,7 @@ Public Class frmEditTkt
       Loop
 
 
-      reader.Close()
+      End Using
       pa.Visible = True
 
     Catch ex As Exception
@@ -494,7 +494,7 @@ Public Class frmEditTkt
       End If
       If TypeOf elsender Is myPanel Then
         Me.PanelGeneral.Controls.Remove(selectedPanel)
-        selectedPanel = Nothing
+        selectedPanel = Me.PanelGeneral
       End If
       If TypeOf elsender Is myLabelEni Then
         FL.Controls.Remove(Me.selectedLabel)
@@ -739,9 +739,9 @@ Public Class frmEditTkt
   Public Sub refrescarCbPanels()
     Try
       Me.cbpanels.Items.Clear()
-      For Each cont As myPanel In Me.PanelGeneral.Controls
-        If TypeOf cont Is myPanel Then
-          Me.cbpanels.Items.Add(ENITypes.dibujo.Info & cont.Valor)
+      For Each cont As Control In Me.PanelGeneral.Controls
+        If TypeOf cont Is Panel Then
+          Me.cbpanels.Items.Add(ENITypes.dibujo.Info & cont.Tag)
         End If
       Next
     Catch ex As Exception

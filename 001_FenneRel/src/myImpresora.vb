@@ -523,7 +523,7 @@ Public Class myImpresora
             setPositionDefault()
 
             If properties.autoName = Trans("MIPRINTERAUTO14") Then
-                createPdocAuto(properties, False)
+                createPdocManual(properties, False)
             ElseIf properties.autoName = Trans("MIPRINTERAUTO15") Then
                 setPrinterMessagePdocP1(properties, sgroup, sposte)
             Else

@@ -49,6 +49,14 @@ Public Class ListadosTests
         Assert.Equal({"X222BBB"}, Columna(f, "matricula"))
     End Sub
 
+    ''' <summary>A range on a number column keeps the rows at its bounds, as BETWEEN does for dates.</summary>
+    <Fact>
+    Public Sub NumberRange_KeepsItsBounds()
+        Dim t = f.base.tablas(16)
+        t.FillBindingSourceBetweenAnd(t.colunnas.FindIndex(Function(c) c.nombre = "neto"), "300", "400", {t.colunnas.FindIndex(Function(c) c.nombre = "nota1")}, {"xunit"})
+        Assert.Equal({"X222BBB", "X333CCC"}, t.BindingSourceMy.Cast(Of DataRowView).Select(Function(r) r("matricula").ToString()).OrderBy(Function(x) x))
+    End Sub
+
     <Fact>
     Public Sub PickedProduct_FiltersTheListing()
         Filtro(f, "Producto", "XP1")

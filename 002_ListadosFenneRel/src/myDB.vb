@@ -656,9 +656,9 @@ Public Class myDB
         Private Function whereBetweend(ByVal clauseindex As Integer, ByVal valuemin As String, ByVal valuemax As String) As String
             Select Case colunnas(clauseindex).tipo
                 Case "int"
-                    Return " WHERE " & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax
+                    Return " WHERE " & colunnas(clauseindex).nombre & " >= " & valuemin & " AND " & colunnas(clauseindex).nombre & " <= " & valuemax
                 Case "dbl"
-                    Return " WHERE " & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax
+                    Return " WHERE " & colunnas(clauseindex).nombre & " >= " & valuemin & " AND " & colunnas(clauseindex).nombre & " <= " & valuemax
                 Case "str"
                     Return " WHERE " & colunnas(clauseindex).nombre & " Between " & valuemin & " AND " & valuemax
             End Select
@@ -698,20 +698,20 @@ Public Class myDB
                 Case "int"
                     Select Case colunnas(clauseindex2).tipo
                         Case "int"
-                            Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
+                            Return " WHERE ((" & colunnas(clauseindex).nombre & " >= " & valuemin & " AND " & colunnas(clauseindex).nombre & " <= " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
                         Case "dbl"
-                            Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
+                            Return " WHERE ((" & colunnas(clauseindex).nombre & " >= " & valuemin & " AND " & colunnas(clauseindex).nombre & " <= " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
                         Case "str"
-                            Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " LIKE '" & value2.Replace("'", "''") & "' ))"
+                            Return " WHERE ((" & colunnas(clauseindex).nombre & " >= " & valuemin & " AND " & colunnas(clauseindex).nombre & " <= " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " LIKE '" & value2.Replace("'", "''") & "' ))"
                     End Select
                 Case "dbl"
                     Select Case colunnas(clauseindex2).tipo
                         Case "int"
-                            Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
+                            Return " WHERE ((" & colunnas(clauseindex).nombre & " >= " & valuemin & " AND " & colunnas(clauseindex).nombre & " <= " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
                         Case "dbl"
-                            Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
+                            Return " WHERE ((" & colunnas(clauseindex).nombre & " >= " & valuemin & " AND " & colunnas(clauseindex).nombre & " <= " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " = " & value2 & "))"
                         Case "str"
-                            Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " LIKE '" & value2.Replace("'", "''") & "' ))"
+                            Return " WHERE ((" & colunnas(clauseindex).nombre & " >= " & valuemin & " AND " & colunnas(clauseindex).nombre & " <= " & valuemax & ") AND (" & colunnas(clauseindex2).nombre & " LIKE '" & value2.Replace("'", "''") & "' ))"
                     End Select
                 Case "str"
                     Select Case colunnas(clauseindex2).tipo
@@ -728,9 +728,9 @@ Public Class myDB
         Private Function whereBetweendAnd(ByVal clauseindex As Integer, ByVal valuemin As String, ByVal valuemax As String, ByVal clausesindex As Integer(), ByVal values As String()) As String
             Select Case colunnas(clauseindex).tipo
                 Case "int"
-                    Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") " & addAnd(clausesindex, values) & ")"
+                    Return " WHERE ((" & colunnas(clauseindex).nombre & " >= " & valuemin & " AND " & colunnas(clauseindex).nombre & " <= " & valuemax & ") " & addAnd(clausesindex, values) & ")"
                 Case "dbl"
-                    Return " WHERE ((" & colunnas(clauseindex).nombre & " > " & valuemin & " AND " & colunnas(clauseindex).nombre & " < " & valuemax & ") " & addAnd(clausesindex, values) & ")"
+                    Return " WHERE ((" & colunnas(clauseindex).nombre & " >= " & valuemin & " AND " & colunnas(clauseindex).nombre & " <= " & valuemax & ") " & addAnd(clausesindex, values) & ")"
                 Case "str"
                     Return " WHERE ((" & colunnas(clauseindex).nombre & " Between " & valuemin & " AND " & valuemax & ") " & addAnd(clausesindex, values) & ")"
             End Select
