@@ -137,6 +137,16 @@ Public Class TicketTests
         Return File.ReadAllLines(ruta, enc)
     End Function
 
+    ''' <summary>
+    ''' Adds a group to the page and clicks it, as a user does: new elements then go into it.
+    ''' </summary>
+    Private Shared Function Grupo(f As frmEditTkt) As Panel
+        f.AddGroupToolStripMenuItem.PerformClick()
+        Dim g As Panel = f.PanelGeneral.Controls.OfType(Of Panel).Last()
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Return g
+    End Function
+
     Private Shared Sub Leer(f As frmEditTkt, ruta As String)
         GetType(frmEditTkt).GetMethod("ReadTktdefFile", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {ruta, f.PanelGeneral})
     End Sub
@@ -181,11 +191,8 @@ Public Class TicketTests
         Dim ruta2 As String = Path.GetTempFileName()
         Dim f As frmEditTkt = Disenador(DatabaseTests.Abrir())
         Try
-            f.AddGroupToolStripMenuItem.PerformClick()
-            Dim grupo As Panel = f.PanelGeneral.Controls.OfType(Of Panel).Last()
+            Dim grupo As Panel = TicketTests.Grupo(f)
             grupo.Location = New Point(100, 50)
-            ' As a click on the group does.
-            frmEditTkt.selectedPanel = grupo
             Escribir(f, "DENTRO T7")
             grupo.Controls.OfType(Of Label).Single().Location = New Point(10, 20)
             Dim lineas As String() = Guardar(f, ruta)
@@ -215,12 +222,10 @@ Public Class TicketTests
         Dim f As frmEditTkt = Disenador(DatabaseTests.Abrir())
         Try
             Escribir(f, "TEXTO T7")
-            f.AddGroupToolStripMenuItem.PerformClick()
-            Dim grupo As Panel = f.PanelGeneral.Controls.OfType(Of Panel).Last()
+            Dim grupo As Panel = TicketTests.Grupo(f)
             f.refrescarCbPanels()
             Assert.Equal({ENITypes.dibujo.Info & CStr(grupo.Tag)}, f.cbpanels.Items.Cast(Of String))
 
-            GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grupo, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
             PickerTests.Clic(f.Button5)
             Assert.DoesNotContain(grupo, f.PanelGeneral.Controls.Cast(Of Control))
             Escribir(f, "FUERA T7")
